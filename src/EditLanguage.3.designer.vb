@@ -1,0 +1,51 @@
+Partial Class EditLanguage
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents dfEditor3 As Controls1.RichTextBoxPrintCtrl
+    Friend WithEvents pbUrlIn As Controls1.PushButton
+    Friend WithEvents pbUrlOut As Controls1.PushButton
+    Friend WithEvents pbHelpIn As Controls1.PushButton
+    Friend WithEvents pbHelpOut As Controls1.PushButton
+    Friend WithEvents lbUrl As Controls1.Label
+    Friend WithEvents lbHelp As Controls1.Label
+    Friend WithEvents mnuOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuControls As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuControlList As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuReplaceList As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuLoadCList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSaveCList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLoadRList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSaveRList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuToolStripSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuImportRElements As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpList As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuLoadHList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSaveHList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEmptyHList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEmptyCList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEmptyRList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fbdProject As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents mnuImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuExport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents prbStat As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents lbStat As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lbStat2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents bgwTextIn As System.ComponentModel.BackgroundWorker
+    Friend WithEvents bgwTipIn As System.ComponentModel.BackgroundWorker
+    Friend WithEvents bgwReplaceIn As System.ComponentModel.BackgroundWorker
+    Friend WithEvents bgwHelpIn As System.ComponentModel.BackgroundWorker
+    Friend WithEvents bgwUrlIn As System.ComponentModel.BackgroundWorker
+    Friend WithEvents dtTimerStart As System.Windows.Forms.Timer
+    Friend WithEvents oFontDialog As System.Windows.Forms.FontDialog
+    Friend WithEvents mnuToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCopy2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPaste2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCopy3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPaste3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bgwSpreadsheetImport As System.ComponentModel.BackgroundWorker
+End Class

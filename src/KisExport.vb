@@ -1,0 +1,163 @@
+Option Explicit On
+
+Imports System.IO
+Imports System.Reflection
+Imports cynedex.Core
+
+
+Public Class KisExport
+
+    ''' <summary>
+    ''' Older field set without the case id fields. It is used only when the plug-in rejects the
+    ''' newer set.
+    ''' </summary>
+    Public Structure ExportData
+        Dim ipatid As Integer
+        Dim adminid As String
+        Dim patname As String
+        Dim patfirstname As String
+        Dim birthname As String
+        Dim birthdate As String
+        Dim sex As String
+        Dim street As String
+        Dim zipcode As String
+        Dim city As String
+        Dim country As String
+        Dim phone_work As String
+        Dim phone_athome As String
+        Dim datecurrent As String
+        Dim dateconsultation As String
+        Dim documentname As String
+        Dim documentpath As String
+        Dim documentfullpath As String
+        Dim documentformat As String
+        Dim documenttype As String
+    End Structure
+
+    ''' <summary>
+    ''' Newer field set that adds fallid and kiscaseid. The plug-in only has to match the member
+    ''' names assigned to its Data object at run time, not these structures.
+    ''' </summary>
+    Public Structure ExportData2
+        Dim ipatid As Integer
+        Dim adminid As String
+        Dim fallid As Integer
+        Dim kiscaseid As String
+        Dim patname As String
+        Dim patfirstname As String
+        Dim birthname As String
+        Dim birthdate As String
+        Dim sex As String
+        Dim street As String
+        Dim zipcode As String
+        Dim city As String
+        Dim country As String
+        Dim phone_work As String
+        Dim phone_athome As String
+        Dim datecurrent As String
+        Dim dateconsultation As String
+        Dim documentname As String
+        Dim documentpath As String
+        Dim documentfullpath As String
+        Dim documentformat As String
+        Dim documenttype As String
+    End Structure
+
+    ''' <summary>
+    ''' Does nothing and logs nothing when winalldatexport.dll is not in the base directory. Every
+    ''' path ends in Return False, so the result never shows whether the send happened.
+    ''' </summary>
+    Public Shared Function Send(ByVal lstExportData As KisExport.ExportData, ByVal lstExportData2 As KisExport.ExportData2) As Boolean
+        Try
+            Dim sExportDLLPath As String = Path.Combine(Directorys.GetBaseDirectory(), "winalldatexport.dll")
+            If Files.ExistFile(sExportDLLPath) = True Then
+                Dim oDLLAssembly As System.Reflection.Assembly = Nothing
+                ' Reuses the plug-in if this process has already loaded it. Paths are compared
+                ' case-insensitively, as Windows paths are, so LoadFrom is not repeated for the
+                ' same file.
+                For Each _assembly As System.Reflection.Assembly In AppDomain.CurrentDomain.GetAssemblies
+                    If _assembly.Location.ToLower = sExportDLLPath.ToLower Then
+                        oDLLAssembly = _assembly
+                        Exit For
+                    End If
+                Next
+                If oDLLAssembly Is Nothing Then
+                    oDLLAssembly = System.Reflection.Assembly.LoadFrom(sExportDLLPath)
+                End If
+                ' The type name has no namespace, so the plug-in must declare WadExport at root
+                ' level. If the type is not found, ov is Nothing and the first member access
+                ' throws. Members of ov are resolved only at run time.
+                Dim ov As Object = oDLLAssembly.CreateInstance("WadExport")
+                ' Tries the newer layout first. Any exception here falls back to the older layout,
+                ' including a plug-in without fallid or kiscaseid or a failure inside Send, so
+                ' Send can run twice.
+                Try
+                    Dim test = ov.Data
+                    test.ipatid = lstExportData2.fallid
+                    test.adminid = lstExportData2.adminid
+                    test.fallid = lstExportData2.fallid
+                    test.kiscaseid = lstExportData2.kiscaseid
+                    test.patname = lstExportData2.patname
+                    test.patfirstname = lstExportData2.patfirstname
+                    test.birthname = lstExportData2.birthname
+                    test.birthdate = lstExportData2.birthdate
+                    test.sex = lstExportData2.sex
+                    test.street = lstExportData2.street
+                    test.zipcode = lstExportData2.zipcode
+                    test.city = lstExportData2.city
+                    test.country = lstExportData2.country
+                    test.phone_work = lstExportData2.phone_work
+                    test.phone_athome = lstExportData2.phone_athome
+                    test.datecurrent = lstExportData2.datecurrent
+                    test.dateconsultation = lstExportData2.dateconsultation
+                    ' documentname is taken as the full file path, and the name and directory are
+                    ' derived from it. The input's documentpath and documentfullpath are never
+                    ' read.
+                    test.documentname = Files.GetFileNameWithExtension(lstExportData2.documentname)
+                    test.documentfullpath = lstExportData2.documentname
+                    test.documentpath = Files.GetFileDirectory(lstExportData2.documentname)
+                    test.documentformat = lstExportData2.documentformat
+                    test.documenttype = lstExportData2.documenttype
+                    ov.Send(test)
+                Catch ex As Exception
+                    Dim test = ov.Data
+                    test.ipatid = lstExportData.ipatid
+                    test.adminid = lstExportData.adminid
+                    test.patname = lstExportData.patname
+                    test.patfirstname = lstExportData.patfirstname
+                    test.birthname = lstExportData.birthname
+                    test.birthdate = lstExportData.birthdate
+                    test.sex = lstExportData.sex
+                    test.street = lstExportData.street
+                    test.zipcode = lstExportData.zipcode
+                    test.city = lstExportData.city
+                    test.country = lstExportData.country
+                    test.phone_work = lstExportData.phone_work
+                    test.phone_athome = lstExportData.phone_athome
+                    test.datecurrent = lstExportData.datecurrent
+                    test.dateconsultation = lstExportData.dateconsultation
+                    test.documentname = Files.GetFileNameWithExtension(lstExportData.documentname)
+                    test.documentfullpath = lstExportData.documentname
+                    test.documentpath = Files.GetFileDirectory(lstExportData.documentname)
+                    test.documentformat = lstExportData.documentformat
+                    test.documenttype = lstExportData.documenttype
+                    ov.Send(test)
+                End Try
+            End If
+        Catch ex As Exception
+            ' Errors go to <ProductName>.log in the base directory. If that directory cannot be
+            ' resolved, the bare file name is used, which resolves against the current working
+            ' directory.
+            Dim sLogFile As String
+            Try
+                sLogFile = Path.Combine(Directorys.GetBaseDirectory(), Application.ProductName & ".log")
+            Catch exa As Exception
+                sLogFile = Application.ProductName & ".log"
+            End Try
+            Using oLog As New Core.Log(sLogFile, 1, True)
+                oLog.WriteLog(ex.Message, 1)
+            End Using
+        End Try
+        Return False
+    End Function
+End Class

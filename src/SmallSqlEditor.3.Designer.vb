@@ -1,0 +1,54 @@
+Partial Class SmallSqlEditor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuSingleQuote As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDoubleQuote As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSortColumn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuContextEditor As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuUndo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRedo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInsertText As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDeleteText As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSelectAllText As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuContextTable As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuCopyCellValue As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSearch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSearchNext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuZoomIn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuZoomOut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuZoomOriginal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBrecketMain As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBrecket As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents dfSearch As Controls1.DataField
+    Friend WithEvents pbSearchNext As Controls1.PushButton
+    Friend WithEvents pbSearch As Controls1.PushButton
+    Friend WithEvents mnuOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAutomaticColumnW As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAutomaticColumnH As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystemTables As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuTransaction As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDatabaseVersion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuConnectionString As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAllColumns As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSaveTable As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDatabaseMain As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDatabase As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents mnuDelimiterMain As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDelimiter As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuColumnDelimiterMain As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuColumnDelimiter As System.Windows.Forms.ToolStripComboBox
+End Class

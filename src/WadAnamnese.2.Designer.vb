@@ -1,0 +1,56 @@
+Partial Class WadAnamnese
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents frIndication As Controls1.Frame
+    Friend WithEvents coIndication As Controls1.ComboBox
+    Friend WithEvents lbIndication2 As Controls1.Label
+    Friend WithEvents frContact As Controls1.Frame
+    Friend WithEvents frJob As Controls1.Frame
+    Friend WithEvents coIndicationText As Controls1.ComboBox
+    Friend WithEvents lbIndication As Controls1.Label
+    Friend WithEvents coContact3Text As Controls1.ComboBox
+    Friend WithEvents coContact3 As Controls1.ComboBox
+    Friend WithEvents coContact2Text As Controls1.ComboBox
+    Friend WithEvents coContact2 As Controls1.ComboBox
+    Friend WithEvents coContact1Text As Controls1.ComboBox
+    Friend WithEvents coContact1 As Controls1.ComboBox
+    Friend WithEvents coJob2Text As Controls1.ComboBox
+    Friend WithEvents coJob2 As Controls1.ComboBox
+    Friend WithEvents lbJob2 As Controls1.Label
+    Friend WithEvents coChangesSkin1 As Controls1.ComboBox
+    Friend WithEvents lbChangesSkin1 As Controls1.Label
+    Friend WithEvents lbJob1To As Controls1.Label
+    Friend WithEvents lbJob1From As Controls1.Label
+    Friend WithEvents lbJob1 As Controls1.Label
+    Friend WithEvents coJob1Text As Controls1.ComboBox
+    Friend WithEvents coJob1 As Controls1.ComboBox
+    Friend WithEvents coChangesSkin2 As Controls1.ComboBox
+    Friend WithEvents lbChangesSkin2 As Controls1.Label
+    Friend WithEvents lbJob2To As Controls1.Label
+    Friend WithEvents lbDtaeCurrent As Controls1.Label
+    Friend WithEvents pbJobNorvivex As Controls1.PushButton
+    Friend WithEvents pbJob1 As Controls1.PushButton
+    Friend WithEvents pbJob2 As Controls1.PushButton
+    Friend WithEvents lbConsultation As Controls1.Label
+    Friend WithEvents coRhinAllergica As Controls1.ComboBox
+    Friend WithEvents coAtopDermatitis As Controls1.ComboBox
+    Friend WithEvents lbAtopDermatitis As Controls1.Label
+    Friend WithEvents lbRhinAllergica As Controls1.Label
+    Friend WithEvents lbAllerAstma As Controls1.Label
+    Friend WithEvents lbAtropie As Controls1.Label
+    Friend WithEvents coAllerAstma As Controls1.ComboBox
+    Friend WithEvents lbAtropie2 As Controls1.Label
+    Friend WithEvents lbEditor As Controls1.Label
+    Friend WithEvents nuAtropie As Controls1.NumericUpDown
+    Friend WithEvents dfJob2To As Controls1.DataField
+    Friend WithEvents dfJob1To As Controls1.DataField
+    Friend WithEvents dfJob2From As Controls1.DataField
+    Friend WithEvents dfJob1From As Controls1.DataField
+    Friend WithEvents dfEditor As Controls1.RichTextBoxPrintCtrl
+    Friend WithEvents mnuContext As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuUndo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRedo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCopy As System.Windows.Forms.ToolStripMenuItem
+End Class

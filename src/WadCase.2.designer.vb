@@ -1,0 +1,53 @@
+Partial Class WadCase
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents tlpMain As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents panUpper As System.Windows.Forms.Panel
+    Friend WithEvents panLower As System.Windows.Forms.Panel
+    Friend WithEvents frBlock As Controls1.Frame
+    Friend WithEvents pbBlockPatient As Controls1.PushButton
+    Friend WithEvents pbBlock As Controls1.PushButton
+    Friend WithEvents pbAnanmese As Controls1.PushButton
+    Friend WithEvents frSearch As Controls1.Frame
+    Friend WithEvents dfSearch As Controls1.DataField
+    Friend WithEvents pbDeleteSearch As Controls1.PushButton
+    Friend WithEvents pbSearch As Controls1.PushButton
+    Friend WithEvents pbNewCase As Controls1.PushButton
+    Friend WithEvents frPatient As Controls1.Frame
+    Friend WithEvents pbEditPatient As Controls1.PushButton
+    Friend WithEvents pbNewPatient As Controls1.PushButton
+    Friend WithEvents pbReaction As Controls1.PushButton
+    Friend WithEvents frReaction As Controls1.Frame
+    Friend WithEvents pbRelevance As Controls1.PushButton
+    Friend WithEvents pbDocumentation As Controls1.PushButton
+    Friend WithEvents rbTyp4 As Controls1.RadioButton
+    Friend WithEvents rbTyp1 As Controls1.RadioButton
+    Friend WithEvents pbFindings As Controls1.PushButton
+    Friend WithEvents pbPrintProtocol As Controls1.PushButton
+    Friend WithEvents pbPrintRelevance As Controls1.PushButton
+    Friend WithEvents pbPrintTest As Controls1.PushButton
+    Friend WithEvents rbPrintText As Controls1.RadioButton
+    Friend WithEvents rbPrintPrint As Controls1.RadioButton
+    Friend WithEvents pbRefresh As Controls1.PushButton
+    Friend WithEvents coStation As Controls1.ComboBox
+    Friend WithEvents coCase As Controls1.ComboBox
+    Friend WithEvents cbPlainText As Controls1.CheckBox
+    Friend WithEvents pbPlainText As Controls1.PushButton
+    Friend WithEvents lbStation As Controls1.Label
+    Friend WithEvents lbBlock As Controls1.Label
+    Friend WithEvents lbReaction As Controls1.Label
+    Friend WithEvents coPatient As Controls1.ComboBox
+    Friend WithEvents lbConsultation As Controls1.Label
+    Friend WithEvents tblBlock As System.Windows.Forms.DataGridView
+    Friend WithEvents tblReaction As System.Windows.Forms.DataGridView
+    Friend WithEvents dtpConsultation As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtCaseDropDown As System.Windows.Forms.Timer
+    Friend WithEvents pbFilter1 As Controls1.PushButton
+    Friend WithEvents pbFilter2 As Controls1.PushButton
+    Friend WithEvents cbStatementOfAgreement As Controls1.CheckBox
+    Friend WithEvents hpHelp As System.Windows.Forms.HelpProvider
+    Friend WithEvents bgwKis As System.ComponentModel.BackgroundWorker
+    Friend WithEvents pbConsultation As Controls1.PushButton
+    Friend WithEvents pbQmCase As Controls1.PushButton
+    Private WithEvents frmPatient As WadPatient
+End Class

@@ -1,0 +1,55 @@
+Partial Class WadDocumentation
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents tlpMain As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents frDiag1 As Controls1.Frame
+    Friend WithEvents frDiag2 As Controls1.Frame
+    Friend WithEvents frAnamnese As Controls1.Frame
+    Friend WithEvents coHobbyworker As Controls1.ComboBox
+    Friend WithEvents coAusserFact As Controls1.ComboBox
+    Friend WithEvents lbHobbyworker As Controls1.Label
+    Friend WithEvents lbAusserFact As Controls1.Label
+    Friend WithEvents lbDoctor As Controls1.Label
+    Friend WithEvents lbOccupCaused As Controls1.Label
+    Friend WithEvents lbCofactor3 As Controls1.Label
+    Friend WithEvents dfDoctor As Controls1.DataField
+    Friend WithEvents coOccupCaused As Controls1.ComboBox
+    Friend WithEvents dfCofactor3 As Controls1.DataField
+    Friend WithEvents coCofactor2Text As Controls1.ComboBox
+    Friend WithEvents coCofactor2 As Controls1.ComboBox
+    Friend WithEvents lbCofactor2 As Controls1.Label
+    Friend WithEvents coCofactor1Text As Controls1.ComboBox
+    Friend WithEvents lbCofactor1 As Controls1.Label
+    Friend WithEvents tlpTop As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents paTopLeft As System.Windows.Forms.Panel
+    Friend WithEvents paTopRight As System.Windows.Forms.Panel
+    Friend WithEvents coLoc31Text As Controls1.ComboBox
+    Friend WithEvents coLoc11Text As Controls1.ComboBox
+    Friend WithEvents coLoc11 As Controls1.ComboBox
+    Friend WithEvents lbLoc11 As Controls1.Label
+    Friend WithEvents lbDiag1 As Controls1.Label
+    Friend WithEvents coDiag1Text As Controls1.ComboBox
+    Friend WithEvents coDiag1 As Controls1.ComboBox
+    Friend WithEvents lbLoc31 As Controls1.Label
+    Friend WithEvents coLoc31 As Controls1.ComboBox
+    Friend WithEvents dfLoc41 As Controls1.DataField
+    Friend WithEvents dfDiag1Other As Controls1.DataField
+    Friend WithEvents lbLoc41 As Controls1.Label
+    Friend WithEvents lbDiag1Other As Controls1.Label
+    Friend WithEvents coLoc21Text As Controls1.ComboBox
+    Friend WithEvents coLoc21 As Controls1.ComboBox
+    Friend WithEvents lbLoc21 As Controls1.Label
+    Friend WithEvents tlpCenter As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents paCenterLeft As System.Windows.Forms.Panel
+    Friend WithEvents paCenterRight As System.Windows.Forms.Panel
+    Friend WithEvents coLoc32Text As Controls1.ComboBox
+    Friend WithEvents coLoc12Text As Controls1.ComboBox
+    Friend WithEvents coLoc12 As Controls1.ComboBox
+    Friend WithEvents lbLoc12 As Controls1.Label
+    Friend WithEvents lbDiag2 As Controls1.Label
+    Friend WithEvents coDiag2Text As Controls1.ComboBox
+    Friend WithEvents coDiag2 As Controls1.ComboBox
+    Friend WithEvents lbLoc32 As Controls1.Label
+    Friend WithEvents coLoc32 As Controls1.ComboBox
+    Friend WithEvents dfLoc42 As Controls1.DataField
+End Class

@@ -1,0 +1,146 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class WadSelection
+    Inherits System.Windows.Forms.Form
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(WadSelection))
+        Me.tblData = New System.Windows.Forms.DataGridView()
+        Me.pbSave = New Controls1.PushButton()
+        Me.pbCancel = New Controls1.PushButton()
+        Me.hpHelp = New System.Windows.Forms.HelpProvider()
+        CType(Me.tblData, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'tblData
+        '
+        Me.tblData.AllowUserToAddRows = False
+        Me.tblData.AllowUserToDeleteRows = False
+        Me.tblData.AllowUserToResizeColumns = False
+        Me.tblData.AllowUserToResizeRows = False
+        Me.tblData.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.tblData.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.tblData.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.tblData.Location = New System.Drawing.Point(3, 2)
+        Me.tblData.MultiSelect = False
+        Me.tblData.Name = "tblData"
+        Me.tblData.ReadOnly = True
+        Me.tblData.RowHeadersVisible = False
+        Me.tblData.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.tblData.ShowCellToolTips = False
+        Me.tblData.Size = New System.Drawing.Size(479, 425)
+        Me.tblData.TabIndex = 6
+        '
+        'pbSave
+        '
+        Me.pbSave.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.pbSave.AutoEllipsis = True
+        Me.pbSave.ButtonType = Controls1.PushButton.eButtonType.Standard
+        Me.pbSave.Code = Nothing
+        Me.pbSave.Editable = False
+        Me.pbSave.File = Nothing
+        Me.pbSave.FileFilter = Nothing
+        Me.pbSave.FitToGrid = False
+        Me.pbSave.FitToGridSize = New System.Drawing.Point(10, 23)
+        Me.pbSave.FixLanguage = False
+        Me.pbSave.HelpKeyword = Nothing
+        Me.pbSave.HelpNamespace = ""
+        Me.pbSave.HelpNavigator = System.Windows.Forms.HelpNavigator.AssociateIndex
+        Me.pbSave.HelpString = ""
+        Me.pbSave.Location = New System.Drawing.Point(3, 433)
+        Me.pbSave.Mark = False
+        Me.pbSave.Name = "pbSave"
+        Me.pbSave.Picture = Controls1.PushButton.ePicture.None
+        Me.pbSave.ReducedEditable = False
+        Me.pbSave.Report = Nothing
+        Me.pbSave.ShowHelp = False
+        Me.pbSave.Size = New System.Drawing.Size(83, 24)
+        Me.pbSave.TabIndex = 7
+        Me.pbSave.Text = "&Ok"
+        Me.pbSave.TextOnlyEditable = False
+        Me.pbSave.ToolTipText = ""
+        Me.pbSave.TransparentColor = "#D4D0C8"
+        Me.pbSave.UserdefindPicture = Nothing
+        Me.pbSave.UseVisualStyleBackColor = True
+        Me.pbSave.Valence = 0
+        '
+        'pbCancel
+        '
+        Me.pbCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.pbCancel.AutoEllipsis = True
+        Me.pbCancel.ButtonType = Controls1.PushButton.eButtonType.Standard
+        Me.pbCancel.Code = Nothing
+        Me.pbCancel.Editable = False
+        Me.pbCancel.File = Nothing
+        Me.pbCancel.FileFilter = Nothing
+        Me.pbCancel.FitToGrid = False
+        Me.pbCancel.FitToGridSize = New System.Drawing.Point(10, 23)
+        Me.pbCancel.FixLanguage = False
+        Me.pbCancel.HelpKeyword = Nothing
+        Me.pbCancel.HelpNamespace = ""
+        Me.pbCancel.HelpNavigator = System.Windows.Forms.HelpNavigator.AssociateIndex
+        Me.pbCancel.HelpString = ""
+        Me.pbCancel.Location = New System.Drawing.Point(399, 433)
+        Me.pbCancel.Mark = False
+        Me.pbCancel.Name = "pbCancel"
+        Me.pbCancel.Picture = Controls1.PushButton.ePicture.None
+        Me.pbCancel.ReducedEditable = False
+        Me.pbCancel.Report = Nothing
+        Me.pbCancel.ShowHelp = False
+        Me.pbCancel.Size = New System.Drawing.Size(83, 24)
+        Me.pbCancel.TabIndex = 8
+        Me.pbCancel.Text = "&Abbrechen"
+        Me.pbCancel.TextOnlyEditable = False
+        Me.pbCancel.ToolTipText = ""
+        Me.pbCancel.TransparentColor = "#D4D0C8"
+        Me.pbCancel.UserdefindPicture = Nothing
+        Me.pbCancel.UseVisualStyleBackColor = True
+        Me.pbCancel.Valence = 0
+        '
+        'hpHelp
+        '
+        Me.hpHelp.HelpNamespace = "cynedex.chm"
+        '
+        'WadSelection
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(484, 462)
+        Me.Controls.Add(Me.pbCancel)
+        Me.Controls.Add(Me.pbSave)
+        Me.Controls.Add(Me.tblData)
+        Me.DoubleBuffered = True
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MinimumSize = New System.Drawing.Size(500, 250)
+        Me.Name = "WadSelection"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Auswahlliste"
+        CType(Me.tblData, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents tblData As System.Windows.Forms.DataGridView
+    Friend WithEvents pbSave As Controls1.PushButton
+    Friend WithEvents pbCancel As Controls1.PushButton
+    Friend WithEvents hpHelp As System.Windows.Forms.HelpProvider
+End Class

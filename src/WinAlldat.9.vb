@@ -1,0 +1,4 @@
+Partial Public Class WinAlldat
+    Inherits Form
+
+End Class
