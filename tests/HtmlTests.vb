@@ -1,0 +1,22 @@
+' Tests of the HTML conversion that the HTML exports (Database.WriteHTMLData, lists) rest on.
+Public Class HtmlTests
+
+    <Fact>
+    Public Sub EncodeThenDecodeGivesTheTextBack()
+        Dim sText As String = "<b>Müller & Söhne</b> ""Epikutantest"""
+        Dim sHtml As String = HTMLConverter.HTMLEncode(sText)
+        Assert.DoesNotContain("<b>", sHtml)
+        Assert.Contains("&amp;", sHtml)
+        Assert.DoesNotContain("&amp;lt;", sHtml)
+        Assert.Equal(sText, HTMLConverter.HTMLDecode(sHtml))
+    End Sub
+
+    <Fact>
+    Public Sub TableBecomesOneRowPerLine()
+        Dim asTable()() As String = {New String() {"Nickel", "++"}, New String() {"Kobalt", "-"}}
+        Dim sHtml As String = HTMLConverter.Table2Html(asTable, True)
+        Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(sHtml, "<tr", System.Text.RegularExpressions.RegexOptions.IgnoreCase).Count)
+        Assert.Contains("Kobalt", sHtml)
+    End Sub
+
+End Class
