@@ -16,20 +16,20 @@ Partial Class WadErrorLog
 
     'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer
-    Friend WithEvents pbCancel As cynedex.Controls1.PushButton
-    Friend WithEvents pbSave As cynedex.Controls1.PushButton
-    Friend WithEvents frTextViewer As cynedex.Controls1.Frame
-    Friend WithEvents dfEditor As cynedex.Controls1.RichTextBoxPrintCtrl
+    Friend WithEvents pbCancel As Controls1.PushButton
+    Friend WithEvents pbSave As Controls1.PushButton
+    Friend WithEvents frTextViewer As Controls1.Frame
+    Friend WithEvents dfEditor As Controls1.RichTextBoxPrintCtrl
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(WadErrorLog))
-        Me.pbCancel = New cynedex.Controls1.PushButton()
-        Me.pbSave = New cynedex.Controls1.PushButton()
-        Me.frTextViewer = New cynedex.Controls1.Frame()
-        Me.pbSendErrorLog = New cynedex.Controls1.PushButton()
-        Me.pbDeleteErrorLog = New cynedex.Controls1.PushButton()
-        Me.dfEditor = New cynedex.Controls1.RichTextBoxPrintCtrl()
+        Me.pbCancel = New Controls1.PushButton()
+        Me.pbSave = New Controls1.PushButton()
+        Me.frTextViewer = New Controls1.Frame()
+        Me.pbSendErrorLog = New Controls1.PushButton()
+        Me.pbDeleteErrorLog = New Controls1.PushButton()
+        Me.dfEditor = New Controls1.RichTextBoxPrintCtrl()
         Me.mnuContext = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuCopy = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSeparator9 = New System.Windows.Forms.ToolStripSeparator()
@@ -50,7 +50,7 @@ Partial Class WadErrorLog
         Me.pbCancel.HelpString = ""
         Me.pbCancel.Location = New System.Drawing.Point(594, 331)
         Me.pbCancel.Name = "pbCancel"
-        Me.pbCancel.Picture = cynedex.Controls1.PushButton.ePicture.None
+        Me.pbCancel.Picture = Controls1.PushButton.ePicture.None
         Me.pbCancel.ShowHelp = False
         Me.pbCancel.Size = New System.Drawing.Size(83, 24)
         Me.pbCancel.TabIndex = 6
@@ -70,7 +70,7 @@ Partial Class WadErrorLog
         Me.pbSave.HelpString = ""
         Me.pbSave.Location = New System.Drawing.Point(8, 331)
         Me.pbSave.Name = "pbSave"
-        Me.pbSave.Picture = cynedex.Controls1.PushButton.ePicture.None
+        Me.pbSave.Picture = Controls1.PushButton.ePicture.None
         Me.pbSave.ShowHelp = False
         Me.pbSave.Size = New System.Drawing.Size(83, 24)
         Me.pbSave.TabIndex = 5
@@ -107,7 +107,7 @@ Partial Class WadErrorLog
         Me.pbSendErrorLog.HelpString = ""
         Me.pbSendErrorLog.Location = New System.Drawing.Point(341, 287)
         Me.pbSendErrorLog.Name = "pbSendErrorLog"
-        Me.pbSendErrorLog.Picture = cynedex.Controls1.PushButton.ePicture.None
+        Me.pbSendErrorLog.Picture = Controls1.PushButton.ePicture.None
         Me.pbSendErrorLog.ShowHelp = False
         Me.pbSendErrorLog.Size = New System.Drawing.Size(322, 24)
         Me.pbSendErrorLog.TabIndex = 8
@@ -127,7 +127,7 @@ Partial Class WadErrorLog
         Me.pbDeleteErrorLog.HelpString = ""
         Me.pbDeleteErrorLog.Location = New System.Drawing.Point(6, 287)
         Me.pbDeleteErrorLog.Name = "pbDeleteErrorLog"
-        Me.pbDeleteErrorLog.Picture = cynedex.Controls1.PushButton.ePicture.None
+        Me.pbDeleteErrorLog.Picture = Controls1.PushButton.ePicture.None
         Me.pbDeleteErrorLog.ShowHelp = False
         Me.pbDeleteErrorLog.Size = New System.Drawing.Size(322, 24)
         Me.pbDeleteErrorLog.TabIndex = 7
@@ -208,8 +208,8 @@ Partial Class WadErrorLog
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents pbSendErrorLog As cynedex.Controls1.PushButton
-    Friend WithEvents pbDeleteErrorLog As cynedex.Controls1.PushButton
+    Friend WithEvents pbSendErrorLog As Controls1.PushButton
+    Friend WithEvents pbDeleteErrorLog As Controls1.PushButton
     Friend WithEvents hpHelp As System.Windows.Forms.HelpProvider
     Friend WithEvents mnuContext As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents mnuCopy As System.Windows.Forms.ToolStripMenuItem

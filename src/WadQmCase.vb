@@ -5,6 +5,7 @@ Imports PdfSharp
 Imports System.Reflection
 Imports Microsoft.Win32
 Imports System.Drawing.Drawing2D
+Imports Controls1
 
 Public Class WadQmCase
     ' Sprache / Language

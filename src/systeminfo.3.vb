@@ -4,7 +4,7 @@ Imports System.ComponentModel
 Imports System.Drawing.Printing
 Imports System.Security.AccessControl
 Imports System.IO.Ports
-Imports cynedex.Controls1
+Imports Controls1
 Imports System.Diagnostics
 
 Partial Public Class Systeminfo
