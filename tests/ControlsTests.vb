@@ -1,0 +1,102 @@
+' Tests of the Controls1 control library: DataField ranges, the read-only ComboBox and
+' RichTextBoxPrintCtrl.Print over more than one page.
+Imports System.ComponentModel
+Imports System.Drawing.Printing
+
+Public Class ControlsTests
+
+    Private Class CheckedField
+        Inherits Controls1.DataField
+        Public Sub Leave()
+            OnValidating(New CancelEventArgs)
+        End Sub
+    End Class
+
+    Private Class KeyedCombo
+        Inherits Controls1.ComboBox
+        Public Function TypeKey(cKey As Char) As Boolean
+            Dim e As New KeyPressEventArgs(cKey)
+            OnKeyPress(e)
+            Return e.Handled
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub DataFieldPutsANumberOutsideItsRangeOnTheBound()
+        Using df As New CheckedField
+            df.MinValue = 400
+            df.MaxValue = 999
+            df.Value = "1200"
+            df.Leave()
+            Assert.Equal("999", df.Value)
+            df.Value = "12"
+            df.Leave()
+            Assert.Equal("400", df.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DataFieldWithoutRangeKeepsAnyNumber()
+        Using df As New CheckedField
+            df.Value = "1200"
+            df.Leave()
+            Assert.Equal("1200", df.Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReadOnlyDataFieldShowsReadOnlyColorAndGetsItsColourBack()
+        Using df As New Controls1.DataField
+            df.BackColor = Color.White
+            df.ReadOnlyColor = Color.Gold
+            df.ReadOnlyField = True
+            Assert.True(df.ReadOnly)
+            Assert.Equal(Color.Gold, df.BackColor)
+            df.ReadOnlyField = False
+            Assert.False(df.ReadOnly)
+            Assert.Equal(Color.White, df.BackColor)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReadOnlyComboBoxTakesNoTyping()
+        Using co As New KeyedCombo
+            co.Items.AddRange(New Object() {"Nickel", "Kobalt"})
+            co.ReadOnly = True
+            Assert.True(co.TypeKey("K"c))
+            co.ReadOnly = False
+            Assert.False(co.TypeKey("K"c))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintGoesOnOnTheNextPageWhereThePageEnded()
+        Using rt As New Controls1.RichTextBoxPrintCtrl, oPage As New Bitmap(400, 300)
+            Dim asLines As New List(Of String)
+            For n As Integer = 1 To 30
+                asLines.Add("Zeile " & n.ToString)
+            Next
+            rt.Text = String.Join(vbLf, asLines)
+            Dim nEnd As Integer = rt.TextLength
+            Using g As Graphics = Graphics.FromImage(oPage)
+                g.Clear(Color.White)
+                Dim e As New PrintPageEventArgs(g, New Rectangle(10, 10, 380, 280), New Rectangle(0, 0, 400, 300), Nothing)
+                Dim nNext As Integer = rt.Print(0, nEnd, e)
+                Assert.InRange(nNext, 1, nEnd - 1)
+                Assert.Equal(vbLf, rt.Text.Substring(nNext - 1, 1))
+                Assert.NotEqual(Color.White.ToArgb, FirstInkPixel(oPage))
+                Assert.Equal(nEnd, rt.Print(nNext, nEnd, e))
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function FirstInkPixel(oPage As Bitmap) As Integer
+        For y As Integer = 0 To oPage.Height - 1
+            For x As Integer = 0 To oPage.Width - 1
+                If oPage.GetPixel(x, y).ToArgb <> Color.White.ToArgb Then Return oPage.GetPixel(x, y).ToArgb
+            Next
+        Next
+        Return Color.White.ToArgb
+    End Function
+
+End Class
