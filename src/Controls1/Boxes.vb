@@ -5,7 +5,6 @@ Namespace Global.Controls1
     Public Class Frame
         Inherits System.Windows.Forms.GroupBox
 
-        Public Property Editable As Boolean
         Public Property ReducedEditable As Boolean
         Public Property TextOnlyEditable As Boolean
         Public Property Mark As Boolean
@@ -17,6 +16,59 @@ Namespace Global.Controls1
         ''' <summary>Texts of the edit-mode context menu, by option number.</summary>
         Public Property TranslateContextMenuOptions As Dictionary(Of Integer, String)
         Public Property TranslateDeleteQuestion As String
+
+        Private bEditable As Boolean
+        Private oDragStart As Point
+
+        ''' <summary>Edit mode: the controls in the frame can be moved with the mouse (on the grid with FitToGrid)
+        ''' and deleted with the Del key after TranslateDeleteQuestion; TextOnlyEditable allows neither,
+        ''' ReducedEditable no deleting.</summary>
+        Public Property Editable As Boolean
+            Get
+                Return bEditable
+            End Get
+            Set(value As Boolean)
+                If value = bEditable Then Return
+                bEditable = value
+                For Each oControl As Control In Me.Controls
+                    If value Then
+                        AddHandler oControl.MouseDown, AddressOf EditMouseDown
+                        AddHandler oControl.MouseMove, AddressOf EditMouseMove
+                        AddHandler oControl.KeyDown, AddressOf EditKeyDown
+                    Else
+                        RemoveHandler oControl.MouseDown, AddressOf EditMouseDown
+                        RemoveHandler oControl.MouseMove, AddressOf EditMouseMove
+                        RemoveHandler oControl.KeyDown, AddressOf EditKeyDown
+                    End If
+                Next
+            End Set
+        End Property
+
+        Private Sub EditMouseDown(sender As Object, e As MouseEventArgs)
+            If e.Button = MouseButtons.Left Then
+                oDragStart = e.Location
+                CType(sender, Control).Focus()
+            End If
+        End Sub
+
+        Private Sub EditMouseMove(sender As Object, e As MouseEventArgs)
+            If e.Button <> MouseButtons.Left OrElse TextOnlyEditable Then Return
+            Dim oControl As Control = CType(sender, Control)
+            Dim oLocation As New Point(oControl.Left + e.X - oDragStart.X, oControl.Top + e.Y - oDragStart.Y)
+            If FitToGrid AndAlso FitToGridSize.X > 0 AndAlso FitToGridSize.Y > 0 Then
+                oLocation = New Point(CInt(Math.Round(oLocation.X / FitToGridSize.X)) * FitToGridSize.X, CInt(Math.Round(oLocation.Y / FitToGridSize.Y)) * FitToGridSize.Y)
+            End If
+            oControl.Location = oLocation
+        End Sub
+
+        Private Sub EditKeyDown(sender As Object, e As KeyEventArgs)
+            If e.KeyCode <> Keys.Delete OrElse TextOnlyEditable OrElse ReducedEditable Then Return
+            Dim oControl As Control = CType(sender, Control)
+            If MessageBox.Show(TranslateDeleteQuestion, Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+                Me.Controls.Remove(oControl)
+                oControl.Dispose()
+            End If
+        End Sub
     End Class
 
     Public Class ToggleSwitch
