@@ -249,44 +249,6 @@ Partial Public Class EMail
         End SyncLock
     End Sub
 
-    ''' <summary>
-    ''' Sets or clears NTFS compression on one existing file and returns the DeviceIoControl result;
-    ''' a missing file, a locked file or a non-NTFS volume all end as False.
-    ''' </summary>
-    Private Function CompressFile(ByVal sFilename As String, ByVal bCompressFile As Boolean) As Boolean
-        Dim bResult As Boolean
-        Dim nBytesReturned As Integer = 0
-        ' FSCTL_SET_COMPRESSION control code; the input buffer is a single USHORT compression
-        ' format, which is why 2 is passed as the input size below.
-        Dim nFsctlSetCompression As Integer = &H9C040
-        ' COMPRESSION_FORMAT_DEFAULT lets NTFS choose its standard algorithm;
-        ' COMPRESSION_FORMAT_NONE (0) turns compression off again.
-        Dim nCompressionFormatDefault As Short = 1
-        Dim nCompressionFormatNone As Short = 0
-        Dim nInvalidHandle As Integer = -1
-        Try
-            ' FileShare.None needs exclusive access, so a file that is open elsewhere makes Open
-            ' throw and the function returns False instead of changing its state.
-            Using oFileStream As FileStream = File.Open(sFilename, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
-                ' Compares against INVALID_HANDLE_VALUE (-1); a failed open normally throws first,
-                ' so this only guards a handle that came back unusable.
-                If oFileStream.SafeFileHandle.DangerousGetHandle() = New IntPtr(nInvalidHandle) Then
-                    Return False
-                End If
-                If bCompressFile Then
-                    bResult = NativeMethods.DeviceIoControl(oFileStream.SafeFileHandle, nFsctlSetCompression, nCompressionFormatDefault, 2, IntPtr.Zero, 0, nBytesReturned, IntPtr.Zero)
-                Else
-                    bResult = NativeMethods.DeviceIoControl(oFileStream.SafeFileHandle, nFsctlSetCompression, nCompressionFormatNone, 2, IntPtr.Zero, 0, nBytesReturned, IntPtr.Zero)
-                End If
-            End Using
-        Catch ex As Exception
-            ' Any failure, including a missing path, gives False rather than an exception, so
-            ' callers cannot tell "not allowed" from "not found".
-            Return False
-        End Try
-        Return bResult
-    End Function
-
     Public Shared Function ValidateEMailAddress(ByVal sEmailAddress As String) As Boolean
         Dim bValid As Boolean
         Try

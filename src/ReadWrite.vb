@@ -615,7 +615,7 @@ Public Class ReadWrite : Implements IDisposable
                 LastError = oEx.ToString()
             Catch oEx As UnauthorizedAccessException
                 LastError = oEx.ToString()
-            Catch oEx As Security.SecurityException
+            Catch oEx As System.Security.SecurityException
                 LastError = oEx.ToString()
             Catch oEx As NullReferenceException
                 LastError = oEx.ToString()
@@ -670,7 +670,7 @@ Public Class ReadWrite : Implements IDisposable
                 LastError = oEx.ToString()
             Catch oEx As UnauthorizedAccessException
                 LastError = oEx.ToString()
-            Catch oEx As Security.SecurityException
+            Catch oEx As System.Security.SecurityException
                 LastError = oEx.ToString()
             Catch oEx As NullReferenceException
                 LastError = oEx.ToString()
@@ -719,7 +719,7 @@ Public Class ReadWrite : Implements IDisposable
                 LastError = oEx.ToString()
             Catch oEx As UnauthorizedAccessException
                 LastError = oEx.ToString()
-            Catch oEx As Security.SecurityException
+            Catch oEx As System.Security.SecurityException
                 LastError = oEx.ToString()
             Catch oEx As NullReferenceException
                 LastError = oEx.ToString()
@@ -771,7 +771,7 @@ Public Class ReadWrite : Implements IDisposable
                 LastError = oEx.ToString()
             Catch oEx As UnauthorizedAccessException
                 LastError = oEx.ToString()
-            Catch oEx As Security.SecurityException
+            Catch oEx As System.Security.SecurityException
                 LastError = oEx.ToString()
             Catch oEx As NullReferenceException
                 LastError = oEx.ToString()
@@ -825,7 +825,7 @@ Public Class ReadWrite : Implements IDisposable
                 LastError = oEx.ToString()
             Catch oEx As UnauthorizedAccessException
                 LastError = oEx.ToString()
-            Catch oEx As Security.SecurityException
+            Catch oEx As System.Security.SecurityException
                 LastError = oEx.ToString()
             Catch oEx As NullReferenceException
                 LastError = oEx.ToString()
@@ -887,7 +887,7 @@ Public Class ReadWrite : Implements IDisposable
                 LastError = oEx.ToString()
             Catch oEx As UnauthorizedAccessException
                 LastError = oEx.ToString()
-            Catch oEx As Security.SecurityException
+            Catch oEx As System.Security.SecurityException
                 LastError = oEx.ToString()
             Catch oEx As NullReferenceException
                 LastError = oEx.ToString()
@@ -940,7 +940,7 @@ Public Class ReadWrite : Implements IDisposable
                 LastError = oEx.ToString()
             Catch oEx As UnauthorizedAccessException
                 LastError = oEx.ToString()
-            Catch oEx As Security.SecurityException
+            Catch oEx As System.Security.SecurityException
                 LastError = oEx.ToString()
             Catch oEx As NullReferenceException
                 LastError = oEx.ToString()
@@ -1171,7 +1171,7 @@ Public Class ReadWrite : Implements IDisposable
             LastError = oEx.ToString()
         Catch oEx As UnauthorizedAccessException
             LastError = oEx.ToString()
-        Catch oEx As Security.SecurityException
+        Catch oEx As System.Security.SecurityException
             LastError = oEx.ToString()
         Catch oEx As Net.ProtocolViolationException
             LastError = oEx.ToString()
@@ -1244,7 +1244,7 @@ Public Class ReadWrite : Implements IDisposable
             LastError = oEx.ToString()
         Catch oEx As UnauthorizedAccessException
             LastError = oEx.ToString()
-        Catch oEx As Security.SecurityException
+        Catch oEx As System.Security.SecurityException
             LastError = oEx.ToString()
         Catch oEx As Net.ProtocolViolationException
             LastError = oEx.ToString()
@@ -1326,7 +1326,7 @@ Public Class ReadWrite : Implements IDisposable
             LastError = oEx.ToString()
         Catch oEx As UnauthorizedAccessException
             LastError = oEx.ToString()
-        Catch oEx As Security.SecurityException
+        Catch oEx As System.Security.SecurityException
             LastError = oEx.ToString()
         Catch oEx As Net.ProtocolViolationException
             LastError = oEx.ToString()
@@ -1425,7 +1425,7 @@ Public Class ReadWrite : Implements IDisposable
             LastError = oEx.ToString()
         Catch oEx As UnauthorizedAccessException
             LastError = oEx.ToString()
-        Catch oEx As Security.SecurityException
+        Catch oEx As System.Security.SecurityException
             LastError = oEx.ToString()
         Catch oEx As Net.ProtocolViolationException
             LastError = oEx.ToString()
@@ -1485,7 +1485,7 @@ Public Class ReadWrite : Implements IDisposable
             LastError = oEx.ToString()
         Catch oEx As UnauthorizedAccessException
             LastError = oEx.ToString()
-        Catch oEx As Security.SecurityException
+        Catch oEx As System.Security.SecurityException
             LastError = oEx.ToString()
         Catch oEx As Net.ProtocolViolationException
             LastError = oEx.ToString()
@@ -1561,7 +1561,7 @@ Public Class ReadWrite : Implements IDisposable
             LastError = oEx.ToString()
         Catch oEx As UnauthorizedAccessException
             LastError = oEx.ToString()
-        Catch oEx As Security.SecurityException
+        Catch oEx As System.Security.SecurityException
             LastError = oEx.ToString()
         Catch oEx As Net.ProtocolViolationException
             LastError = oEx.ToString()
@@ -1646,7 +1646,7 @@ Public Class ReadWrite : Implements IDisposable
             LastError = oEx.ToString()
         Catch oEx As UnauthorizedAccessException
             LastError = oEx.ToString()
-        Catch oEx As Security.SecurityException
+        Catch oEx As System.Security.SecurityException
             LastError = oEx.ToString()
         Catch oEx As Net.ProtocolViolationException
             LastError = oEx.ToString()
@@ -1714,7 +1714,7 @@ Public Class ReadWrite : Implements IDisposable
             LastError = oEx.ToString()
         Catch oEx As UnauthorizedAccessException
             LastError = oEx.ToString()
-        Catch oEx As Security.SecurityException
+        Catch oEx As System.Security.SecurityException
             LastError = oEx.ToString()
         End Try
         Return False
@@ -1766,7 +1766,7 @@ Public Class ReadWrite : Implements IDisposable
             LastError = oEx.ToString()
         Catch oEx As UnauthorizedAccessException
             LastError = oEx.ToString()
-        Catch oEx As Security.SecurityException
+        Catch oEx As System.Security.SecurityException
             LastError = oEx.ToString()
         End Try
         Return False
@@ -1821,7 +1821,7 @@ Public Class ReadWrite : Implements IDisposable
             LastError = oEx.ToString()
         Catch oEx As UnauthorizedAccessException
             LastError = oEx.ToString()
-        Catch oEx As Security.SecurityException
+        Catch oEx As System.Security.SecurityException
             LastError = oEx.ToString()
         End Try
         Return False
@@ -1871,7 +1871,7 @@ Public Class ReadWrite : Implements IDisposable
             LastError = oEx.ToString()
         Catch oEx As UnauthorizedAccessException
             LastError = oEx.ToString()
-        Catch oEx As Security.SecurityException
+        Catch oEx As System.Security.SecurityException
             LastError = oEx.ToString()
         End Try
         Return False
@@ -1939,7 +1939,7 @@ Public Class ReadWrite : Implements IDisposable
         Catch oEx As UnauthorizedAccessException
             LastError = oEx.ToString()
             Return False
-        Catch oEx As Security.SecurityException
+        Catch oEx As System.Security.SecurityException
             LastError = oEx.ToString()
             Return False
         Catch oEx As NullReferenceException
@@ -2008,7 +2008,7 @@ Public Class ReadWrite : Implements IDisposable
         Catch oEx As UnauthorizedAccessException
             LastError = oEx.ToString()
             Return False
-        Catch oEx As Security.SecurityException
+        Catch oEx As System.Security.SecurityException
             LastError = oEx.ToString()
             Return False
         Catch oEx As NullReferenceException
@@ -2065,7 +2065,7 @@ Public Class ReadWrite : Implements IDisposable
             LastError = oEx.ToString()
         Catch oEx As UnauthorizedAccessException
             LastError = oEx.ToString()
-        Catch oEx As Security.SecurityException
+        Catch oEx As System.Security.SecurityException
             LastError = oEx.ToString()
         Catch oEx As NullReferenceException
             LastError = oEx.ToString()
@@ -2112,7 +2112,7 @@ Public Class ReadWrite : Implements IDisposable
             LastError = oEx.ToString()
         Catch oEx As UnauthorizedAccessException
             LastError = oEx.ToString()
-        Catch oEx As Security.SecurityException
+        Catch oEx As System.Security.SecurityException
             LastError = oEx.ToString()
         Catch oEx As NullReferenceException
             LastError = oEx.ToString()
