@@ -259,9 +259,10 @@ Friend NotInheritable Class Directorys
     ''' <remarks></remarks>
     Public Shared Function GetBaseDirectory() As String
         Try
-            ' Returns the folder of the running executable. It falls back to
+            ' Returns the folder of the program (the application domain's base folder; under Mono
+            ' the process module is the mono binary). It falls back to
             ' Application.StartupPath only for the two caught exceptions.
-            Return Path.GetDirectoryName(Process.GetCurrentProcess().MainModule.FileName)
+            Return Path.GetFullPath(AppDomain.CurrentDomain.BaseDirectory).TrimEnd(Path.DirectorySeparatorChar, Path.AltDirectorySeparatorChar)
         Catch ex As ArgumentException
             Return Application.StartupPath
         Catch ex2 As PathTooLongException

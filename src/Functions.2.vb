@@ -432,7 +432,7 @@ Partial Class Functions
         Return oKey.GetValue("CurrentVersion", "").ToString
     End Function
 
-    Private Shared Function ReadApplication(sExtention As String, Optional ByVal nApplicationNumber As Integer = -1) As String
+    Public Shared Function ReadApplication(sExtention As String, Optional ByVal nApplicationNumber As Integer = -1) As String
         Dim sApplication As String
         Try
             ' The extension's default value names its ProgID, whose shell\Open\command holds the

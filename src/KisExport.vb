@@ -154,7 +154,7 @@ Public Class KisExport
             Catch exa As Exception
                 sLogFile = Application.ProductName & ".log"
             End Try
-            Using oLog As New Core.Log(sLogFile, 1, True)
+            Using oLog As New Log(sLogFile, 1, True)
                 oLog.WriteLog(ex.Message, 1)
             End Using
         End Try

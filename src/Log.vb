@@ -7,6 +7,13 @@ Imports System.IO
 Public Class Log
     Implements IDisposable
 
+    ''' <summary>
+    ''' Log levels passed as nLogLevel.
+    ''' </summary>
+    Public Enum eLogtypes
+        as_Error = 1
+    End Enum
+
     Private bDisposed As Boolean = False
 
     Private sFileNameStore As String

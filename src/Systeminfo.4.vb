@@ -4,8 +4,6 @@ Imports Microsoft.Win32
 Imports System.Globalization
 Imports System.Security.Principal
 Imports cynedex.Functions
-Imports cynedex.Functions3
-Imports cynedex.Functions5
 Imports cynedex.Directorys
 Imports cynedex.Files
 Partial Public Class Systeminfo
@@ -63,7 +61,7 @@ Partial Public Class Systeminfo
                 tg.sOperationSystem &= " (32-Bit)"
             End If
 
-            tg.sOperationSystemInstallationDate = Functions3.GetOperationSystemInstallationDate()
+            tg.sOperationSystemInstallationDate = Functions.GetOperationSystemInstallationDate()
 
             If Functions.IsMono() = True Then
 
@@ -180,7 +178,7 @@ Partial Public Class Systeminfo
             ' "C:\x\a.exe" "%1", the parts are "", C:\x\a.exe, " ", %1. With no quote there is no
             ' index 1, so the Catch falls back to splitting on spaces and then to the whole
             ' string.
-            sFileName = Functions5.ReadApplication(".pdf", -1).Split(CType(Chr(34), Char))(1)
+            sFileName = Functions.ReadApplication(".pdf", -1).Split(CType(Chr(34), Char))(1)
 
             ' A path that still holds a % sign is taken from the text up to the first space
             ' instead.
@@ -188,12 +186,12 @@ Partial Public Class Systeminfo
 
                 Try
 
-                    sFileName = Functions5.ReadApplication(".pdf", -1).Split(CType(" ", Char))(0)
+                    sFileName = Functions.ReadApplication(".pdf", -1).Split(CType(" ", Char))(0)
                     tg.sPdf = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
                 Catch ex As Exception
 
-                    tg.sPdf = Files.GetFileName(Functions5.ReadApplication(".pdf", -1)) & " " & Files.GetFileVersion(Functions5.ReadApplication(".pdf", -1))
+                    tg.sPdf = Files.GetFileName(Functions.ReadApplication(".pdf", -1)) & " " & Files.GetFileVersion(Functions.ReadApplication(".pdf", -1))
 
                 End Try
 
@@ -207,14 +205,14 @@ Partial Public Class Systeminfo
 
             Try
 
-                sFileName = Functions5.ReadApplication(".pdf", -1).Split(CType(" ", Char))(0)
+                sFileName = Functions.ReadApplication(".pdf", -1).Split(CType(" ", Char))(0)
                 tg.sPdf = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             Catch exx As Exception
 
                 Try
 
-                    tg.sPdf = Files.GetFileName(Functions5.ReadApplication(".pdf", -1)) & " " & Files.GetFileVersion(Functions5.ReadApplication(".pdf", -1))
+                    tg.sPdf = Files.GetFileName(Functions.ReadApplication(".pdf", -1)) & " " & Files.GetFileVersion(Functions.ReadApplication(".pdf", -1))
 
                 Catch exxx As Exception
 
@@ -230,19 +228,19 @@ Partial Public Class Systeminfo
 
             ' Unlike the .pdf block, a first result is set before the % check, so it stays if the
             ' space split fails.
-            sFileName = Functions5.ReadApplication(".doc", -1).Split(CType(Chr(34), Char))(1)
+            sFileName = Functions.ReadApplication(".doc", -1).Split(CType(Chr(34), Char))(1)
             tg.sWord = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             If sFileName.IndexOf("%"c) > -1 Then
 
                 Try
 
-                    sFileName = Functions5.ReadApplication(".doc", -1).Split(CType(" ", Char))(0)
+                    sFileName = Functions.ReadApplication(".doc", -1).Split(CType(" ", Char))(0)
                     tg.sWord = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
                 Catch ex As Exception
 
-                    tg.sWord = Files.GetFileName(Functions5.ReadApplication(".doc", -1)) & " " & Files.GetFileVersion(Functions5.ReadApplication(".doc", -1))
+                    tg.sWord = Files.GetFileName(Functions.ReadApplication(".doc", -1)) & " " & Files.GetFileVersion(Functions.ReadApplication(".doc", -1))
 
                 End Try
 
@@ -252,14 +250,14 @@ Partial Public Class Systeminfo
 
             Try
 
-                sFileName = Functions5.ReadApplication(".doc", -1).Split(CType(" ", Char))(0)
+                sFileName = Functions.ReadApplication(".doc", -1).Split(CType(" ", Char))(0)
                 tg.sWord = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             Catch exx As Exception
 
                 Try
 
-                    tg.sWord = Files.GetFileName(Functions5.ReadApplication(".doc", -1)) & " " & Files.GetFileVersion(Functions5.ReadApplication(".doc", -1))
+                    tg.sWord = Files.GetFileName(Functions.ReadApplication(".doc", -1)) & " " & Files.GetFileVersion(Functions.ReadApplication(".doc", -1))
 
                 Catch exxx As Exception
 
@@ -273,19 +271,19 @@ Partial Public Class Systeminfo
 
         Try
 
-            sFileName = Functions5.ReadApplication(".docx", -1).Split(CType(Chr(34), Char))(1)
+            sFileName = Functions.ReadApplication(".docx", -1).Split(CType(Chr(34), Char))(1)
             tg.sWordNew = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             If sFileName.IndexOf("%"c) > -1 Then
 
                 Try
 
-                    sFileName = Functions5.ReadApplication(".docx", -1).Split(CType(" ", Char))(0)
+                    sFileName = Functions.ReadApplication(".docx", -1).Split(CType(" ", Char))(0)
                     tg.sWordNew = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
                 Catch ex As Exception
 
-                    tg.sWordNew = Files.GetFileName(Functions5.ReadApplication(".docx", -1)) & " " & Files.GetFileVersion(Functions5.ReadApplication(".docx", -1))
+                    tg.sWordNew = Files.GetFileName(Functions.ReadApplication(".docx", -1)) & " " & Files.GetFileVersion(Functions.ReadApplication(".docx", -1))
 
                 End Try
 
@@ -295,14 +293,14 @@ Partial Public Class Systeminfo
 
             Try
 
-                sFileName = Functions5.ReadApplication(".docx", -1).Split(CType(" ", Char))(0)
+                sFileName = Functions.ReadApplication(".docx", -1).Split(CType(" ", Char))(0)
                 tg.sWordNew = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             Catch exx As Exception
 
                 Try
 
-                    tg.sWordNew = Files.GetFileName(Functions5.ReadApplication(".docx", -1)) & " " & Files.GetFileVersion(Functions5.ReadApplication(".docx", -1))
+                    tg.sWordNew = Files.GetFileName(Functions.ReadApplication(".docx", -1)) & " " & Files.GetFileVersion(Functions.ReadApplication(".docx", -1))
 
                 Catch exxx As Exception
 
@@ -316,19 +314,19 @@ Partial Public Class Systeminfo
 
         Try
 
-            sFileName = Functions5.ReadApplication(".odt", -1).Split(CType(Chr(34), Char))(1)
+            sFileName = Functions.ReadApplication(".odt", -1).Split(CType(Chr(34), Char))(1)
             tg.sOO = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             If sFileName.IndexOf("%"c) > -1 Then
 
                 Try
 
-                    sFileName = Functions5.ReadApplication(".odt", -1).Split(CType(" ", Char))(0)
+                    sFileName = Functions.ReadApplication(".odt", -1).Split(CType(" ", Char))(0)
                     tg.sOO = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
                 Catch ex As Exception
 
-                    tg.sOO = Files.GetFileName(Functions5.ReadApplication(".odt", -1)) & " " & Files.GetFileVersion(Functions5.ReadApplication(".odt", -1))
+                    tg.sOO = Files.GetFileName(Functions.ReadApplication(".odt", -1)) & " " & Files.GetFileVersion(Functions.ReadApplication(".odt", -1))
 
                 End Try
 
@@ -338,14 +336,14 @@ Partial Public Class Systeminfo
 
             Try
 
-                sFileName = Functions5.ReadApplication(".odt", -1).Split(CType(" ", Char))(0)
+                sFileName = Functions.ReadApplication(".odt", -1).Split(CType(" ", Char))(0)
                 tg.sOO = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             Catch exx As Exception
 
                 Try
 
-                    tg.sOO = Files.GetFileName(Functions5.ReadApplication(".odt", -1)) & " " & Files.GetFileVersion(Functions5.ReadApplication(".odt", -1))
+                    tg.sOO = Files.GetFileName(Functions.ReadApplication(".odt", -1)) & " " & Files.GetFileVersion(Functions.ReadApplication(".odt", -1))
 
                 Catch exxx As Exception
 
@@ -359,19 +357,19 @@ Partial Public Class Systeminfo
 
         Try
 
-            sFileName = Functions5.ReadApplication(".html", -1).Split(CType(Chr(34), Char))(1)
+            sFileName = Functions.ReadApplication(".html", -1).Split(CType(Chr(34), Char))(1)
             tg.sBrowser = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             If sFileName.IndexOf("%"c) > -1 Then
 
                 Try
 
-                    sFileName = Functions5.ReadApplication(".html", -1).Split(CType(" ", Char))(0)
+                    sFileName = Functions.ReadApplication(".html", -1).Split(CType(" ", Char))(0)
                     tg.sBrowser = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
                 Catch ex As Exception
 
-                    tg.sBrowser = Files.GetFileName(Functions5.ReadApplication(".html", -1)) & " " & Files.GetFileVersion(Functions5.ReadApplication(".odt", -1))
+                    tg.sBrowser = Files.GetFileName(Functions.ReadApplication(".html", -1)) & " " & Files.GetFileVersion(Functions.ReadApplication(".odt", -1))
 
                 End Try
 
@@ -381,14 +379,14 @@ Partial Public Class Systeminfo
 
             Try
 
-                sFileName = Functions5.ReadApplication(".html", -1).Split(CType(Chr(34), Char))(0)
+                sFileName = Functions.ReadApplication(".html", -1).Split(CType(Chr(34), Char))(0)
                 tg.sBrowser = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             Catch exx As Exception
 
                 Try
 
-                    tg.sBrowser = Files.GetFileName(Functions5.ReadApplication(".html", -1)) & " " & Files.GetFileVersion(Functions5.ReadApplication(".html", -1))
+                    tg.sBrowser = Files.GetFileName(Functions.ReadApplication(".html", -1)) & " " & Files.GetFileVersion(Functions.ReadApplication(".html", -1))
 
                 Catch exxx As Exception
 
@@ -402,19 +400,19 @@ Partial Public Class Systeminfo
 
         Try
 
-            sFileName = Functions5.ReadApplication(".zip", -1).Split(CType(Chr(34), Char))(1)
+            sFileName = Functions.ReadApplication(".zip", -1).Split(CType(Chr(34), Char))(1)
             tg.sZip = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             If sFileName.IndexOf("%"c) > -1 Then
 
                 Try
 
-                    sFileName = Functions5.ReadApplication(".zip", -1).Split(CType(" ", Char))(0)
+                    sFileName = Functions.ReadApplication(".zip", -1).Split(CType(" ", Char))(0)
                     tg.sZip = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
                 Catch ex As Exception
 
-                    tg.sZip = Files.GetFileName(Functions5.ReadApplication(".zip", -1)) & " " & Files.GetFileVersion(Functions5.ReadApplication(".zip", -1))
+                    tg.sZip = Files.GetFileName(Functions.ReadApplication(".zip", -1)) & " " & Files.GetFileVersion(Functions.ReadApplication(".zip", -1))
 
                 End Try
 
@@ -424,14 +422,14 @@ Partial Public Class Systeminfo
 
             Try
 
-                sFileName = Functions5.ReadApplication(".zip", -1).Split(CType(" ", Char))(0)
+                sFileName = Functions.ReadApplication(".zip", -1).Split(CType(" ", Char))(0)
                 tg.sZip = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             Catch exx As Exception
 
                 Try
 
-                    tg.sZip = Files.GetFileName(Functions5.ReadApplication(".zip", -1)) & " " & Files.GetFileVersion(Functions5.ReadApplication(".zip", -1))
+                    tg.sZip = Files.GetFileName(Functions.ReadApplication(".zip", -1)) & " " & Files.GetFileVersion(Functions.ReadApplication(".zip", -1))
 
                 Catch exxx As Exception
 
@@ -479,19 +477,19 @@ Partial Public Class Systeminfo
 
             Try
 
-                sFileName = Functions5.ReadApplication(".eml", -1).Split(CType(Chr(34), Char))(1)
+                sFileName = Functions.ReadApplication(".eml", -1).Split(CType(Chr(34), Char))(1)
                 tg.sEMail = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
                 If sFileName.IndexOf("%"c) > -1 Then
 
                     Try
 
-                        sFileName = Functions5.ReadApplication(".eml", -1).Split(CType(" ", Char))(0)
+                        sFileName = Functions.ReadApplication(".eml", -1).Split(CType(" ", Char))(0)
                         tg.sEMail = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
                     Catch ex As Exception
 
-                        tg.sEMail = Files.GetFileName(Functions5.ReadApplication(".eml", -1)) & " " & Files.GetFileVersion(Functions5.ReadApplication(".zip", -1))
+                        tg.sEMail = Files.GetFileName(Functions.ReadApplication(".eml", -1)) & " " & Files.GetFileVersion(Functions.ReadApplication(".zip", -1))
 
                     End Try
 
@@ -501,14 +499,14 @@ Partial Public Class Systeminfo
 
                 Try
 
-                    sFileName = Functions5.ReadApplication(".eml", -1).Split(CType(" ", Char))(0)
+                    sFileName = Functions.ReadApplication(".eml", -1).Split(CType(" ", Char))(0)
                     tg.sEMail = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
                 Catch exx As Exception
 
                     Try
 
-                        tg.sEMail = Files.GetFileName(Functions5.ReadApplication(".eml", -1)) & " " & Files.GetFileVersion(Functions5.ReadApplication(".zip", -1))
+                        tg.sEMail = Files.GetFileName(Functions.ReadApplication(".eml", -1)) & " " & Files.GetFileVersion(Functions.ReadApplication(".zip", -1))
 
                     Catch exxx As Exception
 

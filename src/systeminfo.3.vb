@@ -194,9 +194,9 @@ Partial Public Class Systeminfo
         If tbMain.SelectedIndex = 1 Then
             Try
                 Dim oResults As New List(Of Object)
-                Dim oProcessorParameter As Functions3.tProcessorParam
+                Dim oProcessorParameter As Functions.tProcessorParam
 
-                oResults = Functions3.GetCurrentClockSpeed()
+                oResults = Functions.GetCurrentClockSpeed()
                 Try
                     ' With no selection SelectedIndex is -1, so the lookup fails and the shown
                     ' speed stays as it was.
