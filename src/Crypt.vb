@@ -1271,6 +1271,8 @@ Public Class Crypt
 		Dim asTempByte(4096) As Byte
 		Dim nLengthReadBytes As Int32
 		Dim sResult As String = ""
+		' The bytes are decoded at the end, so a character is never cut at a buffer boundary.
+		Dim oResult As New MemoryStream
 		Try
 			Using oMemoryStream As New MemoryStream(asByte)
 				If bBZ2 Then
@@ -1283,7 +1285,7 @@ Public Class Crypt
 								If nLengthReadBytes < asTempByte.Length Then
 									ReDim Preserve asTempByte(nLengthReadBytes - 1)
 								End If
-								sResult = sResult & Encoding.UTF8.GetString(asTempByte)
+								oResult.Write(asTempByte, 0, nLengthReadBytes)
 							End If
 						Loop
 					End Using
@@ -1297,7 +1299,7 @@ Public Class Crypt
 								If nLengthReadBytes < asTempByte.Length Then
 									ReDim Preserve asTempByte(nLengthReadBytes - 1)
 								End If
-								sResult = sResult & Encoding.UTF8.GetString(asTempByte)
+								oResult.Write(asTempByte, 0, nLengthReadBytes)
 							End If
 						Loop
 					End Using
@@ -1305,6 +1307,7 @@ Public Class Crypt
 			End Using
 		Catch
 		End Try
+		sResult = Encoding.UTF8.GetString(oResult.ToArray)
 		Return sResult
 	End Function
 	''' <summary>

@@ -66,7 +66,8 @@ Public Class IniFile
                 For I As Integer = 0 To saAufgespalten.Length - 1
                     ' Matches the group anywhere inside a piece, not only at its start.
                     If saAufgespalten(I).Contains(sGroup) Then
-                        ' Abort, we don't need to add a value
+                        ' Abort, we don't need to add a value (nor the group set by earlier pieces)
+                        sEinzeiler = ""
                         Exit For
                     Else
                         ' The header starts with a line break only when the file already has

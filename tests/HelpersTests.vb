@@ -1,0 +1,135 @@
+' Tests of the helper classes: Crypt (strings, login hash, archives), IniFile, DateAndTime, Statistics.
+Public Class HelpersTests
+
+    Private Shared Function NewTempFolder() As String
+        Dim sFolder As String = Path.Combine(Path.GetTempPath(), "cynedex_helpers_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(sFolder)
+        Return sFolder
+    End Function
+
+    <Fact>
+    Public Sub CompressedStringComesBackWhole()
+        ' Longer than the 4097-byte read buffer, with two-byte characters, so that one of them
+        ' is cut by the buffer boundary.
+        Dim sText As String = "Nickel(II)-sulfat 5 % Vas." & New String("ä"c, 5000)
+        Assert.Equal(sText, Crypt.DecompressString(Crypt.CompressString(sText), False))
+        Assert.Equal(sText, Crypt.DecompressString(Crypt.CompressString(sText, True), True))
+    End Sub
+
+    <Fact>
+    Public Sub LoginHashIsRepeatedSha512()
+        Assert.Equal("ddaf35a193617abacc417349ae20413112e6fa4e89a97ea20a9eeee64b55d39a2192992a274fc1a836ba3c23a3feebbd454d4423643ce80e2a9ac94fa54ca49f", Crypt.GetSHA512HashHex("abc"))
+        ' WadCrypt hashes the UTF-8 bytes 1001 times and then once more into hex; the rounds
+        ' overload must give the same.
+        Dim anHash As Byte() = Text.Encoding.UTF8.GetBytes("Kennwort ä")
+        For n As Integer = 0 To 1000
+            anHash = Crypt.GetSHA512Hash(anHash)
+        Next
+        Assert.Equal(Crypt.GetSHA512HashHex(anHash), Crypt.GetSHA512HashHex("Kennwort ä", 1001))
+    End Sub
+
+    <Theory>
+    <InlineData("backup.zip", "")>
+    <InlineData("backup.7z", "geheim")>
+    Public Sub FolderArchiveRoundTrip(ByVal sArchive As String, ByVal sPassword As String)
+        Dim sRoot As String = NewTempFolder()
+        Try
+            Dim sSource As String = Path.Combine(sRoot, "data")
+            Directory.CreateDirectory(Path.Combine(sSource, "sub"))
+            File.WriteAllText(Path.Combine(sSource, "a.txt"), "Patient Müller")
+            File.WriteAllBytes(Path.Combine(sSource, "sub", "b.bin"), New Byte() {0, 1, 2, 255})
+            Dim sZip As String = Path.Combine(sRoot, sArchive)
+
+            Assert.True(Crypt.CompressFiles(sSource, sZip, False, True, True, sPassword))
+            Dim sTarget As String = Path.Combine(sRoot, "out")
+            Assert.True(Crypt.DecompressFiles(sZip, sTarget, False, sPassword))
+
+            Assert.Equal("Patient Müller", File.ReadAllText(Path.Combine(sTarget, "a.txt")))
+            Assert.Equal(New Byte() {0, 1, 2, 255}, File.ReadAllBytes(Path.Combine(sTarget, "sub", "b.bin")))
+            If sPassword <> "" Then
+                Assert.False(Crypt.DecompressFiles(sZip, Path.Combine(sRoot, "wrong"), False, "falsch"))
+            End If
+        Finally
+            Directory.Delete(sRoot, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub IniFileWritesIntoAnExistingGroup()
+        Dim sRoot As String = NewTempFolder()
+        Try
+            Dim oIni As New IniFile(Path.Combine(sRoot, "test.ini"))
+            Assert.Null(oIni.ReadIniFile("FORMATSTRING", "EXPORT"))
+            oIni.WriteIniFile("FORMATSTRING", "%N_%D", "EXPORT")
+            oIni.WriteIniFile("FORMATSTRING_CHECKED", "1", "EXPORT")
+            oIni.WriteIniFile("Server", "db1", "DATABASE")
+
+            Assert.Equal("%N_%D", oIni.ReadIniFile("FORMATSTRING", "EXPORT"))
+            Assert.Equal("1", oIni.ReadIniFile("formatstring_checked", "export"))
+            Assert.Equal("db1", oIni.ReadIniFile("Server", "DATABASE"))
+            Assert.Equal("", oIni.ReadIniFile("Server", "EXPORT"))
+        Finally
+            Directory.Delete(sRoot, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DateConversionsFollowIsoAndTheTimeSentinel()
+        Dim dtDate As New Date(2024, 2, 29, 13, 45, 10)
+        Assert.Equal("2024-02-29", DateAndTime.Date2ISODate(dtDate))
+        Assert.Equal("0987-01-02", DateAndTime.Date2ISODate(New Date(987, 1, 2)))
+        Assert.Equal("2024-02-29", DateAndTime.String2ISODate(DateAndTime.ISODate2String("2024-02-29")))
+        Assert.Equal(New Date(2024, 2, 29), DateAndTime.String2Date(DateAndTime.ISODate2String("2024-02-29 08:00")))
+        Assert.Equal("", DateAndTime.String2ISODate("kein Datum"))
+
+        Dim sLocal As String = dtDate.ToString(Globalization.CultureInfo.CurrentCulture)
+        Assert.Equal("13:45", DateAndTime.String2TimeString(sLocal))
+        Assert.Equal("99:99", DateAndTime.String2TimeString(dtDate.ToShortDateString))
+        Assert.Equal("99:99", DateAndTime.String2TimeString("kein Datum"))
+        Assert.Equal("2024-02-29", DateAndTime.String2ISODate(DateAndTime.String2DateString(sLocal, True)))
+        Assert.Equal("13:45:10", DateAndTime.LongTime2String(dtDate))
+
+        Dim tDay As DateAndTime.DATE_STRUCTURE = DateAndTime.Date2DateStruct(New Date(2021, 1, 3))
+        Assert.Equal(20210103, tDay.nDateId)
+        Assert.Equal(53, tDay.nCalendarWeek)
+        Assert.Equal(7, tDay.nCalendarWeekday)
+        Assert.Equal(1, tDay.nCalendarQuarter)
+    End Sub
+
+    <Fact>
+    Public Sub StatisticsCountsAndFilters()
+        Dim lstValues As New List(Of Object) From {"1", "2", 3.0, "6", 0, "-4", "", Nothing, "abc", DBNull.Value}
+        Dim oStatistics As New Statistics
+        oStatistics.Calculate(lstValues)
+        Assert.Equal(10, oStatistics.CountAll)
+        Assert.Equal(1, oStatistics.CountZero)
+        Assert.Equal(1, oStatistics.CountNegative)
+        Assert.Equal(3, oStatistics.CountEmptyValues)
+        Assert.Equal(1, oStatistics.CountNotEvaluableValues)
+        Assert.Equal(6, oStatistics.Count)
+        Assert.Equal(8.0, oStatistics.Sum())
+        Assert.Equal(-4.0, oStatistics.MinValue())
+        Assert.Equal(1.5, oStatistics.Median())
+
+        oStatistics.NoZeroValues = True
+        oStatistics.NoNegativeValue = True
+        oStatistics.Calculate(lstValues)
+        Assert.Equal(4, oStatistics.Count)
+        Assert.Equal(3.0, oStatistics.Mean())
+        Assert.Equal(2.5, oStatistics.Median())
+        Assert.Equal(14.0 / 3.0, oStatistics.Variance(), 10)
+
+        ' Empty and unreadable values count as 0 only when asked, and then the zero filter drops them.
+        oStatistics.NoZeroValues = False
+        oStatistics.NotEmptyValues = True
+        oStatistics.NotEvaluableValues = True
+        oStatistics.Calculate(lstValues)
+        Assert.Equal(9, oStatistics.Count)
+        Assert.Equal(5, oStatistics.CountSeparateValues)
+        Dim oZeroRow As DataRow = oStatistics.PercentageFrequency.Rows(0)
+        Assert.Equal(0.0, CDbl(oZeroRow(0)))
+        Assert.Equal(5, CInt(oZeroRow(1)))
+        Assert.Equal(500.0 / 9.0, CDbl(oZeroRow(2)), 10)
+    End Sub
+
+End Class
