@@ -46,7 +46,7 @@ Public NotInheritable Class SevenZipCompressor
 
     ''' <summary>
     ''' The "a" command with type, method and level; in Create mode an existing archive is
-    ''' replaced.
+    ''' replaced, in Append mode the files already in it are left out.
     ''' </summary>
     Private Function Arguments(ByVal sArchiveName As String) As List(Of String)
         Dim lstArguments As New List(Of String) From {"a", "-y", "-t" & ArchiveFormat.ToString.ToLowerInvariant.Replace("sevenzip", "7z")}
@@ -55,6 +55,14 @@ Public NotInheritable Class SevenZipCompressor
         End If
         lstArguments.Add("-mx=" & If(CompressionMethod = CompressionMethod.Copy, 0, CInt(CompressionLevel)).ToString)
         If CompressionMode = CompressionMode.Create AndAlso File.Exists(sArchiveName) Then File.Delete(sArchiveName)
+        If CompressionMode = CompressionMode.Append AndAlso File.Exists(sArchiveName) Then
+            ' Entries already in the archive stay as they are (and where they are).
+            Using oExtractor As New SevenZipExtractor(sArchiveName)
+                For Each tEntry As ArchiveFileInfo In oExtractor.ArchiveFileData
+                    If Not tEntry.IsDirectory Then lstArguments.Add("-x!" & tEntry.FileName)
+                Next
+            End Using
+        End If
         lstArguments.Add(Path.GetFullPath(sArchiveName))
         Return lstArguments
     End Function
