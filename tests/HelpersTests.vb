@@ -55,6 +55,12 @@ Public Class HelpersTests
     End Sub
 
     <Fact>
+    Public Sub BaseDirectoryIsTheProgramFolder()
+        ' Under Mono the process module is the mono binary, whose folder holds no program files.
+        Assert.True(File.Exists(Path.Combine(Directorys.GetBaseDirectory(), "cynedex.exe")))
+    End Sub
+
+    <Fact>
     Public Sub IniFileWritesIntoAnExistingGroup()
         Dim sRoot As String = NewTempFolder()
         Try
