@@ -114,7 +114,7 @@ Public Class ImportExportDataMapping
             Case oLanguage.CT("Patientendaten")
                 AddMenu("tblPatient")
             Case oLanguage.CT("Falldaten")
-                AddMenu("tblCaseIVDK")
+                AddMenu("tblCaseALDATRA")
         End Select
         ' The menu stays detached until a sample is loaded again.
         tblData.ContextMenuStrip = Nothing

@@ -356,7 +356,7 @@ Partial Public Class WadAnamnese
         ' Daten aus den Anamnesetabellen holen
         ' ------------------------------------
         Dim sSelect As String = "SELECT eczema, rhinoconjunctivitis, asthma, atop_score, kltx_letter_id, contactid_1, contactid_2, contactid_3, indication "
-        sSelect &= "FROM tblCaseIVDK WHERE fallid = " & sCase
+        sSelect &= "FROM tblCaseALDATRA WHERE fallid = " & sCase
         Using oDb1 As New Database(tConnection, "tblPatient")
 
             If String.IsNullOrWhiteSpace(oDb1.SqlDataSet(sSelect)) AndAlso oDb1.DataRowCount > 0 Then
@@ -492,7 +492,7 @@ Partial Public Class WadAnamnese
         sActualID = oFreeText.GetKltxId
 
 
-        Using oDb As New Database(tConnection, "tblCaseIVDK")
+        Using oDb As New Database(tConnection, "tblCaseALDATRA")
 
             ' The date literal depends on the database: SQL Server gets the ISO date plus
             ' T00:00:00, ODBC a #-delimited date, and all others the plain ISO date.
@@ -538,7 +538,7 @@ Partial Public Class WadAnamnese
                 Dim sOld = ""
 
                 ' Write Old and New Dataset to Log
-                oDb.SqlDataSet("SELECT * FROM tblCaseIVDK WHERE fallid =" & sCase & " ")
+                oDb.SqlDataSet("SELECT * FROM tblCaseALDATRA WHERE fallid =" & sCase & " ")
                 oDb.GetDataRow(sOld, 0)
 
                 oLogging.WriteLog(oDb.Update(oDb.GetColumnString, oDb.GetValueString, sDeleteText, "WHERE fallid =" & sCase, True), sOld)

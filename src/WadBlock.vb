@@ -920,13 +920,13 @@ Public Class WadBlock
 
                     Try
                         For Each sName As String In sTableNames
-                            If (sName.ToLower.Trim = "tblcaseivdk") Then
+                            If (sName.ToLower.Trim = "tblcasealdatra") Then
                                 NORVIVEX = True
                             End If
                         Next
                     Catch
                         tDatabase.ClearDataSet()
-                        If (String.IsNullOrWhiteSpace(tDatabase.SqlDataSet("SELECT fallid FROM tblcaseivdk")) AndAlso (tDatabase.DataRowCount > 0)) Then
+                        If (String.IsNullOrWhiteSpace(tDatabase.SqlDataSet("SELECT fallid FROM tblcasealdatra")) AndAlso (tDatabase.DataRowCount > 0)) Then
                             NORVIVEX = True
                         End If
                         tDatabase.ClearDataSet()

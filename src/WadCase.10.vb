@@ -441,9 +441,9 @@ Partial Public Class WadCase
         If bNorvivex Then
             sSql = "SELECT fallidkis FROM tblCaseNorvivex WHERE fallid = " & sActualCase & " "
         Else
-            sSql = "SELECT fallidkis FROM tblCaseIVDK WHERE fallid = " & sActualCase & " "
+            sSql = "SELECT fallidkis FROM tblCaseALDATRA WHERE fallid = " & sActualCase & " "
         End If
-        Using db As New Database(tConnection, "tblCaseIVDK")
+        Using db As New Database(tConnection, "tblCaseALDATRA")
             db.SqlDataSet(sSql)
             If db.DataRowCount > 0 Then
                 Dim sData() As String = Nothing : db.GetDataRow(sData, 0)

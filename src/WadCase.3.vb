@@ -389,7 +389,7 @@ Partial Public Class WadCase
                 Try
 
                     For Each tableName As String In sLine
-                        If tableName.ToLower.Trim = "tblcaseivdk" Then
+                        If tableName.ToLower.Trim = "tblcasealdatra" Then
                             bTableAldatra = True
                         End If
                     Next
@@ -397,7 +397,7 @@ Partial Public Class WadCase
                     'VB-2498
                     'Prüft, ob tblCaseALDATRA im SQL Server vorhanden ist.
                     tCase.ClearDataSet()
-                    If tCase.SqlDataSet("SELECT fallid FROM tblcaseivdk") = "" AndAlso tCase.DataRowCount > 0 Then
+                    If tCase.SqlDataSet("SELECT fallid FROM tblcasealdatra") = "" AndAlso tCase.DataRowCount > 0 Then
                         bTableAldatra = True
                     End If
                     tCase.ClearDataSet()

@@ -120,7 +120,7 @@ Partial Public Class WadCase
             ' The IVDK row is written when NORVIVEX is off or the IVDK table is enabled. Its error
             ' only counts when NORVIVEX is off.
             If Not bNorvivex OrElse bTableIvdk Then
-                tbCaseNorvivex.DataTableName = "tblCaseIVDK"
+                tbCaseNorvivex.DataTableName = "tblCaseALDATRA"
                 tbCaseNorvivex.ClearValues()
                 tbCaseNorvivex.AddValue("fallid", sNewCase)
                 tbCaseNorvivex.AddValue("ipatid", sNewPatientNumber)

@@ -86,7 +86,7 @@ Partial Public Class WadCase
             sError &= oDb.ExecuteSql("DELETE FROM tblFreeText WHERE kltxid IN (SELECT kltx_rel_id FROM tblPatBewert WHERE fallid = " + sCase + ") ")
 
 
-            oDb.DataTableName = "tblCaseIVDK"
+            oDb.DataTableName = "tblCaseALDATRA"
 
             If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions("HFG")) Then
                 sOldValues = ""
@@ -332,9 +332,9 @@ Partial Public Class WadCase
 
                 ' 15.04.2014 S11 und S21, muss man gleich die IvDk- Daten merken, damit man diese bei Undo schreiben kann. 
                 If bTableIvdk Then
-                    oDb.DataTableName = "tblCaseIVDK"
+                    oDb.DataTableName = "tblCaseALDATRA"
 
-                    sSql = "SELECT * FROM tblCaseIVDK WHERE fallid = " + sCase + " "
+                    sSql = "SELECT * FROM tblCaseALDATRA WHERE fallid = " + sCase + " "
                     oDb.SqlDataSet(sSql)
 
                     sData1 = ""
@@ -353,11 +353,11 @@ Partial Public Class WadCase
             sError &= oDb.ExecuteSql("DELETE FROM tblCaseNorvivex WHERE fallid = " + sCase + " ")
 
             If Not bNorvivex Then
-                oDb.DataTableName = "tblCaseIVDK"
+                oDb.DataTableName = "tblCaseALDATRA"
                 If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions("HFG")) Then
-                    oLogging.WriteLog("DELETE FROM tblCaseIVDK WHERE fallid = " + sCase + " ", sOldValues2)
+                    oLogging.WriteLog("DELETE FROM tblCaseALDATRA WHERE fallid = " + sCase + " ", sOldValues2)
                 End If
-                sError &= oDb.ExecuteSql("DELETE FROM tblCaseIVDK WHERE fallid = " + sCase + " ")
+                sError &= oDb.ExecuteSql("DELETE FROM tblCaseALDATRA WHERE fallid = " + sCase + " ")
             End If
 
         Finally
@@ -403,9 +403,9 @@ Partial Public Class WadCase
 
                 ' 15.04.2014 S11 und S21, muss man gleich die IvDk- Daten merken, damit man diese bei Undo schreiben kann. 
                 If bTableIvdk Then
-                    oDb.DataTableName = "tblCaseIVDK"
+                    oDb.DataTableName = "tblCaseALDATRA"
 
-                    sSql = "SELECT * FROM tblCaseIVDK WHERE ipatid = " + sPatient + " "
+                    sSql = "SELECT * FROM tblCaseALDATRA WHERE ipatid = " + sPatient + " "
                     oDb.SqlDataSet(sSql)
 
                     sData = ""
@@ -422,14 +422,14 @@ Partial Public Class WadCase
             End If
             sError &= oDb.ExecuteSql("DELETE FROM tblCaseNorvivex WHERE ipatid = " + sPatient + " ")
 
-            oDb.DataTableName = "tblCaseIVDK"
+            oDb.DataTableName = "tblCaseALDATRA"
 
 
             If Not bNorvivex Then
                 If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions("HFG")) Then
-                    oLogging.WriteLog("DELETE FROM tblCaseIVDK WHERE ipatid = " + sPatient + " ", sOldValues2)
+                    oLogging.WriteLog("DELETE FROM tblCaseALDATRA WHERE ipatid = " + sPatient + " ", sOldValues2)
                 End If
-                sError &= oDb.ExecuteSql("DELETE FROM tblCaseIVDK WHERE ipatid = " + sPatient + " ")
+                sError &= oDb.ExecuteSql("DELETE FROM tblCaseALDATRA WHERE ipatid = " + sPatient + " ")
 
                 oDb.DataTableName = "tblOccupatHist"
                 If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions("HFG")) Then
@@ -502,12 +502,12 @@ Partial Public Class WadCase
         Dim sData() As String = Nothing
         Dim oDb As Database
 
-        oDb = New Database(tConnection, "tblCaseIVDK")
+        oDb = New Database(tConnection, "tblCaseALDATRA")
         Try
             If bNorvivex Then
                 oDb.SqlDataSet("SELECT COUNT(1) FROM tblCaseNorvivex WHERE ipatid = " + sPatient + " ")
             Else
-                oDb.SqlDataSet("SELECT COUNT(1) FROM tblCaseIVDK WHERE ipatid = " + sPatient + " ")
+                oDb.SqlDataSet("SELECT COUNT(1) FROM tblCaseALDATRA WHERE ipatid = " + sPatient + " ")
             End If
             oDb.GetDataRow(sData, 0)
 

@@ -49,12 +49,12 @@ Partial Public Class WadCase
 			sSqlExtract = sSqlExtract & "SELECT occup2, cattext, '' AS active_from, '' AS active_to FROM tblCaseNorvivex LEFT JOIN tblSelectionCat ON (tblCaseNorvivex.occup2 = tblSelectionCat.catvalue)"
 			sSqlExtract = sSqlExtract & "WHERE catid = 17 AND LangID = " & sLanguageId & " AND ipatid= " & sActualPatient & " "
 		Else
-			sSql = "SELECT tblCaseIVDK.fallid, tblPatient.adminid, tblPatient.patname, tblPatient.street, tblPatient.patfirstname, tblPatient.city, "
-			sSql = sSql & "tblPatient.birthdate, tblCaseIVDK.dateconsultation, tblPatient.phone_work, tblPatient.phone_athome, tblSelectionCat.cattext AS diagid_a1, "
-			sSql = sSql & "tblSelectionCat2.cattext AS diagid_a2 , diag_1_other, diag_2_other, zipcode, sex, birthname, country, tblCaseIVDK.fallidkis, tblPatient.ipatid FROM (((tblCaseIVDK "
-			sSql = sSql & "LEFT JOIN tblPatient ON (tblCaseIVDK.ipatid = tblPatient.ipatid)) "
-			sSql = sSql & "LEFT JOIN tblSelectionCat ON (tblSelectionCat.catvalue = tblCaseIVDK.diagid_a1)) "
-			sSql = sSql & "LEFT JOIN tblSelectionCat AS tblSelectionCat2 ON (tblSelectionCat2.catvalue = tblCaseIVDK.diagid_a2)) "
+			sSql = "SELECT tblCaseALDATRA.fallid, tblPatient.adminid, tblPatient.patname, tblPatient.street, tblPatient.patfirstname, tblPatient.city, "
+			sSql = sSql & "tblPatient.birthdate, tblCaseALDATRA.dateconsultation, tblPatient.phone_work, tblPatient.phone_athome, tblSelectionCat.cattext AS diagid_a1, "
+			sSql = sSql & "tblSelectionCat2.cattext AS diagid_a2 , diag_1_other, diag_2_other, zipcode, sex, birthname, country, tblCaseALDATRA.fallidkis, tblPatient.ipatid FROM (((tblCaseALDATRA "
+			sSql = sSql & "LEFT JOIN tblPatient ON (tblCaseALDATRA.ipatid = tblPatient.ipatid)) "
+			sSql = sSql & "LEFT JOIN tblSelectionCat ON (tblSelectionCat.catvalue = tblCaseALDATRA.diagid_a1)) "
+			sSql = sSql & "LEFT JOIN tblSelectionCat AS tblSelectionCat2 ON (tblSelectionCat2.catvalue = tblCaseALDATRA.diagid_a2)) "
 			' These catalog conditions sit in WHERE rather than in the joins, so a case whose
 			' diagnosis has no catalog text in this language returns no row at all.
 			sSql = sSql & "WHERE tblSelectionCat.catid = 12 AND tblSelectionCat.LangID = " & sLanguageId & " AND tblSelectionCat2.catid = 12 AND tblSelectionCat2.LangID = " & sLanguageId & " AND fallid = " & sActualCase & " "
@@ -64,7 +64,7 @@ Partial Public Class WadCase
 		End If
 
 		'Execute
-		Using tCaseDB As New Database(tConnection, "tblCaseIVDK"), tOccupationDB As New Database(tConnection, "tblOccupatHist")
+		Using tCaseDB As New Database(tConnection, "tblCaseALDATRA"), tOccupationDB As New Database(tConnection, "tblOccupatHist")
 			tCaseDB.SqlDataSet(sSql)
 
 			tOccupationDB.SqlDataSet(sSqlExtract)

@@ -599,20 +599,20 @@ Partial Public Class WadCaseData
                     ' returns at least one row.
                     Try
                         For Each sTable As String In aTables
-                            If sTable.ToLower.Trim = "tblcaseivdk" Then
+                            If sTable.ToLower.Trim = "tblcasealdatra" Then
                                 bALDATRA = True
                             End If
                         Next
                     Catch
                         oDatabase.ClearDataSet()
-                        If String.IsNullOrWhiteSpace(oDatabase.SqlDataSet("SELECT fallid FROM tblcaseivdk")) AndAlso oDatabase.DataRowCount > 0 Then
+                        If String.IsNullOrWhiteSpace(oDatabase.SqlDataSet("SELECT fallid FROM tblcasealdatra")) AndAlso oDatabase.DataRowCount > 0 Then
                             bALDATRA = True
                         End If
                         oDatabase.ClearDataSet()
                     End Try
                 End If
 
-                ' Non-Norvivex cases, and Norvivex cases in a database that has a tblcaseivdk
+                ' Non-Norvivex cases, and Norvivex cases in a database that has a tblcasealdatra
                 ' table, get the tblCaseALDATRA update.
                 If Not Me.bNorvivex OrElse bALDATRA Then
                     sSql = "UPDATE tblCaseALDATRA SET status = 'N' WHERE fallid = " & sCase & " "

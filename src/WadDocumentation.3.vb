@@ -184,7 +184,7 @@ Partial Public Class WadDocumentation
             ' sRow is indexed by position in this column list. Adding or reordering a column means
             ' renumbering every sRow index below.
             Dim sSQL As String = "SELECT ausser_fact, cofact_other, cofactid, cofactor, diag_1_other, diag_2_other, diagid_a1, diagid_a2, doctorsname, hobbyworker, "
-            sSQL += "loc_1_other, loc_2_other, loc_diag_1_id, loc_diag_1b_id, loc_diag_1c_id, loc_diag_2_id, loc_diag_2b_id, loc_diag_2c_id, occup_caused FROM tblCaseIVDK WHERE fallid = " & sCase
+            sSQL += "loc_1_other, loc_2_other, loc_diag_1_id, loc_diag_1b_id, loc_diag_1c_id, loc_diag_2_id, loc_diag_2b_id, loc_diag_2c_id, occup_caused FROM tblCaseALDATRA WHERE fallid = " & sCase
 
             ' An empty result string from SqlDataSet means the query ran without error.
             If String.IsNullOrWhiteSpace(oDB.SqlDataSet(sSQL)) AndAlso oDB.DataRowCount() > 0 Then
@@ -261,7 +261,7 @@ Partial Public Class WadDocumentation
         ' With no data to save, the call counts as success and nothing is written.
         If bHasData = False Then Return True
 
-        Using oDB As Database = New Database(tConnection, "tblCaseIVDK")
+        Using oDB As Database = New Database(tConnection, "tblCaseALDATRA")
             oDB.AddValue("ausser_fact", ChangeNumber(coAusserFact.Text, "105"), False, True)
             oDB.AddValue("cofact_other", dfCofactor3.Text, True, True)
 
@@ -309,7 +309,7 @@ Partial Public Class WadDocumentation
             If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions.Item("HFG")) Then
                 'abändern des fehler in den WAD8.1.0 daten bei Masern in Hamburg
                 Dim sDum As String = ""
-                oDB.SqlDataSet("SELECT * FROM tblCaseIVDK WHERE fallid =" & sCase)
+                oDB.SqlDataSet("SELECT * FROM tblCaseALDATRA WHERE fallid =" & sCase)
 
                 oDB.GetDataRow(sDum, 0)
                 oLogging.WriteLog(oDB.Update(oDB.GetColumnString(), oDB.GetValueString(), "", "WHERE fallid =" & sCase, True))

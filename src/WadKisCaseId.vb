@@ -32,11 +32,11 @@ Public Class WadKisCaseId
     Private Sub PopulateExternFallId()
         Using tDatabase As New Database(tConnection, "tblData")
             Dim sSql As String = "SELECT fallidkis FROM "
-            ' A missing NORVIVEX key selects tblCaseIVDK, the same table as a false value.
+            ' A missing NORVIVEX key selects tblCaseALDATRA, the same table as a false value.
             If oOptions.ContainsKey("NORVIVEX") AndAlso CBool(oOptions("NORVIVEX")) = True Then
                 sSql &= "tblCaseNorvivex "
             Else
-                sSql &= "tblCaseIVDK "
+                sSql &= "tblCaseALDATRA "
             End If
 
             sSql &= "WHERE fallid = " & sCase & " "
@@ -72,7 +72,7 @@ Public Class WadKisCaseId
                     If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions("HFG")) = True Then
                         'HFG only 
                         Dim tLog As New WadLogging(tConnection)
-                        Dim sSql As String = "UPDATE tblCaseIVDK " & _
+                        Dim sSql As String = "UPDATE tblCaseALDATRA " & _
                                 "SET fallidkis = '" & dfExternCaseId.Text.Replace("'", "''") & "' " & _
                                 "WHERE fallid = " & sCase & " "
                         ' The old value sStore is passed along so the log keeps both the old and
@@ -81,14 +81,14 @@ Public Class WadKisCaseId
                     End If
                 Else
                     'table
-                    tDatabase.ExecuteSql("UPDATE tblCaseIVDK " & _
+                    tDatabase.ExecuteSql("UPDATE tblCaseALDATRA " & _
                                             "SET fallidkis = '" & dfExternCaseId.Text.Replace("'", "''") & "' " & _
                                             "WHERE fallid = " & sCase & " ")
 
                     If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions("HFG")) = True Then
                         'HFG only 
                         Dim tLog As New WadLogging(tConnection)
-                        Dim sSql As String = "UPDATE tblCaseIVDK " & _
+                        Dim sSql As String = "UPDATE tblCaseALDATRA " & _
                                 "SET fallidkis = '" & dfExternCaseId.Text.Replace("'", "''") & "' " & _
                                 "WHERE fallid = " & sCase & " "
                         tLog.WriteLog(sSql, sStore)

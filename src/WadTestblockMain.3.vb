@@ -338,12 +338,12 @@ Partial Public Class WadTestblockMain
         If bNorvivex Then
             sSql = "SELECT dateconsultation FROM tblCaseNorvivex WHERE fallid = " & sCase
         Else
-            sSql = "SELECT dateconsultation FROM tblCaseIVDK WHERE fallid = " & sCase
+            sSql = "SELECT dateconsultation FROM tblCaseALDATRA WHERE fallid = " & sCase
         End If
 
         Dim dtConsultation As Date
 
-        Using conData As New cynedex.Database(tConnection, "tblCaseIVDK")
+        Using conData As New cynedex.Database(tConnection, "tblCaseALDATRA")
 
             If conData.SqlDataSet(sSql) = "" AndAlso conData.DataRowCount > 0 Then
 

@@ -33,7 +33,7 @@ Partial Public Class WinAlldat
         ' With bNoDB set, no database check is made.
         If bNoDB Then Return True
 
-        Using tDB As Database = New Database(tConnection, "tblCaseIvdk")
+        Using tDB As Database = New Database(tConnection, "tblCaseALDATRA")
             Dim sSql As String
             Dim nTmp As Integer
 
@@ -82,7 +82,7 @@ Partial Public Class WinAlldat
                 oOptions.Remove("NORVIVEX")
 
                 'Prüfen ob die Datenbank nicht als NORVIVEX angelegt wurde
-                sSql = "SELECT COUNT(1) FROM tblCaseIvdk"
+                sSql = "SELECT COUNT(1) FROM tblCaseALDATRA"
                 sError = tDB.SqlDataSet(sSql)
 
                 If String.IsNullOrWhiteSpace(sError) AndAlso tDB.DataRowCount > 0 Then
@@ -134,7 +134,7 @@ Partial Public Class WinAlldat
                 sStore = tConnection.sDatabase
                 tConnection.sDatabase = "Master"
 
-                Using tDB2 As Database = New Database(tConnection, "tblCaseIvdk")
+                Using tDB2 As Database = New Database(tConnection, "tblCaseALDATRA")
                     tDB.ClearDataSet()
                     tDB.DataTableName = "tblPatient"
                     Try
