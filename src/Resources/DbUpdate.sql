@@ -1,0 +1,2 @@
+-- Datenbankschema 1
+UPDATE tblCaseNorvivex SET semaphore = 0 WHERE semaphore IS NULL;
