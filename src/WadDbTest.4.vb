@@ -404,7 +404,7 @@ Partial Public Class WadDbTest
     If bNorvivex Then
       tConnection.sDatabase = "winalldatessca"
     Else
-      tConnection.sDatabase = "winalldativdk"
+      tConnection.sDatabase = "winalldataldatra"
     End If
 
     'using-Statement garantiert Dispose() des Objektes

@@ -411,7 +411,7 @@ Partial Public Class WinAlldat
         bLoad = False
 
         If bCLog Then
-            Call UpdateDb(tConnection, oOptions, Me.GetType().Assembly)
+            Call WadFunctions.UpdateDb(tConnection, oOptions, Me.GetType().Assembly)
             Call ShowChangeLog()
         End If
 

@@ -558,7 +558,7 @@ Partial Public Class WinAlldat
                     If bNorvivex Then
                         tConnection.sDatabase = "winalldatessca"
                     Else
-                        tConnection.sDatabase = "winalldativdk"
+                        tConnection.sDatabase = "winalldataldatra"
                     End If
                 End If
 

@@ -158,10 +158,10 @@ Partial Public Class WinAlldat
                                 ' In NORVIVEX mode, the main and report database names are renamed in
                                 ' the script. Only these exact CREATE and USE texts are replaced.
                                 If bNorvivex Then
-                                    sScripting = sScripting.Replace("CREATE DATABASE [WinAlldatIvdk]", "CREATE DATABASE [WinAlldatNorvivex]")
-                                    sScripting = sScripting.Replace("USE [WinAlldatIvdk]", "USE [WinAlldatNorvivex]")
-                                    sScripting = sScripting.Replace("CREATE DATABASE [WinAlldatIvdkReport]", "CREATE DATABASE [WinAlldatNorvivexReport]")
-                                    sScripting = sScripting.Replace("USE [WinAlldatIvdkReport]", "USE [WinAlldatNorvivexReport]")
+                                    sScripting = sScripting.Replace("CREATE DATABASE [WinAlldatAldatra]", "CREATE DATABASE [WinAlldatNorvivex]")
+                                    sScripting = sScripting.Replace("USE [WinAlldatAldatra]", "USE [WinAlldatNorvivex]")
+                                    sScripting = sScripting.Replace("CREATE DATABASE [WinAlldatAldatraReport]", "CREATE DATABASE [WinAlldatNorvivexReport]")
+                                    sScripting = sScripting.Replace("USE [WinAlldatAldatraReport]", "USE [WinAlldatNorvivexReport]")
                                 End If
                                 sError = tDB2.UpdateDatabaseScript(sScripting, True)
                                 ' UpdateDb runs whether or not the script reported an error.
@@ -403,7 +403,7 @@ Partial Public Class WinAlldat
             tDataBase.CloseConnection()
             If tDataBase.CompactDatabase Then
                 MessageBox.Show(oLanguage.CT("Datenbank erfolgreich bereinigt/repariert!"), oLanguage.CT("Datenbankbereinigung"), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                UpdateDb(tConnection, oOptions, Me.GetType.Assembly)
+                WadFunctions.UpdateDb(tConnection, oOptions, Me.GetType.Assembly)
             Else
                 ' For Access and ODBC, a failed compact offers a restart with -repair. For other
                 ' types only an error is shown.
@@ -731,7 +731,7 @@ Partial Public Class WinAlldat
         If tResult.bResult Then
             MessageBox.Show(oLanguage.CT("Sicherungsdatei") & " " & tResult.sPath & " " & oLanguage.CT("erzeugt!"), oLanguage.CT("Datensicherung"), MessageBoxButtons.OK, MessageBoxIcon.Information)
             ' UpdateDb runs only after a successful backup.
-            UpdateDb(tConnection, oOptions, Me.GetType.Assembly)
+            WadFunctions.UpdateDb(tConnection, oOptions, Me.GetType.Assembly)
         Else
             If Not String.IsNullOrEmpty(tResult.sError) Then
                 MessageBox.Show(oLanguage.CT("Sicherungsdatei") & " " & tResult.sPath & " " & oLanguage.CT("konnte nicht oder nur fehlerhaft erzeugt werden!") & Environment.NewLine & tResult.sError, oLanguage.CT("Datensicherung"), MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -262,131 +262,37 @@ Partial Public Class WinAlldat
     ''' if no block produced output. With bOverdrive, the output is shown to the user.
     ''' </summary>
     Private Function UpdateDb(Optional ByVal bOverdrive As Boolean = False) As Boolean
-        Dim tCon As DB_Connection = tConnection
-        tCon.bErrorLog = False
-        tCon.bLog = False
-        ' Each update runs in a transaction, except for Access under the core framework, where
-        ' transactions are off.
-        tCon.bTransaction = True
-        If Functions.IsCoreFramework Then
-            If tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_ACCESS Then
-                tCon.bTransaction = False
+        Dim sAusgabe As String = ""
+        Dim bResult As Boolean = WadFunctions.UpdateDb(tConnection, oOptions, Me.GetType().Assembly, sAusgabe)
+        If bOverdrive = True Then
+            Dim nStat As Integer = 0
+            If bNorvivex = True Then
+                nStat = nNorvivexStat
+            Else
+                If bForceSqlServer = True Then
+                    nStat = nSqlServerStat
+                Else
+                    If bForceSQLite = True Then
+                        nStat = nSQLiteStat
+                    Else
+                        nStat = nAccessStat
+                    End If
+                End If
+            End If
+            ' Admin level 0 sees the full script output. Any other level only gets a short
+            ' confirmation, whatever the output.
+            If Me.nAdmin = 0 Then
+                Do Until sAusgabe.IndexOf(Environment.NewLine & Environment.NewLine & Environment.NewLine) <= -1
+                    sAusgabe = sAusgabe.Replace(Environment.NewLine & Environment.NewLine & Environment.NewLine, Environment.NewLine & Environment.NewLine)
+                Loop
+                Using frm As New WadTextViewer(Me.tConnection, oLanguage.CT("Datenbankupdate"), sAusgabe, Font.Size, "", nStat, oOptions, True, False, False)
+                    frm.ShowDialog()
+                End Using
+            Else
+                System.Windows.Forms.MessageBox.Show(oLanguage.CT("Datenbankupdate wurde ausgeführt!"), oLanguage.CT("Datenbankupdate"), MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
             End If
         End If
-
-        Using db As New Database(tCon, "DbTables")
-
-            Dim sAusgabe As String = ""
-
-            'Update in Datenbank schreiben
-            Dim sUpdate As String
-            Dim s1 As String = New System.Resources.ResourceManager("cynedex.Text", Me.GetType().Assembly).GetObject("DbUpdate").ToString()
-            sUpdate = Crypt.DecompressString(Crypt.Base64DecodeBinary(s1), False)
-            ' Date literal in the format of the active database, shared by all log rows written in
-            ' this run.
-            Dim sDate As String = db.SQLDateString(DateTime.Now)
-            Dim tSubRow() As String = Nothing
-            ' Local scripts in cynedexdb.ini are appended after the built-in ones, using the
-            ' same "|" separator, so they run last.
-            If Files.ExistFile(io.Path.Combine(Directorys.GetBaseDirectory(), "cynedexdb.ini")) Then
-                Using r As New ReadWrite(io.Path.Combine(Directorys.GetBaseDirectory(), "cynedexdb.ini"))
-                    sUpdate &= Environment.NewLine & "|" & r.ReadFileToString()
-                End Using
-            End If
-            For Each sUpd As String In sUpdate.Split("|")
-                sUpdate = sUpd
-                If Not String.IsNullOrWhiteSpace(sUpdate) Then
-                    Dim sLine As String() = sUpdate.Split(Environment.NewLine)
-                    ' The block's name is its first line with "-- " removed. A second line
-                    ' starting with "--NORVIVEX-- " supplies the name used in Norvivex mode.
-                    Dim sUpdateName As String = sLine(0).Replace("-- ", "")
-                    Dim sUpdateNameNorvivex As String = ""
-                    If sLine.Length > 1 Then
-                        If sLine(1).StartsWith("--NORVIVEX-- ") Then
-                            sUpdateNameNorvivex = sLine(1).Replace("--NORVIVEX-- ", "")
-                        End If
-                    End If
-                    If bNorvivex = True And Not String.IsNullOrWhiteSpace(sUpdateNameNorvivex) Then
-                        sUpdateName = sUpdateNameNorvivex
-                    End If
-                    Dim bFound As Boolean = False
-
-                    ' Names are cut to 60 characters before both the lookup and the insert, so a
-                    ' long name still matches its own earlier log entry.
-                    If sUpdateName.Length > 60 Then sUpdateName = sUpdateName.Substring(0, 60)
-                    db.SqlDataSet("SELECT ltext FROM tblLogBookSys WHERE ltyp LIKE 'U'")
-                    db.GetDataRow(tSubRow, db.DataRowCount - 1)
-                    For x1 As Integer = 0 To db.DataRowCount - 1
-                        db.GetDataRow(tSubRow, x1)
-                        ' Comparison ignores case, so a name logged in different casing still
-                        ' counts as done.
-                        If tSubRow(0).ToLower() = sUpdateName.ToLower() Then
-                            bFound = True
-                        End If
-                    Next
-
-                    ' Every block runs on each call, whether or not its name is already logged.
-                    ' bFound only decides whether a log row is added, so each script must be safe
-                    ' to run again.
-                    Dim s2 As String = db.UpdateDatabaseScript(sUpdate, False)
-                    ' A separator is added even when a block returns nothing, which can leave
-                    ' three line breaks in a row. These are collapsed before the output is
-                    ' displayed.
-                    If Not String.IsNullOrWhiteSpace(sAusgabe) Then sAusgabe &= Environment.NewLine & Environment.NewLine
-                    If Not String.IsNullOrWhiteSpace(s2) Then sAusgabe &= sUpdateName & Environment.NewLine & Environment.NewLine
-                    sAusgabe &= s2
-                    'Logdatei
-                    If bFound = False Then
-                        If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions("HFG")) = True Then oLogging.WriteLog(sUpdate, "")
-
-                        Dim sCommand As String
-
-                        ' Single quotes are doubled so the name forms a valid SQL string literal.
-                        Dim sUpdateNameLog As String = sUpdateName.Replace("'", "''")
-                        sCommand = "INSERT INTO tblLogBookSys " & _
-                                   "SELECT " & sDate & " AS ldate, 'U' AS ltyp, "
-                        sCommand &= "'" & sUpdateNameLog & "' AS ltext "
-                        If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions("HFG")) = True Then oLogging.WriteLog(sCommand, "-")
-                        db.ExecuteSql(sCommand)
-                    End If
-                End If
-            Next
-
-            If bOverdrive = True Then
-                Dim nStat As Integer = 0
-                If bNorvivex = True Then
-                    nStat = nNorvivexStat
-                Else
-                    If bForceSqlServer = True Then
-                        nStat = nSqlServerStat
-                    Else
-                        If bForceSQLite = True Then
-                            nStat = nSQLiteStat
-                        Else
-                            nStat = nAccessStat
-                        End If
-                    End If
-                End If
-                ' Admin level 0 sees the full script output. Any other level only gets a short
-                ' confirmation, whatever the output.
-                If Me.nAdmin = 0 Then
-                    Do Until sAusgabe.IndexOf(Environment.NewLine & Environment.NewLine & Environment.NewLine) <= -1
-                        sAusgabe = sAusgabe.Replace(Environment.NewLine & Environment.NewLine & Environment.NewLine, Environment.NewLine & Environment.NewLine)
-                    Loop
-                    Using frm As New WadTextViewer(Me.tConnection, oLanguage.CT("Datenbankupdate"), sAusgabe, Font.Size, "", nStat, oOptions, True, False, False)
-                        frm.ShowDialog()
-                    End Using
-                Else
-                    System.Windows.Forms.MessageBox.Show(oLanguage.CT("Datenbankupdate wurde ausgeführt!"), oLanguage.CT("Datenbankupdate"), MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
-                End If
-            End If
-            WadFunctions.CleanTblLogBookSys(tConnection)
-            If Not String.IsNullOrWhiteSpace(sAusgabe) Then
-                Return False
-            Else
-                Return True
-            End If
-        End Using
+        Return bResult
     End Function
 #End Region
 
