@@ -88,8 +88,7 @@ Public Class WadFreeTextS
         If Not IsId(sCase) OrElse Not IsId(sContext) Then Return True
         If sText Is Nothing Then sText = ""
 
-        ' A case keeps one text per context: an id already tied to it wins over an empty one.
-        If Not IsId(sKltxId) Then sKltxId = FindKltxId(sCase, sContext)
+        ' An empty id gets a new one; the caller reads it back with GetKltxId.
         If Not IsId(sKltxId) Then sKltxId = GetNextKltxId()
         sKltxId = sKltxId.Trim
 
@@ -122,8 +121,11 @@ Public Class WadFreeTextS
                 nLine += 1
             Loop
 
-            If String.IsNullOrWhiteSpace(FindKltxId(sCase, sContext)) Then
-                oDb.DataTableName = "tblFreeTextContext"
+            ' The context row ties the text to the case, so that deleting the case deletes it.
+            oDb.DataTableName = "tblFreeTextContext"
+            oDb.ClearDataSet()
+            oDb.SqlDataSet("SELECT kltxid FROM tblFreeTextContext WHERE fallid = " & sCase.Trim & " AND kltxid = " & sKltxId & " ")
+            If oDb.DataRowCount = 0 Then
                 oDb.ClearValues()
                 oDb.AddValue("fallid", sCase.Trim)
                 oDb.AddValue("kltxid", sKltxId)
