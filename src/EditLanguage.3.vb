@@ -12,33 +12,6 @@ Imports System.Data.OleDb
 Partial Public Class EditLanguage
     Inherits System.Windows.Forms.Form
 
-    Dim dbLanguage As Database
-    Dim dbLanguage1 As Database
-    Dim dbLanguage2 As Database
-    Dim dbLanguage3 As Database
-    Dim dbLanguage4 As Database
-    Dim dbLanguageSettings As Database
-    Dim tConnection As DB_Connection
-    Dim oLanguage As Language
-    Dim sActualLanguage As String
-    Dim bPopulate As Boolean
-    Dim sActualGroup As String
-    Dim nStyle As Integer
-
-    Friend WithEvents coLanguage As Controls1.ComboBox
-    Friend WithEvents mnuCreateLanguageDat As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuRepairLanguageDat As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ofdSave As System.Windows.Forms.SaveFileDialog
-    Friend WithEvents tcMain As System.Windows.Forms.TabControl
-    Friend WithEvents cbRightToLeft As Controls1.CheckBox
-    Friend WithEvents dfCCultureID As Controls1.DataField
-    Friend WithEvents dfCCulture As Controls1.DataField
-    Friend WithEvents dfSearch As Controls1.DataField
-    Friend WithEvents tblLanguage4 As System.Windows.Forms.DataGridView
-    Friend WithEvents tblLanguage As System.Windows.Forms.DataGridView
-    Friend WithEvents tblLanguage2 As System.Windows.Forms.DataGridView
-    Friend WithEvents tblLanguage3 As System.Windows.Forms.DataGridView
-    Friend WithEvents lbStat2 As System.Windows.Forms.ToolStripStatusLabel
 
     ''' <summary>
     ''' Columns are addressed by position, so each grid must keep the column order of its query. Any
