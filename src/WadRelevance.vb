@@ -141,7 +141,7 @@ Public Class WadRelevance
 
         tblReaction.Columns.Add("description", oLanguage.CT("Beschreibung"))
         For Each sName As String In {"utype", "substanceid", "blockid", "position", "kltx_rel_id", "testartid"}
-            tblReaction.Columns.Add(sName, sName).Visible = False
+            tblReaction.Columns(tblReaction.Columns.Add(sName, sName)).Visible = False
         Next
         tblReaction.Columns(nColSubstance).ReadOnly = True
         tblReaction.Columns(nColTestart).ReadOnly = True
