@@ -1,5 +1,11 @@
 ' Tests of the Language class against a real Language.db3 beside the program (the test folder);
-' each test makes a fresh file and removes it afterwards.
+' each test makes a fresh file and removes it afterwards. The collection runs alone, because every
+' form of the program reads that file while it exists.
+<CollectionDefinition("LanguageDatabase", DisableParallelization:=True)>
+Public Class LanguageDatabaseCollection
+End Class
+
+<Collection("LanguageDatabase")>
 Public Class LanguageTests
     Implements IDisposable
 
