@@ -11,7 +11,6 @@ Public Class WadJobNorvivex
     Private oAlternatingRowsColor As Color
     Private sLanguageId As String = "2001"
     Private sCase As String
-    Private bHistoric As Boolean
 
     Public Sub New(ByVal tConnection As DB_Connection, ByVal oOptions As Dictionary(Of String, Object), ByVal sCase As String,
                    ByVal bCurrentJobs As Boolean, ByVal sJob1 As String, ByVal sJob2 As String,
@@ -39,7 +38,6 @@ Public Class WadJobNorvivex
 
         Me.tConnection = tConnection
         Me.sCase = SqlNumber(sCase)
-        Me.bHistoric = bHistoric
 
         ' The job labels get the gender form of the options, as in the printed case.
         Dim bHFG As Boolean = Me.oOptions.ContainsKey("HFG") AndAlso CBool(Me.oOptions("HFG"))
