@@ -253,9 +253,9 @@ Public Class WadPatient
                     oDb.SqlDataSet("SELECT * FROM tblPatient WHERE ipatid = " & SqlId(sPatient) & " ")
                     oDb.GetDataRow(sOldValues, 0)
                     oDb.ClearDataSet()
-                    oLogging.WriteLog(oDb.Update(sColumns, sValues, "1", "", True), sOldValues)
+                    oLogging.WriteLog(oDb.Update(sColumns, {sValues}, "1", "", True), sOldValues)
                 End If
-                sError = oDb.Update(oDb.GetColumnString, oDb.GetValueString, "1", "", False)
+                sError = oDb.Update(oDb.GetColumnString, {oDb.GetValueString}, "1", "", False)
             End If
 
         End Using
