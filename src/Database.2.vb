@@ -14,7 +14,28 @@ Partial Public Class Database
 #End Region
 
 #Region "New"
+    Public Sub New()
+        Me.New(New DB_Connection, "")
+    End Sub
 
+    ''' <summary>
+    ''' Works on a copy of the connection profile; msTable is the table that SqlDataSet fills.
+    ''' The provider DLLs are looked for in sExternDllPath, else in the program folder.
+    ''' </summary>
+    Public Sub New(ByVal mtConnection As DB_Connection, Optional ByVal msTable As String = "")
+        tConnection = mtConnection
+        nDatabaseType = CType(tConnection.nDatabaseTypeIndex, eDatabaseType)
+        nODBCDatabaseType = CType(tConnection.nODBCDatabaseTypeIndex, eDatabaseType)
+        bTransaction = tConnection.bTransaction
+        dbDataSet = New DataSet
+        dbDataSetSchema = New DataSet
+        DataTableName = If(msTable, "")
+        nCommandTimeout = 30
+        sLastError = ""
+        ClearValues()
+        SetDllPaths()
+        If Not String.IsNullOrWhiteSpace(tConnection.sErrorLogPath) Then _LogFile = Path.Combine(tConnection.sErrorLogPath, "Database.log")
+    End Sub
 #End Region
 
 #Region "ConnectionString"

@@ -195,7 +195,7 @@ Partial Public Class Database
                 If tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_ODBC Then
                     nType = CInt(tConnection.nODBCDatabaseTypeIndex)
                     If nType = DB_Connection.eDatabaseType.DB_NOT_IDENTIFIED Then
-                        GetODBCDatabaseType()
+                        Functions2.GetODBCType(tConnection)
                         nType = CInt(tConnection.nODBCDatabaseTypeIndex)
                     End If
                 Else

@@ -691,6 +691,20 @@ Public Structure DB_Connection
         DB_FOXPRO
         DB_MSOLAP
         DB_ADOMD
+
+        ' Other names that callers use for the same kinds of database.
+        DB_NOT_IDENTIFIED = DB_UNKOWN
+        DB_ACCESS2000 = DB_ACCESS
+        DB_ACCESS_2000 = DB_ACCESS
+        DB_ACCESS2007 = DB_ACCESS
+        DB_ACCESS_2007 = DB_ACCESS
+        DB_ACCESS_UNICODE = DB_ACCESS
+        DB_MS_ACCESS_95 = DB_ACCESS
+        DB_MS_ACCESS_97 = DB_ACCESS
+        MsAccess = DB_ACCESS
+        MsSql = DB_SQL_SERVER
+        MySql4 = DB_MYSQL
+        MySql5 = DB_MYSQL
     End Enum
 
 End Structure
