@@ -239,10 +239,10 @@ Partial Public Class DocumentPrinting
             ' Print in preview to count the number of pages (Height)
             Try
                 If oDocument.PrinterSettings.IsValid = True Then
-                    oDocument.Print()
+                    PrintDocumentPages()
                 Else
                     oDocument.PrinterSettings.PrinterName = AlternatePrinter()
-                    oDocument.Print()
+                    PrintDocumentPages()
                 End If
             Catch ex As InvalidPrinterException
                 MessageBox.Show(ex.ToString)
@@ -261,10 +261,10 @@ Partial Public Class DocumentPrinting
         bPdf = True
         Try
             If oDocument.PrinterSettings.IsValid = True Then
-                oDocument.Print()
+                PrintDocumentPages()
             Else
                 oDocument.PrinterSettings.PrinterName = AlternatePrinter()
-                oDocument.Print()
+                PrintDocumentPages()
             End If
         Catch ex As InvalidPrinterException
             MessageBox.Show(ex.ToString)
@@ -324,7 +324,7 @@ Partial Public Class DocumentPrinting
         Dim sbText As New StringBuilder
         ' Text is measured with the printer's graphics so objects are laid out as they would be on
         ' paper.
-        Dim grafC As Graphics = oDocument.PrinterSettings.CreateMeasurementGraphics()
+        Dim grafC As Graphics = MeasurementGraphics()
         Dim nCounter As Integer = 0
 
         nActualHFObject = 0
@@ -390,7 +390,7 @@ Partial Public Class DocumentPrinting
         bPdf = False
         oDocument.DocumentName = DocumentName
         Dim sbText As New StringBuilder
-        Dim grafC As Graphics = oDocument.PrinterSettings.CreateMeasurementGraphics()
+        Dim grafC As Graphics = MeasurementGraphics()
         Dim nCounter As Integer = 0
 
         nActualHFObject = 0
@@ -474,7 +474,7 @@ Partial Public Class DocumentPrinting
         End If
 
         Dim sbText As New StringBuilder
-        Dim grafC As Graphics = oDocument.PrinterSettings.CreateMeasurementGraphics()
+        Dim grafC As Graphics = MeasurementGraphics()
         Dim nCounter As Integer = 0
 
         nActualHFObject = 0
@@ -567,7 +567,7 @@ Partial Public Class DocumentPrinting
         End If
 
         Dim sbText As New StringBuilder
-        Dim grafC As Graphics = oDocument.PrinterSettings.CreateMeasurementGraphics()
+        Dim grafC As Graphics = MeasurementGraphics()
         Dim nCounter As Integer = 0
 
         nActualHFObject = 0
@@ -622,7 +622,7 @@ Partial Public Class DocumentPrinting
             oTimerFullPrinting.Start()
         End If
         Dim sbText As New StringBuilder
-        Dim grafC As Graphics = oDocument.PrinterSettings.CreateMeasurementGraphics()
+        Dim grafC As Graphics = MeasurementGraphics()
         Dim nCounter As Integer = 0
 
         nActualHFObject = 0
@@ -796,6 +796,11 @@ Partial Public Class DocumentPrinting
             nMarginsBottom = oDocument.DefaultPageSettings.Margins.Bottom
             nMarginsLeft = oDocument.DefaultPageSettings.Margins.Left
             nMarginsRight = oDocument.DefaultPageSettings.Margins.Right
+            ' Without a printer the printable area is empty; the paper size stands in for it.
+            If nPrintableAreaWidth <= 0 OrElse nPrintableAreaHeight <= 0 Then
+                nPrintableAreaHeight = oDocument.DefaultPageSettings.PaperSize.Height
+                nPrintableAreaWidth = oDocument.DefaultPageSettings.PaperSize.Width
+            End If
         End If
 
         oDocument.DocumentName = DocumentName

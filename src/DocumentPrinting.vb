@@ -348,12 +348,12 @@ Partial Public Class DocumentPrinting
 
         Try
             If oDocument.PrinterSettings.IsValid = True Then
-                oDocument.Print()
+                PrintDocumentPages()
             Else
                 ' If the default printer is not valid, the count falls back to the alternate
                 ' printer.
                 oDocument.PrinterSettings.PrinterName = AlternatePrinter()
-                oDocument.Print()
+                PrintDocumentPages()
             End If
         Catch e As Printing.InvalidPrinterException
             MessageBox.Show(e.ToString)
