@@ -239,10 +239,10 @@ Partial Public Class DocumentPrinting
             ' Print in preview to count the number of pages (Height)
             Try
                 If oDocument.PrinterSettings.IsValid = True Then
-                    PrintDocumentPages()
+                    oDocument.Print()
                 Else
                     oDocument.PrinterSettings.PrinterName = AlternatePrinter()
-                    PrintDocumentPages()
+                    oDocument.Print()
                 End If
             Catch ex As InvalidPrinterException
                 MessageBox.Show(ex.ToString)
@@ -261,10 +261,10 @@ Partial Public Class DocumentPrinting
         bPdf = True
         Try
             If oDocument.PrinterSettings.IsValid = True Then
-                PrintDocumentPages()
+                oDocument.Print()
             Else
                 oDocument.PrinterSettings.PrinterName = AlternatePrinter()
-                PrintDocumentPages()
+                oDocument.Print()
             End If
         Catch ex As InvalidPrinterException
             MessageBox.Show(ex.ToString)

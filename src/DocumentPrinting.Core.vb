@@ -802,12 +802,12 @@ Partial Public Class DocumentPrinting
     End Class
 
     ''' <summary>
-    ''' Graphics to measure text with: the printer's, or a 100 dpi bitmap's where no printer is
-    ''' there to ask.
+    ''' Graphics to measure text with: the printer's, or a 100 dpi bitmap's where the platform
+    ''' cannot give one (Mono).
     ''' </summary>
     Private Function MeasurementGraphics() As Graphics
         Try
-            If oDocument.PrinterSettings.IsValid Then Return oDocument.PrinterSettings.CreateMeasurementGraphics()
+            Return oDocument.PrinterSettings.CreateMeasurementGraphics()
         Catch
         End Try
         Dim oBitmap As New Bitmap(1, 1)
@@ -816,33 +816,6 @@ Partial Public Class DocumentPrinting
         oGraphics.PageUnit = GraphicsUnit.Display
         Return oGraphics
     End Function
-
-    ''' <summary>
-    ''' Runs oDocument.Print(); where no printer exists at all, the pages are laid out on a bitmap
-    ''' through the same event handlers, so that page counting and PDF output still work.
-    ''' </summary>
-    Private Sub PrintDocumentPages()
-        If oDocument.PrinterSettings.IsValid OrElse PrinterSettings.InstalledPrinters.Count > 0 Then
-            oDocument.Print()
-            Exit Sub
-        End If
-        Dim oPageSettings As PageSettings = oDocument.DefaultPageSettings
-        Dim oStartArgs As New PrintEventArgs
-        oDocument_BeginPrint(oDocument, oStartArgs)
-        oDocument_BeginPrintCore(oDocument, oStartArgs)
-        Using oBitmap As New Bitmap(1, 1)
-            oBitmap.SetResolution(100, 100)
-            Do
-                Using oGraphics As Graphics = Graphics.FromImage(oBitmap)
-                    oGraphics.PageUnit = GraphicsUnit.Display
-                    Dim oPageArgs As New PrintPageEventArgs(oGraphics, oPageSettings.Bounds, oPageSettings.Bounds, oPageSettings)
-                    oDocument_PrintPage(oDocument, oPageArgs)
-                    If Not oPageArgs.HasMorePages OrElse nPage > 9999 Then Exit Do
-                End Using
-            Loop
-        End Using
-        oDocument_EndPrint(oDocument, oStartArgs)
-    End Sub
 
 #End Region
 

@@ -348,12 +348,12 @@ Partial Public Class DocumentPrinting
 
         Try
             If oDocument.PrinterSettings.IsValid = True Then
-                PrintDocumentPages()
+                oDocument.Print()
             Else
                 ' If the default printer is not valid, the count falls back to the alternate
                 ' printer.
                 oDocument.PrinterSettings.PrinterName = AlternatePrinter()
-                PrintDocumentPages()
+                oDocument.Print()
             End If
         Catch e As Printing.InvalidPrinterException
             MessageBox.Show(e.ToString)
