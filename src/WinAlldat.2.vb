@@ -138,7 +138,7 @@ Partial Public Class WinAlldat
             sHelp &= oLanguage.CT("TrueCrypt-/VeraCrypt-Container bei Beendigung schließen") & System.Environment.NewLine
         End If
 
-        Using oFrm As New Params.Params(oLanguage.CT("Winalldat Net Kommandozeilen-Parameter"), sCmd, sHelp)
+        Using oFrm As New Params(oLanguage.CT("Winalldat Net Kommandozeilen-Parameter"), sCmd, sHelp)
             If bHidden Then
                 oFrm.Height = oFrm.Height * 1.5
             Else
@@ -233,7 +233,7 @@ Partial Public Class WinAlldat
         End Try
 
         If bShowList Then
-            Using oRep As New WadReports.WadReports(tConnection, oOptions, bExtendedGender, bLocalReport)
+            Using oRep As New WadReports(tConnection, oOptions, bExtendedGender, bLocalReport)
                 oRep.ShowDialog()
             End Using
             Me.Close()
@@ -491,7 +491,7 @@ Partial Public Class WinAlldat
     End Sub
 
     Private Sub mnuViewBasic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewBasic.Click
-        Using oFrm As New WadReports.WadReports(tConnection, oOptions, bExtendedGender, bLocalReport)
+        Using oFrm As New WadReports(tConnection, oOptions, bExtendedGender, bLocalReport)
             oFrm.ShowDialog()
         End Using
     End Sub
@@ -524,7 +524,7 @@ Partial Public Class WinAlldat
             If bNorvivex Then
 
                 Dim rsManager As New ResourceManager("cynedex.Text", Me.GetType().Assembly)
-                Using wadTextViewer As WadTextViewer.WadTextViewer = New WadTextViewer.WadTextViewer(tConnection, oLanguage.CT("Kontakt und Support"), CType(rsManager.GetObject("ContactNORVIVEX"), String), 14, "", nCurrentStyle, oOptions, True, True, False)
+                Using wadTextViewer As WadTextViewer = New WadTextViewer(tConnection, oLanguage.CT("Kontakt und Support"), CType(rsManager.GetObject("ContactNORVIVEX"), String), 14, "", nCurrentStyle, oOptions, True, True, False)
                     wadTextViewer.Width = 800
                     wadTextViewer.Height = 700
                     wadTextViewer.StartPosition = FormStartPosition.CenterParent
@@ -532,7 +532,7 @@ Partial Public Class WinAlldat
                 End Using
             Else
                 Dim rsManager As New ResourceManager("cynedex.Text", Me.GetType().Assembly)
-                Using wadTextViewer As WadTextViewer.WadTextViewer = New WadTextViewer.WadTextViewer(tConnection, oLanguage.CT("Kontakt und Support"), CType(rsManager.GetObject("Contact"), String), 14, "", nCurrentStyle, oOptions, True, True, False)
+                Using wadTextViewer As WadTextViewer = New WadTextViewer(tConnection, oLanguage.CT("Kontakt und Support"), CType(rsManager.GetObject("Contact"), String), 14, "", nCurrentStyle, oOptions, True, True, False)
                     wadTextViewer.Width = 800
                     wadTextViewer.Height = 850
                     wadTextViewer.StartPosition = FormStartPosition.CenterParent
@@ -563,14 +563,14 @@ Partial Public Class WinAlldat
 
         If bNorvivex Then
             Dim rsManager As New ResourceManager("cynedex.Text", Me.GetType().Assembly)
-            Using wadTextViewer As WadTextViewer.WadTextViewer = New WadTextViewer.WadTextViewer(tConnection, oLanguage.CT("Mitwirkende"), CType(rsManager.GetObject("ContributorsNORVIVEX"), String), 14, "", nCurrentStyle, oOptions, True, True, True)
+            Using wadTextViewer As WadTextViewer = New WadTextViewer(tConnection, oLanguage.CT("Mitwirkende"), CType(rsManager.GetObject("ContributorsNORVIVEX"), String), 14, "", nCurrentStyle, oOptions, True, True, True)
                 wadTextViewer.StartPosition = FormStartPosition.CenterParent
                 wadTextViewer.ShowDialog()
             End Using
 
         Else
             Dim rsManager As New ResourceManager("cynedex.Text", Me.GetType().Assembly)
-            Using wadTextViewer As WadTextViewer.WadTextViewer = New WadTextViewer.WadTextViewer(tConnection, oLanguage.CT("Mitwirkende"), CType(rsManager.GetObject("Contributors"), String), 14, "", nCurrentStyle, oOptions, True, True, True)
+            Using wadTextViewer As WadTextViewer = New WadTextViewer(tConnection, oLanguage.CT("Mitwirkende"), CType(rsManager.GetObject("Contributors"), String), 14, "", nCurrentStyle, oOptions, True, True, True)
                 wadTextViewer.StartPosition = FormStartPosition.CenterParent
                 wadTextViewer.ShowDialog()
             End Using
@@ -596,7 +596,7 @@ Partial Public Class WinAlldat
 
     Private Sub mnuStartLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLaunchLog.Click
 
-        Using frm As WadTextViewer.WadTextViewer = New WadTextViewer.WadTextViewer(sStartTimerLog, Me.mnuLaunchLog.Text, True, oLanguage.Style)
+        Using frm As WadTextViewer = New WadTextViewer(sStartTimerLog, Me.mnuLaunchLog.Text, True, oLanguage.Style)
             frm.ShowDialog()
         End Using
     End Sub

@@ -419,7 +419,7 @@ Partial Public Class WinAlldat
         Me.RemoveDocumentation()
         Dim sDocuPath As String = System.IO.Path.Combine(Directorys.GetBaseDirectory(), "Anamnese")
         If Directorys.ExistFolder(sDocuPath) Then
-            Me.mnuAldatraDocumentation.Visible = True
+            Me.mnuIvdkDocumentation.Visible = True
             Dim mnuAlvarel As New System.Windows.Forms.ToolStripMenuItem
             Dim mnuTatt As New System.Windows.Forms.ToolStripMenuItem
             Dim mnuTatt2 As New System.Windows.Forms.ToolStripMenuItem
@@ -443,7 +443,7 @@ Partial Public Class WinAlldat
                     mnuAlvarel.Font = mnuAbout.Font
                     mnuAlvarel.BackColor = mnuAbout.BackColor
                     mnuAlvarel.ForeColor = mnuAbout.ForeColor
-                    Me.mnuAldatraDocumentation.DropDownItems.Add(mnuAlvarel)
+                    Me.mnuIvdkDocumentation.DropDownItems.Add(mnuAlvarel)
                     Exit For
                 End If
             Next
@@ -455,7 +455,7 @@ Partial Public Class WinAlldat
                     mnuAufkl.Font = mnuAbout.Font
                     mnuAufkl.BackColor = mnuAbout.BackColor
                     mnuAufkl.ForeColor = mnuAbout.ForeColor
-                    Me.mnuAldatraDocumentation.DropDownItems.Add(mnuAufkl)
+                    Me.mnuIvdkDocumentation.DropDownItems.Add(mnuAufkl)
                     Exit For
                 End If
             Next
@@ -471,7 +471,7 @@ Partial Public Class WinAlldat
                     mnuTatt.Font = mnuAbout.Font
                     mnuTatt.BackColor = mnuAbout.BackColor
                     mnuTatt.ForeColor = mnuAbout.ForeColor
-                    Me.mnuAldatraDocumentation.DropDownItems.Add(mnuTatt)
+                    Me.mnuIvdkDocumentation.DropDownItems.Add(mnuTatt)
                     For Each sFile2 As String In sFiles
                         If Files.GetFileName(sFile2).Trim().ToLower().StartsWith("tattoo") AndAlso Files.GetFileName(sFile2).Trim().ToLower().Contains("_erw_") Then
                             mnuTatt2.Name = "mnuTattoo2"
@@ -512,7 +512,7 @@ Partial Public Class WinAlldat
                         ElseIf Files.GetFileName(sFile).Trim().ToLower().StartsWith("tattoo") AndAlso Files.GetFileName(sFile).Trim().ToLower().Contains("_erw_") Then
                             mnuTatt2.DropDownItems.Add(mnuItem)
                         Else
-                            Me.mnuAldatraDocumentation.DropDownItems.Add(mnuItem)
+                            Me.mnuIvdkDocumentation.DropDownItems.Add(mnuItem)
                         End If
                         AddHandler mnuItem.Click, AddressOf MenuClick
                         Me.oHandler.Add(mnuItem)
@@ -522,7 +522,7 @@ Partial Public Class WinAlldat
                 End Select
             Next
         Else
-            Me.mnuAldatraDocumentation.Visible = False
+            Me.mnuIvdkDocumentation.Visible = False
         End If
     End Sub
 
@@ -546,7 +546,7 @@ Partial Public Class WinAlldat
         Catch
         End Try
         Try
-            Me.mnuAldatraDocumentation.DropDownItems.Clear()
+            Me.mnuIvdkDocumentation.DropDownItems.Clear()
         Catch
         End Try
     End Sub

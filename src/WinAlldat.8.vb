@@ -17,8 +17,6 @@ Imports cynedex.DB_Connection.eDatabaseType
 Partial Public Class WinAlldat
     Inherits System.Windows.Forms.Form
 
-    Private Property frmWadCase As WadCase
-
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         Select Case keyData
             Case Keys.F12

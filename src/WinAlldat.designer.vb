@@ -192,7 +192,7 @@ Partial Class WinAlldat
     Friend WithEvents mnuDbEditor As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents bgwPseudonymization As System.ComponentModel.BackgroundWorker
     Friend WithEvents mnuDatabasePseudonymization2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuALVARELUpdateAccesstoSQLite As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDKGUpdateAccesstoSQLite As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuDublicatePatients As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lbHistoric As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
@@ -223,5 +223,5 @@ Partial Class WinAlldat
     Friend WithEvents mnuQmCase As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuContributors As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuReportViewer As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents bgwClearOldAlvarelBackupDBs As System.ComponentModel.BackgroundWorker
+    Friend WithEvents bgwClearOldDkgBackupDBs As System.ComponentModel.BackgroundWorker
 End Class

@@ -157,7 +157,7 @@ Partial Public Class WinAlldat
 
 #Region " Historic "
 
-    Private Sub frmWadCase_Historic(ByVal sender As Object, ByVal e As Events.BoolEventArgs) Handles frmWadCase.Historic
+    Private Sub frmWadCase_Historic(ByVal sender As Object, ByVal e As BoolEventArgs) Handles frmWadCase.Historic
         ' While historic data is open, the block menus are disabled and the status label is shown.
         ' The else branch reverses both.
         If e.bBoolean = True Then
