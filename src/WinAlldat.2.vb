@@ -153,7 +153,7 @@ Partial Public Class WinAlldat
 
     End Sub
 
-    Private Sub WinAlldat_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub WinAlldat_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         sStartTimerLog &= "________________________________________________" & System.Environment.NewLine
         sStartTimerLog &= "Start Sub Load: " & oStartTimer.TimerResultAutoExtended3 & System.Environment.NewLine

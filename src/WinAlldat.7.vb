@@ -312,7 +312,7 @@ Partial Public Class WinAlldat
 #End Region
 
 #Region " Systemmenü um Dokus erweitern "
-    Private Sub WinAlldat_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub WinAlldat_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.RemoveDocumentation()
     End Sub
 

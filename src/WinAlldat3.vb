@@ -188,7 +188,7 @@ Partial Public Class WinAlldat
         End Using
     End Sub
 
-    Private Sub WinAlldat_Resize(sender As Object, e As EventArgs)
+    Private Sub WinAlldat_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ComboBoxBug(Controls)
     End Sub
 
@@ -438,7 +438,7 @@ Partial Public Class WinAlldat
     ''' <summary>
     ''' Disposes the child forms and the language object when the main form goes away.
     ''' </summary>
-    Private Sub WinAlldat_Disposed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub WinAlldat_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         If Me.frmWadCase IsNot Nothing Then
             frmWadCase.Dispose()
         End If
