@@ -105,9 +105,11 @@ Friend NotInheritable Class WadCrypt
       ' password "secret" for user " Chef" hashes "secretchef". Login, ChangePassword and
       ' AddUser must all build it the same way.
       Dim sHash As String = GetHash(sPassword & sUser.ToLower.Trim())
-      ' The aldatra hash comes from a resource and not from the file. On a mismatch the file
-      ' is still searched, so -3 survives only when the file has no rows.
-      If sHash = Crypt.DecompressString(Crypt.Base64DecodeBinary(CStr(mgr.GetObject("SUserP"))), False) Then
+      ' The aldatra hash comes from a resource and not from the file. On a mismatch, or
+      ' without that resource, the file is still searched, so -3 survives only when the file
+      ' has no rows.
+      Dim sUserP As String = CStr(mgr.GetObject("SUserP"))
+      If sUserP IsNot Nothing AndAlso sHash = Crypt.DecompressString(Crypt.Base64DecodeBinary(sUserP), False) Then
         Return 1
       Else
         iBack = -3
