@@ -157,7 +157,7 @@ Partial Public Class WinAlldat
 
 #Region " Historic "
 
-    Private Sub frmWadCase_Historic(ByVal sender As Object, ByVal e As Events.BoolEventArgs) Handles frmWadCase.Historic
+    Private Sub frmWadCase_Historic(ByVal sender As Object, ByVal e As BoolEventArgs) Handles frmWadCase.Historic
         ' While historic data is open, the block menus are disabled and the status label is shown.
         ' The else branch reverses both.
         If e.bBoolean = True Then
@@ -188,7 +188,7 @@ Partial Public Class WinAlldat
         End Using
     End Sub
 
-    Private Sub WinAlldat_Resize(sender As Object, e As EventArgs)
+    Private Sub WinAlldat_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ComboBoxBug(Controls)
     End Sub
 
@@ -438,7 +438,7 @@ Partial Public Class WinAlldat
     ''' <summary>
     ''' Disposes the child forms and the language object when the main form goes away.
     ''' </summary>
-    Private Sub WinAlldat_Disposed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub WinAlldat_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         If Me.frmWadCase IsNot Nothing Then
             frmWadCase.Dispose()
         End If
