@@ -26,6 +26,9 @@ Public Class WadKisImport
         Dim dateconsultation As String
     End Structure
 
+    ''' <summary>The patient and case records read by the last Import.</summary>
+    Public ReadOnly Property ImportedData As New List(Of ImportData)
+
     Dim tConnection As DB_Connection
     Dim oOptions As Dictionary(Of String, Object)
 
@@ -36,9 +39,10 @@ Public Class WadKisImport
 
     ''' <summary>
     ''' Reads the case list from winalldatimport.dll in the base directory and does nothing when the
-    ''' file is absent. Every path ends in Return False.
+    ''' file is absent. True when records were read (ImportedData); False otherwise.
     ''' </summary>
     Public Function Import() As Boolean
+        ImportedData.Clear()
         Try
             Dim sExportDLLPath As String = Path.Combine(Directorys.GetBaseDirectory(), "winalldatimport.dll")
             If Files.ExistFile(sExportDLLPath) = True Then
@@ -86,7 +90,9 @@ Public Class WadKisImport
                     ovData.phone_athome = oDataItem.GetType().InvokeMember("phone_athome", BindingFlags.GetField, Nothing, oDataItem, Nothing).ToString()
                     ovData.datecurrent = oDataItem.GetType().InvokeMember("datecurrent", BindingFlags.GetField, Nothing, oDataItem, Nothing).ToString()
                     ovData.dateconsultation = oDataItem.GetType().InvokeMember("dateconsultation", BindingFlags.GetField, Nothing, oDataItem, Nothing).ToString()
+                    ImportedData.Add(ovData)
                 Next
+                Return ImportedData.Count > 0
             End If
         Catch ex As Exception
             ' Errors go to <ProductName>.log in the base directory, or to the bare file name in
