@@ -139,7 +139,7 @@ Partial Public Class Database
 
                     Try
                         MyConnection.GetType().InvokeMember("Open", BindingFlags.InvokeMethod, Nothing, MyConnection, Nothing)
-                        nLastRows = CInt(cmdDA.GetType().InvokeMember("Fill", _
+                        nLastRows = CInt(cmdDA.GetType().InvokeMember("Update", _
                                                             BindingFlags.InvokeMethod, _
                                                             Type.DefaultBinder, _
                                                             cmdDA, _

@@ -1,4 +1,4 @@
-Imports cynedex.DatabaseAccess.DB_Connection
+Imports cynedex.DB_Connection
 Partial Public Class WadBaseLanguage
     Inherits System.Windows.Forms.Form
 
@@ -168,7 +168,7 @@ Partial Public Class WadBaseLanguage
     Private Sub PushButton45_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PushButton45.Click
         ' This is a one-entry connection map holding this window's connection under the key
         ' "WinAlldat".
-        Dim _connections As New Dictionary(Of String, DatabaseAccess.DB_Connection)
+        Dim _connections As New Dictionary(Of String, DB_Connection)
         _connections.Add("WinAlldat", tConnection)
         Dim _sql_editor As New SmallSqlEditor(_connections, Nothing, 0)
         LShow(CType(_sql_editor, Form))
@@ -411,7 +411,7 @@ Partial Public Class WadBaseLanguage
         End Using
         ' SmallSqlEditor takes a keyed set of connections. A new dictionary is built on every run,
         ' so Add cannot meet a duplicate "WinAlldat" key.
-        Dim _connections As New Dictionary(Of String, DatabaseAccess.DB_Connection)
+        Dim _connections As New Dictionary(Of String, DB_Connection)
         _connections.Add("WinAlldat", tConnection)
         Using _sql_editor As New SmallSqlEditor(_connections, Nothing, 0)
             _sql_editor.Show()

@@ -140,17 +140,17 @@ Public Class WadDublicatePatients
 			sSql = "UPDATE tblCaseALDATRA " & _
 				   "SET tblCaseALDATRA.ipatid = " & nPatientBase.ToString & "  " & _
 				   "WHERE tblCaseALDATRA.ipatid = " & nPatientDelete.ToString & " "
-			tDatabase.SqlDataSet(msQuery:=sSql)
+			tDatabase.SqlDataSet(sSqlCommand:=sSql)
 
 			sSql = "UPDATE tblCaseNORVIVEX " & _
 				   "SET tblCaseNORVIVEX.ipatid = " & nPatientBase.ToString & " " & _
 				   "WHERE tblCaseNORVIVEX.ipatid = " & nPatientDelete.ToString & " "
-			tDatabase.SqlDataSet(msQuery:=sSql)
+			tDatabase.SqlDataSet(sSqlCommand:=sSql)
 
 			sSql = "DELETE tblPatient.ipatid " & _
 				   "FROM tblPatient " & _
 				   "WHERE tblPatient.ipatid = " & nPatientDelete.ToString & " "
-			tDatabase.SqlDataSet(msQuery:=sSql)
+			tDatabase.SqlDataSet(sSqlCommand:=sSql)
 		End Using
 		Return sError
 	End Function

@@ -1,0 +1,145 @@
+Imports System.IO
+
+' Tests of the data layer (Database) against a real SQLite file in a fresh folder.
+Public Class DatabaseTests
+    Implements IDisposable
+
+    Private ReadOnly sFolder As String = Path.Combine(Path.GetTempPath(), "cynedex-db-" & Guid.NewGuid.ToString("N"))
+    Private ReadOnly tConnection As DB_Connection
+
+    Public Sub New()
+        Directory.CreateDirectory(sFolder)
+        tConnection = NewConnection(Path.Combine(sFolder, "test.db3"))
+        Using db As New Database(tConnection, "tblPatient")
+            Assert.Equal("", db.ExecuteSql("CREATE TABLE tblPatient (ipatid INTEGER PRIMARY KEY, name TEXT, birth DATETIME)"))
+        End Using
+    End Sub
+
+    Private Shared Function NewConnection(ByVal sFile As String) As DB_Connection
+        Dim tConn As New DB_Connection
+        tConn.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
+        tConn.sDataSource = sFile
+        tConn.bCreateDatabaseFile = True
+        Return tConn
+    End Function
+
+    Private Shared Function InsertPatient(ByVal db As Database, ByVal sId As String, ByVal sName As String) As String
+        db.ClearValues()
+        db.AddValue("ipatid", sId)
+        db.AddValue("name", sName, True)
+        Return db.Insert(db.GetColumnString, db.GetValueString)
+    End Function
+
+    Private Shared Function ReadNames(ByVal db As Database) As String()
+        Assert.Equal("", db.SqlDataSet("SELECT name FROM tblPatient ORDER BY ipatid"))
+        Dim asNames() As String = Nothing
+        db.GetDataColumn(asNames, 0)
+        Return asNames
+    End Function
+
+    <Fact>
+    Public Sub InsertReadBackAndUpdateByKeyPosition()
+        Using db As New Database(tConnection, "tblPatient")
+            Assert.Equal("", InsertPatient(db, "1", "O'Brien"))
+            db.ClearValues()
+            db.AddValue("ipatid", "2")
+            db.AddValue("name", "Meier", True)
+            db.AddValueDate("birth", New Date(1970, 5, 17))
+            Assert.Equal("", db.Insert(db.GetColumnString, db.GetValueString))
+
+            db.ClearValues()
+            db.AddValue("ipatid", "2")
+            db.AddValue("name", "Müller", True)
+            db.AddValue("birth", "", False, True)
+            Assert.Equal("", db.Update(db.GetColumnString, db.GetValueString, "1"))
+
+            Assert.Equal({"O'Brien", "Müller"}, ReadNames(db))
+            Assert.Equal("", db.SqlDataSet("SELECT birth FROM tblPatient WHERE ipatid = 2"))
+            Assert.True(IsDBNull(db.GetDataSet.Tables("tblPatient").Rows(0)(0)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InsertOfAnExistingKeyReturnsTheError()
+        Using db As New Database(tConnection, "tblPatient")
+            Assert.Equal("", InsertPatient(db, "1", "A"))
+            Assert.NotEqual("", InsertPatient(db, "1", "B"))
+            Assert.Equal(db.GetLastError, InsertPatient(db, "1", "B"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InsertUpdateAndUpdateInsertWriteEachRowOnce()
+        Using db As New Database(tConnection, "tblPatient")
+            Assert.Equal("", InsertPatient(db, "1", "A"))
+            db.ClearValues()
+            db.AddValue("ipatid", "1")
+            db.AddValue("name", "B", True)
+            Assert.Equal("", db.InsertUpdate(db.GetColumnString, db.GetValueString, "1"))
+            db.ClearValues()
+            db.AddValue("ipatid", "2")
+            db.AddValue("name", "C", True)
+            Assert.Equal("", db.UpdateInsert(db.GetColumnString, db.GetValueString, "1"))
+
+            Assert.Equal({"B", "C"}, ReadNames(db))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UpdateScriptSkipsCommentsReportsAFailingStatementAndRunsTheRest()
+        Using db As New Database(tConnection, "tblPatient")
+            Dim sScript As String = "-- Update 1" & Environment.NewLine &
+                "INSERT INTO tblPatient (ipatid, name) VALUES (1, 'a;b');" & Environment.NewLine &
+                "INSERT INTO tblMissing VALUES (1);" & Environment.NewLine &
+                "/* second; */ INSERT INTO tblPatient (ipatid, name) VALUES (2, 'c')"
+
+            Assert.Contains("tblMissing", db.UpdateDatabaseScript(sScript, False))
+            Assert.Equal({"a;b", "c"}, ReadNames(db))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BackupAndRestoreBringTheRowsBack()
+        ' Backup and Restore work in the user's temp folder below the data folder.
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(sFolder, "home"))
+        Using db As New Database(tConnection, "tblPatient")
+            Assert.Equal("", InsertPatient(db, "1", "O'Brien"))
+            Assert.Equal("", InsertPatient(db, "2", "Meier"))
+            Assert.True(db.Backup({"tblPatient"}, {""}, sFolder))
+            Dim asArchives() As String = Directory.GetFiles(sFolder, "Export_*")
+            Assert.Single(asArchives)
+
+            Assert.Equal("", db.ExecuteSql("DELETE FROM tblPatient"))
+            Assert.True(db.Restore({"tblPatient"}, {"ipatid"}, {""}, asArchives(0)))
+
+            Assert.Equal({"O'Brien", "Meier"}, ReadNames(db))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SQLDumpRebuildsTheTableInAnotherDatabase()
+        Dim sDump As String = Path.Combine(sFolder, "dump.sql")
+        Using db As New Database(tConnection, "tblPatient")
+            Assert.Equal("", InsertPatient(db, "1", "O'Brien"))
+            Assert.Equal("", db.ExecuteSql("INSERT INTO tblPatient VALUES (2, NULL, '1970-05-17 08:30:00')"))
+            Assert.Equal("", db.SQLDump(sDump, "[]", False, True, True, True, Database.eDatabaseType.DB_SQLITE, True, New String() {"tblPatient"}, False, False, False))
+        End Using
+
+        Using dbCopy As New Database(NewConnection(Path.Combine(sFolder, "copy.db3")), "tblPatient")
+            Assert.Equal("", dbCopy.UpdateDatabaseScript(File.ReadAllText(sDump), False))
+            Assert.Equal("", dbCopy.SqlDataSet("SELECT ipatid, name, birth FROM tblPatient ORDER BY ipatid"))
+            Assert.Equal(2, dbCopy.DataRowCount)
+            Assert.Equal("O'Brien", dbCopy.GetDataRowItem(1, 0))
+            Assert.Equal("", dbCopy.GetDataRowItem(1, 1))
+            Assert.Equal(New Date(1970, 5, 17, 8, 30, 0), CDate(dbCopy.GetDataSet.Tables("tblPatient").Rows(1)(2)))
+        End Using
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            Directory.Delete(sFolder, True)
+        Catch
+        End Try
+    End Sub
+
+End Class
