@@ -310,7 +310,7 @@ Partial Public Class Database
                             Optional bShowStat As Boolean = False, Optional bOverwrite As Boolean = False) As Boolean
         Dim bReturn As Boolean
         'Temppfad vorbereiten
-        Dim sTempPath As String = Directorys.GetSystemPath(Directorys.eSystemPath.Temp, True)
+        Dim sTempPath As String = Path.Combine(Directorys.GetSystemPath(Directorys.eSystemPath.Temp, True), "Restore")
         Dim nTable As Integer = 0
         Dim nIdentity As Integer = 0
         Dim tTable As DataTable
@@ -497,7 +497,7 @@ Partial Public Class Database
         Dim bReturn As Boolean
         Dim asTables() As String = Nothing
         'Temppfad vorbereiten
-        Dim sTempPath As String = Directorys.GetSystemPath(Directorys.eSystemPath.Temp, True)
+        Dim sTempPath As String = Path.Combine(Directorys.GetSystemPath(Directorys.eSystemPath.Temp, True), "Restore")
         Dim nTable As Integer = 0
 
 

@@ -101,7 +101,16 @@ Public Class DatabaseTests
     <Fact>
     Public Sub BackupAndRestoreBringTheRowsBack()
         ' Backup and Restore work in the user's temp folder below the data folder.
+        Dim sDataHome As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(sFolder, "home"))
+        Try
+            BackupAndRestore()
+        Finally
+            Environment.SetEnvironmentVariable("XDG_DATA_HOME", sDataHome)
+        End Try
+    End Sub
+
+    Private Sub BackupAndRestore()
         Using db As New Database(tConnection, "tblPatient")
             Assert.Equal("", InsertPatient(db, "1", "O'Brien"))
             Assert.Equal("", InsertPatient(db, "2", "Meier"))
@@ -113,6 +122,16 @@ Public Class DatabaseTests
             Assert.True(db.Restore({"tblPatient"}, {"ipatid"}, {""}, asArchives(0)))
 
             Assert.Equal({"O'Brien", "Meier"}, ReadNames(db))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UpdateScriptFast2RunsTheWholeScriptAtOnce()
+        Using db As New Database(tConnection, "tblPatient")
+            Assert.Equal("", db.UpdateDatabaseScriptFast2("-- rows" & Environment.NewLine &
+                "INSERT INTO tblPatient (ipatid, name) VALUES (1, 'a');" & Environment.NewLine &
+                "INSERT INTO tblPatient (ipatid, name) VALUES (2, 'b');", False))
+            Assert.Equal({"a", "b"}, ReadNames(db))
         End Using
     End Sub
 
