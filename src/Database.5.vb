@@ -586,6 +586,7 @@ Partial Public Class Database
     Protected Overridable Sub Dispose(ByVal bDisposing As Boolean)
         If Not Me.bDisposed Then
             If bDisposing Then
+                CloseConnection()
                 If dbDataSet IsNot Nothing Then
                     dbDataSet.Dispose()
                 End If
