@@ -203,7 +203,7 @@ Public Class GroupMembers
 
         ofdSave.Title = oLanguage.CT("Liste speichern")
         ofdSave.Filter = oLanguage.CT("Textdatei") + " .txt|*.txt|" + oLanguage.CT("Excel") + " .xls|*.xls|" + oLanguage.CT("Excel") + " .xlsx|*.xlsx|" + oLanguage.CT("ODF") + " .ods|*.ods"
-        ofdSave.FileName = oLanguage.CT("Gruppen") + " " + oReport.ah
+        ofdSave.FileName = oLanguage.CT("Gruppen") + " " + oReport.Report
 
         Dim l_oDialog As DialogResult = ofdSave.ShowDialog
 
@@ -239,7 +239,7 @@ Public Class GroupMembers
                     oExcel.InternFinishMessagHeaderText = Files.GetFileNameWithExtension(ofdSave.FileName)
                     oExcel.InternFinishErrorText = oLanguage.CT("Beim Erstellen der Datei ist ein Fehler aufgetreten!")
 
-                    Dim oTableName As String = oLanguage.CT("Gruppen") + " " + oReport.ah
+                    Dim oTableName As String = oLanguage.CT("Gruppen") + " " + oReport.Report
                     ' Keeps the sheet name to at most 30 characters, within the spreadsheet limit
                     ' on sheet names.
                     If oTableName.Length > 30 Then oTableName = oTableName.Substring(0, 30)
@@ -268,7 +268,7 @@ Public Class GroupMembers
                     oCalc.InternFinishMessagHeaderText = Files.GetFileNameWithExtension(ofdSave.FileName)
                     oCalc.InternFinishErrorText = oLanguage.CT("Beim Erstellen der Datei ist ein Fehler aufgetreten!")
 
-                    Dim oTableName As String = oLanguage.CT("Gruppen") + " " + oReport.ah
+                    Dim oTableName As String = oLanguage.CT("Gruppen") + " " + oReport.Report
                     If oTableName.Length > 30 Then oTableName = oTableName.Substring(0, 30)
                     oCalc.TableName = oTableName
 

@@ -51,7 +51,7 @@ Partial Public Class Report
                 ' list used in the Insert and Update below.
                 dbData.AddValue("GROUP_ID", ActualGuid, True)
                 dbData.AddValue("GROUP_NAME", GroupName, True)
-                dbData.AddValue("REPORT", sReport, True)
+                dbData.AddValue("REPORT", Me.Report, True)
                 dbData.AddValue("NAME", dataframe.Name, True)
 
                 ' bEncriptValue ends False only when bEncripted is set and the field is a non-key
@@ -184,7 +184,7 @@ Partial Public Class Report
                 dataframe = oControl
                 dbData.AddValue("GROUP_ID", ActualGuid, True)
                 dbData.AddValue("GROUP_NAME", GroupName, True)
-                dbData.AddValue("REPORT", sReport, True)
+                dbData.AddValue("REPORT", Me.Report, True)
                 dbData.AddValue("NAME", dataframe.Name, True)
 
                 ' Plain Text feeds REPORT_VALUE, while REPORT_LONG_VALUE always holds the Rtf.
@@ -230,7 +230,7 @@ Partial Public Class Report
                 dataframe = oControl
                 dbData.AddValue("GROUP_ID", ActualGuid, True)
                 dbData.AddValue("GROUP_NAME", GroupName, True)
-                dbData.AddValue("REPORT", sReport, True)
+                dbData.AddValue("REPORT", Me.Report, True)
                 dbData.AddValue("NAME", dataframe.Name, True)
 
                 If dataframe.Text.Length > 255 Then
@@ -315,7 +315,7 @@ Partial Public Class Report
 
                 dbData.AddValue("GROUP_ID", ActualGuid, True)
                 dbData.AddValue("GROUP_NAME", GroupName, True)
-                dbData.AddValue("REPORT", sReport, True)
+                dbData.AddValue("REPORT", Me.Report, True)
                 dbData.AddValue("NAME", dataframe.Name, True)
 
                 If dataframe.Text.Length > 255 Then
@@ -407,7 +407,7 @@ Partial Public Class Report
 
                 dbData.AddValue("GROUP_ID", ActualGuid, True)
                 dbData.AddValue("GROUP_NAME", GroupName, True)
-                dbData.AddValue("REPORT", sReport, True)
+                dbData.AddValue("REPORT", Me.Report, True)
                 dbData.AddValue("NAME", dataframe.Name, True)
                 dbData.AddValue("REPORT_VALUE", dataframe.CheckState.ToString, True)
                 dbData.AddValue("VALENCE", CInt(dataframe.CheckState).ToString, False)
@@ -434,7 +434,7 @@ Partial Public Class Report
 
                 dbData.AddValue("GROUP_ID", ActualGuid, True)
                 dbData.AddValue("GROUP_NAME", GroupName, True)
-                dbData.AddValue("REPORT", sReport, True)
+                dbData.AddValue("REPORT", Me.Report, True)
                 dbData.AddValue("NAME", dataframe.Name, True)
                 dbData.AddValue("REPORT_VALUE", dataframe.CheckState.ToString, True)
                 dbData.AddValue("VALENCE", CInt(dataframe.CheckState).ToString, False)
@@ -459,7 +459,7 @@ Partial Public Class Report
 
                 dbData.AddValue("GROUP_ID", ActualGuid, True)
                 dbData.AddValue("GROUP_NAME", GroupName, True)
-                dbData.AddValue("REPORT", sReport, True)
+                dbData.AddValue("REPORT", Me.Report, True)
                 dbData.AddValue("NAME", dataframe.Name, True)
                 dbData.AddValue("REPORT_VALUE", dataframe.Checked.ToString, True)
                 If dataframe.Checked Then
@@ -487,9 +487,9 @@ Partial Public Class Report
                     If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
                         ' Single quotes are doubled so names containing an apostrophe still form a
                         ' valid SQL string literal.
-                        lstUpdate.Add("DELETE FROM " & ReportDatabaseSchema & ".REPORT WHERE GROUP_ID = '" & Replace(ActualGuid, "'", "''") & "' AND REPORT = '" & Replace(sReport, "'", "''") & "' AND GROUP_NAME = '" & Replace(GroupName, "'", "''") & "' AND NAME = '" & Replace(dataframe.Name, "'", "''") & "';")
+                        lstUpdate.Add("DELETE FROM " & ReportDatabaseSchema & ".REPORT WHERE GROUP_ID = '" & Replace(ActualGuid, "'", "''") & "' AND REPORT = '" & Replace(Me.Report, "'", "''") & "' AND GROUP_NAME = '" & Replace(GroupName, "'", "''") & "' AND NAME = '" & Replace(dataframe.Name, "'", "''") & "';")
                     Else
-                        lstUpdate.Add("DELETE FROM REPORT WHERE GROUP_ID = '" & Replace(ActualGuid, "'", "''") & "' AND REPORT = '" & Replace(sReport, "'", "''") & "' AND GROUP_NAME = '" & Replace(GroupName, "'", "''") & "' AND NAME = '" & Replace(dataframe.Name, "'", "''") & "';")
+                        lstUpdate.Add("DELETE FROM REPORT WHERE GROUP_ID = '" & Replace(ActualGuid, "'", "''") & "' AND REPORT = '" & Replace(Me.Report, "'", "''") & "' AND GROUP_NAME = '" & Replace(GroupName, "'", "''") & "' AND NAME = '" & Replace(dataframe.Name, "'", "''") & "';")
                     End If
                 End If
 
@@ -506,7 +506,7 @@ Partial Public Class Report
 
                 dbData.AddValue("GROUP_ID", ActualGuid, True)
                 dbData.AddValue("GROUP_NAME", GroupName, True)
-                dbData.AddValue("REPORT", sReport, True)
+                dbData.AddValue("REPORT", Me.Report, True)
                 dbData.AddValue("NAME", dataframe.Name, True)
                 dbData.AddValue("REPORT_VALUE", dataframe.Text, True)
                 dbData.AddValue("VALENCE", "0", False)
@@ -535,7 +535,7 @@ Partial Public Class Report
 
                 dbData.AddValue("GROUP_ID", ActualGuid, True)
                 dbData.AddValue("GROUP_NAME", GroupName, True)
-                dbData.AddValue("REPORT", sReport, True)
+                dbData.AddValue("REPORT", Me.Report, True)
                 dbData.AddValue("NAME", dataframe.Name, True)
                 dbData.AddValue("REPORT_VALUE", dataframe.Text, True)
                 dbData.AddValue("VALENCE", "0", False)
@@ -584,7 +584,7 @@ Partial Public Class Report
 
                 dbData.AddValue("GROUP_ID", ActualGuid, True)
                 dbData.AddValue("GROUP_NAME", GroupName, True)
-                dbData.AddValue("REPORT", sReport, True)
+                dbData.AddValue("REPORT", Me.Report, True)
                 dbData.AddValue("NAME", dataframe.Name, True)
                 dbData.AddValue("REPORT_VALUE", "", True)
                 dbData.AddValue("VALENCE", "0", False)
@@ -645,7 +645,7 @@ Partial Public Class Report
                                     ' This lookup matches REPORT, GROUP_ID and NAME on rows not
                                     ' marked deleted. Quotes are doubled as in the DELETE.
                                     sInternError = pictureData.SqlDataSet(sSql & _
-                               "WHERE REPORT ='" & Replace(sReport, "'", "''") & "' AND GROUP_ID ='" & Replace(ActualGuid, "'", "''") & _
+                               "WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND GROUP_ID ='" & Replace(ActualGuid, "'", "''") & _
                                "' AND [NAME] ='" & Replace(dataframe.Name, "'", "''") & "' AND DELETED = 0 ")
                                     pictureData.GetDataRow(sRead, 0)
 

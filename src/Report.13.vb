@@ -319,11 +319,11 @@ Partial Public Class Report
             ' e.g. stored values 3 and 7 give 8. With no matching rows MAX yields NULL, the
             ' conversion below fails and the result is 0.
             sSql = "SELECT MAX (VALENCE) + 1 FROM " & ReportDatabaseSchema & ".REPORT " &
-                        "WHERE REPORT ='" & Replace(sReportName, "'", "''") & "' AND NAME = '" & Replace(sAutoIndexName, "'", "''") & "'"
+                        "WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND NAME = '" & Replace(sAutoIndexName, "'", "''") & "'"
         Else
             dbData.DataTableName = "REPORT"
             sSql = "SELECT MAX (VALENCE) + 1 FROM REPORT " &
-                        "WHERE REPORT ='" & Replace(sReportName, "'", "''") & "' AND NAME = '" & Replace(sAutoIndexName, "'", "''") & "'"
+                        "WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND NAME = '" & Replace(sAutoIndexName, "'", "''") & "'"
         End If
         dbData.ClearDataSet()
         sInternError = ""

@@ -78,9 +78,9 @@ Partial Public Class Report
             If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
                 ' Single quotes are doubled so a name like O'Neil stays inside the literal as
                 ' 'O''Neil'.
-                sSqlStr = "SELECT REPORT.[NAME], REPORT_VALUE, VALENCE, REPORT_LONG_VALUE, SUB_CONTROL_NAME FROM " & ReportDatabaseSchema & ".REPORT LEFT JOIN " & ReportDatabaseSchema & ".REPORT_BASE ON (REPORT.[NAME] = REPORT_BASE.[NAME]) WHERE REPORT.REPORT ='" & Replace(Me.ReportName, "'", "''") + "' AND REPORT.GROUP_ID ='" & Replace(sGui, "'", "''") & "' "
+                sSqlStr = "SELECT REPORT.[NAME], REPORT_VALUE, VALENCE, REPORT_LONG_VALUE, SUB_CONTROL_NAME FROM " & ReportDatabaseSchema & ".REPORT LEFT JOIN " & ReportDatabaseSchema & ".REPORT_BASE ON (REPORT.[NAME] = REPORT_BASE.[NAME]) WHERE REPORT.REPORT ='" & Replace(Me.Report, "'", "''") + "' AND REPORT.GROUP_ID ='" & Replace(sGui, "'", "''") & "' "
             Else
-                sSqlStr = "SELECT REPORT.[NAME], REPORT_VALUE, VALENCE, REPORT_LONG_VALUE, SUB_CONTROL_NAME FROM REPORT LEFT JOIN REPORT_BASE ON (REPORT.[NAME] = REPORT_BASE.[NAME]) WHERE REPORT.REPORT ='" & Replace(Me.ReportName, "'", "''") + "' AND REPORT.GROUP_ID ='" & Replace(sGui, "'", "''") & "' "
+                sSqlStr = "SELECT REPORT.[NAME], REPORT_VALUE, VALENCE, REPORT_LONG_VALUE, SUB_CONTROL_NAME FROM REPORT LEFT JOIN REPORT_BASE ON (REPORT.[NAME] = REPORT_BASE.[NAME]) WHERE REPORT.REPORT ='" & Replace(Me.Report, "'", "''") + "' AND REPORT.GROUP_ID ='" & Replace(sGui, "'", "''") & "' "
             End If
 
             'Select deleted data yes or no
@@ -418,11 +418,11 @@ Partial Public Class Report
             dbData.DataTableName = ReportDatabaseSchema + ".REPORT_Base"
             ' Rows come ordered by parent, then top to bottom and left to right, then by sub type.
             sSqlStr = "SELECT [NAME], PARENT, CONTROL_TYPE, CONTROL_SUB_TYPE, CONTROL_APPEARANCE, LOCATION_X, LOCATION_Y, SIZE_WIDTH, SIZE_HEIGHT, ANCOR, CONTROL_TEXT, DEFAULT_VALUE, PRIMARY_KEY, PRIMARY_INDEX, MAX_LENGTH, MIN_VALUE, MAX_VALUE, VALUE_FORMAT, VALUE_SUB_FORMAT, CONTROL_SUB_TYPE2, FUNCTION1, FUNCTION2, BASE_DIRECTORY, SUB_CONTROL_NAME FROM " & ReportDatabaseSchema & ".REPORT_BASE " & _
-                      "WHERE REPORT ='" + Replace(Me.ReportName, "'", "''") + "' ORDER BY PARENT, LOCATION_Y,LOCATION_X, CONTROL_SUB_TYPE"
+                      "WHERE REPORT ='" + Replace(Me.Report, "'", "''") + "' ORDER BY PARENT, LOCATION_Y,LOCATION_X, CONTROL_SUB_TYPE"
         Else
             dbData.DataTableName = "REPORT_BASE"
             sSqlStr = "SELECT [NAME], PARENT, CONTROL_TYPE, CONTROL_SUB_TYPE, CONTROL_APPEARANCE, LOCATION_X, LOCATION_Y, SIZE_WIDTH, SIZE_HEIGHT, ANCOR, CONTROL_TEXT, DEFAULT_VALUE, PRIMARY_KEY, PRIMARY_INDEX, MAX_LENGTH, MIN_VALUE, MAX_VALUE, VALUE_FORMAT, VALUE_SUB_FORMAT, CONTROL_SUB_TYPE2, FUNCTION1, FUNCTION2, BASE_DIRECTORY, SUB_CONTROL_NAME FROM REPORT_BASE " & _
-                      "WHERE REPORT ='" + Replace(Me.ReportName, "'", "''") + "' ORDER BY PARENT, LOCATION_Y,LOCATION_X, CONTROL_SUB_TYPE"
+                      "WHERE REPORT ='" + Replace(Me.Report, "'", "''") + "' ORDER BY PARENT, LOCATION_Y,LOCATION_X, CONTROL_SUB_TYPE"
         End If
         ' Errors are appended here, unlike in ExportData, where they overwrite.
         sInternError = sInternError & dbData.SqlDataSet(sSqlStr)
@@ -611,7 +611,7 @@ Partial Public Class Report
         oPrintDocument.tDocument.oFont = Me.PrintFont
 
         'only controls of GuidID
-        PrintLoadControl(Me.Root, Me.ReportName, sGuid)
+        PrintLoadControl(Me.Root, Me.Report, sGuid)
 
         oPrintDocument.Print()
 

@@ -498,7 +498,7 @@ Partial Public Class Report
                     ' *** Steuerelemente eleminieren ***
                     Editable = False
                     ' *** ReportsInDatabase Auswertung ***
-                    sReport = ReportsInDatabase.Item(0)
+                    Me.Report = ReportsInDatabase.Item(0)
                     ' *** Berichtsatributte eintragen ***
                     LoadGlobalReportOptions()
                     ' Report options and the password check run before LoadControls. Controls must
@@ -521,7 +521,7 @@ Partial Public Class Report
                     End If
                     ' *** Berichtsdaten fertig geladen ***
                     Dim oE_0 As New TextEventArgs
-                    oE_0.sText = sReport
+                    oE_0.sText = Me.Report
                     ' Raised after data and primary keys are loaded but before Prefetch. Handlers
                     ' therefore see the loaded report before decoding starts.
                     RaiseEvent ActualReport(Me, oE_0)
@@ -537,7 +537,7 @@ Partial Public Class Report
                     ' *** Steuerelemente eleminieren ***
                     Editable = False
                     ' *** ReportsInDatabase Auswertung ***
-                    sReport = ReportsInDatabase.Item(0)
+                    Me.Report = ReportsInDatabase.Item(0)
                     ' *** Berichtsatributte eintragen ***
                     LoadGlobalReportOptions()
                     LoadReportOption()
@@ -557,7 +557,7 @@ Partial Public Class Report
                     End If
                     ' *** Berichtsdaten fertig geladen ***
                     Dim oE_0 As New TextEventArgs
-                    oE_0.sText = sReport
+                    oE_0.sText = Me.Report
                     RaiseEvent ActualReport(Me, oE_0)
                     ' *** Soll fertig dekoiert werden? ***
                     If Me.PrefetchDecode Then
@@ -571,7 +571,7 @@ Partial Public Class Report
                     ' *** Steuerelemente eleminieren ***
                     Editable = False
                     ' *** ReportsInDatabase Auswertung ***
-                    sReport = ReportsInDatabase.Item(0)
+                    Me.Report = ReportsInDatabase.Item(0)
                     ' *** Berichtsatributte eintragen ***
                     LoadGlobalReportOptions()
                     LoadReportOption()
@@ -591,7 +591,7 @@ Partial Public Class Report
                     End If
                     ' *** Berichtsdaten fertig geladen ***
                     Dim oE_0 As New TextEventArgs
-                    oE_0.sText = sReport
+                    oE_0.sText = Me.Report
                     RaiseEvent ActualReport(Me, oE_0)
                     ' *** Soll fertig dekoiert werden? ***
                     If Me.PrefetchDecode Then
@@ -603,7 +603,7 @@ Partial Public Class Report
         Else
             ' *** Event Start ***
             Dim oE As New TextEventArgs
-            oE.sText = sReport
+            oE.sText = Me.Report
             RaiseEvent ActualReport(Me, oE)
         End If
         ' *** Fehler ***
@@ -637,9 +637,9 @@ Partial Public Class Report
 
         ' *** ReportsInDatabase auswerten ***
         If ReportsInDatabase.Count > 0 Then
-            sReport = ReportsInDatabase.Item(0)
+            Me.Report = ReportsInDatabase.Item(0)
         Else
-            sReport = ""
+            Me.Report = ""
         End If
 
         ' *** Berichtsatributte eintragen ***
@@ -661,7 +661,7 @@ Partial Public Class Report
         End If
         ' *** Berichtsdaten fertig geladen ***
         Dim oE_0 As New TextEventArgs
-        oE_0.sText = sReport
+        oE_0.sText = Me.Report
         RaiseEvent ActualReport(Me, oE_0)
         ' *** Soll fertig dekoiert werden? ***
         If Me.PrefetchDecode Then
@@ -699,9 +699,9 @@ Partial Public Class Report
 
         ' *** ReportsInDatabase auswerten ***
         If ReportsInDatabase.Count > 0 Then
-            sReport = ReportsInDatabase.Item(0)
+            Me.Report = ReportsInDatabase.Item(0)
         Else
-            sReport = ""
+            Me.Report = ""
         End If
 
         ' *** Berichtsatributte eintragen ***
@@ -726,7 +726,7 @@ Partial Public Class Report
 
         ' *** Berichtsdaten fertig geladen ***
         Dim oE_0 As New TextEventArgs
-        oE_0.sText = sReport
+        oE_0.sText = Me.Report
         RaiseEvent ActualReport(Me, oE_0)
         ' *** Soll fertig dekoiert werden? ***
         If Me.PrefetchDecode Then
@@ -761,9 +761,9 @@ Partial Public Class Report
             Editable = False
             ' *** ReportsInDatabase auswerten ***
             If ReportsInDatabase.Count > 0 Then
-                sReport = ReportsInDatabase.Item(0)
+                Me.Report = ReportsInDatabase.Item(0)
             Else
-                sReport = ""
+                Me.Report = ""
             End If
             ' *** Berichtsatributte eintragen ***
             LoadGlobalReportOptions()
@@ -784,7 +784,7 @@ Partial Public Class Report
             End If
             ' *** Berichtsdaten fertig geladen ***
             Dim oE_0 As New TextEventArgs
-            oE_0.sText = sReport
+            oE_0.sText = Me.Report
             RaiseEvent ActualReport(Me, oE_0)
             ' *** Soll fertig dekoiert werden? ***
             If Me.PrefetchDecode Then
@@ -796,7 +796,7 @@ Partial Public Class Report
         Else
             ' *** Event Start ***
             Dim oE As New TextEventArgs
-            oE.sText = sReport
+            oE.sText = Me.Report
             RaiseEvent ActualReport(Me, oE)
             ' *** Ausgabe des Fehlers ***
             Return sInternError
@@ -824,9 +824,9 @@ Partial Public Class Report
             Editable = False
             ' *** ReportsInDatabase auswerten ***
             If ReportsInDatabase.Count > 0 Then
-                sReport = ReportsInDatabase.Item(0)
+                Me.Report = ReportsInDatabase.Item(0)
             Else
-                sReport = ""
+                Me.Report = ""
             End If
             ' *** Berichtsatributte eintragen ***
             LoadGlobalReportOptions()
@@ -848,7 +848,7 @@ Partial Public Class Report
             LoadPrimaryKeys()
             ' *** Berichtsdaten fertig geladen ***
             Dim oE_0 As New TextEventArgs
-            oE_0.sText = sReport
+            oE_0.sText = Me.Report
             RaiseEvent ActualReport(Me, oE_0)
             ' *** Soll fertig dekoiert werden? ***
             If Me.PrefetchDecode Then
@@ -860,7 +860,7 @@ Partial Public Class Report
         Else
             ' *** Event Start ***
             Dim oE As New TextEventArgs
-            oE.sText = sReport
+            oE.sText = Me.Report
             RaiseEvent ActualReport(Me, oE)
             ' *** Ausgabe des Fehlers ***
             Return sInternError
@@ -889,9 +889,9 @@ Partial Public Class Report
             Editable = False
             ' *** ReportsInDatabase auswerten ***
             If ReportsInDatabase.Count > 0 Then
-                sReport = ReportsInDatabase.Item(0)
+                Me.Report = ReportsInDatabase.Item(0)
             Else
-                sReport = ""
+                Me.Report = ""
             End If
             ' *** Berichtsatributte eintragen ***
             LoadGlobalReportOptions()
@@ -914,7 +914,7 @@ Partial Public Class Report
 
             ' *** Berichtsdaten fertig geladen ***
             Dim oE_0 As New TextEventArgs
-            oE_0.sText = sReport
+            oE_0.sText = Me.Report
             RaiseEvent ActualReport(Me, oE_0)
             ' *** Soll fertig dekoiert werden? ***
             If Me.PrefetchDecode Then
@@ -926,7 +926,7 @@ Partial Public Class Report
         Else
             ' *** Event Start ***
             Dim oE As New TextEventArgs
-            oE.sText = sReport
+            oE.sText = Me.Report
             RaiseEvent ActualReport(Me, oE)
             ' *** Ausgabe des Fehlers ***
             Return sInternError
@@ -951,7 +951,7 @@ Partial Public Class Report
         ' *** Aktuelle Auswahl löschen ***
         nSelectedPrimaryKeyIndex = 0
         ' *** Name festlegen ***
-        sReport = sReportName
+        Me.Report = sReportName
         ' *** Verbindung erstellen ***
         dbData = New Database(tConnection, "")
         ' *** Verbindung wurde erstellt ***
@@ -972,7 +972,7 @@ Partial Public Class Report
         End If
         ' *** Berichtsdaten fertig geladen ***
         Dim oE_0 As New TextEventArgs
-        oE_0.sText = sReport
+        oE_0.sText = Me.Report
         RaiseEvent ActualReport(Me, oE_0)
         ' *** Soll fertig dekoiert werden? ***
         If Me.PrefetchDecode Then
@@ -993,19 +993,19 @@ Partial Public Class Report
         ' *** Interner Fehler löschen ***
         sInternError = ""
         ' *** Liste überprüfen ***
-        If dicForeignKeyIds.ContainsKey(sReport) Then
+        If dicForeignKeyIds.ContainsKey(Me.Report) Then
             ' Dictionary.Add throws on a duplicate key. Any earlier entry for the parent is
             ' therefore removed first and replaced with the current id.
-            dicForeignKeyIds.Remove(sReport)
+            dicForeignKeyIds.Remove(Me.Report)
         End If
         ' *** Merken der Id des Parent SubReports ***
-        dicForeignKeyIds.Add(sReport, Me.ActualGuid)
+        dicForeignKeyIds.Add(Me.Report, Me.ActualGuid)
         ' *** Aktuelle Datenmenge ***
         sActualForeignKeyId = Me.ActualGuid
         ' *** Aktuelle Auswahl löschen ***
         nSelectedPrimaryKeyIndex = 0
         ' *** Name festlegen ***
-        sReport = sSubReportName
+        Me.Report = sSubReportName
         ' *** Verbindung erstellen ***
         dbData = New Database(tConnection, "")
         ' *** Verbindung wurde erstellt ***
@@ -1030,7 +1030,7 @@ Partial Public Class Report
         End If
         ' *** Berichtsdaten fertig geladen ***
         Dim oE_0 As New TextEventArgs
-        oE_0.sText = sReport
+        oE_0.sText = Me.Report
         RaiseEvent ActualReport(Me, oE_0)
         ' *** Soll fertig dekoiert werden? ***
         If Me.PrefetchDecode Then
@@ -1050,7 +1050,7 @@ Partial Public Class Report
     ''' </summary>
     Public Function CloseSubReport(ByVal sMainReportName As String) As String
         ' *** Bericht aus der FreignKeyliste entfernen ***
-        dicForeignKeyIds.Remove(sReport)
+        dicForeignKeyIds.Remove(Me.Report)
         ' *** Aktuelle Datenmenge ***
         Dim sForeignKeyId As String = sActualForeignKeyId
         ' *** Aktuelle Guid von SubReport löschen ***
@@ -1060,7 +1060,7 @@ Partial Public Class Report
         ' *** Aktuelle Auswahl löschen ***
         nSelectedPrimaryKeyIndex = 0
         ' *** Name festlegen ***
-        sReport = sMainReportName
+        Me.Report = sMainReportName
         ' *** Verbindung erstellen ***
         dbData = New Database(tConnection, "")
         ' *** Verbindung wurde erstellt ***
@@ -1087,7 +1087,7 @@ Partial Public Class Report
         End If
         ' *** Berichtsdaten fertig geladen ***
         Dim oE_0 As New TextEventArgs
-        oE_0.sText = sReport
+        oE_0.sText = Me.Report
         RaiseEvent ActualReport(Me, oE_0)
 
         ' *** Fehler ***

@@ -118,16 +118,16 @@ Partial Public Class Report
 
                         If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
                             dbData.DataTableName = ReportDatabaseSchema & ".REPORT"
-                            sInternError &= dbData.ExecuteSql("UPDATE " & ReportDatabaseSchema & ".REPORT SET DELETED = 1, DATE_UPDATED = " & sDate & ", USER_UPDATED = '" & QuoteSqlValue(sUser) & "' WHERE REPORT = '" & QuoteSqlValue(ReportName) & "' AND GROUP_ID = '" & QuoteSqlValue(ActualGuid) & "'")
+                            sInternError &= dbData.ExecuteSql("UPDATE " & ReportDatabaseSchema & ".REPORT SET DELETED = 1, DATE_UPDATED = " & sDate & ", USER_UPDATED = '" & QuoteSqlValue(sUser) & "' WHERE REPORT = '" & QuoteSqlValue(Me.Report) & "' AND GROUP_ID = '" & QuoteSqlValue(ActualGuid) & "'")
                             ' Index rows, and rows pointing at the old group through FOREIGN_KEY,
                             ' move to the new GUID, so only the flagged REPORT rows stay on the
                             ' old one.
-                            sInternError &= dbData.ExecuteSql("UPDATE " & ReportDatabaseSchema & ".REPORT_INDEX SET GROUP_ID = '" & sNewGuid & "', DATE_UPDATED = " & sDate & ", USER_UPDATED = '" & QuoteSqlValue(sUser) & "' WHERE REPORT = '" & QuoteSqlValue(ReportName) & "' AND GROUP_ID = '" & QuoteSqlValue(ActualGuid) & "'")
+                            sInternError &= dbData.ExecuteSql("UPDATE " & ReportDatabaseSchema & ".REPORT_INDEX SET GROUP_ID = '" & sNewGuid & "', DATE_UPDATED = " & sDate & ", USER_UPDATED = '" & QuoteSqlValue(sUser) & "' WHERE REPORT = '" & QuoteSqlValue(Me.Report) & "' AND GROUP_ID = '" & QuoteSqlValue(ActualGuid) & "'")
                             dbData.ExecuteSql("UPDATE " & ReportDatabaseSchema & ".REPORT_INDEX SET FOREIGN_KEY = '" & sNewGuid & "' WHERE FOREIGN_KEY = '" & QuoteSqlValue(ActualGuid) & "'")
                         Else
                             dbData.DataTableName = "REPORT"
-                            sInternError &= dbData.ExecuteSql("UPDATE REPORT SET DELETED = 1, DATE_UPDATED = " & sDate & ", USER_UPDATED = '" & QuoteSqlValue(sUser) & "' WHERE REPORT = '" & QuoteSqlValue(ReportName) & "' AND GROUP_ID = '" & QuoteSqlValue(ActualGuid) & "'")
-                            sInternError &= dbData.ExecuteSql("UPDATE REPORT_INDEX SET GROUP_ID = '" & sNewGuid & "', DATE_UPDATED = " & sDate & ", USER_UPDATED = '" & QuoteSqlValue(sUser) & "' WHERE REPORT = '" & QuoteSqlValue(ReportName) & "' AND GROUP_ID = '" & QuoteSqlValue(ActualGuid) & "'")
+                            sInternError &= dbData.ExecuteSql("UPDATE REPORT SET DELETED = 1, DATE_UPDATED = " & sDate & ", USER_UPDATED = '" & QuoteSqlValue(sUser) & "' WHERE REPORT = '" & QuoteSqlValue(Me.Report) & "' AND GROUP_ID = '" & QuoteSqlValue(ActualGuid) & "'")
+                            sInternError &= dbData.ExecuteSql("UPDATE REPORT_INDEX SET GROUP_ID = '" & sNewGuid & "', DATE_UPDATED = " & sDate & ", USER_UPDATED = '" & QuoteSqlValue(sUser) & "' WHERE REPORT = '" & QuoteSqlValue(Me.Report) & "' AND GROUP_ID = '" & QuoteSqlValue(ActualGuid) & "'")
                             dbData.ExecuteSql("UPDATE REPORT_INDEX SET FOREIGN_KEY = '" & sNewGuid & "' WHERE FOREIGN_KEY = '" & QuoteSqlValue(ActualGuid) & "'")
                         End If
 
@@ -415,9 +415,9 @@ Partial Public Class Report
     ''' </summary>
     Private Function RecryptLongText(ByVal sControlName As String, ByVal sOldControlName As String) As Boolean
         Dim bError As Boolean = False
-        Dim sSql As String = "SELECT GROUP_ID, REPORT_LONG_VALUE FROM REPORT WHERE REPORT_LONG_VALUE <> '' AND REPORT = '" & QuoteSqlValue(ReportName) & "' AND [NAME] = '" & QuoteSqlValue(sOldControlName) & "' "
+        Dim sSql As String = "SELECT GROUP_ID, REPORT_LONG_VALUE FROM REPORT WHERE REPORT_LONG_VALUE <> '' AND REPORT = '" & QuoteSqlValue(Me.Report) & "' AND [NAME] = '" & QuoteSqlValue(sOldControlName) & "' "
         If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-            sSql = "SELECT GROUP_ID, REPORT_LONG_VALUE FROM " & ReportDatabaseSchema & ".REPORT WHERE REPORT_LONG_VALUE <> '' AND REPORT = '" & QuoteSqlValue(ReportName) & "' AND [NAME] = '" & QuoteSqlValue(sOldControlName) & "' "
+            sSql = "SELECT GROUP_ID, REPORT_LONG_VALUE FROM " & ReportDatabaseSchema & ".REPORT WHERE REPORT_LONG_VALUE <> '' AND REPORT = '" & QuoteSqlValue(Me.Report) & "' AND [NAME] = '" & QuoteSqlValue(sOldControlName) & "' "
         End If
 
         Using dbRecrypt As New Database(tConnection, "")
@@ -436,9 +436,9 @@ Partial Public Class Report
                         Dim sError As String = ""
                         If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
                             ' GROUP_ID limits each UPDATE to the row just read.
-                            sError = dbRecrypt.ExecuteSql("UPDATE " & ReportDatabaseSchema & ".REPORT SET [NAME] = '" & QuoteSqlValue(sControlName) & "', REPORT_LONG_VALUE = '" & QuoteSqlValue(sValue) & "' WHERE REPORT = '" & QuoteSqlValue(ReportName) & "' AND [NAME] = '" & QuoteSqlValue(sOldControlName) & "' AND GROUP_ID = '" & QuoteSqlValue(aRow(0)) & "' ")
+                            sError = dbRecrypt.ExecuteSql("UPDATE " & ReportDatabaseSchema & ".REPORT SET [NAME] = '" & QuoteSqlValue(sControlName) & "', REPORT_LONG_VALUE = '" & QuoteSqlValue(sValue) & "' WHERE REPORT = '" & QuoteSqlValue(Me.Report) & "' AND [NAME] = '" & QuoteSqlValue(sOldControlName) & "' AND GROUP_ID = '" & QuoteSqlValue(aRow(0)) & "' ")
                         Else
-                            sError = dbRecrypt.ExecuteSql("UPDATE REPORT SET [NAME] = '" & QuoteSqlValue(sControlName) & "', REPORT_LONG_VALUE = '" & QuoteSqlValue(sValue) & "' WHERE REPORT = '" & QuoteSqlValue(ReportName) & "' AND [NAME] = '" & QuoteSqlValue(sOldControlName) & "' AND GROUP_ID = '" & QuoteSqlValue(aRow(0)) & "' ")
+                            sError = dbRecrypt.ExecuteSql("UPDATE REPORT SET [NAME] = '" & QuoteSqlValue(sControlName) & "', REPORT_LONG_VALUE = '" & QuoteSqlValue(sValue) & "' WHERE REPORT = '" & QuoteSqlValue(Me.Report) & "' AND [NAME] = '" & QuoteSqlValue(sOldControlName) & "' AND GROUP_ID = '" & QuoteSqlValue(aRow(0)) & "' ")
                         End If
                         If Not String.IsNullOrWhiteSpace(sError) Then
                             sInternError &= sError

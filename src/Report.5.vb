@@ -39,9 +39,9 @@ Partial Public Class Report
             Dim sSql As String
             sSql = "SELECT REPORT.GROUP_ID, REPORT.[NAME], REPORT.REPORT_VALUE, REPORT.REPORT_LONG_VALUE, CONTROL_TYPE FROM "
             If Not String.IsNullOrWhiteSpace(Me.ReportDatabaseSchema) Then
-                sSql += Me.ReportDatabaseSchema & ".REPORT LEFT JOIN " & Me.ReportDatabaseSchema & ".REPORT_BASE ON (REPORT.[NAME] = REPORT_BASE.[NAME]) WHERE REPORT.REPORT = '" & SqlText(Me.ActualReport) & "' AND "
+                sSql += Me.ReportDatabaseSchema & ".REPORT LEFT JOIN " & Me.ReportDatabaseSchema & ".REPORT_BASE ON (REPORT.[NAME] = REPORT_BASE.[NAME]) WHERE REPORT.REPORT = '" & SqlText(Me.Report) & "' AND "
             Else
-                sSql += "REPORT LEFT JOIN REPORT_BASE ON (REPORT.[NAME] = REPORT_BASE.[NAME]) WHERE REPORT.REPORT = '" & SqlText(Me.ActualReport) & "' AND "
+                sSql += "REPORT LEFT JOIN REPORT_BASE ON (REPORT.[NAME] = REPORT_BASE.[NAME]) WHERE REPORT.REPORT = '" & SqlText(Me.Report) & "' AND "
             End If
             ' Only free-text values are re-encrypted: rich text, masked text, and data fields of
             ' sub type 0 or 2. Primary key fields are excluded, so their stored text is never
@@ -106,9 +106,9 @@ Partial Public Class Report
                                     sReportLongValue = "H5sIA" & sReportLongValue
                                     bEncripted = True
                                     If Not String.IsNullOrWhiteSpace(Me.ReportDatabaseSchema) Then
-                                        sSql = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(ActualReport) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
+                                        sSql = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
                                     Else
-                                        sSql = dbLoadData.ExecuteSql("UPDATE REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(ActualReport) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
+                                        sSql = dbLoadData.ExecuteSql("UPDATE REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
                                     End If
                                     ' A non-empty return from ExecuteSql is error text. The fields
                                     ' are reset from sDatarows and a second update is tried,
@@ -124,12 +124,12 @@ Partial Public Class Report
                                         sReportLongValue = Crypt.DecryptBase642String(sReportLongValue, sOldPassword, sKeyfile, True, sHash1 & sHash4 & sGroupId & sName, nRounds, False)
                                         bEncripted = True
                                         If Not String.IsNullOrWhiteSpace(Me.ReportDatabaseSchema) Then
-                                            sSql = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(ActualReport) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
+                                            sSql = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
                                         Else
-                                            sSql = dbLoadData.ExecuteSql("UPDATE REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(ActualReport) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
+                                            sSql = dbLoadData.ExecuteSql("UPDATE REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
                                         End If
                                         If Not String.IsNullOrWhiteSpace(sSql) Then
-                                            Me.sInternError &= sSql & Environment.NewLine & "UPDATE REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & sReportLongValue & "' " & sUpdate & " WHERE REPORT = '" & ActualReport & "' AND NAME = '" & sName & "' AND GROUP_ID = '" & sGroupId & "' " & Environment.NewLine
+                                            Me.sInternError &= sSql & Environment.NewLine & "UPDATE REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & sReportLongValue & "' " & sUpdate & " WHERE REPORT = '" & Me.Report & "' AND NAME = '" & sName & "' AND GROUP_ID = '" & sGroupId & "' " & Environment.NewLine
                                             bPartialError = True
                                         End If
                                     End If
@@ -167,9 +167,9 @@ Partial Public Class Report
                                     sReportLongValue = sReportLongValue.Replace("'", "''")
                                     bEncripted = False
                                     If Not String.IsNullOrWhiteSpace(Me.ReportDatabaseSchema) Then
-                                        sSql = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT SET REPORT_VALUE = '" & sReportValue & "', REPORT_LONG_VALUE = '" & sReportLongValue & "' " & sUpdate & " WHERE REPORT = '" & SqlText(ActualReport) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
+                                        sSql = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT SET REPORT_VALUE = '" & sReportValue & "', REPORT_LONG_VALUE = '" & sReportLongValue & "' " & sUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
                                     Else
-                                        sSql = dbLoadData.ExecuteSql("UPDATE REPORT SET REPORT_VALUE = '" & sReportValue & "', REPORT_LONG_VALUE = '" & sReportLongValue & "' " & sUpdate & " WHERE REPORT = '" & SqlText(ActualReport) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
+                                        sSql = dbLoadData.ExecuteSql("UPDATE REPORT SET REPORT_VALUE = '" & sReportValue & "', REPORT_LONG_VALUE = '" & sReportLongValue & "' " & sUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
                                     End If
                                     If Not String.IsNullOrWhiteSpace(sSql) Then
                                         sGroupId = sDatarows(0)
@@ -206,12 +206,12 @@ Partial Public Class Report
                                         sReportLongValue = sReportLongValue.Replace("'", "''")
                                         bEncripted = False
                                         If Not String.IsNullOrWhiteSpace(Me.ReportDatabaseSchema) Then
-                                            sSql = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT SET REPORT_VALUE = '" & sReportValue & "', REPORT_LONG_VALUE = '" & sReportLongValue & "' " & sUpdate & " WHERE REPORT = '" & SqlText(ActualReport) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
+                                            sSql = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT SET REPORT_VALUE = '" & sReportValue & "', REPORT_LONG_VALUE = '" & sReportLongValue & "' " & sUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
                                         Else
-                                            sSql = dbLoadData.ExecuteSql("UPDATE REPORT SET REPORT_VALUE = '" & sReportValue & "', REPORT_LONG_VALUE = '" & sReportLongValue & "' " & sUpdate & " WHERE REPORT = '" & SqlText(ActualReport) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
+                                            sSql = dbLoadData.ExecuteSql("UPDATE REPORT SET REPORT_VALUE = '" & sReportValue & "', REPORT_LONG_VALUE = '" & sReportLongValue & "' " & sUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
                                         End If
                                         If Not String.IsNullOrWhiteSpace(sSql) Then
-                                            Me.sInternError &= sSql & Environment.NewLine & "UPDATE REPORT SET REPORT_VALUE = '" & sReportValue & "', REPORT_LONG_VALUE = '" & sReportLongValue & "' " & sUpdate & " WHERE REPORT = '" & ActualReport & "' AND NAME = '" & sName & "' AND GROUP_ID = '" & sGroupId & "' "
+                                            Me.sInternError &= sSql & Environment.NewLine & "UPDATE REPORT SET REPORT_VALUE = '" & sReportValue & "', REPORT_LONG_VALUE = '" & sReportLongValue & "' " & sUpdate & " WHERE REPORT = '" & Me.Report & "' AND NAME = '" & sName & "' AND GROUP_ID = '" & sGroupId & "' "
                                             bPartialError = True
                                         End If
                                     End If
@@ -244,9 +244,9 @@ Partial Public Class Report
                                         sReportLongValue = "H5sIA" & sReportLongValue
                                         bEncripted = True
                                         If Not String.IsNullOrWhiteSpace(Me.ReportDatabaseSchema) Then
-                                            sSql = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(ActualReport) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
+                                            sSql = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
                                         Else
-                                            sSql = dbLoadData.ExecuteSql("UPDATE REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(ActualReport) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
+                                            sSql = dbLoadData.ExecuteSql("UPDATE REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
                                         End If
                                         If Not String.IsNullOrWhiteSpace(sSql) Then
                                             sGroupId = sDatarows(0)
@@ -267,12 +267,12 @@ Partial Public Class Report
                                             sReportLongValue = "H5sIA" & sReportLongValue
                                             bEncripted = True
                                             If Not String.IsNullOrWhiteSpace(Me.ReportDatabaseSchema) Then
-                                                sSql = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(ActualReport) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
+                                                sSql = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
                                             Else
-                                                sSql = dbLoadData.ExecuteSql("UPDATE REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(ActualReport) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
+                                                sSql = dbLoadData.ExecuteSql("UPDATE REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
                                             End If
                                             If Not String.IsNullOrWhiteSpace(sSql) Then
-                                                Me.sInternError &= sSql & "UPDATE REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & sReportLongValue & "' " & sUpdate & " WHERE REPORT = '" & ActualReport & "' AND NAME = '" & sName & "' AND GROUP_ID = '" & sGroupId & "' "
+                                                Me.sInternError &= sSql & "UPDATE REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & sReportLongValue & "' " & sUpdate & " WHERE REPORT = '" & Me.Report & "' AND NAME = '" & sName & "' AND GROUP_ID = '" & sGroupId & "' "
                                                 bPartialError = True
                                             End If
                                         End If
@@ -290,15 +290,15 @@ Partial Public Class Report
                     sOptionsUpdate = ", DATE_UPDATED = " & dbLoadData.SQLDateTimeString(Date.Now) & ", USER_UPDATED = '" & sUserName & "' "
                     If Not String.IsNullOrEmpty(sNewPassword) Then
                         If Not String.IsNullOrWhiteSpace(Me.ReportDatabaseSchema) Then
-                            sPasswd1 = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT_OPTIONS SET CRYPT = 1, CRYPT_HASH = '" & Crypt.GetSHA512HashHex(sNewPassword & Me.sHash2 & sKeyfileContent, Me.nRounds + 799985) & "' " & sOptionsUpdate & " WHERE REPORT = '" & SqlText(ActualReport) & "' ")
+                            sPasswd1 = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT_OPTIONS SET CRYPT = 1, CRYPT_HASH = '" & Crypt.GetSHA512HashHex(sNewPassword & Me.sHash2 & sKeyfileContent, Me.nRounds + 799985) & "' " & sOptionsUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' ")
                         Else
-                            sPasswd1 = dbLoadData.ExecuteSql("UPDATE REPORT_OPTIONS SET CRYPT = 1, CRYPT_HASH = '" & Crypt.GetSHA512HashHex(sNewPassword & Me.sHash2 & sKeyfileContent, Me.nRounds + 799985) & "' " & sOptionsUpdate & " WHERE REPORT = '" & SqlText(ActualReport) & "' ")
+                            sPasswd1 = dbLoadData.ExecuteSql("UPDATE REPORT_OPTIONS SET CRYPT = 1, CRYPT_HASH = '" & Crypt.GetSHA512HashHex(sNewPassword & Me.sHash2 & sKeyfileContent, Me.nRounds + 799985) & "' " & sOptionsUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' ")
                         End If
                     Else
                         If Not String.IsNullOrWhiteSpace(Me.ReportDatabaseSchema) Then
-                            sPasswd1 = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT_OPTIONS SET CRYPT = 0, CRYPT_HASH = '' " & sOptionsUpdate & " WHERE REPORT = '" & SqlText(ActualReport) & "' ")
+                            sPasswd1 = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT_OPTIONS SET CRYPT = 0, CRYPT_HASH = '' " & sOptionsUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' ")
                         Else
-                            sPasswd1 = dbLoadData.ExecuteSql("UPDATE REPORT_OPTIONS SET CRYPT = 0, CRYPT_HASH = '' " & sOptionsUpdate & " WHERE REPORT = '" & SqlText(ActualReport) & "' ")
+                            sPasswd1 = dbLoadData.ExecuteSql("UPDATE REPORT_OPTIONS SET CRYPT = 0, CRYPT_HASH = '' " & sOptionsUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' ")
                         End If
                     End If
                     If Not String.IsNullOrWhiteSpace(sPasswd1) Then
@@ -503,12 +503,12 @@ Partial Public Class Report
             Me.dbData.DataTableName = Me.ReportDatabaseSchema & ".REPORT"
             ' Rows are only flagged DELETED = 1, but their index rows are removed. The entry can
             ' no longer be found by primary key.
-            sInternError &= Me.dbData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT SET DELETED = 1 WHERE REPORT = '" & SqlText(ActualReport) & "' AND GROUP_ID = '" & SqlText(Me.ActualGuid) & "'")
-            sInternError &= Me.dbData.ExecuteSql("DELETE FROM " & Me.ReportDatabaseSchema & ".REPORT_INDEX WHERE REPORT = '" & SqlText(ActualReport) & "' AND GROUP_ID = '" & SqlText(Me.ActualGuid) & "'")
+            sInternError &= Me.dbData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT SET DELETED = 1 WHERE REPORT = '" & SqlText(Me.Report) & "' AND GROUP_ID = '" & SqlText(Me.ActualGuid) & "'")
+            sInternError &= Me.dbData.ExecuteSql("DELETE FROM " & Me.ReportDatabaseSchema & ".REPORT_INDEX WHERE REPORT = '" & SqlText(Me.Report) & "' AND GROUP_ID = '" & SqlText(Me.ActualGuid) & "'")
         Else
             Me.dbData.DataTableName = "REPORT"
-            sInternError &= Me.dbData.ExecuteSql("UPDATE REPORT SET DELETED = 1 WHERE REPORT = '" & SqlText(ActualReport) & "' AND GROUP_ID = '" & SqlText(Me.ActualGuid) & "'")
-            sInternError &= Me.dbData.ExecuteSql("DELETE FROM REPORT_INDEX WHERE REPORT = '" & SqlText(ActualReport) & "' AND GROUP_ID = '" & SqlText(Me.ActualGuid) & "'")
+            sInternError &= Me.dbData.ExecuteSql("UPDATE REPORT SET DELETED = 1 WHERE REPORT = '" & SqlText(Me.Report) & "' AND GROUP_ID = '" & SqlText(Me.ActualGuid) & "'")
+            sInternError &= Me.dbData.ExecuteSql("DELETE FROM REPORT_INDEX WHERE REPORT = '" & SqlText(Me.Report) & "' AND GROUP_ID = '" & SqlText(Me.ActualGuid) & "'")
         End If
 
         Me.DeletetActualPrimaryKey()
@@ -561,9 +561,9 @@ Partial Public Class Report
             If Not String.IsNullOrWhiteSpace(Me.ReportDatabaseSchema) Then
                 ' First, index rows whose GROUP_ID has no REPORT row left are removed for this
                 ' report.
-                sInternError &= Me.dbData.ExecuteSql("DELETE FROM " & Me.ReportDatabaseSchema & ".REPORT_INDEX WHERE GROUP_ID IN (SELECT DISTINCT REPORT_INDEX.GROUP_ID FROM " & Me.ReportDatabaseSchema & ".REPORT_INDEX LEFT JOIN " & Me.ReportDatabaseSchema & ".REPORT ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID) WHERE REPORT.GROUP_ID IS NULL) AND REPORT = '" & SqlText(ActualReport) & "'")
+                sInternError &= Me.dbData.ExecuteSql("DELETE FROM " & Me.ReportDatabaseSchema & ".REPORT_INDEX WHERE GROUP_ID IN (SELECT DISTINCT REPORT_INDEX.GROUP_ID FROM " & Me.ReportDatabaseSchema & ".REPORT_INDEX LEFT JOIN " & Me.ReportDatabaseSchema & ".REPORT ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID) WHERE REPORT.GROUP_ID IS NULL) AND REPORT = '" & SqlText(Me.Report) & "'")
             Else
-                sInternError &= Me.dbData.ExecuteSql("DELETE FROM REPORT_INDEX WHERE GROUP_ID IN (SELECT DISTINCT REPORT_INDEX.GROUP_ID FROM REPORT_INDEX LEFT JOIN REPORT ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID) WHERE REPORT.GROUP_ID IS NULL) AND REPORT = '" & SqlText(ActualReport) & "'")
+                sInternError &= Me.dbData.ExecuteSql("DELETE FROM REPORT_INDEX WHERE GROUP_ID IN (SELECT DISTINCT REPORT_INDEX.GROUP_ID FROM REPORT_INDEX LEFT JOIN REPORT ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID) WHERE REPORT.GROUP_ID IS NULL) AND REPORT = '" & SqlText(Me.Report) & "'")
             End If
             Me.dicPrimaryKeys.Clear()
             Dim sActualGroupId As String
@@ -610,9 +610,9 @@ Partial Public Class Report
             If Me.bPrimaryKey Then
                 Using tIdx As Database = New Database(Me.tConnection, "")
                     If Not String.IsNullOrWhiteSpace(Me.ReportDatabaseSchema) Then
-                        tIdx.SqlDataSet("SELECT DISTINCT REPORT.GROUP_ID FROM " & Me.ReportDatabaseSchema & ".REPORT LEFT JOIN " & Me.ReportDatabaseSchema & ".REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID) WHERE REPORT_INDEX.GROUP_ID IS NULL AND REPORT.DELETED = 0 AND REPORT.REPORT = '" & SqlText(ActualReport) & "'")
+                        tIdx.SqlDataSet("SELECT DISTINCT REPORT.GROUP_ID FROM " & Me.ReportDatabaseSchema & ".REPORT LEFT JOIN " & Me.ReportDatabaseSchema & ".REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID) WHERE REPORT_INDEX.GROUP_ID IS NULL AND REPORT.DELETED = 0 AND REPORT.REPORT = '" & SqlText(Me.Report) & "'")
                     Else
-                        tIdx.SqlDataSet("SELECT DISTINCT REPORT.GROUP_ID FROM REPORT LEFT JOIN REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID) WHERE REPORT_INDEX.GROUP_ID IS NULL AND REPORT.DELETED = 0 AND REPORT.REPORT = '" & SqlText(ActualReport) & "'")
+                        tIdx.SqlDataSet("SELECT DISTINCT REPORT.GROUP_ID FROM REPORT LEFT JOIN REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID) WHERE REPORT_INDEX.GROUP_ID IS NULL AND REPORT.DELETED = 0 AND REPORT.REPORT = '" & SqlText(Me.Report) & "'")
                     End If
                     Dim sGroupIDs() As String = Nothing
                     tIdx.GetDataColumn(sGroupIDs, 0)
@@ -633,9 +633,9 @@ Partial Public Class Report
             If Me.bPrimaryKey Then
                 Using tIdx As Database = New Database(Me.tConnection, "")
                     If Not String.IsNullOrWhiteSpace(Me.ReportDatabaseSchema) Then
-                        tIdx.SqlDataSet("SELECT DISTINCT REPORT.GROUP_ID FROM " & Me.ReportDatabaseSchema & ".REPORT LEFT JOIN " & Me.ReportDatabaseSchema & ".REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID) WHERE REPORT_INDEX.GROUP_ID IS NULL AND REPORT.DELETED = 0 AND REPORT.REPORT = '" & SqlText(ActualReport) & "'")
+                        tIdx.SqlDataSet("SELECT DISTINCT REPORT.GROUP_ID FROM " & Me.ReportDatabaseSchema & ".REPORT LEFT JOIN " & Me.ReportDatabaseSchema & ".REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID) WHERE REPORT_INDEX.GROUP_ID IS NULL AND REPORT.DELETED = 0 AND REPORT.REPORT = '" & SqlText(Me.Report) & "'")
                     Else
-                        tIdx.SqlDataSet("SELECT DISTINCT REPORT.GROUP_ID FROM REPORT LEFT JOIN REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID) WHERE REPORT_INDEX.GROUP_ID IS NULL AND REPORT.DELETED = 0 AND REPORT.REPORT = '" & SqlText(ActualReport) & "'")
+                        tIdx.SqlDataSet("SELECT DISTINCT REPORT.GROUP_ID FROM REPORT LEFT JOIN REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID) WHERE REPORT_INDEX.GROUP_ID IS NULL AND REPORT.DELETED = 0 AND REPORT.REPORT = '" & SqlText(Me.Report) & "'")
                     End If
                     Dim sGroupIDs() As String = Nothing
                     tIdx.GetDataColumn(sGroupIDs, 0)

@@ -215,17 +215,17 @@ Partial Public Class Report
                 If Not String.IsNullOrWhiteSpace(sActualForeignKeyId) Then
                     If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
                         dbMisc.SqlDataSet("Select REPORT_INDEX.GROUP_ID, REPORT_INDEX.PRIMARY_KEY FROM " & ReportDatabaseSchema & ".REPORT_INDEX " & sSchemaLinkTable _
-                                    & " WHERE REPORT_INDEX.REPORT = '" & Replace(Me.asActualReport, "'", "''") & "' AND REPORT_INDEX.FOREIGN_KEY = '" & Me.sActualForeignKeyId & "'" & sOrderBy)
+                                    & " WHERE REPORT_INDEX.REPORT = '" & Replace(Me.Report, "'", "''") & "' AND REPORT_INDEX.FOREIGN_KEY = '" & Me.sActualForeignKeyId & "'" & sOrderBy)
                     Else
                         dbMisc.SqlDataSet("SELECT REPORT_INDEX.GROUP_ID, REPORT_INDEX.PRIMARY_KEY FROM REPORT_INDEX " & sLinkTable _
-                            & " WHERE REPORT_INDEX.REPORT = '" & Replace(Me.asActualReport, "'", "''") & "' AND REPORT_INDEX.FOREIGN_KEY = '" & Me.sActualForeignKeyId & "'" & sOrderBy)
+                            & " WHERE REPORT_INDEX.REPORT = '" & Replace(Me.Report, "'", "''") & "' AND REPORT_INDEX.FOREIGN_KEY = '" & Me.sActualForeignKeyId & "'" & sOrderBy)
                     End If
                 ElseIf Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
                     dbMisc.SqlDataSet("Select REPORT_INDEX.GROUP_ID, REPORT_INDEX.PRIMARY_KEY FROM " & ReportDatabaseSchema & ".REPORT_INDEX " & sSchemaLinkTable _
-                                & " WHERE REPORT_INDEX.REPORT = '" & Replace(Me.asActualReport, "'", "''") & "'" & sOrderBy)
+                                & " WHERE REPORT_INDEX.REPORT = '" & Replace(Me.Report, "'", "''") & "'" & sOrderBy)
                 Else
                     dbMisc.SqlDataSet("SELECT REPORT_INDEX.GROUP_ID, REPORT_INDEX.PRIMARY_KEY FROM REPORT_INDEX " & sLinkTable _
-                        & " WHERE REPORT_INDEX.REPORT = '" & Replace(Me.asActualReport, "'", "''") & "'" & sOrderBy)
+                        & " WHERE REPORT_INDEX.REPORT = '" & Replace(Me.Report, "'", "''") & "'" & sOrderBy)
                 End If
 
                 ' An exception from Clear is ignored, so the loading below still runs.
@@ -261,36 +261,36 @@ Partial Public Class Report
 				' Each of the five tables is renamed with its own UPDATE on the old name. Every
 				' update runs even after an earlier one fails, and updates that succeeded stay
 				' applied when the function returns False.
-				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(asActualReport, "'", "''") & "'")
+				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'")
 				
 				dbData.DataTableName = ReportDatabaseSchema & ".REPORT_BASE"
-				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(asActualReport, "'", "''") & "'")
+				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'")
 				
 				dbData.DataTableName = ReportDatabaseSchema & ".REPORT_CATALOG"
-				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(asActualReport, "'", "''") & "'")
+				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'")
 				
 				dbData.DataTableName = ReportDatabaseSchema & ".REPORT_INDEX"
-				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(asActualReport, "'", "''") & "'")
+				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'")
 				
 				dbData.DataTableName = ReportDatabaseSchema & ".REPORT"
-				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(asActualReport, "'", "''") & "'")
+				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'")
 			Else
 				dbData.DataTableName = "REPORT_OPTIONS"
 				dbData.ClearDataSet()
 				dbData.ClearValues()
-				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(asActualReport, "'", "''") & "'")
+				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'")
 				
 				dbData.DataTableName = "REPORT_BASE"
-				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(asActualReport, "'", "''") & "'")
+				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'")
 				
 				dbData.DataTableName = "REPORT_CATALOG"
-				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(asActualReport, "'", "''") & "'")
+				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'")
 				
 				dbData.DataTableName = "REPORT_INDEX"
-				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(asActualReport, "'", "''") & "'")
+				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'")
 				
 				dbData.DataTableName = "REPORT"
-				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(asActualReport, "'", "''") & "'")
+				sInternError &= dbData.Update("Report","'" & Replace(sNewName, "'", "''") & "'","", " WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'")
 			End If
 			
 			If String.IsNullOrWhiteSpace(sInternError) = False Then
@@ -298,7 +298,7 @@ Partial Public Class Report
 			End If
 			
 			' The in-memory name changes only when all five updates returned no error text.
-			asActualReport = sNewName
+			Me.Report = sNewName
 
 			'------------------------------------------------
 			' Set the reports array to nothing so that when
@@ -348,9 +348,9 @@ Partial Public Class Report
                     End If
                 Else
                     If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-                        dbMisc.SqlDataSet("SELECT DISTINCT GROUP_ID FROM " & ReportDatabaseSchema & ".REPORT WHERE DELETED = 0 AND REPORT = '" & Replace(Me.asActualReport, "'", "''") & "'")
+                        dbMisc.SqlDataSet("SELECT DISTINCT GROUP_ID FROM " & ReportDatabaseSchema & ".REPORT WHERE DELETED = 0 AND REPORT = '" & Replace(Me.Report, "'", "''") & "'")
                     Else
-                        dbMisc.SqlDataSet("SELECT DISTINCT GROUP_ID FROM REPORT WHERE DELETED = 0 AND REPORT = '" & Replace(Me.asActualReport, "'", "''") & "'")
+                        dbMisc.SqlDataSet("SELECT DISTINCT GROUP_ID FROM REPORT WHERE DELETED = 0 AND REPORT = '" & Replace(Me.Report, "'", "''") & "'")
                     End If
                 End If
                 Return dbMisc.DataRowCount
@@ -370,9 +370,9 @@ Partial Public Class Report
                     End If
                 Else
                     If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-                        dbMisc.SqlDataSet("SELECT DISTINCT GROUP_ID FROM " & ReportDatabaseSchema & ".REPORT WHERE DELETED <> 0 AND REPORT = '" & Replace(Me.asActualReport, "'", "''") & "'")
+                        dbMisc.SqlDataSet("SELECT DISTINCT GROUP_ID FROM " & ReportDatabaseSchema & ".REPORT WHERE DELETED <> 0 AND REPORT = '" & Replace(Me.Report, "'", "''") & "'")
                     Else
-                        dbMisc.SqlDataSet("SELECT DISTINCT GROUP_ID FROM REPORT WHERE DELETED <> 0 AND REPORT = '" & Replace(Me.asActualReport, "'", "''") & "'")
+                        dbMisc.SqlDataSet("SELECT DISTINCT GROUP_ID FROM REPORT WHERE DELETED <> 0 AND REPORT = '" & Replace(Me.Report, "'", "''") & "'")
                     End If
                 End If
                 Return dbMisc.DataRowCount
@@ -392,9 +392,9 @@ Partial Public Class Report
                     End If
                 Else
                     If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-                        dbMisc.SqlDataSet("SELECT DISTINCT GROUP_ID FROM " & ReportDatabaseSchema & ".REPORT_INDEX WHERE REPORT = '" & Replace(Me.asActualReport, "'", "''") & "'")
+                        dbMisc.SqlDataSet("SELECT DISTINCT GROUP_ID FROM " & ReportDatabaseSchema & ".REPORT_INDEX WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'")
                     Else
-                        dbMisc.SqlDataSet("SELECT DISTINCT GROUP_ID FROM REPORT_INDEX WHERE REPORT = '" & Replace(Me.asActualReport, "'", "''") & "'")
+                        dbMisc.SqlDataSet("SELECT DISTINCT GROUP_ID FROM REPORT_INDEX WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'")
                     End If
                 End If
                 Return dbMisc.DataRowCount
@@ -412,11 +412,11 @@ Partial Public Class Report
                         dbMisc.SqlDataSet("SELECT DISTINCT REPORT.GROUP_ID FROM " & ReportDatabaseSchema & ".REPORT " _
                                     & "LEFT JOIN " & ReportDatabaseSchema & ".REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID) " _
                                     & "WHERE REPORT_INDEX.GROUP_ID IS NULL AND REPORT.DELETED = 0 AND REPORT.REPORT = '" _
-                                    & Replace(Me.asActualReport, "'", "''") & "'")
+                                    & Replace(Me.Report, "'", "''") & "'")
                     Else
                         dbMisc.SqlDataSet("SELECT DISTINCT REPORT.GROUP_ID FROM REPORT LEFT JOIN REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID) " _
                             & "WHERE REPORT_INDEX.GROUP_ID IS NULL AND REPORT.DELETED = 0 AND REPORT.REPORT = '" _
-                            & Replace(Me.asActualReport, "'", "''") & "'")
+                            & Replace(Me.Report, "'", "''") & "'")
                     End If
                     Return dbMisc.DataRowCount
                 End Using
@@ -443,10 +443,10 @@ Partial Public Class Report
                 If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
                     dbMisc.SqlDataSet("SELECT [NAME], CONTROL_TYPE, VALUE_SUB_FORMAT, SUB_CONTROL_NAME FROM " _
                                 & ReportDatabaseSchema & ".REPORT_BASE WHERE REPORT = '" _
-                                & Replace(Me.asActualReport, "'", "''") & "' And PARENT = '" & sControlName & "' ORDER BY LOCATION_Y, LOCATION_X, CONTROL_SUB_TYPE")
+                                & Replace(Me.Report, "'", "''") & "' And PARENT = '" & sControlName & "' ORDER BY LOCATION_Y, LOCATION_X, CONTROL_SUB_TYPE")
                 Else
                     dbMisc.SqlDataSet("SELECT [NAME], CONTROL_TYPE, VALUE_SUB_FORMAT, SUB_CONTROL_NAME FROM REPORT_BASE WHERE REPORT = '" _
-                        & Replace(Me.asActualReport, "'", "''") & "' And PARENT = '" & sControlName & "' ORDER BY LOCATION_Y, LOCATION_X, CONTROL_SUB_TYPE")
+                        & Replace(Me.Report, "'", "''") & "' And PARENT = '" & sControlName & "' ORDER BY LOCATION_Y, LOCATION_X, CONTROL_SUB_TYPE")
                 End If
 
                 Dim arValue() As String = Nothing
@@ -495,9 +495,9 @@ Partial Public Class Report
         Private Function ControlHasCildren(ByVal sControlName As String) As Boolean
             Using dbMisc As New Database(tConnection)
                 If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-                    dbMisc.SqlDataSet("SELECT [NAME] FROM " & ReportDatabaseSchema & ".REPORT_BASE WHERE PARENT = '" & sControlName & "' AND REPORT = '" & Replace(Me.asActualReport, "'", "''") & "'")
+                    dbMisc.SqlDataSet("SELECT [NAME] FROM " & ReportDatabaseSchema & ".REPORT_BASE WHERE PARENT = '" & sControlName & "' AND REPORT = '" & Replace(Me.Report, "'", "''") & "'")
                 Else
-                    dbMisc.SqlDataSet("SELECT [NAME] FROM REPORT_BASE WHERE PARENT = '" & sControlName & "' AND REPORT = '" & Replace(Me.asActualReport, "'", "''") & "'")
+                    dbMisc.SqlDataSet("SELECT [NAME] FROM REPORT_BASE WHERE PARENT = '" & sControlName & "' AND REPORT = '" & Replace(Me.Report, "'", "''") & "'")
                 End If
                 If dbMisc.DataRowCount > 0 Then
                     Return True
@@ -532,11 +532,11 @@ Partial Public Class Report
             Using dbMisc As New Database(tConnection)
                 If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
                     dbMisc.SqlDataSet("SELECT SUB_CONTROL_NAME, [NAME] FROM " & ReportDatabaseSchema & ".REPORT_BASE " _
-                                & "WHERE REPORT = '" & Replace(Me.asActualReport, "'", "''") & "'" _
+                                & "WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'" _
                                 & " AND SUB_CONTROL_NAME <> '' AND SUB_CONTROL_NAME IS NOT NULL ORDER BY SUB_CONTROL_NAME, [NAME] ")
                 Else
                     dbMisc.SqlDataSet("SELECT SUB_CONTROL_NAME, [NAME] FROM REPORT_BASE " _
-                        & "WHERE REPORT = '" & Replace(Me.asActualReport, "'", "''") & "'" _
+                        & "WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'" _
                         & " AND SUB_CONTROL_NAME <> '' AND SUB_CONTROL_NAME IS NOT NULL ORDER BY SUB_CONTROL_NAME, [NAME] ")
                 End If
                 If dbMisc.DataRowCount > 0 Then
@@ -562,11 +562,11 @@ Partial Public Class Report
                     ' Ordered by group name only, so the order of texts within a group is left to
                     ' the database.
                     dbMisc.SqlDataSet("SELECT SUB_CONTROL_NAME, CONTROL_TEXT FROM " & ReportDatabaseSchema & ".REPORT_BASE " _
-                                & "WHERE REPORT = '" & Replace(Me.asActualReport, "'", "''") & "'" _
+                                & "WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'" _
                                 & " AND SUB_CONTROL_NAME <> '' AND SUB_CONTROL_NAME IS NOT NULL ORDER BY SUB_CONTROL_NAME ")
                 Else
                     dbMisc.SqlDataSet("SELECT SUB_CONTROL_NAME, CONTROL_TEXT FROM REPORT_BASE " _
-                        & "WHERE REPORT = '" & Replace(Me.asActualReport, "'", "''") & "'" _
+                        & "WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'" _
                         & " AND SUB_CONTROL_NAME <> '' AND SUB_CONTROL_NAME IS NOT NULL ORDER BY SUB_CONTROL_NAME ")
                 End If
                 If dbMisc.DataRowCount > 0 Then
@@ -587,11 +587,11 @@ Partial Public Class Report
             Using dbMisc As New Database(tConnection)
                 If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
                     dbMisc.SqlDataSet("SELECT SUB_CONTROL_NAME, [NAME], CONTROL_TEXT FROM " & ReportDatabaseSchema & ".REPORT_BASE " _
-                                & "WHERE REPORT = '" & Replace(Me.asActualReport, "'", "''") & "'" _
+                                & "WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'" _
                                 & " AND SUB_CONTROL_NAME <> '' AND SUB_CONTROL_NAME IS NOT NULL ORDER BY SUB_CONTROL_NAME, [NAME] ")
                 Else
                     dbMisc.SqlDataSet("SELECT SUB_CONTROL_NAME, [NAME], CONTROL_TEXT FROM REPORT_BASE " _
-                        & "WHERE REPORT = '" & Replace(Me.asActualReport, "'", "''") & "'" _
+                        & "WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'" _
                         & " AND SUB_CONTROL_NAME <> '' AND SUB_CONTROL_NAME IS NOT NULL ORDER BY SUB_CONTROL_NAME, [NAME] ")
                 End If
                 If dbMisc.DataRowCount > 0 Then
@@ -637,11 +637,11 @@ Partial Public Class Report
                         dbData.ClearDataSet()
                         ' The record's existing index row for this form is deleted before the
                         ' insert, so each GROUP_ID keeps at most one REPORT_INDEX row per form.
-                        sInternError &= dbData.ExecuteSql("DELETE FROM " & ReportDatabaseSchema & ".REPORT_INDEX WHERE REPORT = '" & Replace(asActualReport, "'", "''") & "' AND GROUP_ID = '" & ActualGuid & "'")
+                        sInternError &= dbData.ExecuteSql("DELETE FROM " & ReportDatabaseSchema & ".REPORT_INDEX WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "' AND GROUP_ID = '" & ActualGuid & "'")
                     Else
                         dbData.DataTableName = "REPORT_INDEX"
                         dbData.ClearDataSet()
-                        sInternError &= dbData.ExecuteSql("DELETE FROM REPORT_INDEX WHERE REPORT = '" & Replace(asActualReport, "'", "''") & "' AND GROUP_ID = '" & ActualGuid & "'")
+                        sInternError &= dbData.ExecuteSql("DELETE FROM REPORT_INDEX WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "' AND GROUP_ID = '" & ActualGuid & "'")
                     End If
                     ' This removes the new key, not the record's previous key. If the old key
                     ' still maps to this record, the ContainsValue check below is true and the
@@ -657,7 +657,7 @@ Partial Public Class Report
                         dbData.ClearDataSet()
                         dbData.ClearValues()
                         dbData.AddValue("GROUP_ID", ActualGuid)
-                        dbData.AddValue("REPORT", asActualReport)
+                        dbData.AddValue("REPORT", Me.Report)
                         dbData.AddValue("PRIMARY_KEY", sPrimaryKey)
                         Dim sSql As String = ""
                         If Not String.IsNullOrWhiteSpace(sActualForeignKeyId) Then

@@ -40,7 +40,7 @@ Partial Public Class Report
                     dbData.ClearDataSet()
                     dbData.ClearValues()
                     dbData.AddValue("GROUP_ID", ActualGuid, True, False)
-                    dbData.AddValue("REPORT", wReport, True, False)
+                    dbData.AddValue("REPORT", Me.Report, True, False)
                     dbData.AddValue("PRIMARY_KEY", sActualPrimaryKey, True, False)
                     Dim sUpdateCommand As String = ""
                     If Not String.IsNullOrWhiteSpace(sActualForeignKeyId) Then
@@ -192,15 +192,15 @@ Partial Public Class Report
         dbData.ClearValues()
         Dim sValues() As String = Nothing
         If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-            dbData.SqlDataSet("SELECT REPORT, GROUP_NAME, DESCRIPTION, DEFAULT_REPORT, EXPORT_DIRECTORY, EXPORT_WITH_HEADER, CRYPT, CRYPT_HASH, LOCKED_HASH, Locked, SIZE_WIDTH, SIZE_HEIGHT FROM " & ReportDatabaseSchema & ".REPORT_OPTIONS WHERE REPORT = '" & Replace(wReport, "'", "''") & "'")
+            dbData.SqlDataSet("SELECT REPORT, GROUP_NAME, DESCRIPTION, DEFAULT_REPORT, EXPORT_DIRECTORY, EXPORT_WITH_HEADER, CRYPT, CRYPT_HASH, LOCKED_HASH, Locked, SIZE_WIDTH, SIZE_HEIGHT FROM " & ReportDatabaseSchema & ".REPORT_OPTIONS WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'")
         Else
-            dbData.SqlDataSet("SELECT REPORT, GROUP_NAME, DESCRIPTION, DEFAULT_REPORT, EXPORT_DIRECTORY, EXPORT_WITH_HEADER, CRYPT, CRYPT_HASH, LOCKED_HASH, Locked, SIZE_WIDTH, SIZE_HEIGHT FROM REPORT_OPTIONS WHERE REPORT = '" & Replace(wReport, "'", "''") & "'")
+            dbData.SqlDataSet("SELECT REPORT, GROUP_NAME, DESCRIPTION, DEFAULT_REPORT, EXPORT_DIRECTORY, EXPORT_WITH_HEADER, CRYPT, CRYPT_HASH, LOCKED_HASH, Locked, SIZE_WIDTH, SIZE_HEIGHT FROM REPORT_OPTIONS WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'")
         End If
         If dbData.DataRowCount > 0 Then
             ' The values are read by position, so they must stay in the same order as the SELECT
             ' column list.
             dbData.GetDataRow(sValues, 0)
-            wReport = sValues(0)
+            Me.Report = sValues(0)
             GroupName = sValues(1)
             Description = sValues(2)
             DefaultReport = CBool(sValues(3))
@@ -290,7 +290,7 @@ Partial Public Class Report
         End If
         dbData.ClearDataSet()
         dbData.ClearValues()
-        dbData.AddValue("REPORT", wReport, True, False)
+        dbData.AddValue("REPORT", Me.Report, True, False)
         dbData.AddValue("GROUP_NAME", GroupName, True, False)
         dbData.AddValue("DESCRIPTION", Description, True, False)
         ' Booleans are stored as "1" or "0". LoadReportOption reads them back with CBool.
@@ -412,9 +412,9 @@ Partial Public Class Report
             If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
                 ' Single quotes are doubled so a report name containing an apostrophe still forms
                 ' a valid string literal.
-                sInternError = dbData.SqlDataSet("SELECT COUNT(1) FROM " & ReportDatabaseSchema & ".REPORT WHERE REPORT ='" & Replace(wReport, "'", "''") & "' AND DELETED = 0")
+                sInternError = dbData.SqlDataSet("SELECT COUNT(1) FROM " & ReportDatabaseSchema & ".REPORT WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND DELETED = 0")
             Else
-                sInternError = dbData.SqlDataSet("SELECT COUNT(1) FROM REPORT WHERE REPORT ='" & Replace(wReport, "'", "''") & "' AND DELETED = 0")
+                sInternError = dbData.SqlDataSet("SELECT COUNT(1) FROM REPORT WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND DELETED = 0")
             End If
         End If
         If dbData.DataRowCount > 0 Then
@@ -431,9 +431,9 @@ Partial Public Class Report
         If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
             ' Counts the distinct NAME values of this report's undeleted rows. The result is the
             ' number of rows returned.
-            sInternError = dbData.SqlDataSet("SELECT DISTINCT NAME FROM " & ReportDatabaseSchema & ".REPORT WHERE REPORT ='" & Replace(wReport, "'", "''") & "' AND DELETED = 0")
+            sInternError = dbData.SqlDataSet("SELECT DISTINCT NAME FROM " & ReportDatabaseSchema & ".REPORT WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND DELETED = 0")
         Else
-            sInternError = dbData.SqlDataSet("SELECT DISTINCT NAME FROM REPORT WHERE REPORT ='" & Replace(wReport, "'", "''") & "' AND DELETED = 0")
+            sInternError = dbData.SqlDataSet("SELECT DISTINCT NAME FROM REPORT WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND DELETED = 0")
         End If
         If dbData.DataRowCount > 0 Then
             dbData.GetDataRow(sValues, 0)
@@ -455,9 +455,9 @@ Partial Public Class Report
             End If
         Else
             If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-                sInternError = dbData.SqlDataSet("SELECT COUNT(1) FROM " & ReportDatabaseSchema & ".REPORT_BASE WHERE REPORT ='" & Replace(wReport, "'", "''") & "' ")
+                sInternError = dbData.SqlDataSet("SELECT COUNT(1) FROM " & ReportDatabaseSchema & ".REPORT_BASE WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' ")
             Else
-                sInternError = dbData.SqlDataSet("SELECT COUNT(1) FROM REPORT_BASE WHERE REPORT ='" & Replace(wReport, "'", "''") & "' ")
+                sInternError = dbData.SqlDataSet("SELECT COUNT(1) FROM REPORT_BASE WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' ")
             End If
         End If
         If dbData.DataRowCount > 0 Then
@@ -480,9 +480,9 @@ Partial Public Class Report
             End If
         Else
             If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-                sInternError = dbData.SqlDataSet("SELECT COUNT(1) FROM " & ReportDatabaseSchema & ".REPORT_BASE WHERE FUNCTION2 IS NOT NULL AND FUNCTION2 <> '' AND REPORT ='" & Replace(wReport, "'", "''") & "' ")
+                sInternError = dbData.SqlDataSet("SELECT COUNT(1) FROM " & ReportDatabaseSchema & ".REPORT_BASE WHERE FUNCTION2 IS NOT NULL AND FUNCTION2 <> '' AND REPORT ='" & Replace(Me.Report, "'", "''") & "' ")
             Else
-                sInternError = dbData.SqlDataSet("SELECT COUNT(1) FROM REPORT_BASE WHERE FUNCTION2 IS NOT NULL AND FUNCTION2 <> '' AND REPORT ='" & Replace(wReport, "'", "''") & "' ")
+                sInternError = dbData.SqlDataSet("SELECT COUNT(1) FROM REPORT_BASE WHERE FUNCTION2 IS NOT NULL AND FUNCTION2 <> '' AND REPORT ='" & Replace(Me.Report, "'", "''") & "' ")
             End If
         End If
         If dbData.DataRowCount > 0 Then
@@ -504,9 +504,9 @@ Partial Public Class Report
             End If
         Else
             If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-                sInternError = dbData.SqlDataSet("SELECT COUNT(1) FROM " & ReportDatabaseSchema & ".REPORT_CATALOG WHERE REPORT ='" & Replace(wReport, "'", "''") & "' ")
+                sInternError = dbData.SqlDataSet("SELECT COUNT(1) FROM " & ReportDatabaseSchema & ".REPORT_CATALOG WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' ")
             Else
-                sInternError = dbData.SqlDataSet("SELECT COUNT(1) FROM REPORT_CATALOG WHERE REPORT ='" & Replace(wReport, "'", "''") & "' ")
+                sInternError = dbData.SqlDataSet("SELECT COUNT(1) FROM REPORT_CATALOG WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' ")
             End If
         End If
         If dbData.DataRowCount > 0 Then
@@ -530,9 +530,9 @@ Partial Public Class Report
             End If
         Else
             If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-                sInternError = dbData.SqlDataSet("SELECT MAX(DATE_UPDATED) FROM " & ReportDatabaseSchema & ".REPORT_BASE WHERE REPORT ='" & Replace(wReport, "'", "''") & "' ")
+                sInternError = dbData.SqlDataSet("SELECT MAX(DATE_UPDATED) FROM " & ReportDatabaseSchema & ".REPORT_BASE WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' ")
             Else
-                sInternError = dbData.SqlDataSet("SELECT MAX(DATE_UPDATED) FROM REPORT_BASE WHERE REPORT ='" & Replace(wReport, "'", "''") & "' ")
+                sInternError = dbData.SqlDataSet("SELECT MAX(DATE_UPDATED) FROM REPORT_BASE WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' ")
             End If
         End If
         If dbData.DataRowCount > 0 Then
@@ -555,9 +555,9 @@ Partial Public Class Report
             End If
         Else
             If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-                sInternError = dbData.SqlDataSet("SELECT MIN(DATE_ADDED) FROM " & ReportDatabaseSchema & ".REPORT WHERE REPORT ='" & Replace(wReport, "'", "''") & "' AND DELETED = 0")
+                sInternError = dbData.SqlDataSet("SELECT MIN(DATE_ADDED) FROM " & ReportDatabaseSchema & ".REPORT WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND DELETED = 0")
             Else
-                sInternError = dbData.SqlDataSet("SELECT MIN(DATE_ADDED) FROM REPORT WHERE REPORT ='" & Replace(wReport, "'", "''") & "' AND DELETED = 0")
+                sInternError = dbData.SqlDataSet("SELECT MIN(DATE_ADDED) FROM REPORT WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND DELETED = 0")
             End If
         End If
         If dbData.DataRowCount > 0 Then
@@ -580,9 +580,9 @@ Partial Public Class Report
             End If
         Else
             If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-                sInternError = dbData.SqlDataSet("SELECT MAX(DATE_ADDED) FROM " & ReportDatabaseSchema & ".REPORT WHERE REPORT ='" & Replace(wReport, "'", "''") & "' AND DELETED = 0")
+                sInternError = dbData.SqlDataSet("SELECT MAX(DATE_ADDED) FROM " & ReportDatabaseSchema & ".REPORT WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND DELETED = 0")
             Else
-                sInternError = dbData.SqlDataSet("SELECT MAX(DATE_ADDED) FROM REPORT WHERE REPORT ='" & Replace(wReport, "'", "''") & "' AND DELETED = 0")
+                sInternError = dbData.SqlDataSet("SELECT MAX(DATE_ADDED) FROM REPORT WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND DELETED = 0")
             End If
         End If
         If dbData.DataRowCount > 0 Then
@@ -605,9 +605,9 @@ Partial Public Class Report
             End If
         Else
             If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-                sInternError = dbData.SqlDataSet("SELECT MIN(DATE_UPDATED) FROM " & ReportDatabaseSchema & ".REPORT WHERE REPORT ='" & Replace(wReport, "'", "''") & "' AND DELETED = 0")
+                sInternError = dbData.SqlDataSet("SELECT MIN(DATE_UPDATED) FROM " & ReportDatabaseSchema & ".REPORT WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND DELETED = 0")
             Else
-                sInternError = dbData.SqlDataSet("SELECT MIN(DATE_UPDATED) FROM REPORT WHERE REPORT ='" & Replace(wReport, "'", "''") & "' AND DELETED = 0")
+                sInternError = dbData.SqlDataSet("SELECT MIN(DATE_UPDATED) FROM REPORT WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND DELETED = 0")
             End If
         End If
         If dbData.DataRowCount > 0 Then
@@ -630,9 +630,9 @@ Partial Public Class Report
             End If
         Else
             If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-                sInternError = dbData.SqlDataSet("SELECT MAX(DATE_UPDATED) FROM " & ReportDatabaseSchema & ".REPORT WHERE REPORT ='" & Replace(wReport, "'", "''") & "' AND DELETED = 0")
+                sInternError = dbData.SqlDataSet("SELECT MAX(DATE_UPDATED) FROM " & ReportDatabaseSchema & ".REPORT WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND DELETED = 0")
             Else
-                sInternError = dbData.SqlDataSet("SELECT MAX(DATE_UPDATED) FROM REPORT WHERE REPORT ='" & Replace(wReport, "'", "''") & "' AND DELETED = 0")
+                sInternError = dbData.SqlDataSet("SELECT MAX(DATE_UPDATED) FROM REPORT WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND DELETED = 0")
             End If
         End If
         If dbData.DataRowCount > 0 Then

@@ -21,10 +21,10 @@ Partial Public Class Report
             If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
                 ' Doubling single quotes keeps the report name inside its SQL string literal.
                 ' Image boxes, empty or NULL long values and deleted rows are left out.
-                sInternError = dbAsyncDB.SqlDataSet("SELECT REPORT_BASE.CONTROL_TYPE, REPORT.NAME, REPORT_LONG_VALUE, REPORT.GROUP_ID FROM " & Me.ReportDatabaseSchema & ".REPORT LEFT JOIN " & Me.ReportDatabaseSchema & ".REPORT_BASE ON (REPORT.NAME = REPORT_BASE.NAME) WHERE REPORT.REPORT = '" & Replace(ah, "'", "''") & "'" & _
+                sInternError = dbAsyncDB.SqlDataSet("SELECT REPORT_BASE.CONTROL_TYPE, REPORT.NAME, REPORT_LONG_VALUE, REPORT.GROUP_ID FROM " & Me.ReportDatabaseSchema & ".REPORT LEFT JOIN " & Me.ReportDatabaseSchema & ".REPORT_BASE ON (REPORT.NAME = REPORT_BASE.NAME) WHERE REPORT.REPORT = '" & Replace(Me.Report, "'", "''") & "'" & _
                 " AND REPORT_BASE.CONTROL_TYPE <> 'Controls1.ImageBox' AND REPORT_LONG_VALUE <> '' AND REPORT_LONG_VALUE IS NOT NULL AND DELETED = 0")
             Else
-                sInternError = dbAsyncDB.SqlDataSet("SELECT REPORT_BASE.CONTROL_TYPE, REPORT.NAME, REPORT_LONG_VALUE, REPORT.GROUP_ID FROM REPORT LEFT JOIN REPORT_BASE ON (REPORT.NAME = REPORT_BASE.NAME) WHERE REPORT.REPORT = '" & Replace(ah, "'", "''") & "'" & _
+                sInternError = dbAsyncDB.SqlDataSet("SELECT REPORT_BASE.CONTROL_TYPE, REPORT.NAME, REPORT_LONG_VALUE, REPORT.GROUP_ID FROM REPORT LEFT JOIN REPORT_BASE ON (REPORT.NAME = REPORT_BASE.NAME) WHERE REPORT.REPORT = '" & Replace(Me.Report, "'", "''") & "'" & _
                 " AND REPORT_BASE.CONTROL_TYPE <> 'Controls1.ImageBox' AND REPORT_LONG_VALUE <> '' AND REPORT_LONG_VALUE IS NOT NULL AND DELETED = 0")
             End If
             If dbAsyncDB.DataRowCount > 0 Then
@@ -62,7 +62,7 @@ Partial Public Class Report
         End If
         dbData.ClearDataSet()
         dbData.ClearValues()
-        dbData.AddValue("REPORT", ah, True, False)
+        dbData.AddValue("REPORT", Me.Report, True, False)
         dbData.AddValue("SIZE_WIDTH", oSize.Width.ToString, False, False)
         dbData.AddValue("SIZE_HEIGHT", oSize.Height.ToString, False, False)
         Dim sError As String = dbData.Update("REPORT,SIZE_WIDTH,SIZE_HEIGHT", dbData.GetValueString, "1", "", False)
@@ -100,7 +100,7 @@ Partial Public Class Report
         Else
             sSel = "SELECT DISTINCT GROUP_ID, DATE_ADDED FROM REPORT "
         End If
-        sInternError = dbData.SqlDataSet(sSel & "WHERE REPORT ='" & Replace(ah, "'", "''") & "' AND DELETED = 0 ORDER BY DATE_ADDED")
+        sInternError = dbData.SqlDataSet(sSel & "WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND DELETED = 0 ORDER BY DATE_ADDED")
         Dim nCount As Integer = 0
         For i = 0 To dbData.DataRowCount - 1
             dbData.GetDataRow(sRow, i)
@@ -246,10 +246,10 @@ Partial Public Class Report
         'Delete the old report
         If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
             dbData.DataTableName = Me.ReportDatabaseSchema & ".REPORT_BASE"
-            sInternError &= dbData.ExecuteSql("DELETE FROM " & Me.ReportDatabaseSchema & ".REPORT_BASE WHERE REPORT = '" & Replace(ah, "'", "''") & "'")
+            sInternError &= dbData.ExecuteSql("DELETE FROM " & Me.ReportDatabaseSchema & ".REPORT_BASE WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'")
         Else
             dbData.DataTableName = "REPORT_BASE"
-            sInternError &= dbData.ExecuteSql("DELETE FROM REPORT_BASE WHERE REPORT = '" & Replace(ah, "'", "''") & "'")
+            sInternError &= dbData.ExecuteSql("DELETE FROM REPORT_BASE WHERE REPORT = '" & Replace(Me.Report, "'", "''") & "'")
         End If
         ' The root control is the frame handel it first
         Dim oFrame As Frame = DirectCast(oRoot, Frame)

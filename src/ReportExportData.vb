@@ -86,7 +86,7 @@ Public Class ReportExportData
         lbCount.Text = ""
         pbStatus.Visible = False
 
-        dfExportTableName.Text = oReport.ah
+        dfExportTableName.Text = oReport.Report
 
         mnuMultiselect.Text = oLanguage.CT(mnuMultiselect.Text)
         mnuRowSum.Text = oLanguage.CT(mnuRowSum.Text)
@@ -934,7 +934,7 @@ Public Class ReportExportData
             Next
 
             ' The statistics window is modeless, so several windows can be open at the same time.
-            Dim oStats As New ReportExportDataStatistics(oValues, sText, oReport.ah, oLanguage.Style)
+            Dim oStats As New ReportExportDataStatistics(oValues, sText, oReport.Report, oLanguage.Style)
 
             oStats.Show()
         Else
@@ -946,7 +946,7 @@ Public Class ReportExportData
                     oValues.Add(tblPreview.Item(nColumn, nRow).Value)
                 Next
 
-                Dim oStats As New ReportExportDataStatistics(oValues, (tblPreview.Columns(nColumn).HeaderText), oReport.ah, oLanguage.Style)
+                Dim oStats As New ReportExportDataStatistics(oValues, (tblPreview.Columns(nColumn).HeaderText), oReport.Report, oLanguage.Style)
                 oStats.Show()
             End If
         End If
@@ -1026,7 +1026,7 @@ Public Class ReportExportData
     End Sub
 
     Private Sub mnuFull_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFull.Click
-        Using oFullStats As New ReportExportDataStatisticsSelection(tblPreview, oReport.ah, oLanguage.Style)
+        Using oFullStats As New ReportExportDataStatisticsSelection(tblPreview, oReport.Report, oLanguage.Style)
             oFullStats.ShowDialog()
         End Using
     End Sub

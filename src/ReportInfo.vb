@@ -23,7 +23,7 @@ Public Class ReportInfo
         lbMissingPrimaryKeys.Visible = False
         dfMissingPrimaryKeys.Visible = False
 
-        dfReport.Text = oReport.ReportName
+        dfReport.Text = oReport.Report
         dfGroup.Text = oReport.GroupName
         dfDescription.Text = oReport.Description
         dfReportDb.Text = oReport.ReportPath

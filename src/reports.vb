@@ -28,7 +28,7 @@ Partial Public Class Report
 
         dicDecodedText.Clear()
 
-        sActualReport = sReportName
+        Me.Report = sReportName
 
         If ExistFile(sReportFile) AndAlso InitConnection(sReportFile, sPassword) Then
 
@@ -62,7 +62,7 @@ Partial Public Class Report
 
                     Dim oEvent As New TextEventArgs
 
-                    oEvent.sText = sActualReport
+                    oEvent.sText = Me.Report
 
                     RaiseEvent ActualReport(Me, oEvent)
 
@@ -98,7 +98,7 @@ Partial Public Class Report
 
                     Dim oEvent As New TextEventArgs
 
-                    oEvent.sText = sActualReport
+                    oEvent.sText = Me.Report
 
                     RaiseEvent ActualReport(Me, oEvent)
 
@@ -134,7 +134,7 @@ Partial Public Class Report
 
                     Dim oEvent As New TextEventArgs
 
-                    oEvent.sText = sActualReport
+                    oEvent.sText = Me.Report
 
                     RaiseEvent ActualReport(Me, oEvent)
 
@@ -156,7 +156,7 @@ Partial Public Class Report
 
         Root.Refresh()
 
-        sActualReport = ""
+        Me.Report = ""
 
         Editable = False
 
@@ -166,7 +166,7 @@ Partial Public Class Report
 
         Dim oEvent As New TextEventArgs
 
-        oEvent.sText = sActualReport
+        oEvent.sText = Me.Report
 
         RaiseEvent ActualReport(Me, oEvent)
 
@@ -369,7 +369,7 @@ Partial Public Class Report
             sSql &= " AND [NAME] ='" & sFieldName.Replace("'", "''") & "'"
         End If
 
-        sSql &= " AND REPORT.REPORT ='" & sActualReport & "'"
+        sSql &= " AND REPORT.REPORT ='" & Me.Report & "'"
 
         If dtMinDate <> #12:00:00 AM# AndAlso dtMaxDate <> #12:00:00 AM# Then
 
@@ -405,14 +405,14 @@ Partial Public Class Report
         If bLongValueSearch Then
 
             If tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQL_SERVER Then
-                sSql = "SELECT REPORT.GROUP_ID, REPORT.[NAME] FROM REPORT LEFT JOIN REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID AND (REPORT_INDEX.FOREIGN_KEY IS NULL OR REPORT_INDEX.FOREIGN_KEY = '')) LEFT JOIN REPORT_BASE ON (REPORT_BASE.[NAME] = REPORT.[NAME]) WHERE REPORT.DELETED = 0 AND REPORT_VALUE <> '' AND DATALENGTH(REPORT_LONG_VALUE) <> 0 AND REPORT_BASE.CONTROL_TYPE <> 'Controls1.ImageBox' AND REPORT.REPORT = '" & sActualReport & "' "
+                sSql = "SELECT REPORT.GROUP_ID, REPORT.[NAME] FROM REPORT LEFT JOIN REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID AND (REPORT_INDEX.FOREIGN_KEY IS NULL OR REPORT_INDEX.FOREIGN_KEY = '')) LEFT JOIN REPORT_BASE ON (REPORT_BASE.[NAME] = REPORT.[NAME]) WHERE REPORT.DELETED = 0 AND REPORT_VALUE <> '' AND DATALENGTH(REPORT_LONG_VALUE) <> 0 AND REPORT_BASE.CONTROL_TYPE <> 'Controls1.ImageBox' AND REPORT.REPORT = '" & Me.Report & "' "
                 If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-                    sSql = "Select REPORT.GROUP_ID, [NAME] FROM " & ReportDatabaseSchema & ".REPORT LEFT JOIN " & ReportDatabaseSchema & ".REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID AND (REPORT_INDEX.FOREIGN_KEY IS NULL OR REPORT_INDEX.FOREIGN_KEY = '')) LEFT JOIN " & ReportDatabaseSchema & ".REPORT_BASE ON (REPORT_BASE.[NAME] = REPORT.[NAME]) WHERE REPORT.DELETED = 0 AND DATALENGTH(REPORT_LONG_VALUE) <> 0 AND REPORT_BASE.CONTROL_TYPE <> 'Controls1.ImageBox' AND REPORT.REPORT = '" & sActualReport & "' "
+                    sSql = "Select REPORT.GROUP_ID, [NAME] FROM " & ReportDatabaseSchema & ".REPORT LEFT JOIN " & ReportDatabaseSchema & ".REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID AND (REPORT_INDEX.FOREIGN_KEY IS NULL OR REPORT_INDEX.FOREIGN_KEY = '')) LEFT JOIN " & ReportDatabaseSchema & ".REPORT_BASE ON (REPORT_BASE.[NAME] = REPORT.[NAME]) WHERE REPORT.DELETED = 0 AND DATALENGTH(REPORT_LONG_VALUE) <> 0 AND REPORT_BASE.CONTROL_TYPE <> 'Controls1.ImageBox' AND REPORT.REPORT = '" & Me.Report & "' "
                 End If
             Else
-                sSql = "SELECT REPORT.GROUP_ID, REPORT.[NAME] FROM REPORT LEFT JOIN REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID AND (REPORT_INDEX.FOREIGN_KEY IS NULL OR REPORT_INDEX.FOREIGN_KEY = '')) LEFT JOIN REPORT_BASE ON (REPORT_BASE.[NAME] = REPORT.[NAME]) WHERE REPORT.DELETED = 0 AND REPORT_LONG_VALUE <> '' AND REPORT_BASE.CONTROL_TYPE <> 'Controls1.ImageBox' AND REPORT.REPORT = '" & sActualReport & "' "
+                sSql = "SELECT REPORT.GROUP_ID, REPORT.[NAME] FROM REPORT LEFT JOIN REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID AND (REPORT_INDEX.FOREIGN_KEY IS NULL OR REPORT_INDEX.FOREIGN_KEY = '')) LEFT JOIN REPORT_BASE ON (REPORT_BASE.[NAME] = REPORT.[NAME]) WHERE REPORT.DELETED = 0 AND REPORT_LONG_VALUE <> '' AND REPORT_BASE.CONTROL_TYPE <> 'Controls1.ImageBox' AND REPORT.REPORT = '" & Me.Report & "' "
                 If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-                    sSql = "Select REPORT.GROUP_ID, [NAME] FROM " & ReportDatabaseSchema & ".REPORT LEFT JOIN " & ReportDatabaseSchema & ".REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID AND (REPORT_INDEX.FOREIGN_KEY IS NULL OR REPORT_INDEX.FOREIGN_KEY = '')) LEFT JOIN " & ReportDatabaseSchema & ".REPORT_BASE ON (REPORT_BASE.[NAME] = REPORT.[NAME]) WHERE REPORT.DELETED = 0 AND REPORT_LONG_VALUE <> '' AND REPORT_BASE.CONTROL_TYPE <> 'Controls1.ImageBox' AND REPORT.REPORT = '" & sActualReport & "' "
+                    sSql = "Select REPORT.GROUP_ID, [NAME] FROM " & ReportDatabaseSchema & ".REPORT LEFT JOIN " & ReportDatabaseSchema & ".REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID AND (REPORT_INDEX.FOREIGN_KEY IS NULL OR REPORT_INDEX.FOREIGN_KEY = '')) LEFT JOIN " & ReportDatabaseSchema & ".REPORT_BASE ON (REPORT_BASE.[NAME] = REPORT.[NAME]) WHERE REPORT.DELETED = 0 AND REPORT_LONG_VALUE <> '' AND REPORT_BASE.CONTROL_TYPE <> 'Controls1.ImageBox' AND REPORT.REPORT = '" & Me.Report & "' "
                 End If
             End If
 
@@ -568,10 +568,10 @@ Partial Public Class Report
 
         Dim lst() As String = Nothing
 
-        sSql = "SELECT DISTINCT [NAME] FROM REPORT WHERE REPORT_VALUE <> '' AND REPORT = '" & sActualReport & "' "
+        sSql = "SELECT DISTINCT [NAME] FROM REPORT WHERE REPORT_VALUE <> '' AND REPORT = '" & Me.Report & "' "
 
         If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-            sSql = "Select DISTINCT [NAME] FROM " & ReportDatabaseSchema & ".REPORT WHERE REPORT_VALUE <> '' AND REPORT = '" & sActualReport & "' "
+            sSql = "Select DISTINCT [NAME] FROM " & ReportDatabaseSchema & ".REPORT WHERE REPORT_VALUE <> '' AND REPORT = '" & Me.Report & "' "
         End If
 
         If bSortet Then
