@@ -158,11 +158,13 @@ Public Class Language
             tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_ACCESS
             tConnection.sDataSource = Path.Combine(sBase, LANGUAGE_FILE & ".mdb")
             tConnection.sProvider = Functions.GetOLEDBProviderString(True, False)
+            tConnection.bLog = True
             bDatabase = Not String.IsNullOrWhiteSpace(tConnection.sProvider)
         ElseIf ExistFile(Path.Combine(sBase, LANGUAGE_FILE & ".accdb")) Then
             tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_ACCESS
             tConnection.sDataSource = Path.Combine(sBase, LANGUAGE_FILE & ".accdb")
             tConnection.sProvider = Functions.GetOLEDBProviderString(True, True)
+            tConnection.bLog = True
             bDatabase = Not String.IsNullOrWhiteSpace(tConnection.sProvider)
         End If
     End Sub
@@ -171,6 +173,7 @@ Public Class Language
         tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
         tConnection.sDataSource = Path.Combine(GetBaseDirectory(), LANGUAGE_FILE & ".db3")
         tConnection.bTrustedConnection = False
+        tConnection.bLog = True
         tConnection.sExpandConnectionString = "UseUTF16Encoding=True"
     End Sub
 
