@@ -39,9 +39,6 @@ Public Class SchemaTests
         Assert.DoesNotContain(asSections.SelectMany(Function(s) s.Split(Chr(10))), Function(s) String.IsNullOrWhiteSpace(s))
     End Sub
 
-#If DATABASE_CORE Then
-    ' Needs the Database core (constructor, ExecuteSql, UpdateDatabaseScript), and so WadFunctions, in
-    ' the build; define DATABASE_CORE in the test project once they are.
 
     Private Shared Function NewDatabase() As DB_Connection
         Dim tConnection As New DB_Connection
@@ -119,6 +116,5 @@ Public Class SchemaTests
         Assert.Equal("1 mg/cm2", cynedex.WadFunctions.SetConcentrationManConcentration("1 mg/cm2"))
         Assert.Equal("-", cynedex.WadFunctions.GetConcentration("5000", ""))
     End Sub
-#End If
 
 End Class
