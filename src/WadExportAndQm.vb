@@ -219,7 +219,11 @@ Public Class WadExportAndQm
                 OnStatus(oLanguage.CT("Erstelle Transferdateien"))
                 Try
                     If Not Directorys.ExistFolder(sPath) Then Directorys.CreateFolder(sPath)
-                    Dim sDataFile As String = Path.Combine(sPath, "DataExport.xml")
+                    ' The data file is written to a folder of its own, which CompressFiles removes
+                    ' together with the file.
+                    Dim sDataFolder As String = Path.Combine(Path.GetTempPath(), "cynedex_DataExport_" & Guid.NewGuid().ToString("N"))
+                    Directory.CreateDirectory(sDataFolder)
+                    Dim sDataFile As String = Path.Combine(sDataFolder, "DataExport.xml")
                     If bVersion3 Then
                         dsExport.WriteXml(sDataFile, XmlWriteMode.WriteSchema)
                     Else

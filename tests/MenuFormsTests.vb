@@ -1,0 +1,171 @@
+Imports System.Resources
+
+' Tests of the QM rules (WadQm), the transfer export (WadExportAndQm), the test-series export
+' (WadImportExport) and the pseudonymised copy (WadPseudonymization), each on a new SQLite database
+' built from the program's schema script.
+Public Class MenuFormsTests
+
+    Private Shared Function NewDatabase() As DB_Connection
+        Dim oManager As New ResourceManager("cynedex.Text", GetType(cynedex.Crypt).Assembly)
+        Dim tConnection As New DB_Connection
+        tConnection.sDataSource = Path.Combine(Path.GetTempPath(), "menuforms_" & Guid.NewGuid().ToString("N") & ".db3")
+        tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
+        tConnection.bCreateDatabaseFile = True
+        tConnection.sExternDllPath = AppDomain.CurrentDomain.BaseDirectory
+        Using oDb As New Database(tConnection, "")
+            Assert.Equal("", oDb.UpdateDatabaseScript(cynedex.Crypt.DecompressString(cynedex.Crypt.Base64DecodeBinary(oManager.GetObject("SQLite").ToString()), False), False))
+        End Using
+        Return tConnection
+    End Function
+
+    Private Shared Sub Run(ByVal tConnection As DB_Connection, ByVal ParamArray asSql() As String)
+        Using oDb As New Database(tConnection, "tblTemp")
+            For Each sSql As String In asSql
+                Assert.Equal("", oDb.ExecuteSql(sSql))
+            Next
+        End Using
+    End Sub
+
+    Private Shared Function Scalar(ByVal tConnection As DB_Connection, ByVal sSql As String) As String
+        Dim asRow() As String = Nothing
+        Using oDb As New Database(tConnection, "tblTemp")
+            Assert.Equal("", oDb.SqlDataSet(sSql))
+            oDb.GetDataRow(asRow, 0)
+        End Using
+        Return asRow(0)
+    End Function
+
+    ' Case 1 is complete (typ 4, test series 'A' with a reading); case 2 (other patient) lacks the
+    ' diagnosis.
+    Private Shared Function CasesDatabase(Optional ByVal sBirth1 As String = "1970-05-01") As DB_Connection
+        Dim tConnection As DB_Connection = NewDatabase()
+        Dim sDay As String = Date.Today.AddDays(-10).ToString("yyyy-MM-dd")
+        Run(tConnection,
+            "INSERT INTO tblPatient (ipatid, patname, patfirstname, birthname, sex, birthdate, street, city) VALUES (1, 'Muster', 'Erika', 'Muster', 'W', '" & sBirth1 & "', 'Hauptstr. 1', 'Bonn')",
+            "INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (2, 'Beispiel', 'Max', 'M', '1980-01-01')",
+            "INSERT INTO tblOccupatHist (ipatid, occupid) VALUES (1, 51)",
+            "INSERT INTO tblOccupatHist (ipatid, occupid) VALUES (2, 52)",
+            "INSERT INTO tblBlock (blockid, blocknr, blockname, testartid) VALUES (1, 'DKG1', 'Standardreihe', 'A')",
+            "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, typ, status, fallidkis, contactid_1, diagid_a1, loc_diag_1_id, occup_caused, eczema) VALUES (1, 1, '" & sDay & "', 4, 'N', 'K-1', 1, 2, 3, 1, 1)",
+            "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, typ, status, contactid_1, diagid_a1, loc_diag_1_id, occup_caused, eczema) VALUES (2, 2, '" & sDay & "', 4, 'N', 1, 0, 3, 1, 1)")
+        For Each sCase As String In {"1", "2"}
+            Run(tConnection,
+                "INSERT INTO tblPatchTest (fallid, blockid, datepatchtest) VALUES (" & sCase & ", 1, '" & sDay & "')",
+                "INSERT INTO tblReading (fallid, blockid, timeid) VALUES (" & sCase & ", 1, 1)")
+        Next
+        Return tConnection
+    End Function
+
+    Private Shared Function Check(ByVal tConnection As DB_Connection, ByRef bBlock As Boolean) As DataTable
+        Using oQm As New WadQm(tConnection, New Dictionary(Of String, Object), False, False, True)
+            Dim dtResult As DataTable = oQm.CheckData()
+            bBlock = dtResult.Rows.Cast(Of DataRow)().Any(Function(r) CBool(r("block")))
+            Return dtResult
+        End Using
+    End Function
+
+    ' The QM check lists the case with the missing diagnosis and nothing of the complete case; a
+    ' missing value does not block the transfer.
+    <Fact>
+    Public Sub QmListsMissingValueAndPassesCompleteCase()
+        Dim bBlock As Boolean
+        Dim dtResult As DataTable = Check(CasesDatabase(), bBlock)
+        Assert.Equal(1, dtResult.Rows.Count)
+        Assert.Equal("2", dtResult.Rows(0)("fallid"))
+        Assert.Equal("Diagnose", dtResult.Rows(0)("check"))
+        Assert.False(bBlock)
+    End Sub
+
+    ' A typ 1 case needs only occupation and diagnosis; a typ 4 case without reading and with a
+    ' positive reaction lacking relevance gets both findings.
+    <Fact>
+    Public Sub QmTyp1AndReadingAndRelevance()
+        Dim tConnection As DB_Connection = CasesDatabase()
+        Run(tConnection,
+            "UPDATE tblCaseALDATRA SET typ = 1, contactid_1 = NULL, eczema = 0, diagid_a1 = 5 WHERE fallid = 2",
+            "DELETE FROM tblReading WHERE fallid = 1",
+            "INSERT INTO tblSubstance (substanceid, substancename) VALUES (7, 'Nickel')",
+            "INSERT INTO tblTestSubst (testsubstid, substanceid) VALUES (70, 7)",
+            "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1, 1, 70)",
+            "INSERT INTO tblReactionCat (reactid, positive, langid) VALUES (3, 1, 2001)",
+            "INSERT INTO tblReaction (fallid, blockid, position, timeid, reactid) VALUES (1, 1, 1, 1, 3)")
+        Dim bBlock As Boolean
+        Dim dtResult As DataTable = Check(tConnection, bBlock)
+        Assert.Equal({"1 Ablesezeitpunkte", "1 Relevanz"}, dtResult.Rows.Cast(Of DataRow)().Select(Function(r) r("fallid").ToString & " " & r("check").ToString).OrderBy(Function(s) s).ToArray)
+    End Sub
+
+    ' Date errors block the transfer: a first test before the consultation, and an age above 110.
+    <Theory>
+    <InlineData("1970-05-01", "UPDATE tblPatchTest SET datepatchtest = '2000-01-01' WHERE fallid = 1", "Testdatum")>
+    <InlineData("1900-01-01", "UPDATE tblCaseALDATRA SET diagid_a1 = 1 WHERE fallid = 2", "Geburtsdatum")>
+    Public Sub QmDateErrorsBlock(ByVal sBirth As String, ByVal sSql As String, ByVal sCheck As String)
+        Dim tConnection As DB_Connection = CasesDatabase(sBirth)
+        Run(tConnection, sSql)
+        Dim bBlock As Boolean
+        Dim dtResult As DataTable = Check(tConnection, bBlock)
+        Assert.True(bBlock)
+        Assert.Contains(dtResult.Rows.Cast(Of DataRow)(), Function(r) r("fallid").ToString = "1" AndAlso r("check").ToString = sCheck AndAlso CBool(r("block")))
+    End Sub
+
+    ' The transfer writes its data file for the pending cases, marks them as sent, and the rollback
+    ' makes them pending again.
+    <Fact>
+    Public Sub TransferExportAndRollback()
+        Dim tConnection As DB_Connection = CasesDatabase()
+        Dim sPath As String = Path.Combine(Path.GetTempPath(), "menuforms_export_" & Guid.NewGuid().ToString("N"))
+        Dim oExport As New WadExportAndQm(tConnection, False, True)
+        Dim nCases As Integer
+        oExport.Typ1()
+        oExport.CreateTransferData(sPath, nCases)
+        Assert.Equal(2, nCases)
+        Assert.True(File.Exists(Path.Combine(sPath, "DataExportAldatra.zip")))
+        Assert.Contains("Cases=2", File.ReadAllText(Path.Combine(sPath, "DataExportInfo.txt")))
+        Dim sXml As String = Text.Encoding.UTF8.GetString(cynedex.Crypt.DecompressZipEntry(File.ReadAllBytes(Path.Combine(sPath, "DataExportAldatra.zip")), "DataExport.xml"))
+        Assert.Contains("<tblCaseALDATRA>", sXml)
+        Assert.DoesNotContain("Muster", sXml)
+        Assert.DoesNotContain("K-1", sXml)
+        Assert.Equal("0", Scalar(tConnection, "SELECT COUNT(*) FROM tblCaseALDATRA WHERE status = 'N'"))
+        Assert.Equal("2", Scalar(tConnection, "SELECT COUNT(*) FROM tblExportDataLog"))
+
+        oExport.CreateTransferData(sPath, nCases)
+        Assert.Equal(0, nCases)
+
+        Assert.True(oExport.RollbackTransferData())
+        Assert.Equal("2", Scalar(tConnection, "SELECT COUNT(*) FROM tblCaseALDATRA WHERE status = 'N'"))
+        Assert.Equal("R", Scalar(tConnection, "SELECT ltyp FROM tblLogBookSys"))
+    End Sub
+
+    ' The test-series export writes one line per substance of the series.
+    <Fact>
+    Public Sub TestSeriesExportWritesFile()
+        Dim tConnection As DB_Connection = CasesDatabase()
+        Run(tConnection, "INSERT INTO tblSubstance (substanceid, substancename) VALUES (7, 'Nickel')",
+            "INSERT INTO tblTestSubst (testsubstid, substanceid, concentration) VALUES (70, 7, 5)",
+            "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1, 1, 70)")
+        Dim sFile As String = Path.Combine(Path.GetTempPath(), "menuforms_" & Guid.NewGuid().ToString("N") & ".csv")
+        Assert.Equal("", New WadImportExport().BaseExport(tConnection, New Dictionary(Of String, Object), WadImportExport.eFileTyp.AUTO, sFile, False))
+        Dim asLines() As String = File.ReadAllLines(sFile)
+        Assert.Equal(2, asLines.Length)
+        Assert.Contains("""Nickel""", asLines(1))
+    End Sub
+
+    ' The pseudonymised copy is a new SQLite database with the same cases, whose patients have
+    ' other names and no KIS case id.
+    <Fact>
+    Public Sub PseudonymisedCopy()
+        Dim tConnection As DB_Connection = CasesDatabase()
+        Dim sFile As String = Path.Combine(Path.GetTempPath(), "menuforms_pseudo_" & Guid.NewGuid().ToString("N") & ".db3")
+        Using oForm As New WadPseudonymization(tConnection, New Dictionary(Of String, Object), 1, False, False)
+            Assert.Equal("", oForm.CreateCopy(sFile))
+        End Using
+        Dim tCopy As DB_Connection = tConnection
+        tCopy.sDataSource = sFile
+        Assert.Equal("2", Scalar(tCopy, "SELECT COUNT(*) FROM tblCaseALDATRA"))
+        Assert.Equal("2", Scalar(tCopy, "SELECT COUNT(*) FROM tblPatchTest"))
+        Assert.Equal("0", Scalar(tCopy, "SELECT COUNT(*) FROM tblCaseALDATRA WHERE fallidkis IS NOT NULL"))
+        Assert.NotEqual("Muster Erika Hauptstr. 1", Scalar(tCopy, "SELECT patname || ' ' || patfirstname || ' ' || street FROM tblPatient WHERE ipatid = 1"))
+        Assert.Equal("1970-05-01", Date.Parse(Scalar(tCopy, "SELECT birthdate FROM tblPatient WHERE ipatid = 1")).ToString("yyyy-MM-dd"))
+        Assert.Equal("Muster", Scalar(tConnection, "SELECT patname FROM tblPatient WHERE ipatid = 1"))
+    End Sub
+
+End Class
