@@ -168,4 +168,34 @@ Public Class MenuFormsTests
         Assert.Equal("Muster", Scalar(tConnection, "SELECT patname FROM tblPatient WHERE ipatid = 1"))
     End Sub
 
+    ' The DKG update adds a new test series with its substances and leaves the substances of a
+    ' test series already used by a test as they were, taking over only its name.
+    <Fact>
+    Public Sub DkgUpdateKeepsUsedTestSeries()
+        Dim tConnection As DB_Connection = CasesDatabase()
+        Run(tConnection, "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1, 1, 70)")
+        Dim oManager As New ResourceManager("cynedex.Text", GetType(cynedex.Crypt).Assembly)
+        Dim tUpdate As DB_Connection = tConnection
+        tUpdate.sDataSource = Path.Combine(Path.GetTempPath(), "menuforms_dkg_" & Guid.NewGuid().ToString("N") & ".db3")
+        Using oDb As New Database(tUpdate, "")
+            Assert.Equal("", oDb.UpdateDatabaseScript(cynedex.Crypt.DecompressString(cynedex.Crypt.Base64DecodeBinary(oManager.GetObject("DkgUpdateCreateSQLite").ToString()), False) &
+                                                      Environment.NewLine & "CREATE TABLE tblLogBookDKG (ldate Date NOT NULL, ltyp NVARCHAR (1) NOT NULL, ltext NVARCHAR(60) NOT NULL);", False))
+        End Using
+        Run(tUpdate, "INSERT INTO tblBlock (blockid, blocknr, blockname, testartid) VALUES (1, 'DKG1', 'Standardreihe 2026', 'A')",
+            "INSERT INTO tblBlock (blockid, blocknr, blockname, testartid) VALUES (2, 'DKG2', 'Konservierungsmittel', 'A')",
+            "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1, 1, 71)",
+            "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (2, 1, 71)",
+            "INSERT INTO tblSubstance (substanceid, substancename) VALUES (8, 'Kobalt')",
+            "INSERT INTO tblTestSubst (testsubstid, substanceid) VALUES (71, 8)",
+            "INSERT INTO tblLogBookDKG (ldate, ltyp, ltext) VALUES ('2026-03-01', 'K', '03/2026 DKG-Blöcke modifiziert')")
+        Using oForm As New WadDkgUpdate(tConnection, New Dictionary(Of String, Object), tUpdate.sDataSource, Path.Combine(Path.GetTempPath(), "menuforms_" & Guid.NewGuid().ToString("N")), False)
+            Assert.Equal("", oForm.UpdateTestSeries())
+        End Using
+        Assert.Equal("Standardreihe 2026", Scalar(tConnection, "SELECT blockname FROM tblBlock WHERE blockid = 1"))
+        Assert.Equal("70", Scalar(tConnection, "SELECT testsubstid FROM tblBlockSubst WHERE blockid = 1"))
+        Assert.Equal("71", Scalar(tConnection, "SELECT testsubstid FROM tblBlockSubst WHERE blockid = 2"))
+        Assert.Equal("Kobalt", Scalar(tConnection, "SELECT substancename FROM tblSubstance WHERE substanceid = 8"))
+        Assert.Equal("03/2026 DKG-Blöcke modifiziert", Scalar(tConnection, "SELECT ltext FROM tblLogBookSys"))
+    End Sub
+
 End Class
