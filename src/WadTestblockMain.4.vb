@@ -414,4 +414,309 @@ Partial Public Class WadTestblockMain
 
 #End Region
 
+#Region "Speichern, Prüfen, Drucken"
+
+    ''' <summary>
+    ''' Writes the block of the current case: tblPatBlock (name, test type, contact), the test date
+    ''' in tblPatchTest and the grid rows in tblPatblocksubst. True when everything was written.
+    ''' </summary>
+    Private Function SaveData() As Boolean
+        tblBlock.EndEdit()
+
+        If String.IsNullOrWhiteSpace(dfBlock.Text) OrElse Not dfBlock.Text.Trim().All(AddressOf Char.IsDigit) Then Return False
+        If String.IsNullOrWhiteSpace(dfBlockdef.Text) Then
+            MessageBox.Show(oLanguage.CT("Geben Sie einen gültigen Namen ein!"), oLanguage.CT("Keine gültiger Blockname!"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return False
+        End If
+        If Not dicDefTestart.ContainsKey(coTestart.Text) Then
+            MessageBox.Show(oLanguage.CT("Geben Sie eine gültige Testart ein!"), oLanguage.CT("Keine gültige Testart!"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return False
+        End If
+        For i As Integer = 0 To tblBlock.RowCount - 1
+            If tblBlock.Item(1, i).Value Is Nothing OrElse String.IsNullOrWhiteSpace(tblBlock.Item(1, i).Value.ToString) Then
+                tblBlock.Rows(i).Cells(1).Selected = True
+                MessageBox.Show(oLanguage.CT("Position") & " " & (i + 1).ToString & ": " & oLanguage.CT("Bitte vergeben Sie einen Substanznamen oder löschen Sie die Zeile!"), oLanguage.CT("Fehlende Substanz!"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return False
+            End If
+        Next
+
+        Dim sCaseKey As String = ""
+        Dim sBlockKey As String = ""
+        If Not TryGetSqlNumber(sCase, sCaseKey) Then Return False
+        Dim sBlockNr As String = dfBlock.Text.Trim()
+        If Not TryGetSqlNumber(sBlockNr & Functions.FillWithNulls(sCase, 6), sBlockKey) Then Return False
+        Dim sContact As String = ""
+        If dicDefContact.ContainsKey(coContact.Text) Then sContact = dicDefContact(coContact.Text)
+        Dim sWhere As String = " WHERE fallid = " & sCaseKey & " AND blockid = " & sBlockKey & " "
+        Dim sError As String = ""
+
+        Using oDB As New Database(tConnection, "tblPatBlock")
+            Dim bHfg As Boolean = oOptions.ContainsKey("HFG") AndAlso CBool(oOptions("HFG"))
+            sError &= oDB.ExecuteSql("DELETE FROM tblPatBlock" & sWhere)
+            oDB.ClearValues()
+            oDB.AddValue("fallid", sCaseKey)
+            oDB.AddValue("blockid", sBlockKey)
+            oDB.AddValue("blocknr", sBlockNr, True)
+            oDB.AddValue("blockname", dfBlockdef.Text.Trim(), True)
+            oDB.AddValue("testartid", dicDefTestart(coTestart.Text))
+            oDB.AddValue("contactid", sContact, False, True)
+            sError &= oDB.Insert(oDB.GetColumnString(), oDB.GetValueString())
+            If bHfg Then oLogging.WriteLog("INSERT INTO tblPatBlock (" & oDB.GetColumnString() & ") VALUES (" & oDB.GetValueString() & ")", "-")
+
+            oDB.DataTableName = "tblPatchTest"
+            sError &= oDB.ExecuteSql("DELETE FROM tblPatchTest" & sWhere)
+            oDB.ClearValues()
+            oDB.AddValue("fallid", sCaseKey)
+            oDB.AddValue("blockid", sBlockKey)
+            oDB.AddValueDate("datepatchtest", dtpDate.Value.Date)
+            sError &= oDB.Insert(oDB.GetColumnString(), oDB.GetValueString())
+
+            oDB.DataTableName = "tblPatblocksubst"
+            sError &= oDB.ExecuteSql("DELETE FROM tblPatblocksubst" & sWhere)
+            For i As Integer = 0 To tblBlock.RowCount - 1
+                Dim sConcentration As String = If(tblBlock.Item(2, i).Value Is Nothing, "", tblBlock.Item(2, i).Value.ToString)
+                Dim sVehicle As String = ""
+                If tblBlock.Item(5, i).Value IsNot Nothing AndAlso dicVehicleDef.ContainsKey(tblBlock.Item(5, i).Value.ToString) Then sVehicle = dicVehicleDef(tblBlock.Item(5, i).Value.ToString)
+                oDB.ClearValues()
+                oDB.AddValue("fallid", sCaseKey)
+                oDB.AddValue("blockid", sBlockKey)
+                oDB.AddValue("[position]", (i + 1).ToString)
+                oDB.AddValue("esubst_name", tblBlock.Item(1, i).Value.ToString.Trim(), True)
+                oDB.AddValue("concentration", If(IsNumeric(sConcentration), sConcentration, ""), False, True)
+                oDB.AddValue("vehicleid", sVehicle, False, True)
+                sError &= oDB.Insert(oDB.GetColumnString(), oDB.GetValueString())
+            Next
+        End Using
+
+        If Not String.IsNullOrWhiteSpace(sError) Then
+            MessageBox.Show(oLanguage.CT("Ein Fehler ist beim Speichern der Daten aufgetreten!") & Environment.NewLine & sError, oLanguage.CT("Datenbankfehler!"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return False
+        End If
+        sActualBlockId = sBlockKey
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' True when the block may be deleted: either it has no readings, or the user agrees to lose them.
+    ''' </summary>
+    Private Function CanDeleteBlock(ByVal sBlockNumber As String) As Boolean
+        If IsReactionReading(sCase, sBlockNumber) Then
+            Return MessageBox.Show(oLanguage.CT("Es gibt Ablesungen zu diesem Testblock. Wollen Sie trotzdem diesen Testblock löschen?"), oLanguage.CT("Ablesedaten vorhanden!"), MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.OK
+        End If
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' True when readings exist for the block (a block number or a full block id) of the case, for
+    ''' one position when sPos is given.
+    ''' </summary>
+    Private Function IsReactionReading(ByVal sActualCase As String, ByVal sBlock As String, Optional ByVal sPos As String = "") As Boolean
+        Dim sCaseKey As String = ""
+        Dim sBlockKey As String = ""
+        Dim sPosKey As String = ""
+        If sBlock IsNot Nothing AndAlso sBlock.Trim().Length <= 3 Then sBlock = sBlock.Trim() & Functions.FillWithNulls(sActualCase, 6)
+        If Not TryGetSqlNumber(sActualCase, sCaseKey) OrElse Not TryGetSqlNumber(sBlock, sBlockKey) Then Return False
+        Dim sSql As String = "SELECT blockid FROM tblReaction WHERE fallid = " & sCaseKey & " AND blockid = " & sBlockKey & " "
+        If Not String.IsNullOrWhiteSpace(sPos) Then
+            If Not TryGetSqlNumber(sPos, sPosKey) Then Return False
+            sSql &= "AND [position] = " & sPosKey & " "
+        End If
+        Using oDB As New Database(tConnection, "tblReaction")
+            oDB.SqlDataSet(sSql)
+            If oDB.DataRowCount > 0 Then Return True
+            If String.IsNullOrWhiteSpace(sPos) Then
+                oDB.ClearDataSet()
+                oDB.DataTableName = "tblReading"
+                oDB.SqlDataSet("SELECT blockid FROM tblReading WHERE fallid = " & sCaseKey & " AND blockid = " & sBlockKey & " ")
+                If oDB.DataRowCount > 0 Then Return True
+            End If
+        End Using
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Builds the block (number, name, contact, test type and grid) as a document and writes it as a
+    ''' text file that is then opened.
+    ''' </summary>
+    Private Function PrintBlock() As Boolean
+        Using tPrint As New DocumentPrinting(nStyle)
+            tPrint.tDocument.bHeader = True
+            tPrint.tDocument.bBorder = True
+            tPrint.tDocument.oFont = New Font(Font.FontFamily, 8.25F)
+            tPrint.DocumentName = oLanguage.CT("Testblock")
+            tPrint.PrintDocumentName = True
+            tPrint.PrintPageNumber = True
+            tPrint.PrintPrintingDate = True
+            tPrint.PrintBorder = False
+            tPrint.BaseFont = New Font(Font.FontFamily, 8.25F)
+
+            If oOptions.ContainsKey("Header") AndAlso Not String.IsNullOrWhiteSpace(oOptions("Header").ToString) Then
+                tPrint.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.Text
+                tPrint.tDocument.oData = oOptions("Header").ToString
+                tPrint.AddHeader(tPrint.tDocument)
+                tPrint.AddHeader2(tPrint.tDocument)
+            End If
+
+            Dim sPrintText(1) As String
+            tPrint.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.Array
+            tPrint.tDocument.sColumnAlignments = "r,l"
+            tPrint.tDocument.sColumnWidths = "15,40"
+            tPrint.tDocument.sColumnVisibles = "v,v"
+            tPrint.tDocument.sFontStyles = "r,r"
+            For Each asLine As String() In {New String() {oLanguage.CT("Block-Nr.:"), dfBlock.Text}, New String() {oLanguage.CT("Blockbezeichnung:"), dfBlockdef.Text},
+                                           New String() {oLanguage.CT("Kontaktstoffart:"), coContact.Text}, New String() {oLanguage.CT("Testart:"), coTestart.Text},
+                                           New String() {oLanguage.CT("Testdatum:"), dtpDate.Value.ToShortDateString}}
+                tPrint.tDocument.oData = asLine
+                tPrint.AddDocument(tPrint.tDocument)
+            Next
+            tPrint.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.Text
+            tPrint.tDocument.oData = " " & Environment.NewLine & " "
+            tPrint.AddDocument(tPrint.tDocument)
+            tPrint.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.DataGridView
+            tPrint.tDocument.oData = tblBlock
+            tPrint.tDocument.sColumnAlignments = "r,l,l,r,l,l,l,l"
+            tPrint.tDocument.sColumnWidths = "4,15,0,6,0,6,0,0"
+            tPrint.tDocument.sColumnVisibles = "v,v,h,v,h,v,h,h"
+            tPrint.AddDocument(tPrint.tDocument)
+
+            Using oSaveFileDialog As New SaveFileDialog()
+                oSaveFileDialog.Title = oLanguage.CT("Block exportieren")
+                If oOptions.ContainsKey("TextFileName") AndAlso Not String.IsNullOrWhiteSpace(oOptions("TextFileName").ToString) Then
+                    oSaveFileDialog.InitialDirectory = oOptions("TextFileName").ToString().Trim()
+                ElseIf Not String.IsNullOrWhiteSpace(tConnection.sErrorLogPath) Then
+                    oSaveFileDialog.InitialDirectory = tConnection.sErrorLogPath
+                Else
+                    oSaveFileDialog.InitialDirectory = Directorys.GetBaseDirectory()
+                End If
+                oSaveFileDialog.FileName = Files.FilenameRemoveWrongChar(dfBlock.Text & " " & dfBlockdef.Text, "")
+                oSaveFileDialog.Filter = oLanguage.CT("Textdatei") & " (*.txt)|*.txt|" & oLanguage.CT("Alle Dateien") & " (*.*)|*.*"
+                If oSaveFileDialog.ShowDialog() = DialogResult.OK Then
+                    Dim sText As String = tPrint.PrintToText().ToString()
+                    Using tReadWrite As New ReadWrite()
+                        If oOptions.ContainsKey("TextFileAppend") AndAlso CBool(oOptions("TextFileAppend")) Then
+                            tReadWrite.AppendStringToFile(oSaveFileDialog.FileName, sText)
+                        Else
+                            tReadWrite.WriteToFile(oSaveFileDialog.FileName, sText)
+                        End If
+                    End Using
+                    Functions.OpenApplication(oSaveFileDialog.FileName, ProcessWindowStyle.Normal)
+                End If
+            End Using
+        End Using
+        Return True
+    End Function
+
+#End Region
+
+#Region "Grid und Kontakt"
+
+    ''' <summary>
+    ''' Handling this event keeps the grid from showing its default error dialog.
+    ''' </summary>
+    Private Sub tblBlock_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles tblBlock.DataError
+    End Sub
+
+    Private Sub coContactNumber_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles coContactNumber.SelectedIndexChanged, coContactNumber.SelectedValueChanged
+        ' Only user changes are passed on to the contact name.
+        If coContactNumber.Focused AndAlso dicContactDef.ContainsKey(coContactNumber.Text) Then
+            coContact.Text = dicContactDef(coContactNumber.Text)
+        End If
+    End Sub
+
+    Private Sub coContactNumber_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles coContactNumber.LostFocus
+        If dicContactDef.ContainsKey(coContactNumber.Text) Then coContact.Text = dicContactDef(coContactNumber.Text)
+    End Sub
+
+    Private Sub coContact_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles coContact.SelectedIndexChanged
+        If coContact.Focused AndAlso dicDefContact.ContainsKey(coContact.Text) Then
+            coContactNumber.Text = dicDefContact(coContact.Text)
+        End If
+    End Sub
+
+    Private Sub tblBlock_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles tblBlock.RowEnter
+        For i As Integer = 0 To tblBlock.ColumnCount - 1
+            tblBlock(i, e.RowIndex).Style.BackColor = SystemColors.Highlight
+            tblBlock(i, e.RowIndex).Style.ForeColor = SystemColors.HighlightText
+        Next
+    End Sub
+
+    Private Sub tblBlock_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles tblBlock.RowLeave
+        For i As Integer = 0 To tblBlock.ColumnCount - 1
+            If e.RowIndex Mod 2 = 0 Then
+                tblBlock(i, e.RowIndex).Style.BackColor = SystemColors.Window
+            Else
+                tblBlock(i, e.RowIndex).Style.BackColor = oAlternatingRowsColor
+            End If
+            ' Locked substance cells keep their red text.
+            If i = 1 AndAlso tblBlock(i, e.RowIndex).ReadOnly Then
+                tblBlock(i, e.RowIndex).Style.ForeColor = Color.Red
+            Else
+                tblBlock(i, e.RowIndex).Style.ForeColor = SystemColors.ControlText
+            End If
+        Next
+    End Sub
+
+    Private Sub tblBlock_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles tblBlock.CellEnter
+        ' The concentration cell opens its editor on entry, except while data is loading.
+        If Not bLoadData AndAlso tblBlock.CurrentCell IsNot Nothing AndAlso tblBlock.CurrentCell.ColumnIndex = 3 Then
+            tblBlock.BeginEdit(False)
+        End If
+    End Sub
+
+    Private Sub tblBlock_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tblBlock.GotFocus
+        tblBlock.ShowCellToolTips = True
+    End Sub
+
+    Private Sub tblBlock_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles tblBlock.LostFocus
+        tblBlock.ShowCellToolTips = False
+    End Sub
+
+    ''' <summary>
+    ''' The buttons "up" (column 6) and "down" (column 7) swap substance, concentration and vehicle
+    ''' (columns 1 to 5) with the row above or below. Rows with readings stay where they are.
+    ''' </summary>
+    Private Sub tblBlock_CellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles tblBlock.CellClick
+        Dim nOther As Integer = -1
+        If e.ColumnIndex = 6 AndAlso e.RowIndex > 0 Then
+            nOther = e.RowIndex - 1
+        ElseIf e.ColumnIndex = 7 AndAlso e.RowIndex >= 0 AndAlso e.RowIndex < tblBlock.Rows.Count - 1 Then
+            nOther = e.RowIndex + 1
+        End If
+        If nOther < 0 OrElse tblBlock(1, e.RowIndex).ReadOnly OrElse tblBlock(1, nOther).ReadOnly Then Exit Sub
+
+        bRowChange = True
+        tblBlock.EndEdit()
+        For i As Integer = 1 To 5
+            Dim oValue As Object = tblBlock.Item(i, e.RowIndex).Value
+            tblBlock.Item(i, e.RowIndex).Value = tblBlock.Item(i, nOther).Value
+            tblBlock.Item(i, nOther).Value = oValue
+        Next
+        tblBlock.Refresh()
+        bRowChange = False
+    End Sub
+
+    ''' <summary>
+    ''' Draws the arrow images on the up and down buttons; under Mono the button text is kept.
+    ''' </summary>
+    Private Sub tblBlock_CellPainting(ByVal sender As Object, ByVal e As DataGridViewCellPaintingEventArgs) Handles tblBlock.CellPainting
+        If e.RowIndex > -1 AndAlso (e.ColumnIndex = 6 OrElse e.ColumnIndex = 7) AndAlso Functions.IsMono = False Then
+            Dim r As New System.Resources.ResourceManager(System.Reflection.Assembly.GetExecutingAssembly().FullName.Split(","c)(0).Replace(" "c, "_"c) & ".Bitmaps", Me.GetType().Assembly)
+            Dim oImage As System.Drawing.Image = Nothing
+            Try
+                oImage = CType(r.GetObject(If(e.ColumnIndex = 6, "Up32x32", "Down32x32")), System.Drawing.Image)
+            Catch
+            End Try
+            If oImage Is Nothing Then Exit Sub
+            e.Handled = True
+            e.Paint(e.CellBounds, DataGridViewPaintParts.All)
+            e.Graphics.DrawImage(oImage, New System.Drawing.Rectangle(CInt(e.CellBounds.X + e.CellBounds.Width / 2 - (e.CellBounds.Height - 6) / 2), e.CellBounds.Y + 3, e.CellBounds.Height - 6, e.CellBounds.Height - 6))
+        End If
+    End Sub
+
+    Private Sub WadTestblockMain_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If oLanguage IsNot Nothing Then oLanguage.Dispose()
+    End Sub
+
+#End Region
+
 End Class

@@ -81,5 +81,7 @@ Partial Public Class WadTestblockMain
     ''' </summary>
     Public Event Save As SaveEventHandler
     Public Event Cancel As CancelEventHandler
+    Public Delegate Sub SaveEventHandler(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Delegate Sub CancelEventHandler(ByVal sender As Object, ByVal e As System.EventArgs)
 
 End Class
