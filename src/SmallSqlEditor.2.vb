@@ -527,7 +527,7 @@ Partial Public Class SmallSqlEditor
     End Sub
 
 
-    Private Sub mnuExpandColumn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuExpandColumn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExpandColumn.Click
         Dim sColumns As String = ""
         Try
             Dim nColumn As Integer = 0
@@ -554,6 +554,285 @@ Partial Public Class SmallSqlEditor
         End Try
     End Sub
 
+#End Region
+
+#Region "Editor: Bearbeiten, Zoom"
+    Private Sub mnuUndo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuUndo.Click
+        dfEditor.Undo()
+    End Sub
+
+    Private Sub mnuRedo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuRedo.Click
+        dfEditor.Redo()
+    End Sub
+
+    Private Sub mnuCut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuCut.Click
+        dfEditor.Cut()
+    End Sub
+
+    Private Sub mnuCopy_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuCopy.Click
+        dfEditor.Copy()
+    End Sub
+
+    Private Sub mnuInsertText_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuInsertText.Click
+        Try
+            dfEditor.Paste()
+        Catch
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the selection, or without one the character after the caret.
+    ''' </summary>
+    Private Sub mnuDeleteText_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuDeleteText.Click
+        If dfEditor.SelectionLength > 0 Then
+            dfEditor.SelectedText = ""
+        ElseIf dfEditor.SelectionStart < dfEditor.TextLength Then
+            dfEditor.Select(dfEditor.SelectionStart, 1)
+            dfEditor.SelectedText = ""
+        End If
+    End Sub
+
+    Private Sub mnuSelectAllText_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuSelectAllText.Click
+        dfEditor.SelectAll()
+    End Sub
+
+    ''' <summary>
+    ''' Zoom of the script text in steps of 0.25 between 0.25 and 5.
+    ''' </summary>
+    Private Sub mnuZoomIn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuZoomIn.Click
+        If nZoom < 5.0F Then nZoom += 0.25F
+        dfEditor.ZoomFactor = nZoom
+    End Sub
+
+    Private Sub mnuZoomOut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuZoomOut.Click
+        If nZoom > 0.25F Then nZoom -= 0.25F
+        dfEditor.ZoomFactor = nZoom
+    End Sub
+
+    Private Sub mnuZoomOriginal_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuZoomOriginal.Click
+        nZoom = 1.0F
+        dfEditor.ZoomFactor = nZoom
+    End Sub
+#End Region
+
+#Region "Ergebnistabelle: Suchen, Kopieren, Speichern"
+    ''' <summary>
+    ''' A new search text starts the search at the first cell again.
+    ''' </summary>
+    Private Sub dfSearch_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dfSearch.TextChanged
+        nSearchRow = 0
+        nSearchColumn = 0
+    End Sub
+
+    Private Sub pbSearch_Click(ByVal sender As Object, ByVal e As EventArgs) Handles pbSearch.Click, mnuSearch.Click
+        nSearchRow = 0
+        nSearchColumn = 0
+        SearchTable()
+    End Sub
+
+    Private Sub pbSearchNext_Click(ByVal sender As Object, ByVal e As EventArgs) Handles pbSearchNext.Click, mnuSearchNext.Click
+        SearchTable()
+    End Sub
+
+    ''' <summary>
+    ''' Selects the next cell from (nSearchRow, nSearchColumn) on whose text contains dfSearch
+    ''' (case-insensitive) and moves the position behind it. Returns False when no further cell matches.
+    ''' </summary>
+    Private Function SearchTable() As Boolean
+        Dim sSearch As String = dfSearch.Text.Trim.ToLower
+        If String.IsNullOrEmpty(sSearch) Then Return False
+        For nRow As Integer = nSearchRow To tblEditor.RowCount - 1
+            For nColumn As Integer = If(nRow = nSearchRow, nSearchColumn, 0) To tblEditor.ColumnCount - 1
+                Dim oValue As Object = tblEditor.Item(nColumn, nRow).Value
+                If oValue IsNot Nothing AndAlso oValue.ToString.ToLower.Contains(sSearch) Then
+                    tblEditor.ClearSelection()
+                    tblEditor.CurrentCell = tblEditor.Item(nColumn, nRow)
+                    tblEditor.Item(nColumn, nRow).Selected = True
+                    nSearchRow = nRow
+                    nSearchColumn = nColumn + 1
+                    lbStatus.Text = ""
+                    Return True
+                End If
+            Next
+        Next
+        nSearchRow = 0
+        nSearchColumn = 0
+        lbStatus.Text = oLanguage.CT("Nicht gefunden") & ": " & dfSearch.Text
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Copies the selected cells: values of a row joined by the delimiter, rows by the row
+    ''' delimiter (new line or the chosen sign), line breaks inside values replaced when chosen.
+    ''' </summary>
+    Private Sub mnuCopyCellValue_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuCopyCellValue.Click
+        If tblEditor.SelectedCells.Count = 0 Then Exit Sub
+        Dim sRowDelimiter As String = If(mnuColumnDelimiter.SelectedIndex <= 0, Environment.NewLine, mnuColumnDelimiter.Text)
+        Dim sNewLine As String = If(mnuNewLineReplacement.SelectedIndex <= 0, Nothing, mnuNewLineReplacement.Text)
+        Dim lstRows As New List(Of String)
+        For Each oGroup In tblEditor.SelectedCells.Cast(Of DataGridViewCell).OrderBy(Function(c) c.RowIndex).ThenBy(Function(c) c.ColumnIndex).GroupBy(Function(c) c.RowIndex)
+            lstRows.Add(String.Join(mnuDelimiter.Text, oGroup.Select(Function(c)
+                                                                       Dim sValue As String = If(c.Value Is Nothing, "", c.Value.ToString)
+                                                                       If sNewLine IsNot Nothing Then sValue = sValue.Replace(Environment.NewLine, sNewLine).Replace(vbLf, sNewLine).Replace(vbCr, sNewLine)
+                                                                       Return sValue
+                                                                   End Function)))
+        Next
+        Try
+            Clipboard.SetText(String.Join(sRowDelimiter, lstRows))
+        Catch
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Saves the result table as CSV (with the chosen delimiter), XML or HTML.
+    ''' </summary>
+    Private Sub mnuSaveTable_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuSaveTable.Click
+        If dbData Is Nothing OrElse dbData.GetDataSet.Tables.Count = 0 Then Exit Sub
+        ofdSave.Title = oLanguage.CT("Ergebnistabelle speichern")
+        ofdSave.Filter = "CSV (*.csv)|*.csv|XML (*.xml)|*.xml|HTML (*.html)|*.html"
+        ofdSave.FileName = Files.FilenameRemoveWrongChar(coTables.Text, "")
+        If ofdSave.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
+        dbData.DataTableName = dbData.GetDataSet.Tables(0).TableName
+        Select Case ofdSave.FilterIndex
+            Case 2
+                dbData.WriteXMLData(ofdSave.FileName)
+            Case 3
+                dbData.WriteHTMLData(ofdSave.FileName, True)
+            Case Else
+                Dim sCsv As String = ""
+                dbData.GetDataRowCSV(sCsv, mnuDelimiter.Text, True, True, "", False)
+                Using oData As New ReadWrite(ofdSave.FileName)
+                    oData.WriteStringToFile(sCsv)
+                End Using
+        End Select
+    End Sub
+
+    Private Sub tblEditor_DataError(ByVal sender As Object, ByVal e As DataGridViewDataErrorEventArgs) Handles tblEditor.DataError
+        lbStatus.Text = oLanguage.CT("Fehler") & ": " & e.Exception.Message
+        e.ThrowException = False
+    End Sub
+
+    Private Sub tblEditor_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles tblEditor.GotFocus
+        tblEditor.ShowCellToolTips = True
+    End Sub
+
+    Private Sub tblEditor_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles tblEditor.LostFocus
+        tblEditor.ShowCellToolTips = False
+    End Sub
+
+    ''' <summary>
+    ''' A deleted row is written as a DELETE statement into the script, like edits are written as
+    ''' UPDATE statements.
+    ''' </summary>
+    Private Sub tblEditor_UserDeletingRow(ByVal sender As Object, ByVal e As DataGridViewRowCancelEventArgs) Handles tblEditor.UserDeletingRow
+        If e.Row Is Nothing OrElse e.Row.IsNewRow Then Exit Sub
+        dfEditor.Text &= "DELETE FROM " & SetBrecket(coTables.Text) & " WHERE " & RowCondition(e.Row.Index) & ";"
+    End Sub
+
+    ''' <summary>
+    ''' SQL literal of a cell value: NULL, a number as is, anything else quoted.
+    ''' </summary>
+    Private Function SqlValue(ByVal oValue As Object) As String
+        If oValue Is Nothing OrElse IsDBNull(oValue) Then Return "NULL"
+        If TypeOf oValue Is Boolean Then Return If(CBool(oValue), "1", "0")
+        If TypeOf oValue Is Date Then Return "'" & CDate(oValue).ToString("yyyy-MM-dd HH:mm:ss") & "'"
+        If TypeOf oValue Is Byte OrElse TypeOf oValue Is Short OrElse TypeOf oValue Is Integer OrElse TypeOf oValue Is Long OrElse TypeOf oValue Is Single OrElse TypeOf oValue Is Double OrElse TypeOf oValue Is Decimal Then
+            Return Convert.ToString(oValue, System.Globalization.CultureInfo.InvariantCulture)
+        End If
+        Return "'" & oValue.ToString.Replace("'", "''") & "'"
+    End Function
+
+    ''' <summary>
+    ''' WHERE condition naming the row by all its original column values.
+    ''' </summary>
+    Private Function RowCondition(ByVal nRow As Integer) As String
+        Dim lstWhere As New List(Of String)
+        Dim oRowView As DataRowView = TryCast(tblEditor.Rows(nRow).DataBoundItem, DataRowView)
+        For nColumn As Integer = 0 To tblEditor.ColumnCount - 1
+            Dim oValue As Object = tblEditor.Item(nColumn, nRow).Value
+            If oRowView IsNot Nothing AndAlso oRowView.Row.HasVersion(DataRowVersion.Original) Then oValue = oRowView.Row(tblEditor.Columns(nColumn).DataPropertyName, DataRowVersion.Original)
+            Dim sValue As String = SqlValue(oValue)
+            lstWhere.Add(SetBrecket(tblEditor.Columns(nColumn).DataPropertyName) & If(sValue = "NULL", " IS NULL", " = " & sValue))
+        Next
+        Return String.Join(" AND ", lstWhere)
+    End Function
+
+    ''' <summary>
+    ''' UPDATE statement for an edited cell: SET of the changed column (of every column with
+    ''' bAllColumns), the row named by its original values.
+    ''' </summary>
+    Private Function UpdateFullRow(ByVal nColumn As Integer, ByVal nRow As Integer, ByVal bAllColumns As Boolean) As String
+        Dim lstSet As New List(Of String)
+        For n As Integer = 0 To tblEditor.ColumnCount - 1
+            If bAllColumns OrElse n = nColumn Then lstSet.Add(SetBrecket(tblEditor.Columns(n).DataPropertyName) & " = " & SqlValue(tblEditor.Item(n, nRow).Value))
+        Next
+        Return " UPDATE " & SetBrecket(coTables.Text) & " SET " & String.Join(", ", lstSet) & " WHERE " & RowCondition(nRow)
+    End Function
+
+    ''' <summary>
+    ''' UPDATE statement for an edited cell, the row named by the row id in the last column (SQLite
+    ''' rowid).
+    ''' </summary>
+    Private Function UpdateValue(ByVal nColumn As Integer, ByVal nRow As Integer) As String
+        Dim nLast As Integer = tblEditor.ColumnCount - 1
+        Return " UPDATE " & SetBrecket(coTables.Text) & " SET " & SetBrecket(tblEditor.Columns(nColumn).DataPropertyName) & " = " & SqlValue(tblEditor.Item(nColumn, nRow).Value) &
+               " WHERE " & tblEditor.Columns(nLast).DataPropertyName & " = " & SqlValue(tblEditor.Item(nLast, nRow).Value)
+    End Function
+#End Region
+
+#Region "Drucken"
+    ''' <summary>
+    ''' Prints the result table: the worker copies it into a DataSet, the completed handler prints
+    ''' it with preview.
+    ''' </summary>
+    Private Sub mnuPrint_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuPrint.Click
+        Dim dtTable As DataTable = TryCast(tblEditor.DataSource, DataTable)
+        If dtTable Is Nothing OrElse bgwPrint.IsBusy Then Exit Sub
+        pbRed.Picture = PushButton.ePicture.RED
+        lbStatus.Text = oLanguage.CT("Drucken") & " ..."
+        bgwPrint.RunWorkerAsync(dtTable.Copy())
+    End Sub
+
+    Private Sub bgwPrint_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles bgwPrint.DoWork
+        Dim ds As New DataSet
+        ds.Tables.Add(CType(e.Argument, DataTable))
+        e.Result = ds
+    End Sub
+
+    Private Sub bgwPrint_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles bgwPrint.RunWorkerCompleted
+        Try
+            If e.Error Is Nothing Then
+                oPrintDocument = New DocumentPrinting(nStyle)
+                nMaxPage = 0
+                oPrintDocument.Preview = True
+                oPrintDocument.PreviewWindowState = FormWindowState.Maximized
+                oPrintDocument.DocumentName = coTables.Text
+                oPrintDocument.PrintDocumentName = True
+                oPrintDocument.PrintPageNumber = True
+                oPrintDocument.PrintPrintingDate = True
+                oPrintDocument.Landscape = True
+                oPrintDocument.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.DataSet
+                oPrintDocument.tDocument.oData = e.Result
+                oPrintDocument.AddDocument(oPrintDocument.tDocument)
+                oPrintDocument.Print()
+                lbStatus.Text = ""
+            Else
+                lbStatus.Text = oLanguage.CT("Fehler") & ": " & e.Error.Message
+            End If
+        Catch ex As Exception
+            lbStatus.Text = oLanguage.CT("Fehler") & ": " & ex.Message
+        End Try
+        pbRed.Picture = PushButton.ePicture.GREEN
+    End Sub
+
+    Private Sub oPrintDocument_MaxPrintPage(ByVal sender As Object, ByVal e As IntegerEventArgs) Handles oPrintDocument.MaxPrintPage
+        nMaxPage = e.nInteger
+    End Sub
+
+    Private Sub oPrintDocument_ActualPrintPage(ByVal sender As Object, ByVal e As IntegerEventArgs) Handles oPrintDocument.ActualPrintPage
+        lbStatus.Text = oLanguage.CT("Seite") & " " & e.nInteger.ToString & If(nMaxPage > 0, " / " & nMaxPage.ToString, "")
+        oStatusStrip.Refresh()
+    End Sub
 #End Region
 
 End Class

@@ -444,7 +444,7 @@ Partial Public Class SmallSqlEditor
         End Try
     End Sub
 
-    Private Sub SmallSqlEditor_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub SmallSqlEditor_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try
             For Each oItem As Object In oHandler
                 ' Removes the handlers that AddConnection attached.

@@ -1,7 +1,6 @@
 Partial Public Class WadTestblockMain2
     Inherits System.Windows.Forms.UserControl
 
-    Friend WithEvents cbAlvarelCopy As Controls1.CheckBox
     Private WithEvents frmWadInfo As WadInfo
 
     Private oLanguage As New Language
@@ -89,7 +88,7 @@ Partial Public Class WadTestblockMain2
         End If
 
         If bAlvarelCopy = True Then
-            cbAlvarelCopy.Visible = True
+            cbDkgCopy.Visible = True
         End If
 
     End Sub

@@ -298,9 +298,9 @@ Partial Public Class WadTestblockMain2
     ''' gives "42000004". A non-numeric block number skips the query and gets the same "000001"
     ''' suffix.
     ''' </summary>
-    Private Function GetNextAlvarelBlockId(ByVal sBlockNr As String) As String
+    Private Function GetNextDkgBlockId(ByVal sBlockNr As String) As String
         '-------------------------------------------------------------------------------
-        ' GetNextAlvarelBlockId
+        ' GetNextDkgBlockId
         '-------------------------------------------------------------------------------
         ' Datum:        17.05.2006
         ' Beschreibung: Die BlockId soll folgendermaßen zusammengesetzt sein:
