@@ -835,4 +835,12 @@ Partial Public Class SmallSqlEditor
     End Sub
 #End Region
 
+    ''' <summary>
+    ''' Turns on the protected DoubleBuffered of a control, so large grids scroll without flicker.
+    ''' </summary>
+    Private Shared Sub EnableDoubleBuffered(ByVal oControl As Control)
+        Dim oProperty As Reflection.PropertyInfo = GetType(Control).GetProperty("DoubleBuffered", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        If oProperty IsNot Nothing Then oProperty.SetValue(oControl, True, Nothing)
+    End Sub
+
 End Class

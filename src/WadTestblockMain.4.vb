@@ -420,7 +420,7 @@ Partial Public Class WadTestblockMain
     ''' Writes the block of the current case: tblPatBlock (name, test type, contact), the test date
     ''' in tblPatchTest and the grid rows in tblPatblocksubst. True when everything was written.
     ''' </summary>
-    Private Function SaveData() As Boolean
+    Public Function SaveData() As Boolean
         tblBlock.EndEdit()
 
         If String.IsNullOrWhiteSpace(dfBlock.Text) OrElse Not dfBlock.Text.Trim().All(AddressOf Char.IsDigit) Then Return False
