@@ -11,7 +11,7 @@ Partial Public Class WadReportsLists
 
 #Region "Worker Event"
 
-    Private Sub bgwData_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs)
+    Private Sub bgwData_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgwData.ProgressChanged
         ' Progress value 1 carries status text; any other value replaces the window title.
         If e.ProgressPercentage = 1 Then
             lbStatus2.Text = e.UserState.ToString
@@ -20,7 +20,7 @@ Partial Public Class WadReportsLists
         End If
     End Sub
 
-    Private Sub bgwData_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
+    Private Sub bgwData_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwData.RunWorkerCompleted
         Dim tData As DataStructure = CType(e.Result, DataStructure)
         Dim sHeader As String
 
@@ -254,9 +254,271 @@ Partial Public Class WadReportsLists
         tblData.ShowCellToolTips = False
     End Sub
 
-    Private Sub WadReportsLists_Disposed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub WadReportsLists_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         ' The language object may still be Nothing when the form is disposed.
         oLanguage?.Dispose()
     End Sub
+
+#Region "Listen"
+
+    ''' <summary>
+    ''' Columns and source of each list (index = dicT key) in the reports database; the period is
+    ''' always applied to c.dateconsultation_id. List 9 keeps the administration id in column 15
+    ''' (hidden in the grid).
+    ''' </summary>
+    Private Shared Function ListSql(ByVal nList As Integer) As String()
+        Select Case nList
+            Case 0
+                Return {"c.fallid, c.patname, c.patfirstname, c.birthdate, c.sex, c.age, c.dateconsultation, c.stationname", "tblReportCaseData c", ""}
+            Case 1
+                Return {"c.fallid, c.patname, c.patfirstname, c.dateconsultation, c.diagnosis_1, c.localisation_1, c.diagnosis_2, c.localisation_2", "tblReportCaseData c", ""}
+            Case 2
+                Return {"c.fallid, c.patname, c.patfirstname, c.dateconsultation, c.test_indication, c.occupation, c.occup_caused", "tblReportCaseData c", ""}
+            Case 3
+                Return {"c.fallid, c.patname, c.patfirstname, c.dateconsultation, c.eczema, c.asthma, c.rhinoconjunctivitis", "tblReportCaseData c", ""}
+            Case 4
+                Return {"c.fallid, c.patname, c.patfirstname, p.blockid, p.datepatchtest, p.substance_count, p.nt_count, p.positive_count", "tblReportPatchTest p INNER JOIN tblReportCaseData c ON (c.fallid = p.fallid)", ""}
+            Case 5
+                Return {"c.fallid, c.patname, c.patfirstname, c.dateconsultation, s.substancename, s.concentration, r.rtime, r.react_symbol", "(tblReportReaction r INNER JOIN tblReportCaseData c ON (c.fallid = r.fallid)) LEFT JOIN tblReportSubstanceData s ON (s.block_position_id = r.block_position_id)", "r.positive > 0"}
+            Case 6
+                Return {"c.fallid, c.patname, c.patfirstname, c.dateconsultation, t.substanceid, t.relevance_def, t.textfield", "tblReportRating t INNER JOIN tblReportCaseData c ON (c.fallid = t.fallid)", ""}
+            Case 7
+                Return {"c.fallid, c.patname, c.patfirstname, c.dateconsultation, d.blockid, d.rtime", "tblReportReading d INNER JOIN tblReportCaseData c ON (c.fallid = d.fallid)", ""}
+            Case 8
+                Return {"c.ageclass, c.sex, COUNT(*) AS cases", "tblReportCaseData c", "", "c.ageclass, c.sex"}
+            Case Else
+                Return {"c.fallid, c.ipatid, c.patname, c.patfirstname, c.birthdate, c.sex, c.street, c.zipcode, c.city, c.country, c.dateconsultation, c.diagnosis_1, c.localisation_1, c.test_indication, c.stationname, c.adminid", "tblReportCaseData c", "(c.station IS NULL OR c.station = 0)"}
+        End Select
+    End Function
+
+    Private Shared ReadOnly asListNames() As String = {"Patienten", "Diagnosen", "Testindikation und Beruf", "Atopie", "Testungen", "Positive Reaktionen", "Relevanzbewertung", "Ablesezeiten", "Altersklassen", "Ambulante Patienten"}
+
+    ''' <summary>
+    ''' Header of a column: its name without table prefix, translated.
+    ''' </summary>
+    Private Function ListHeaders(ByVal nList As Integer) As List(Of String)
+        Return ListSql(nList)(0).Split(","c).Select(Function(s) oLanguage.CT(s.Trim.Split(" "c).Last.Split("."c).Last)).ToList
+    End Function
+
+    Private Sub WadReportsLists_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        bgwData.WorkerReportsProgress = True
+        dicT.Clear()
+        coLists.Items.Clear()
+        For i As Integer = 0 To asListNames.Length - 1
+            dicT.Add(i, oLanguage.CT(asListNames(i)))
+            coLists.Items.Add(dicT(i))
+        Next
+        bIndexChange = True
+        coLists.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>
+    ''' WHERE part of the six filters: the chosen column equals (exact) or contains the filter text.
+    ''' </summary>
+    Private Function FilterWhere(ByVal nList As Integer) As String
+        Dim asColumns() As String = ListSql(nList)(0).Split(","c).Select(Function(s) s.Trim.Split(" "c)(0)).ToArray
+        Dim lstHeaders As List(Of String) = ListHeaders(nList)
+        Dim lstWhere As New List(Of String)
+        Dim aoColumn() As Controls1.ComboBox = {coColums1, coColums2, coColums3, coColums4, coColums5, coColums6}
+        Dim aoFilter() As Controls1.ComboBox = {coFilter1, coFilter2, coFilter3, coFilter4, coFilter5, coFilter6}
+        Dim aoExact() As Controls1.CheckBox = {cbExact1, cbExact2, cbExact3, cbExact4, cbExact5, cbExact6}
+        For i As Integer = 0 To 5
+            Dim nColumn As Integer = lstHeaders.IndexOf(aoColumn(i).Text)
+            If nColumn < 0 OrElse String.IsNullOrEmpty(aoFilter(i).Text) OrElse asColumns(nColumn).Contains("(") Then Continue For
+            Dim sValue As String = aoFilter(i).Text.Replace("'", "''")
+            If aoExact(i).Checked Then
+                lstWhere.Add(asColumns(nColumn) & " = '" & sValue & "'")
+            Else
+                lstWhere.Add(asColumns(nColumn) & " LIKE '%" & sValue.Replace("[", "[[]").Replace("%", "[%]") & "%'")
+            End If
+        Next
+        Return String.Join(" AND ", lstWhere)
+    End Function
+
+    ''' <summary>
+    ''' Starts the worker for the chosen list with the period and the filters (and the case of the
+    ''' detail view).
+    ''' </summary>
+    Private Sub RefreshList()
+        If bgwData.IsBusy OrElse coLists.SelectedIndex < 0 Then Exit Sub
+        Dim nList As Integer = If(bDetail, nDetailList, coLists.SelectedIndex)
+        Dim tData As New DataStructure
+        tData.tConnection = tConnection
+        tData.sLanguageId = sLanguageId
+        tData.bNorvivex = bNorvivex
+        tData.dicT = dicT
+        tData.dicNoSearch = New Dictionary(Of String, String)
+        tData.oHeaderList = ListHeaders(nList)
+        tData.sLists = nList.ToString
+        Dim sWhere As String = FilterWhere(nList)
+        If bDetail AndAlso IsNumeric(sParam1) Then sWhere = If(sWhere = "", "", sWhere & " AND ") & "c.fallid = " & CLng(sParam1).ToString
+        tData.sWhereFilter = sWhere
+        tData.sColumn = "(" & (dtpListsFrom.Value.Year * 10000 + dtpListsFrom.Value.Month * 100 + dtpListsFrom.Value.Day).ToString & "," & (dtpListsTo.Value.Year * 10000 + dtpListsTo.Value.Month * 100 + dtpListsTo.Value.Day).ToString & ")"
+        If nList = 8 Then tData.dicNoSearch.Add(tData.oHeaderList(2), "")
+        oTimer = New xxlTimer
+        oTimer.Start()
+        prbStat.Visible = True
+        pbRefresh.Enabled = False
+        coLists.ReadOnly = True
+        pbDetail.Enabled = False
+        pbPrintDocument.Enabled = False
+        pbPrintExcel.Enabled = False
+        pbPrintExport.Enabled = False
+        lbStatus.Text = ""
+        bgwData.RunWorkerAsync(tData)
+    End Sub
+
+    Private Sub bgwData_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwData.DoWork
+        Dim tData As DataStructure = CType(e.Argument, DataStructure)
+        Dim nList As Integer = CInt(tData.sLists)
+        Dim asSql() As String = ListSql(nList)
+        Dim asPeriod() As String = tData.sColumn.Trim("("c, ")"c).Split(","c)
+        bgwData.ReportProgress(1, dicT(nList))
+        Dim sSql As String = "SELECT " & asSql(0) & " FROM " & asSql(1) & " WHERE (c.dateconsultation_id BETWEEN " & asPeriod(0) & " AND " & asPeriod(1) & ") "
+        If asSql(2) <> "" Then sSql &= "AND " & asSql(2) & " "
+        If Not String.IsNullOrEmpty(tData.sWhereFilter) Then sSql &= "AND " & tData.sWhereFilter & " "
+        If asSql.Length > 3 Then sSql &= "GROUP BY " & asSql(3) & " ORDER BY " & asSql(3) Else sSql &= "ORDER BY c.fallid"
+        Dim oBase As New WadReportsBase(tData.tConnection, tData.sLanguageId, tData.bNorvivex, bLocalReport)
+        Dim tConnectionReport As DB_Connection = oBase.GetConnection
+        tConnectionReport.bTransaction = False
+        tData.dbData = New Database(tConnectionReport, "tblReportCaseData")
+        tData.sError = tData.dbData.SqlDataSet(sSql)
+        tData.sColumn = asSql(0).Split(","c)(0).Trim
+        e.Result = tData
+    End Sub
+
+    Private Sub coLists_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles coLists.SelectedIndexChanged
+        bIndexChange = True
+        bDetail = False
+        For Each oFilter As Controls1.ComboBox In {coFilter1, coFilter2, coFilter3, coFilter4, coFilter5, coFilter6}
+            oFilter.Items.Clear()
+            oFilter.Text = ""
+        Next
+        RefreshList()
+    End Sub
+
+    Private Sub pbRefresh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbRefresh.Click
+        RefreshList()
+    End Sub
+
+    ''' <summary>
+    ''' The start of the period may not lie after its end.
+    ''' </summary>
+    Private Sub dtpListsFrom_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpListsFrom.ValueChanged
+        If bStart Then Exit Sub
+        If dtpListsTo.Value < dtpListsFrom.Value Then dtpListsTo.Value = dtpListsFrom.Value
+    End Sub
+
+    ''' <summary>
+    ''' A chosen column offers its values (of the shown list) as filter texts.
+    ''' </summary>
+    Private Sub coColums_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles coColums1.SelectedIndexChanged, coColums2.SelectedIndexChanged, coColums3.SelectedIndexChanged, coColums4.SelectedIndexChanged, coColums5.SelectedIndexChanged, coColums6.SelectedIndexChanged
+        Dim aoColumn() As Controls1.ComboBox = {coColums1, coColums2, coColums3, coColums4, coColums5, coColums6}
+        Dim aoFilter() As Controls1.ComboBox = {coFilter1, coFilter2, coFilter3, coFilter4, coFilter5, coFilter6}
+        Dim n As Integer = Array.IndexOf(aoColumn, sender)
+        aoFilter(n).Items.Clear()
+        aoFilter(n).Text = ""
+        Dim oColumn As DataGridViewColumn = tblData.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) c.HeaderText = aoColumn(n).Text)
+        If oColumn Is Nothing Then Exit Sub
+        aoFilter(n).Items.AddRange(tblData.Rows.Cast(Of DataGridViewRow).Select(Function(r) If(r.Cells(oColumn.Index).Value Is Nothing, "", r.Cells(oColumn.Index).Value.ToString)).
+                                   Where(Function(s) s <> "").Distinct.OrderBy(Function(s) s).Take(1000).Cast(Of Object).ToArray)
+    End Sub
+
+    Private Sub pbFilter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbFilter1.Click, pbFilter2.Click, pbFilter3.Click, pbFilter4.Click, pbFilter5.Click, pbFilter6.Click
+        RefreshList()
+    End Sub
+
+    ''' <summary>
+    ''' Detail of the chosen case: its positive reactions (list 5); pressed again, back to the list.
+    ''' </summary>
+    Private Sub pbDetail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbDetail.Click
+        If bDetail Then
+            bDetail = False
+        ElseIf tblData.CurrentRow IsNot Nothing AndAlso tblData.ColumnCount > 0 AndAlso coLists.SelectedIndex <> 8 Then
+            sParam1 = If(tblData.CurrentRow.Cells(0).Value Is Nothing, "", tblData.CurrentRow.Cells(0).Value.ToString)
+            If Not IsNumeric(sParam1) Then Exit Sub
+            bDetail = True
+            nDetailList = 5
+        Else
+            Exit Sub
+        End If
+        bIndexChange = True
+        RefreshList()
+    End Sub
+
+    Private Sub tblData_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles tblData.CellDoubleClick
+        If e.RowIndex >= 0 AndAlso pbDetail.Visible AndAlso pbDetail.Enabled Then pbDetail_Click(sender, EventArgs.Empty)
+    End Sub
+
+#End Region
+
+#Region "Drucken, Export"
+
+    Private Function ListDocument() As DocumentPrinting
+        Dim tPrint As New DocumentPrinting(nStyle)
+        tPrint.DocumentName = coLists.Text & " " & dtpListsFrom.Value.ToShortDateString & " - " & dtpListsTo.Value.ToShortDateString
+        tPrint.PrintDocumentName = True
+        tPrint.PrintPageNumber = True
+        tPrint.PrintPrintingDate = True
+        tPrint.Landscape = True
+        tPrint.Preview = True
+        tPrint.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.DataGridView
+        tPrint.tDocument.oData = tblData
+        tPrint.AddDocument(tPrint.tDocument)
+        Return tPrint
+    End Function
+
+    Private Sub pbPrintDocument_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbPrintDocument.Click
+        If tblData.RowCount = 0 Then Exit Sub
+        Using tPrint As DocumentPrinting = ListDocument()
+            tPrint.Print()
+        End Using
+    End Sub
+
+    Private Sub pbPrintExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbPrintExcel.Click
+        If tblData.RowCount = 0 Then Exit Sub
+        ofdSave.Filter = "Excel (*.xlsx)|*.xlsx|OpenDocument (*.ods)|*.ods"
+        ofdSave.FileName = Files.FilenameRemoveWrongChar(coLists.Text, "")
+        If ofdSave.ShowDialog() <> DialogResult.OK Then Exit Sub
+        Using tPrint As DocumentPrinting = ListDocument()
+            tPrint.PrintToOffice(ofdSave.FileName)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Export as CSV (delimiter of the options), HTML or XML.
+    ''' </summary>
+    Private Sub pbPrintExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbPrintExport.Click
+        If tblData.RowCount = 0 Then Exit Sub
+        ofdSave.Filter = "CSV (*.csv)|*.csv|HTML (*.html)|*.html|XML (*.xml)|*.xml"
+        ofdSave.FileName = Files.FilenameRemoveWrongChar(coLists.Text, "")
+        If ofdSave.ShowDialog() <> DialogResult.OK Then Exit Sub
+        Select Case ofdSave.FilterIndex
+            Case 2
+                Using tPrint As DocumentPrinting = ListDocument()
+                    tPrint.PrintToHtml(ofdSave.FileName)
+                End Using
+            Case 3
+                Using tPrint As DocumentPrinting = ListDocument()
+                    tPrint.PrintToXml(ofdSave.FileName)
+                End Using
+            Case Else
+                Dim sDelimiter As String = ";"
+                If oOptions.ContainsKey("CsvDelimiter") AndAlso Not String.IsNullOrEmpty(oOptions("CsvDelimiter").ToString) Then sDelimiter = oOptions("CsvDelimiter").ToString
+                Dim sb As New System.Text.StringBuilder
+                Dim lstVisible As List(Of DataGridViewColumn) = tblData.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).ToList
+                sb.AppendLine(String.Join(sDelimiter, lstVisible.Select(Function(c) """" & c.HeaderText.Replace("""", """""") & """")))
+                For Each oRow As DataGridViewRow In tblData.Rows
+                    sb.AppendLine(String.Join(sDelimiter, lstVisible.Select(Function(c) """" & If(oRow.Cells(c.Index).FormattedValue, "").ToString.Replace("""", """""") & """")))
+                Next
+                IO.File.WriteAllText(ofdSave.FileName, sb.ToString, System.Text.Encoding.UTF8)
+        End Select
+    End Sub
+
+    Private Sub pbCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbCancel.Click, mnuClose.Click
+        Me.Close()
+    End Sub
+
+#End Region
 
 End Class
