@@ -1,0 +1,109 @@
+Imports System.IO
+Imports System.Reflection
+
+' Tests of rules the joined form handlers rest on (options form: saving and reading back).
+Public Class HandlersTests
+    Implements IDisposable
+
+    Private ReadOnly sFolder As String = Path.Combine(Path.GetTempPath(), "cynedex-handlers-" & Guid.NewGuid.ToString("N"))
+    Private ReadOnly tConnection As DB_Connection
+
+    Public Sub New()
+        Directory.CreateDirectory(sFolder)
+        tConnection = New DB_Connection
+        tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
+        tConnection.sDataSource = Path.Combine(sFolder, "test.db3")
+        tConnection.bCreateDatabaseFile = True
+        tConnection.sErrorLogPath = sFolder
+        Using db As New Database(tConnection, "tblTimeCat")
+            Assert.Equal("", db.ExecuteSql("CREATE TABLE tblTimeCat (timeid INTEGER, time NVARCHAR(20), days INTEGER, langid INTEGER)"))
+            Assert.Equal("", db.ExecuteSql("INSERT INTO tblTimeCat VALUES (109, '20m', 0, 2001)"))
+            Assert.Equal("", db.ExecuteSql("INSERT INTO tblTimeCat VALUES (111, '72h', 3, 2001)"))
+            Assert.Equal("", db.ExecuteSql("INSERT INTO tblTimeCat VALUES (113, '120h', 5, 2001)"))
+        End Using
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            Directory.Delete(sFolder, True)
+        Catch
+        End Try
+    End Sub
+
+    Private Shared Sub CallPrivate(ByVal oForm As Object, ByVal sName As String)
+        oForm.GetType.GetMethod(sName, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oForm, Nothing)
+    End Sub
+
+    Private Function NewOptionsForm(ByVal oOptions As Dictionary(Of String, Object)) As WadOptions
+        Dim frm As New WadOptions(tConnection, oOptions, sFolder, 0, 0, 0, True)
+        frm.GetType.GetField("sLanguageId", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, "2001")
+        CallPrivate(frm, "PopulatelDefaultTime")
+        CallPrivate(frm, "PopulateSettings")
+        Return frm
+    End Function
+
+    Private Function ReadTimes() As String()
+        Using db As New Database(tConnection, "tblTimeCat")
+            Assert.Equal("", db.SqlDataSet("SELECT time FROM tblTimeCat ORDER BY timeid"))
+            Dim asTimes() As String = Nothing
+            db.GetDataColumn(asTimes, 0)
+            Return asTimes
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub OptionsSaved_AreWrittenToTheOptionsFileAndReadBack()
+        Dim oOptions As New Dictionary(Of String, Object) From {{"HFG", "0"}, {"DefaultTime", "m|o||"}}
+        Using frm As WadOptions = NewOptionsForm(oOptions)
+            Assert.Equal("20m", frm.coDefaultTime1.Text)
+            frm.cbHfg.Checked = True
+            frm.dfTransfer.Text = Path.Combine(sFolder, "out")
+            frm.coDefaultTime3.Text = "120h"
+            CallPrivate(frm, "SaveData")
+        End Using
+        Dim ds As New DataSet
+        ds.ReadXml(Path.Combine(sFolder, "WinAlldatOptions.ini"))
+        Dim dicSaved As Dictionary(Of String, String) = ds.Tables("Option").Rows.Cast(Of DataRow).ToDictionary(Function(r) r("Name").ToString, Function(r) r("Value").ToString)
+        Assert.Equal("1", dicSaved("HFG"))
+        Assert.Equal(Path.Combine(sFolder, "out"), dicSaved("TransferFolder"))
+        Assert.Equal("m|o|q|", dicSaved("DefaultTime"))
+
+        ' Read back: a new form shows what was saved.
+        Dim oRead As Dictionary(Of String, Object) = dicSaved.ToDictionary(Function(p) p.Key, Function(p) CObj(p.Value))
+        Using frm As WadOptions = NewOptionsForm(oRead)
+            Assert.True(frm.cbHfg.Checked)
+            Assert.Equal("120h", frm.coDefaultTime3.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DefaultTime_ChosenInOneList_IsClearedInTheOthers()
+        Using frm As WadOptions = NewOptionsForm(New Dictionary(Of String, Object))
+            frm.coDefaultTime4.SelectedIndex = frm.coDefaultTime4.Items.IndexOf("20m")
+            Assert.Equal("", frm.coDefaultTime1.Text)
+            Assert.Equal("20m", frm.coDefaultTime4.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReadingTimeFlags_RewriteTheSymbolsAndAreReadBack()
+        Using frm As WadOptions = NewOptionsForm(New Dictionary(Of String, Object))
+            CallPrivate(frm, "LoadReadingTimeFlags")
+            Assert.True(frm.cbReadingTimeStandard.Checked)
+            frm.cbReadingTimeMin.Checked = True
+            frm.cbReadingTimeDays.Checked = True
+            Assert.False(frm.cbReadingTimeStandard.Checked)
+            CallPrivate(frm, "ChangeReadingTime")
+        End Using
+        Assert.Equal({"20min", "72h", "D5"}, ReadTimes())
+
+        Using frm As WadOptions = NewOptionsForm(New Dictionary(Of String, Object))
+            CallPrivate(frm, "LoadReadingTimeFlags")
+            Assert.True(frm.cbReadingTimeMin.Checked)
+            Assert.True(frm.cbReadingTimeDays.Checked)
+            frm.cbReadingTimeStandard.Checked = True
+            CallPrivate(frm, "ChangeReadingTime")
+        End Using
+        Assert.Equal({"20m", "72h", "120h"}, ReadTimes())
+    End Sub
+End Class
