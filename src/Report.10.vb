@@ -604,7 +604,7 @@ Partial Public Class Report
                     Try
                         Using mstream As New MemoryStream
 
-                            If SaveImageFormat = eSaveImageFormat.png Then
+                            If SaveImageFormat = PictureImageFormat.PNG Then
                                 dataframe.Bitmap.Save(mstream, System.Drawing.Imaging.ImageFormat.Png)
                             Else
                                 Dim jgpEncodeParms As New System.Drawing.Imaging.EncoderParameters(1)
@@ -672,9 +672,9 @@ Partial Public Class Report
                                                 bPngAtDatabase = True
                                             End If
 
-                                            If bPngAtDatabase AndAlso SaveImageFormat = eSaveImageFormat.png Then
+                                            If bPngAtDatabase AndAlso SaveImageFormat = PictureImageFormat.PNG Then
                                                 bWriteToDatabase = False
-                                            ElseIf Not bPngAtDatabase AndAlso SaveImageFormat <> eSaveImageFormat.png Then
+                                            ElseIf Not bPngAtDatabase AndAlso SaveImageFormat <> PictureImageFormat.PNG Then
                                                 bWriteToDatabase = False
                                             Else
                                                 dbData.AddValue("REPORT_LONG_VALUE", Crypt.Base64EncodeBinary(mstream.ToArray), True)

@@ -340,7 +340,7 @@ Partial Public Class Report
                 With CType(oControl, Controls1.ComboBox)
                     If .PrimayKeyList = True Then
                         Select Case PrimaryKeySort
-                            Case PrimaryKeySortFormat.NON
+                            Case PrimaryKeySortFormat.[DEFAULT]
                                 .Sorted = True
                             Case Else
                                 .Sorted = False

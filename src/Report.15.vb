@@ -540,11 +540,11 @@ Partial Public Class Report
 
         ' Both adds no WHERE clause, so deleted and live rows are exported together.
         Select Case ExportDeletedData
-            Case Report.DeletedData.Yes
+            Case DeletedData.Yes
                 sSqlReportQuery &= " WHERE DELETED = 1 "
-            Case Report.DeletedData.No
+            Case DeletedData.No
                 sSqlReportQuery &= " WHERE DELETED = 0 "
-            Case Report.DeletedData.Both
+            Case DeletedData.Both
         End Select
 
         ' The error text is appended here, unlike ExportActualControl, which clears it first.

@@ -36,7 +36,7 @@ Partial Public Class Report
 
             Dim tIntenData As INTERN_DATA
             If dicActualData.ContainsKey(oControl.Name) Then
-                tIntenData = dicPrintlData(oControl.Name)
+                tIntenData = dicActualData(oControl.Name)
             Else
                 ' No stored data: empty strings, so the cases below print blank values.
                 tIntenData = New INTERN_DATA
@@ -226,7 +226,7 @@ Partial Public Class Report
             ' Children are printed after their container, so a frame or page caption comes before
             ' its content.
             If oControl.HasChildren Then
-                PrintLoadControls(oControl.Controls)
+                PrintActualControls(oControl.Controls)
             End If
         End If
     End Sub
