@@ -245,12 +245,6 @@ Partial Public Class Report
         If Root IsNot Nothing Then SetPrimaryKeyText(Root.Controls, sText)
     End Sub
 
-    Private Sub Control_Validated(ByVal sender As Object, ByVal e As EventArgs)
-        Dim tControl As New ControlEventArgs
-        tControl.oControl = CType(sender, Control)
-        RaiseEvent Validated(Me, tControl)
-    End Sub
-
     ''' <summary>
     ''' Hands the edit-mode texts of the chosen property language to the root frame.
     ''' </summary>
