@@ -546,13 +546,13 @@ Partial Public Class Report
 
 						' The resource holds Base64 text of compressed SQL. It is decoded to bytes
 						' and then decompressed back to the script text.
-						Dim sBase64 As String = New System.Resources.ResourceManager(System.Windows.Forms.Application.ProductName.Replace(" ", "") & "Text", Me.GetType().Assembly).GetObject("DB_Access")
+						Dim sBase64 As String = New System.Resources.ResourceManager(System.Windows.Forms.Application.ProductName.Replace(" ", "") & ".Text", Me.GetType().Assembly).GetObject("DB_Access")
 						Dim sSql As String = Crypt.DecompressString(Crypt.Base64DecodeBinary(sBase64), False)
 						Return dbData.UpdateDatabaseScript(sSql, False)
 					Case ".accdb"
 						Database.CreateAccessDatabase(tConnection.sDataSource, True, "")
 
-						Dim sBase64 As String = New System.Resources.ResourceManager(System.Windows.Forms.Application.ProductName.Replace(" ", "") & "Text", Me.GetType().Assembly).GetObject("DB_Access")
+						Dim sBase64 As String = New System.Resources.ResourceManager(System.Windows.Forms.Application.ProductName.Replace(" ", "") & ".Text", Me.GetType().Assembly).GetObject("DB_Access")
 						Dim sSql As String = Crypt.DecompressString(Crypt.Base64DecodeBinary(sBase64), False)
 						Return dbData.UpdateDatabaseScript(sSql, False)
 					Case ".db3"
