@@ -92,10 +92,10 @@ Partial Public Class Report
         If String.IsNullOrWhiteSpace(ReportDatabaseSchema) = False Then
             dbData.DataTableName = ReportDatabaseSchema & ".REPORT_BASE"
             ' Quotes in RSet are doubled so the value stays a single SQL string literal.
-            sSql = "SELECT [NAME], PARENT, CONTROL_TYPE, CONTROL_SUB_TYPE, CONTROL_APPEARANCE, LOCATION_X, LOCATION_Y, SIZE_WIDTH, SIZE_HEIGHT, ANCOR, CONTROL_TEXT, DEFAULT_VALUE, PRIMARY_KEY, PRIMARY_INDEX, MAX_LENGTH, MIN_VALUE, MAX_VALUE, VALUE_FORMAT, VALUE_SUB_FORMAT, CONTROL_SUB_TYPE2, FUNCTION1, FUNCTION2, BASE_DIRECTORY, SUB_CONTROL_NAME FROM " & ReportDatabaseSchema & ".REPORT_BASE " & "WHERE REPORT ='" & Replace(RSet, "'", "''") & "' " & "ORDER BY PARENT, LOCATION_Y,LOCATION_X, CONTROL_SUB_TYPE"
+            sSql = "SELECT [NAME], PARENT, CONTROL_TYPE, CONTROL_SUB_TYPE, CONTROL_APPEARANCE, LOCATION_X, LOCATION_Y, SIZE_WIDTH, SIZE_HEIGHT, ANCOR, CONTROL_TEXT, DEFAULT_VALUE, PRIMARY_KEY, PRIMARY_INDEX, MAX_LENGTH, MIN_VALUE, MAX_VALUE, VALUE_FORMAT, VALUE_SUB_FORMAT, CONTROL_SUB_TYPE2, FUNCTION1, FUNCTION2, BASE_DIRECTORY, SUB_CONTROL_NAME FROM " & ReportDatabaseSchema & ".REPORT_BASE " & "WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' " & "ORDER BY PARENT, LOCATION_Y,LOCATION_X, CONTROL_SUB_TYPE"
         Else
             dbData.DataTableName = "REPORT_BASE"
-            sSql = "SELECT [NAME], PARENT, CONTROL_TYPE, CONTROL_SUB_TYPE, CONTROL_APPEARANCE, LOCATION_X, LOCATION_Y, SIZE_WIDTH, SIZE_HEIGHT, ANCOR, CONTROL_TEXT, DEFAULT_VALUE, PRIMARY_KEY, PRIMARY_INDEX, MAX_LENGTH, MIN_VALUE, MAX_VALUE, VALUE_FORMAT, VALUE_SUB_FORMAT, CONTROL_SUB_TYPE2, FUNCTION1, FUNCTION2, BASE_DIRECTORY, SUB_CONTROL_NAME FROM REPORT_BASE " & "WHERE REPORT ='" & Replace(RSet, "'", "''") & "' " & "ORDER BY PARENT, LOCATION_Y,LOCATION_X, CONTROL_SUB_TYPE"
+            sSql = "SELECT [NAME], PARENT, CONTROL_TYPE, CONTROL_SUB_TYPE, CONTROL_APPEARANCE, LOCATION_X, LOCATION_Y, SIZE_WIDTH, SIZE_HEIGHT, ANCOR, CONTROL_TEXT, DEFAULT_VALUE, PRIMARY_KEY, PRIMARY_INDEX, MAX_LENGTH, MIN_VALUE, MAX_VALUE, VALUE_FORMAT, VALUE_SUB_FORMAT, CONTROL_SUB_TYPE2, FUNCTION1, FUNCTION2, BASE_DIRECTORY, SUB_CONTROL_NAME FROM REPORT_BASE " & "WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' " & "ORDER BY PARENT, LOCATION_Y,LOCATION_X, CONTROL_SUB_TYPE"
         End If
         Dim sRow() As String = Nothing
 
@@ -340,7 +340,7 @@ Partial Public Class Report
                 With CType(oControl, Controls1.ComboBox)
                     If .PrimayKeyList = True Then
                         Select Case PrimaryKeySort
-                            Case PrimaryKeySortFormat.NON
+                            Case PrimaryKeySortFormat.[DEFAULT]
                                 .Sorted = True
                             Case Else
                                 .Sorted = False
@@ -409,7 +409,7 @@ Partial Public Class Report
         End With
 
         ' Unlike GetPrimaryData, the error text is replaced here, not appended.
-        sInternError = dbData.SqlDataSet(sSql & "WHERE REPORT ='" & Replace(RSet, "'", "''") & "' AND GROUP_ID ='" & Replace(ActualGuid, "'", "''") & "' AND DELETED = 0 ")
+        sInternError = dbData.SqlDataSet(sSql & "WHERE REPORT ='" & Replace(Me.Report, "'", "''") & "' AND GROUP_ID ='" & Replace(ActualGuid, "'", "''") & "' AND DELETED = 0 ")
 
         For i As Integer = 0 To dbData.DataRowCount - 1
             Dim oItem As INTERN_DATA = Nothing
