@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 Imports Correspondence.FolderMonitor
-Imports Correspondence.Language
+Imports cynedex.Language
 
 Public Class WadChangePWDAdmin
     Private oLanguage As New Language
