@@ -173,11 +173,11 @@ Partial Public Class WadCase
             ' An empty error text means the query succeeded.
             Dim sErrorText As String = dbase.SqlDataSet(sSql)
             If String.IsNullOrWhiteSpace(sErrorText) Then
-                Dim sData As String = ""
+                Dim sData() As String = Nothing
                 ' Column 8 is utype; the name-matching pass only runs when at least one utype 1
                 ' row exists.
                 dbase.GetDataColumn(sData, 8)
-                If Not sData.IndexOf("1"c) = -1 Then
+                If Not Array.IndexOf(sData, "1") = -1 Then
                     For Each row As DataRow In dbase.GetDataSet.Tables("tblReaction").Rows
                         Try
                             If row(8).ToString = "3" Then

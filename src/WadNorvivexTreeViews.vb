@@ -336,3 +336,15 @@ Public Class WadNorvivexTreeViews
     End Sub
 
 End Class
+
+''' <summary>
+''' The kinds of tree that WadNorvivexTreeViews builds (its nType): 0 the locations, 1 the relevance
+''' contexts, 2 the relevance contexts of LangId 999.
+''' </summary>
+Public Class ValueProvider
+    Public Enum TypeNorvivexTree
+        ID = 0
+        Contexts = 1
+        UserContexts = 2
+    End Enum
+End Class

@@ -13,7 +13,7 @@ Public Class WadQmCase
     Private tConnection As DB_Connection = New DB_Connection()
     Private oOptions As Dictionary(Of String, Object) = New Dictionary(Of String, Object)
     Private sLanguageId As String
-    Private oAlternatingRowsColor As Drawing.Color
+    Private oAlternatingRowsColor As System.Drawing.Color
     Private bNorvivex As Boolean = True
 
     Private nStyle As Integer = 0

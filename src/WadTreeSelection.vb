@@ -4,6 +4,11 @@ Public Class WadTreeSelection
     Dim oOptions As New Generic.Dictionary(Of String, Object)
     Dim sActualSelect As String
 
+    ' nType of New; the test bench opens the form with the designer's tree (the locations).
+    Public Enum SelectionMode
+        CaseFilter = 0
+    End Enum
+
     Public Sub New(ByVal tConnection As DB_Connection, ByVal oOptions As Generic.Dictionary(Of String, Object), ByVal nType As Integer, ByVal sActualSelect As String)
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
