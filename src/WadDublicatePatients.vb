@@ -134,21 +134,20 @@ Public Class WadDublicatePatients
 		End If
 
 		Using tDatabase As New Database(mtConnection:=tConnection, _
-										msTable:="")
+										msTable:="tblData")
 			Dim sSql As String = ""
 
 			sSql = "UPDATE tblCaseALDATRA " & _
-				   "SET tblCaseALDATRA.ipatid = " & nPatientBase.ToString & "  " & _
+				   "SET ipatid = " & nPatientBase.ToString & "  " & _
 				   "WHERE tblCaseALDATRA.ipatid = " & nPatientDelete.ToString & " "
 			tDatabase.SqlDataSet(sSqlCommand:=sSql)
 
 			sSql = "UPDATE tblCaseNORVIVEX " & _
-				   "SET tblCaseNORVIVEX.ipatid = " & nPatientBase.ToString & " " & _
+				   "SET ipatid = " & nPatientBase.ToString & " " & _
 				   "WHERE tblCaseNORVIVEX.ipatid = " & nPatientDelete.ToString & " "
 			tDatabase.SqlDataSet(sSqlCommand:=sSql)
 
-			sSql = "DELETE tblPatient.ipatid " & _
-				   "FROM tblPatient " & _
+			sSql = "DELETE FROM tblPatient " & _
 				   "WHERE tblPatient.ipatid = " & nPatientDelete.ToString & " "
 			tDatabase.SqlDataSet(sSqlCommand:=sSql)
 		End Using

@@ -1,0 +1,71 @@
+Imports System.Reflection
+Imports System.Resources
+
+' Tests of the rules under the password administration (WadChangePWDAdmin) and the merge of
+' duplicate patients (WadDublicatePatients).
+Public Class MiscFormsTests
+
+    ' WadChangePWDAdmin adds a user and changes passwords through WadCrypt; the login must accept
+    ' what they write and refuse the replaced password. Both also write the copy in the program
+    ' folder, which is put back afterwards.
+    <Fact>
+    Public Sub AddedUserAndChangedPasswordPassTheLogin()
+        Dim sBase As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "cynedexpwd.ini")
+        Dim sSaved As String = File.ReadAllText(sBase)
+        Dim sFile As String = Path.Combine(Path.GetTempPath(), "misc_" & Guid.NewGuid().ToString("N") & ".ini")
+        File.Copy(sBase, sFile)
+        Try
+            Dim sError As String = ""
+            Assert.Equal(1, WadCrypt.AddUser(sFile, " Schwester ", "Erst-Kennwort1"))
+            Assert.Contains("SCHWESTER", WadCrypt.GetUserList(sFile, False))
+            Assert.Equal(1, WadCrypt.Login(sFile, "SCHWESTER", "Erst-Kennwort1", sError))
+            Assert.Equal(1, WadCrypt.ChangePassword(sFile, "schwester", "Neu-Kennwort2"))
+            Assert.Equal(1, WadCrypt.Login(sFile, "schwester", "Neu-Kennwort2", sError))
+            Assert.Equal(-3, WadCrypt.Login(sFile, "schwester", "Erst-Kennwort1", sError))
+            ' Admin mode: a name not in the file gives -2, and the form then adds it.
+            Assert.Equal(-2, WadCrypt.ChangePassword(sFile, "pforte", "Pforte-1"))
+        Finally
+            File.WriteAllText(sBase, sSaved)
+            File.Delete(sFile)
+        End Try
+    End Sub
+
+    ' Two patients with the same name, sex and birth date are listed as one duplicate; merging
+    ' moves the second patient's case to the first and deletes the second patient.
+    <Fact>
+    Public Sub DuplicatePatientsAreListedAndMerged()
+        Dim oManager As New ResourceManager("cynedex.Text", GetType(cynedex.Crypt).Assembly)
+        Dim tConnection As New DB_Connection
+        tConnection.sDataSource = Path.Combine(Path.GetTempPath(), "misc_" & Guid.NewGuid().ToString("N") & ".db3")
+        tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
+        tConnection.bCreateDatabaseFile = True
+        tConnection.sExternDllPath = AppDomain.CurrentDomain.BaseDirectory
+        Using oDb As New Database(tConnection, "")
+            Assert.Equal("", oDb.UpdateDatabaseScript(cynedex.Crypt.DecompressString(cynedex.Crypt.Base64DecodeBinary(oManager.GetObject("SQLite").ToString()), False), False))
+            Assert.Equal("", oDb.ExecuteSql("INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (1, 'Muster', 'Erika', 'W', '1970-05-01')"))
+            Assert.Equal("", oDb.ExecuteSql("INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (2, 'Muster', 'Erika', 'W', '1970-05-01')"))
+            Assert.Equal("", oDb.ExecuteSql("INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (3, 'Muster', 'Max', 'M', '1970-05-01')"))
+            Assert.Equal("", oDb.ExecuteSql("INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, typ, status) VALUES (7, 2, '2024-01-10', 4, 'N')"))
+        End Using
+
+        Using frm As New WadDublicatePatients(tConnection, New Dictionary(Of String, Object))
+            frm.Show()
+            Application.DoEvents()
+            Dim tblDublicate As DataGridView = CType(frm.Controls.Find("tblDublicate", True)(0), DataGridView)
+            Assert.Equal(1, tblDublicate.RowCount)
+            Assert.Equal("Erika", tblDublicate.Item(2, 0).Value.ToString())
+            Dim oMerge As MethodInfo = GetType(WadDublicatePatients).GetMethod("MergePatient", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Assert.Equal("", oMerge.Invoke(frm, New Object() {"1", "2"}))
+            frm.Close()
+        End Using
+
+        Dim asRow() As String = Nothing
+        Using oDb As New Database(tConnection, "tblTemp")
+            Assert.Equal("", oDb.SqlDataSet("SELECT (SELECT ipatid FROM tblCaseALDATRA WHERE fallid = 7), (SELECT COUNT(*) FROM tblPatient)"))
+            oDb.GetDataRow(asRow, 0)
+        End Using
+        Assert.Equal("1", asRow(0))
+        Assert.Equal("2", asRow(1))
+    End Sub
+
+End Class
