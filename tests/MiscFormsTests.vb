@@ -2,7 +2,13 @@ Imports System.Reflection
 Imports System.Resources
 
 ' Tests of the rules under the password administration (WadChangePWDAdmin) and the merge of
-' duplicate patients (WadDublicatePatients).
+' duplicate patients (WadDublicatePatients). The password test writes the copy in the program
+' folder that other tests read, so this class runs alone.
+<CollectionDefinition("MiscForms", DisableParallelization:=True)>
+Public Class MiscFormsCollection
+End Class
+
+<Collection("MiscForms")>
 Public Class MiscFormsTests
 
     ' WadChangePWDAdmin adds a user and changes passwords through WadCrypt; the login must accept
