@@ -51,12 +51,14 @@ Public Class ReportTests
         Using oReport As New Report(oFrame)
             oReport.LoadReport(sFile, "Test", True)
             Assert.Equal(2, oReport.NumberOfRows)
-            oReport.LoadData(1)
-            Assert.Equal("Huber", oFrame.Controls("dfName").Text)
-            Assert.False(CType(oFrame.Controls("cbFlag"), Controls1.CheckBox).Checked)
-            oReport.LoadData(0)
-            Assert.Equal("Meier", oFrame.Controls("dfName").Text)
-            Assert.True(CType(oFrame.Controls("cbFlag"), Controls1.CheckBox).Checked)
+            ' The rows come in the order of their keys, which are new GUIDs: compare name and flag pairs.
+            Dim lstRows As New List(Of String)
+            For nRow As Integer = 0 To 1
+                oReport.LoadData(nRow)
+                lstRows.Add(oFrame.Controls("dfName").Text & "=" & CType(oFrame.Controls("cbFlag"), Controls1.CheckBox).Checked.ToString)
+            Next
+            lstRows.Sort()
+            Assert.Equal({"Huber=False", "Meier=True"}, lstRows.ToArray)
         End Using
     End Sub
 
