@@ -1,0 +1,103 @@
+Imports System.Diagnostics
+
+' Tests of the case's print entry points (WadCase.Print) against a SQLite database made from the
+' program's own create script; each test gets a fresh file and output folder.
+<Collection("LanguageDatabase")>
+Public Class CasePrintTests
+    Implements IDisposable
+
+    Private ReadOnly sFile As String = Path.Combine(Path.GetTempPath(), "caseprint_" & Guid.NewGuid().ToString("N") & ".db3")
+    Private ReadOnly sFolder As String = Path.Combine(Path.GetTempPath(), "caseprint_" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly tConnection As DB_Connection
+
+    Public Sub New()
+        Directory.CreateDirectory(sFolder)
+        tConnection = New DB_Connection
+        tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
+        tConnection.sDataSource = sFile
+        tConnection.bCreateDatabaseFile = True
+        Dim sScript As String = Crypt.DecompressString(Crypt.Base64DecodeBinary(
+            New Resources.ResourceManager("cynedex.Text", GetType(WadCase).Assembly).GetObject("SQLite").ToString()), False)
+        Using oDb As New Database(tConnection, "")
+            For Each sSql As String In sScript.Split({";" & vbLf, ";" & vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+                If sSql.Trim <> "" Then Assert.Equal("", oDb.ExecuteSql(sSql))
+            Next
+            ' Case 7 of patient Muster with block 1 (Nickel, Kobalt) read at D2 and D3.
+            For Each sSql As String In {
+                "INSERT INTO tblPatient (ipatid, patname, patfirstname, birthdate) VALUES (1, 'Muster', 'Anna', '1970-02-01')",
+                "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, diagid_a1, diagid_a2) VALUES (7, 1, '2024-03-04', 1, 1)",
+                "INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid) VALUES (12, 1, 'Kontaktekzem', 2001)",
+                "INSERT INTO tblSubstance (substanceid, substancename) VALUES (10, 'Nickelsulfat'), (11, 'Kobaltchlorid')",
+                "INSERT INTO tblTestSubst (testsubstid, substanceid, concentration) VALUES (20, 10, 5), (21, 11, 1)",
+                "INSERT INTO tblBlock (blockid, blocknr, blockname, block_from) VALUES (1000001, 1, 'Standardreihe', '2000-01-01')",
+                "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1000001, 1, 20), (1000001, 2, 21)",
+                "INSERT INTO tblPatchTest (fallid, blockid, datepatchtest) VALUES (7, 1000001, '2024-03-04')",
+                "INSERT INTO tblReactionCat (reactid, react_symbol, react_definition, positive, langid) VALUES (1, '-', 'negativ', 0, 2001), (3, '++', 'stark positiv', 1, 2001)",
+                "INSERT INTO tblTimeCat (timeid, time, days, langid) VALUES ('2', 'D2', 2, 2001), ('3', 'D3', 3, 2001)",
+                "INSERT INTO tblReading (fallid, blockid, timeid) VALUES (7, 1000001, '2'), (7, 1000001, '3')",
+                "INSERT INTO tblReaction (fallid, blockid, position, timeid, reactid) VALUES (7, 1000001, 1, '2', 3), (7, 1000001, 1, '3', 3), (7, 1000001, 2, '2', 1)"}
+                Assert.Equal("", oDb.ExecuteSql(sSql))
+            Next
+        End Using
+        tConnection.bCreateDatabaseFile = False
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If File.Exists(sFile) Then File.Delete(sFile)
+        If Directory.Exists(sFolder) Then Directory.Delete(sFolder, True)
+    End Sub
+
+    Private Function OpenCase(ByVal oOptions As Dictionary(Of String, Object)) As WadCase
+        Dim sLog As String = ""
+        Dim oCase As New WadCase(tConnection, 1.0F, oOptions, New Language, False, 2, "DE", False, False, New xxlTimer, sLog)
+        oCase.coCase.SelectedIndex = 0
+        Return oCase
+    End Function
+
+    ' The protocol goes as PDF into the KIS output folder, named by the KIS format string, with
+    ' both substances and their readings in it.
+    <Fact>
+    Public Sub ProtocolIsWrittenAsPdfWithTheSubstances()
+        Dim oOptions As New Dictionary(Of String, Object) From {
+            {"language", "2001"}, {"KisSystem", "1"}, {"KisOutput", sFolder}, {"KisOutputFormat", "0"}, {"KisFormatstring", "%F_%N"}}
+        Using oCase As WadCase = OpenCase(oOptions)
+            Assert.Equal(1, oCase.tblBlock.RowCount)
+            oCase.PrintProtocol(True)
+        End Using
+        Dim sPdf As String = Path.Combine(sFolder, "7_Muster_Testprotokoll.pdf")
+        Assert.True(File.Exists(sPdf))
+        Using oPdf As PdfSharp.Pdf.PdfDocument = PdfSharp.Pdf.IO.PdfReader.Open(sPdf, PdfSharp.Pdf.IO.PdfDocumentOpenMode.Import)
+            Assert.True(oPdf.PageCount >= 1)
+        End Using
+        Dim sText As String = PdfText(sPdf)
+        Assert.Contains("Nickelsulfat", sText)
+        Assert.Contains("Kobaltchlorid", sText)
+        Assert.Contains("Muster", sText)
+    End Sub
+
+    ' A folder that takes only findings gets no protocol; the findings list the positive
+    ' reaction's substance.
+    <Fact>
+    Public Sub FolderForFindingsTakesNoProtocol()
+        Dim oOptions As New Dictionary(Of String, Object) From {
+            {"language", "2001"}, {"KisSystem", "3"}, {"KisOutput", sFolder}, {"KisOutputFormat", "1"}, {"KisFormatstring", "%F"}}
+        Using oCase As WadCase = OpenCase(oOptions)
+            oCase.PrintProtocol(True)
+            Assert.Empty(Directory.GetFiles(sFolder))
+            oCase.PrintFindings(True)
+        End Using
+        Dim sText As String = File.ReadAllText(Path.Combine(sFolder, "7_Befundprotokoll.txt"))
+        Assert.Contains("Nickelsulfat", sText)
+        Assert.DoesNotContain("Kobaltchlorid", sText)
+    End Sub
+
+    Private Shared Function PdfText(ByVal sPdf As String) As String
+        Dim oStart As New ProcessStartInfo("pdftotext", """" & sPdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using oProcess As Process = Process.Start(oStart)
+            Dim sText As String = oProcess.StandardOutput.ReadToEnd()
+            oProcess.WaitForExit()
+            Return sText
+        End Using
+    End Function
+
+End Class
