@@ -21,7 +21,7 @@ Partial Public Class WadCase
             GetCaseHeader(oPrint)
             For Each oRow As DataGridViewRow In tblBlock.Rows
                 AddBlockTitle(oPrint, oRow)
-                AddBlockTable(oPrint, GetTestblockReaction(CInt(oRow.Cells(0).Value), oRow.Cells(5).Value.ToString, GetBlockDate(oRow), nCountAll, dicVehicle, dicReaction, lstComment, sText))
+                AddBlockTable(oPrint, GetTestblockReaction(CInt(oRow.Cells(0).Value), oRow.Cells(5).Value.ToString, Date2ISODate(GetBlockDate(oRow)), nCountAll, dicVehicle, dicReaction, lstComment, sText))
             Next
             AddText(oPrint, " " & Environment.NewLine & oLanguage.CT("Anzahl getesteter Substanzen") & ": " & nCountAll.ToString)
             AddLegend(oPrint, oLanguage.CT("Reaktionen"), dicReaction)
@@ -58,7 +58,7 @@ Partial Public Class WadCase
             GetCaseHeader(oPrint)
             For Each oRow As DataGridViewRow In tblBlock.Rows
                 AddBlockTitle(oPrint, oRow)
-                AddBlockTable(oPrint, GetTestblock(CInt(oRow.Cells(0).Value), GetBlockDate(oRow)))
+                AddBlockTable(oPrint, GetTestblock(CInt(oRow.Cells(0).Value), Date2ISODate(GetBlockDate(oRow))))
             Next
             OutputCasePrint(oPrint, False, False)
         End Using
@@ -102,10 +102,12 @@ Partial Public Class WadCase
     End Function
 
     ''' <summary>The block is read as valid on its test date, else on the consultation date.</summary>
-    Private Function GetBlockDate(ByVal oRow As DataGridViewRow) As String
-        Dim sDate As String = If(oRow.Cells(3).Value, "").ToString
-        If String.IsNullOrWhiteSpace(sDate) Then Return Date2ISODate(dtpConsultation.Value)
-        Return String2ISODate(sDate)
+    Private Function GetBlockDate(ByVal oRow As DataGridViewRow) As Date
+        Try
+            Return CDate(oRow.Cells(3).Value)
+        Catch
+            Return dtpConsultation.Value
+        End Try
     End Function
 
     Private Sub AddText(ByVal oPrint As DocumentPrinting, ByVal sText As String)
@@ -120,7 +122,7 @@ Partial Public Class WadCase
         AddText(oPrint, " ")
         oPrint.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.Array
         oPrint.tDocument.oData = New String() {oRow.Cells(0).Value.ToString & " " & oRow.Cells(1).Value.ToString & "        " & oRow.Cells(2).Value.ToString,
-                                                oLanguage.CT("Testdatum") & " " & oRow.Cells(3).Value.ToString}
+                                                oLanguage.CT("Testdatum") & " " & GetBlockDate(oRow).ToShortDateString}
         oPrint.tDocument.sColumnAlignments = "l,l"
         oPrint.tDocument.sColumnVisibles = "v,v"
         oPrint.tDocument.sFontStyles = "b,b"
@@ -139,10 +141,15 @@ Partial Public Class WadCase
         oPrint.tDocument.oData = dsBlock
         oPrint.tDocument.sColumnAlignments = "r,l,r,r,l,l,c"
         oPrint.tDocument.sColumnVisibles = If(bVehicleText, "v,v,v,h,v,h,v", "v,v,v,h,v,v")
-        oPrint.tDocument.sColumnWidths = If(bVehicleText, "3,35,8,0,5,0,6", "3,35,8,0,5,6")
+        oPrint.tDocument.sColumnWidths = If(bVehicleText, "3,30,8,0,5,0,8", "3,30,8,0,5,8")
         oPrint.tDocument.sFontStyles = "r"
         oPrint.tDocument.dicColumnHeaderNames = New Dictionary(Of Integer, String) From {
             {0, oLanguage.CT("Po")}, {1, oLanguage.CT("Substanz")}, {2, oLanguage.CT("Konz")}, {4, oLanguage.CT("Veh")}}
+        If dsBlock.Tables.Count > 0 Then
+            For nColumn As Integer = If(bVehicleText, 6, 5) To dsBlock.Tables(0).Columns.Count - 1
+                oPrint.tDocument.dicColumnHeaderNames.Add(nColumn, dsBlock.Tables(0).Columns(nColumn).ColumnName)
+            Next
+        End If
         oPrint.tDocument.bLongNameSubFooter = True
         oPrint.tDocument.nLongNameColumn = 1
         oPrint.tDocument.bHeader = True

@@ -29,11 +29,12 @@ Public Class CasePrintTests
                 "INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid) VALUES (12, 1, 'Kontaktekzem', 2001)",
                 "INSERT INTO tblSubstance (substanceid, substancename) VALUES (10, 'Nickelsulfat'), (11, 'Kobaltchlorid')",
                 "INSERT INTO tblTestSubst (testsubstid, substanceid, concentration) VALUES (20, 10, 5), (21, 11, 1)",
-                "INSERT INTO tblBlock (blockid, blocknr, blockname, block_from) VALUES (1000001, 1, 'Standardreihe', '2000-01-01')",
+                "INSERT INTO tblTestArtCat (testartid, testart_def, langid) VALUES (1, 'Epikutantest', 2001)",
+                "INSERT INTO tblBlock (blockid, blocknr, blockname, testartid, block_from) VALUES (1000001, 1, 'Standardreihe', 1, '2000-01-01')",
                 "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1000001, 1, 20), (1000001, 2, 21)",
                 "INSERT INTO tblPatchTest (fallid, blockid, datepatchtest) VALUES (7, 1000001, '2024-03-04')",
                 "INSERT INTO tblReactionCat (reactid, react_symbol, react_definition, positive, langid) VALUES (1, '-', 'negativ', 0, 2001), (3, '++', 'stark positiv', 1, 2001)",
-                "INSERT INTO tblTimeCat (timeid, time, days, langid) VALUES ('2', 'D2', 2, 2001), ('3', 'D3', 3, 2001)",
+                "INSERT INTO tblTimeCat (timeid, time, days, langid) VALUES ('2', '48 h', 2, 2001), ('3', '72 h', 3, 2001)",
                 "INSERT INTO tblReading (fallid, blockid, timeid) VALUES (7, 1000001, '2'), (7, 1000001, '3')",
                 "INSERT INTO tblReaction (fallid, blockid, position, timeid, reactid) VALUES (7, 1000001, 1, '2', 3), (7, 1000001, 1, '3', 3), (7, 1000001, 2, '2', 1)"}
                 Assert.Equal("", oDb.ExecuteSql(sSql))
@@ -55,7 +56,7 @@ Public Class CasePrintTests
     End Function
 
     ' The protocol goes as PDF into the KIS output folder, named by the KIS format string, with
-    ' both substances and their readings in it.
+    ' both substances and their readings under the reading times in it.
     <Fact>
     Public Sub ProtocolIsWrittenAsPdfWithTheSubstances()
         Dim oOptions As New Dictionary(Of String, Object) From {
@@ -73,6 +74,8 @@ Public Class CasePrintTests
         Assert.Contains("Nickelsulfat", sText)
         Assert.Contains("Kobaltchlorid", sText)
         Assert.Contains("Muster", sText)
+        Assert.Matches("48 h\s+72 h", sText)
+        Assert.Matches("Nickelsulfat\s+0.05 %\s+\+\+\s+\+\+", sText)
     End Sub
 
     ' A folder that takes only findings gets no protocol; the findings list the positive
@@ -80,19 +83,19 @@ Public Class CasePrintTests
     <Fact>
     Public Sub FolderForFindingsTakesNoProtocol()
         Dim oOptions As New Dictionary(Of String, Object) From {
-            {"language", "2001"}, {"KisSystem", "3"}, {"KisOutput", sFolder}, {"KisOutputFormat", "1"}, {"KisFormatstring", "%F"}}
+            {"language", "2001"}, {"KisSystem", "1"}, {"KisOutput", sFolder}, {"KisOutputFormat", "1"}, {"KisFormatstring", "%F"}}
         Using oCase As WadCase = OpenCase(oOptions)
             oCase.PrintProtocol(True)
             Assert.Empty(Directory.GetFiles(sFolder))
             oCase.PrintFindings(True)
         End Using
-        Dim sText As String = File.ReadAllText(Path.Combine(sFolder, "7_Befundprotokoll.txt"))
+        Dim sText As String = PdfText(Path.Combine(sFolder, "7_Befundprotokoll.pdf"))
         Assert.Contains("Nickelsulfat", sText)
         Assert.DoesNotContain("Kobaltchlorid", sText)
     End Sub
 
     Private Shared Function PdfText(ByVal sPdf As String) As String
-        Dim oStart As New ProcessStartInfo("pdftotext", """" & sPdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim oStart As New ProcessStartInfo("pdftotext", "-layout """ & sPdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using oProcess As Process = Process.Start(oStart)
             Dim sText As String = oProcess.StandardOutput.ReadToEnd()
             oProcess.WaitForExit()
