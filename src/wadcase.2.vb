@@ -375,6 +375,7 @@ Partial Public Class WadCase
 
         If bNewCase = True Then Exit Sub
         SaveCaseData()
+        ImportKis()
         RefreshForm()
 
         RaiseEvent RefreshMenue(Me, ev)

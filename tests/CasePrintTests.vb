@@ -94,6 +94,43 @@ Public Class CasePrintTests
         Assert.DoesNotContain("Kobaltchlorid", sText)
     End Sub
 
+    ' A record that the KIS plug-in hands over becomes a patient and a case with the KIS case id;
+    ' a second import of the same KIS case makes no second case.
+    <Fact>
+    Public Sub KisImportMakesPatientAndCase()
+        Dim sBase As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim sSource As String = sBase
+        Do Until File.Exists(Path.Combine(sSource, "src", "bin", "Debug", "net48", "winalldatimport.dll"))
+            sSource = Path.GetDirectoryName(sSource.TrimEnd(Path.DirectorySeparatorChar))
+        Loop
+        File.Copy(Path.Combine(sSource, "src", "bin", "Debug", "net48", "winalldatimport.dll"), Path.Combine(sBase, "winalldatimport.dll"), True)
+        Dim sImport As String = Path.Combine(sBase, "KIS", "Import")
+        Directory.CreateDirectory(sImport)
+        Dim sRecord As String = "<KisRecord><adminid>P-77</adminid><kiscaseid>K-1</kiscaseid><patname>Beispiel</patname>" &
+                                "<patfirstname>Berta</patfirstname><birthdate>19800315</birthdate><sex>W</sex><dateconsultation>" &
+                                Date.Now.AddDays(-1).ToString("yyyyMMdd") & "</dateconsultation></KisRecord>"
+        Try
+            Using oCase As WadCase = OpenCase(New Dictionary(Of String, Object) From {{"language", "2001"}})
+                File.WriteAllText(Path.Combine(sImport, "1.xml"), sRecord)
+                Assert.Equal(1, oCase.ImportKis())
+                File.WriteAllText(Path.Combine(sImport, "1.xml"), sRecord)
+                Assert.Equal(0, oCase.ImportKis())
+            End Using
+            Using oDb As New Database(tConnection, "tblData")
+                Dim asRow() As String = Nothing
+                Assert.Equal("", oDb.SqlDataSet("SELECT patname, birthdate, sex, fallidkis, dateconsultation FROM tblCaseALDATRA LEFT JOIN tblPatient ON (tblCaseALDATRA.ipatid = tblPatient.ipatid) WHERE adminid = 'P-77'"))
+                Assert.Equal(1, oDb.DataRowCount)
+                oDb.GetDataRow(asRow, 0)
+                Assert.Equal({"Beispiel", "W", "K-1"}, {asRow(0), asRow(2), asRow(3)})
+                Assert.Equal(New Date(1980, 3, 15), CDate(asRow(1)).Date)
+                Assert.Equal(Date.Now.AddDays(-1).Date, CDate(asRow(4)).Date)
+            End Using
+        Finally
+            Directory.Delete(Path.Combine(sBase, "KIS"), True)
+            File.Delete(Path.Combine(sBase, "winalldatimport.dll"))
+        End Try
+    End Sub
+
     Private Shared Function PdfText(ByVal sPdf As String) As String
         Dim oStart As New ProcessStartInfo("pdftotext", "-layout """ & sPdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using oProcess As Process = Process.Start(oStart)
