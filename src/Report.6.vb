@@ -656,12 +656,12 @@ Partial Public Class Report
                         End If
                         dbData.ClearDataSet()
                         dbData.ClearValues()
-                        dbData.AddValue("GROUP_ID", ActualGuid)
-                        dbData.AddValue("REPORT", Me.Report)
-                        dbData.AddValue("PRIMARY_KEY", sPrimaryKey)
+                        dbData.AddValue("GROUP_ID", ActualGuid, True)
+                        dbData.AddValue("REPORT", Me.Report, True)
+                        dbData.AddValue("PRIMARY_KEY", sPrimaryKey, True)
                         Dim sSql As String = ""
                         If Not String.IsNullOrWhiteSpace(sActualForeignKeyId) Then
-                            dbData.AddValue("FOREIGN_KEY", sActualForeignKeyId)
+                            dbData.AddValue("FOREIGN_KEY", sActualForeignKeyId, True)
                             sInternError = dbData.Insert("GROUP_ID,REPORT,PRIMARY_KEY,FOREIGN_KEY", dbData.GetValueString)
                             ' For a sub form, the index row takes its dates from the parent's
                             ' REPORT rows, whose GROUP_ID is the foreign key: the earliest

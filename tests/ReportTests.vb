@@ -62,4 +62,27 @@ Public Class ReportTests
         End Using
     End Sub
 
+    ''' <summary>Each saved key gets its REPORT_INDEX row, and Search returns the record id of the matching entry.</summary>
+    <Fact>
+    Public Sub SavedKeysAreIndexedAndSearchReturnsTheRecordId()
+        DesignAndSave("Meier", True)
+        DesignAndSave("Huber", False)
+
+        Dim sMeierId As String = ""
+        Dim tConn As New DB_Connection With {.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE, .sDataSource = sFile}
+        Using db As New Database(tConn, "REPORT_INDEX")
+            Assert.Equal("", db.SqlDataSet("SELECT PRIMARY_KEY, GROUP_ID FROM REPORT_INDEX ORDER BY PRIMARY_KEY"))
+            Assert.Equal(2, db.DataRowCount)
+            Assert.Equal("Meier", db.GetDataRowItem(0, 1))
+            sMeierId = db.GetDataRowItem(1, 1)
+        End Using
+
+        Dim oFrame As New Controls1.Frame
+        Using oReport As New Report(oFrame)
+            oReport.LoadReport(sFile, "Test", True)
+            Dim dicFound As Dictionary(Of Integer, String) = oReport.Search("Meier", False, False, False, "")
+            Assert.Equal({sMeierId}, dicFound.Values.ToArray)
+        End Using
+    End Sub
+
 End Class
