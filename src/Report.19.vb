@@ -50,6 +50,8 @@ Partial Public Class Report
             Case "Controls1.DataField"
                 With CType(oControl, Controls1.DataField)
                     If tData.nMaxLength > 0 Then .MaxLength = tData.nMaxLength
+                    Dim nSubType As Integer = 0
+                    If Integer.TryParse(tData.sControlSubType, nSubType) Then .DataFieldType = CType(nSubType, Controls1.DataField.eFieldType)
                     .PrimaryKey = bKey
                     .PrimaryKeyIndex = nIndex
                 End With
@@ -156,6 +158,7 @@ Partial Public Class Report
                     If .PrimaryKey Then sKey = "1"
                     nIndex = .PrimaryKeyIndex
                     nMaxLength = .MaxLength
+                    sSubType = CInt(.DataFieldType).ToString
                 End With
             Case "Controls1.ComboBox"
                 With CType(oControl, Controls1.ComboBox)
@@ -169,7 +172,7 @@ Partial Public Class Report
         dbData.ClearValues()
         dbData.AddValue("REPORT", Me.Report, True)
         dbData.AddValue("NAME", oControl.Name, True)
-        dbData.AddValue("PARENT", If(oControl.Parent Is Root OrElse oControl.Parent Is Nothing, "", oControl.Parent.Name), True)
+        dbData.AddValue("PARENT", If(oControl.Parent Is Nothing, "", oControl.Parent.Name), True)
         dbData.AddValue("CONTROL_TYPE", oControl.GetType.ToString, True)
         dbData.AddValue("CONTROL_SUB_TYPE", sSubType, True)
         dbData.AddValue("LOCATION_X", oControl.Left.ToString, False)

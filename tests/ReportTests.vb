@@ -19,8 +19,8 @@ Public Class ReportTests
         End Try
     End Sub
 
-    ''' <summary>Creates the database, designs report "Test" (key field and check box) and saves one entry.</summary>
-    Private Sub DesignAndSave(ByVal sName As String, ByVal bFlag As Boolean)
+    ''' <summary>Creates the database, designs report "Test" (key field, check box, number field) and saves one entry.</summary>
+    Private Sub DesignAndSave(ByVal sName As String, ByVal bFlag As Boolean, Optional ByVal sValue As String = "")
         Dim oFrame As New Controls1.Frame
         Using oReport As New Report(oFrame)
             If Not File.Exists(sFile) Then
@@ -31,6 +31,7 @@ Public Class ReportTests
                 oReport.Editable = True
                 oFrame.Controls.Add(New Controls1.DataField With {.Name = "dfName", .PrimaryKey = True, .Location = New Point(10, 10)})
                 oFrame.Controls.Add(New Controls1.CheckBox With {.Name = "cbFlag", .Text = "Flag", .Location = New Point(10, 40)})
+                oFrame.Controls.Add(New Controls1.DataField With {.Name = "dfValue", .DataFieldType = Controls1.DataField.eFieldType.Int, .Location = New Point(10, 70)})
                 Dim sSave As String = oReport.SaveReport()
                 Assert.True(sSave = "", sSave)
             End If
@@ -38,6 +39,7 @@ Public Class ReportTests
             oReport.NewData()
             oFrame.Controls("dfName").Text = sName
             CType(oFrame.Controls("cbFlag"), Controls1.CheckBox).Checked = bFlag
+            oFrame.Controls("dfValue").Text = sValue
             Assert.Equal("", oReport.SaveData())
         End Using
     End Sub
@@ -82,6 +84,30 @@ Public Class ReportTests
             oReport.LoadReport(sFile, "Test", True)
             Dim dicFound As Dictionary(Of Integer, String) = oReport.Search("Meier", False, False, False, "")
             Assert.Equal({sMeierId}, dicFound.Values.ToArray)
+        End Using
+    End Sub
+
+    ''' <summary>The export of the report feeds the column statistics: an empty entry is counted but not used.</summary>
+    <Fact>
+    Public Sub ColumnStatisticsOfTheExportedReport()
+        DesignAndSave("Meier", True, "12")
+        DesignAndSave("Huber", False, "30")
+        DesignAndSave("Kunz", False, "")
+
+        Dim oFrame As New Controls1.Frame
+        Using oReport As New Report(oFrame)
+            oReport.LoadReport(sFile, "Test", True)
+            oReport.CreateExportDataSet(False)
+            Dim oTable As DataTable = oReport.ExportDataSet.Tables(0)
+            Dim oValues As New List(Of Object)
+            For Each oRow As DataRow In oTable.Rows
+                oValues.Add(oRow("dfValue"))
+            Next
+            Using oStats As New ReportExportDataStatistics(oValues, "dfValue", oReport.Report, Language.ControlStyle.Standard)
+                oStats.Show()
+                Dim fnText = Function(sName As String) oStats.Controls.Find(sName, True)(0).Text
+                Assert.Equal({"3", "1", "2", "42", "21", "30"}, {fnText("dfCountAll"), fnText("dfEmpty"), fnText("dfCount"), fnText("dfSum"), fnText("dfMean"), fnText("dfMax")})
+            End Using
         End Using
     End Sub
 
