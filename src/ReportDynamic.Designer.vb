@@ -17,7 +17,7 @@ Friend Class ReportDynamic
     Friend Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
         Get
             If Object.ReferenceEquals(resourceMan, Nothing) Then
-                resourceMan = New Global.System.Resources.ResourceManager("ReportViewer.ReportDynamic", GetType(ReportDynamic).Assembly)
+                resourceMan = New Global.System.Resources.ResourceManager("cynedex.ReportDynamic", GetType(ReportDynamic).Assembly)
             End If
             Return resourceMan
         End Get
