@@ -18,7 +18,7 @@ Public Class WadChangePWDAdmin
             ByVal bNoDb As Boolean)
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
-        oLanguage.Style = CType(nStyle, ControlStyle)
+        oLanguage.Style = CType(nStyle, Language.ControlStyle)
         oLanguage.FormChangeLanguage(Me, "")
         Me.dfUser.Text = sUser
         Me.sPasswordFile = sPasswordFile
@@ -36,7 +36,7 @@ Public Class WadChangePWDAdmin
             ByVal bNorvivex As Boolean, ByVal bNoDb As Boolean)
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
-        oLanguage.Style = CType(nStyle, ControlStyle)
+        oLanguage.Style = CType(nStyle, Language.ControlStyle)
         oLanguage.FormChangeLanguage(Me, "")
         Me.lbPassword1.Text = oLanguage.CT("Neues Kennwort")
         Me.lbPassword2.Text = oLanguage.CT("Neues Kennwort bestätigen")
