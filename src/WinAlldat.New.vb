@@ -102,6 +102,11 @@ Partial Public Class WinAlldat
         frmWadCase = New WadCase(tConnection, oLanguage.GetZoomSetting(), oOptions, oLanguage, bExtendedGender, nAdmin, sPatientCountry, bKisCaseId, bEnhancedSecurity, oStartTimer, sStartTimerLog)
         frmWadCase.Dock = DockStyle.Fill
         tscMain.ContentPanel.Controls.Add(frmWadCase)
+        ' The panel raises its start state (no case, not historic) in its constructor, before these
+        ' handlers are attached, so the menus take that state here.
+        EnableDisableMenues(False, False)
+        mnuAdditionalQuestions2.Enabled = False
+        lbHistoric.Visible = False
 
         oLanguage.FormChangeLanguage(Me, "")
         sTitleStore = Me.Text
