@@ -70,6 +70,24 @@ Public Class ControlsTests
     End Sub
 
     <Fact>
+    Public Sub ComboBoxChoiceMadeInTheOpenListIsHeardOnceTheListCloses()
+        Using oForm As New Form, co As New Controls1.ComboBox
+            co.Items.AddRange(New Object() {"Fall 1", "Fall 2"})
+            oForm.Controls.Add(co)
+            oForm.Show()
+            Dim lstClosedChoices As New List(Of Integer)
+            AddHandler co.SelectedIndexChanged, Sub()
+                                                    If Not co.DroppedDown Then lstClosedChoices.Add(co.SelectedIndex)
+                                                End Sub
+            co.DroppedDown = True
+            co.SelectedIndex = 1
+            co.DroppedDown = False
+            Application.DoEvents()
+            Assert.Equal({1}, lstClosedChoices.ToArray)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PrintGoesOnOnTheNextPageWhereThePageEnded()
         Using rt As New Controls1.RichTextBoxPrintCtrl, oPage As New Bitmap(400, 300)
             Dim asLines As New List(Of String)

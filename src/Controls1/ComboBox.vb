@@ -76,6 +76,23 @@ Namespace Global.Controls1
             If bReadOnly Then Me.BeginInvoke(New MethodInvoker(Sub() Me.DroppedDown = False))
         End Sub
 
+        Private bIndexChangedWhileDroppedDown As Boolean
+
+        ' Mono changes the index before it closes the list, so handlers that skip the change while
+        ' the list is open hear of the choice again once it has closed.
+        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
+            bIndexChangedWhileDroppedDown = Me.DroppedDown
+            MyBase.OnSelectedIndexChanged(e)
+        End Sub
+
+        Protected Overrides Sub OnDropDownClosed(e As EventArgs)
+            MyBase.OnDropDownClosed(e)
+            If bIndexChangedWhileDroppedDown Then
+                bIndexChangedWhileDroppedDown = False
+                Me.BeginInvoke(New MethodInvoker(Sub() MyBase.OnSelectedIndexChanged(EventArgs.Empty)))
+            End If
+        End Sub
+
         Protected Overrides Sub OnMouseWheel(e As MouseEventArgs)
             If bReadOnly Then
                 If TypeOf e Is HandledMouseEventArgs Then CType(e, HandledMouseEventArgs).Handled = True
