@@ -250,7 +250,8 @@ Partial Public Class WadOptions
             Dim ftpList As String = CStr(New ResourceManager("cynedex.Text", Me.GetType().Assembly).GetObject("FtpList"))
             ' The resource text is Base64 decoded and decompressed, then line feeds become "|" and
             ' tabs are dropped, so each "|" part is one entry. An entry without a ";" throws here.
-            Dim ftpDict() As String = Crypt.DecompressString(Crypt.Base64DecodeBinary(ftpList), False).Replace(CStr(Convert.ToChar(10)), "|").Replace(CStr(Convert.ToChar(9)), "").Split(CChar("|"))
+            ' Without the resource the list stays empty.
+            Dim ftpDict() As String = If(String.IsNullOrEmpty(ftpList), New String() {}, Crypt.DecompressString(Crypt.Base64DecodeBinary(ftpList), False).Replace(CStr(Convert.ToChar(10)), "|").Replace(CStr(Convert.ToChar(9)), "").Split(CChar("|")))
             ' The empty pair lets the combo offer "no subject" and still find a dictionary match.
             Me.dicFtpList.Add("", "")
             Me.coSubject.Items.Add("")
@@ -349,9 +350,9 @@ Partial Public Class WadOptions
         If Not String.IsNullOrWhiteSpace(Me.dfEditor.Text) Then
             Me.ofdLoad.InitialDirectory = GetFileDirectory(Me.dfEditor.Text)
         Else
-            ' Without an editor path the dialog opens in the parent of the system folder, for
-            ' example C:\Windows for C:\Windows\System32.
-            Me.ofdLoad.InitialDirectory = Environment.SystemDirectory.Substring(0, Environment.SystemDirectory.LastIndexOf(System.IO.Path.DirectorySeparatorChar))
+            ' Without an editor path the dialog opens in the Windows folder, the parent of the
+            ' system folder, for example C:\Windows for C:\Windows\System32 (empty where there is none).
+            Me.ofdLoad.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Windows)
         End If
 
         If Me.ofdLoad.ShowDialog() = DialogResult.OK Then
@@ -454,8 +455,8 @@ Partial Public Class WadOptions
                     oDb.GetDataRow(asRow, i)
                     Dim sTime As String = asRow(1).Trim
                     Dim sNew As String = GetReadingTimeSymbol(sTime, asRow(2), Me.cbReadingTimeMin.Checked, Me.cbReadingTimeDays.Checked)
-                    If sNew <> sTime AndAlso IsNumeric(asRow(0)) Then
-                        lstSql.Add("UPDATE tblTimeCat SET [time] = '" & sNew.Replace("'", "''") & "' WHERE timeid = " & CLng(asRow(0)).ToString & " AND LangID = " & SqlLanguageId())
+                    If sNew <> sTime Then
+                        lstSql.Add("UPDATE tblTimeCat SET [time] = '" & sNew.Replace("'", "''") & "' WHERE timeid = '" & asRow(0).Replace("'", "''") & "' AND LangID = " & SqlLanguageId())
                     End If
                 Next
                 For Each sSql As String In lstSql
@@ -488,7 +489,7 @@ Partial Public Class WadOptions
 
     ''' <summary>
     ''' Fills the four type-4 default reading-time lists from tblTimeCat. The option DefaultTime keeps
-    ''' the time ids as characters (timeid 109 = "m"), so the keys here are those characters.
+    ''' the time ids (one character each, "m" for 48h), so the keys here are those ids.
     ''' </summary>
     Private Sub PopulatelDefaultTime()
         dicDefaultTimeTimeId.Clear()
@@ -501,9 +502,8 @@ Partial Public Class WadOptions
                 Dim asRow() As String = Nothing
                 For i As Integer = 0 To oDb.DataRowCount - 1
                     oDb.GetDataRow(asRow, i)
-                    Dim nTimeId As Integer
-                    If Integer.TryParse(asRow(0), nTimeId) AndAlso nTimeId > 0 AndAlso Not dicDefaultTimeTimeText.ContainsKey(asRow(1)) Then
-                        Dim sKey As String = Convert.ToChar(nTimeId).ToString
+                    If asRow(0).Length > 0 AndAlso Not dicDefaultTimeTimeText.ContainsKey(asRow(1)) Then
+                        Dim sKey As String = asRow(0)
                         If Not dicDefaultTimeTimeId.ContainsKey(sKey) Then
                             dicDefaultTimeTimeId.Add(sKey, asRow(1))
                             dicDefaultTimeTimeText.Add(asRow(1), sKey)

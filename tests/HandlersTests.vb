@@ -16,10 +16,10 @@ Public Class HandlersTests
         tConnection.bCreateDatabaseFile = True
         tConnection.sErrorLogPath = sFolder
         Using db As New Database(tConnection, "tblTimeCat")
-            Assert.Equal("", db.ExecuteSql("CREATE TABLE tblTimeCat (timeid INTEGER, time NVARCHAR(20), days INTEGER, langid INTEGER)"))
-            Assert.Equal("", db.ExecuteSql("INSERT INTO tblTimeCat VALUES (109, '20m', 0, 2001)"))
-            Assert.Equal("", db.ExecuteSql("INSERT INTO tblTimeCat VALUES (111, '72h', 3, 2001)"))
-            Assert.Equal("", db.ExecuteSql("INSERT INTO tblTimeCat VALUES (113, '120h', 5, 2001)"))
+            Assert.Equal("", db.ExecuteSql("CREATE TABLE tblTimeCat (timeid NVARCHAR(10), time NVARCHAR(20), days INTEGER, langid INTEGER)"))
+            Assert.Equal("", db.ExecuteSql("INSERT INTO tblTimeCat VALUES ('m', '20m', 0, 2001)"))
+            Assert.Equal("", db.ExecuteSql("INSERT INTO tblTimeCat VALUES ('o', '72h', 3, 2001)"))
+            Assert.Equal("", db.ExecuteSql("INSERT INTO tblTimeCat VALUES ('q', '120h', 5, 2001)"))
         End Using
     End Sub
 
