@@ -182,8 +182,12 @@ Partial Public Class Systeminfo
             dfPagedMemorySizeMax.Text = Functions.DiskSizeI(Process.GetCurrentProcess.PeakPagedMemorySize64)
             dfNonpagedSystemMemorySize.Text = Functions.DiskSizeI(Process.GetCurrentProcess.NonpagedSystemMemorySize64)
             dfPagedSystemMemorySize.Text = Functions.DiskSizeI(Process.GetCurrentProcess.PagedSystemMemorySize64)
-            dfWorkingSetMin.Text = Functions.DiskSizeI(CInt(Process.GetCurrentProcess.MinWorkingSet))
-            dfMaxWorkingSet.Text = Functions.DiskSizeI(CInt(Process.GetCurrentProcess.MaxWorkingSet))
+            ' The working set limits exist only on Windows; elsewhere both fields stay empty.
+            Try
+                dfWorkingSetMin.Text = Functions.DiskSizeI(CInt(Process.GetCurrentProcess.MinWorkingSet))
+                dfMaxWorkingSet.Text = Functions.DiskSizeI(CInt(Process.GetCurrentProcess.MaxWorkingSet))
+            Catch
+            End Try
         End If
     End Sub
 
