@@ -2620,7 +2620,8 @@ Public Class Crypt
 	''' <param name="sBase64Text">Text to be base64 decode</param>
 	''' <returns>Returns a byte array</returns>
 	Public Shared Function Base64DecodeBinary(ByRef sBase64Text As String) As Byte()
-		Return Convert.FromBase64String(sBase64Text)
+		' A text that is absent (Nothing) decodes like an empty one.
+		Return Convert.FromBase64String(If(sBase64Text, ""))
 
 	End Function
 	''' <summary>
