@@ -287,7 +287,7 @@ Partial Public Class WadReportsLists
             Case 8
                 Return {"c.ageclass, c.sex, COUNT(*) AS cases", "tblReportCaseData c", "", "c.ageclass, c.sex"}
             Case Else
-                Return {"c.fallid, c.ipatid, c.patname, c.patfirstname, c.birthdate, c.sex, c.street, c.zipcode, c.city, c.country, c.dateconsultation, c.diagnosis_1, c.localisation_1, c.test_indication, c.stationname, c.adminid", "tblReportCaseData c", "(c.station IS NULL OR c.station = 0)"}
+                Return {"c.fallid, c.ipatid, c.patname, c.patfirstname, c.birthdate, c.sex, c.street, c.zipcode, c.city, c.country, c.dateconsultation, c.diagnosis_1, c.localisation_1, c.test_indication, c.stationname, c.adminid", "tblReportCaseData c", "c.station = '-'"}
         End Select
     End Function
 
@@ -424,7 +424,16 @@ Partial Public Class WadReportsLists
                                    Where(Function(s) s <> "").Distinct.OrderBy(Function(s) s).Take(1000).Cast(Of Object).ToArray)
     End Sub
 
+    ''' <summary>
+    ''' "Filter entfernen": clears the filter beside the button and shows the list again.
+    ''' </summary>
     Private Sub pbFilter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbFilter1.Click, pbFilter2.Click, pbFilter3.Click, pbFilter4.Click, pbFilter5.Click, pbFilter6.Click
+        Dim n As Integer = Array.IndexOf({pbFilter1, pbFilter2, pbFilter3, pbFilter4, pbFilter5, pbFilter6}, sender)
+        Dim aoColumn() As Controls1.ComboBox = {coColums1, coColums2, coColums3, coColums4, coColums5, coColums6}
+        Dim aoFilter() As Controls1.ComboBox = {coFilter1, coFilter2, coFilter3, coFilter4, coFilter5, coFilter6}
+        aoColumn(n).SelectedIndex = -1
+        aoColumn(n).Text = ""
+        aoFilter(n).Text = ""
         RefreshList()
     End Sub
 
@@ -475,18 +484,30 @@ Partial Public Class WadReportsLists
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Writes the shown list (without hidden columns) as .xlsx, .ods or .csv, by the extension.
+    ''' </summary>
+    Private Function ExportList(ByVal sFileName As String) As Boolean
+        Using oOffice As New OfficeOutput
+            oOffice.Header = True
+            oOffice.HiddenColumns = True
+            oOffice.FileName = sFileName
+            oOffice.TableName = Strings.Left(coLists.Text, 30)
+            oOffice.ExportSource = tblData
+            Return oOffice.StartExport()
+        End Using
+    End Function
+
     Private Sub pbPrintExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbPrintExcel.Click
         If tblData.RowCount = 0 Then Exit Sub
         ofdSave.Filter = "Excel (*.xlsx)|*.xlsx|OpenDocument (*.ods)|*.ods"
         ofdSave.FileName = Files.FilenameRemoveWrongChar(coLists.Text, "")
         If ofdSave.ShowDialog() <> DialogResult.OK Then Exit Sub
-        Using tPrint As DocumentPrinting = ListDocument()
-            tPrint.PrintToOffice(ofdSave.FileName)
-        End Using
+        ExportList(ofdSave.FileName)
     End Sub
 
     ''' <summary>
-    ''' Export as CSV (delimiter of the options), HTML or XML.
+    ''' Export as CSV, HTML or XML.
     ''' </summary>
     Private Sub pbPrintExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbPrintExport.Click
         If tblData.RowCount = 0 Then Exit Sub
@@ -503,15 +524,7 @@ Partial Public Class WadReportsLists
                     tPrint.PrintToXml(ofdSave.FileName)
                 End Using
             Case Else
-                Dim sDelimiter As String = ";"
-                If oOptions.ContainsKey("CsvDelimiter") AndAlso Not String.IsNullOrEmpty(oOptions("CsvDelimiter").ToString) Then sDelimiter = oOptions("CsvDelimiter").ToString
-                Dim sb As New System.Text.StringBuilder
-                Dim lstVisible As List(Of DataGridViewColumn) = tblData.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).ToList
-                sb.AppendLine(String.Join(sDelimiter, lstVisible.Select(Function(c) """" & c.HeaderText.Replace("""", """""") & """")))
-                For Each oRow As DataGridViewRow In tblData.Rows
-                    sb.AppendLine(String.Join(sDelimiter, lstVisible.Select(Function(c) """" & If(oRow.Cells(c.Index).FormattedValue, "").ToString.Replace("""", """""") & """")))
-                Next
-                IO.File.WriteAllText(ofdSave.FileName, sb.ToString, System.Text.Encoding.UTF8)
+                ExportList(ofdSave.FileName)
         End Select
     End Sub
 
