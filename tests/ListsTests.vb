@@ -1,0 +1,75 @@
+Imports System.Resources
+Imports System.Threading
+
+' The reports database (WadReportsBase) built from two cases of a new SQLite database, and the lists
+' of WadReportsLists shown on it.
+Public Class ListsTests
+
+    Private Shared Sub Run(ByVal tConnection As DB_Connection, ByVal ParamArray asSql() As String)
+        Using oDb As New Database(tConnection, "tblTemp")
+            For Each sSql As String In asSql
+                Assert.Equal("", oDb.ExecuteSql(sSql))
+            Next
+        End Using
+    End Sub
+
+    Private Shared Function ShownRows(ByVal frmLists As WadReportsLists, ByVal ParamArray asColumns() As String) As String()
+        For i As Integer = 1 To 500
+            Application.DoEvents()
+            If Not frmLists.bgwData.IsBusy AndAlso frmLists.pbRefresh.Enabled Then Exit For
+            Thread.Sleep(20)
+        Next
+        Return frmLists.tblData.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", asColumns.Select(Function(c) r.Cells(c).Value.ToString))).ToArray
+    End Function
+
+    ' Case 1 lies on station D1, case 2 has no station (ambulant).
+    <Fact>
+    Public Sub ReportDatabaseFromTwoCasesGivesTheRowsOfTheLists()
+        Dim sDir As String = Path.Combine(Path.GetTempPath(), "lists_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(sDir)
+        Dim tConnection As New DB_Connection
+        tConnection.sDataSource = Path.Combine(sDir, "main.db3")
+        tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
+        tConnection.bCreateDatabaseFile = True
+        tConnection.sExternDllPath = AppDomain.CurrentDomain.BaseDirectory
+        tConnection.sErrorLogPath = sDir
+        Using oDb As New Database(tConnection, "")
+            Assert.Equal("", oDb.UpdateDatabaseScript(Crypt.DecompressString(Crypt.Base64DecodeBinary(New ResourceManager("cynedex.Text", GetType(Crypt).Assembly).GetObject("SQLite").ToString()), False), False))
+        End Using
+        Dim sDay As String = Date.Today.AddDays(-10).ToString("yyyy-MM-dd")
+        Run(tConnection,
+            "INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (1, 'Muster', 'Erika', 'W', '1970-05-01'), (2, 'Beispiel', 'Max', 'M', '1980-01-01')",
+            "INSERT INTO tblOccupatHist (ipatid, occupid) VALUES (1, 51), (2, 52)",
+            "INSERT INTO tblStationCat (station, station_def, activeflag, langid) VALUES ('D1', 'Station D1', 1, 2001)",
+            "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, typ, station) VALUES (1, 1, '" & sDay & "', 4, 'D1'), (2, 2, '" & sDay & "', 1, '')",
+            "INSERT INTO tblPatchTest (fallid, blockid, datepatchtest) VALUES (1, 100, '" & sDay & "'), (2, 100, '" & sDay & "')")
+
+        ' CopyData ends with a message box, closed here when it shows.
+        Dim oOldContext As SynchronizationContext = SynchronizationContext.Current
+        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        Dim oTimer As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler oTimer.Tick, Sub()
+                                    For Each frmBox As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
+                                        frmBox.Close()
+                                    Next
+                                End Sub
+        Try
+            oTimer.Start()
+            Dim oBase As New WadReportsBase(tConnection, "2001", False, True)
+            oBase.CreateReportsDatabase()
+            oBase.CopyData()
+            oTimer.Stop()
+
+            Using frmLists As New WadReportsLists(tConnection, New Dictionary(Of String, Object), Date.Today.AddDays(-30), Date.Today, False, True, False)
+                frmLists.Show()
+                Assert.Equal({"1|Muster|W|Station D1", "2|Beispiel|M|-"}, ShownRows(frmLists, "fallid", "patname", "sex", "stationname"))
+                frmLists.coLists.SelectedIndex = 9
+                Assert.Equal({"2|Beispiel"}, ShownRows(frmLists, "fallid", "patname"))
+            End Using
+        Finally
+            oTimer.Dispose()
+            SynchronizationContext.SetSynchronizationContext(oOldContext)
+        End Try
+    End Sub
+
+End Class
