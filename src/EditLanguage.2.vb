@@ -111,6 +111,7 @@ Partial Public Class EditLanguage
   ''' settings row is shown in the status bar.
   ''' </summary>
   Private Sub PopulateLanguageSelection()
+    Me.coLanguage.Items.Clear()
     For Each sLanguage As String In Me.oLanguage.GetLanguages
       Me.coLanguage.Items.Add(sLanguage)
     Next
@@ -216,6 +217,11 @@ none:
     End If
     ' Stays True while the grids are being rebound and is reset at the end.
     Me.bPopulate = True
+    ' Refilling the dataset of a bound grid resets its rows; under Mono the current cell then
+    ' points past them, which throws and leaves the grid empty. The grids are unbound first.
+    For Each oGrid As DataGridView In {Me.tblLanguage, Me.tblLanguage2, Me.tblLanguage3, Me.tblLanguage4}
+      oGrid.DataSource = Nothing
+    Next
     Me.dbLanguage1.DataTableName = "LANGUAGES"
     ' A sort of 1 lists the newest update first and 2 the newest addition first. Any other value
     ' sorts by ROWID.
