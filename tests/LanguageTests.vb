@@ -97,6 +97,32 @@ Public Class LanguageTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ExportThenImportBringsALanguageBack()
+        Dim sExport As String = Path.Combine(Path.GetTempPath(), "LanguageExportTest.db3")
+        Using oLanguage As Language = NewDatabase()
+            Dim oSettings As New Language.Languages
+            oSettings.sActualLanguage = "English"
+            oLanguage.WriteLanguageSettings(oSettings)
+            oLanguage.CT("Sprache", "English")
+        End Using
+        Using dbLanguage As New Database(Connection(), "")
+            dbLanguage.ExecuteSql("UPDATE LANGUAGE_REPLACEMENTS SET REPLACEMENT = 'Language' WHERE [LANGUAGE] = 'English'")
+            Using oLanguage As New Language
+                Assert.True(oLanguage.Export(sExport))
+            End Using
+            dbLanguage.ExecuteSql("DELETE FROM LANGUAGE_SETTINGS WHERE [LANGUAGE] = 'English'")
+            dbLanguage.ExecuteSql("DELETE FROM LANGUAGE_REPLACEMENTS WHERE [LANGUAGE] = 'English'")
+        End Using
+        Using oLanguage As New Language
+            Assert.Equal({"Deutsch"}, oLanguage.GetLanguages())
+            Assert.True(oLanguage.Import(sExport, True))
+            Assert.Equal({"Deutsch", "English"}, oLanguage.GetLanguages())
+            Assert.Equal("Language", oLanguage.CT("Sprache", "English"))
+        End Using
+        File.Delete(sExport)
+    End Sub
+
     Private Shared Function NewForm() As Form
         Dim oForm As New Form
         oForm.Name = "LanguageTestForm"
