@@ -79,8 +79,11 @@ INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid, catgroupid) VALUE
 INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid, catgroupid) VALUES (12, 1, 'allergisches Kontaktekzem', 2001, 0);
 INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid, catgroupid) VALUES (12, 2, 'irritatives Kontaktekzem', 2001, 0);
 INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid, catgroupid) VALUES (12, 3, 'atopisches Ekzem', 2001, 0);
-INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid, catgroupid) VALUES (12, 4, 'Urtikaria', 2001, 0);
 INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid, catgroupid) VALUES (12, 99, 'sonstige Diagnose', 2001, 0);
+INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid, catgroupid) VALUES (12, 101, 'Urtikaria', 2001, 0);
+INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid, catgroupid) VALUES (12, 102, 'allergische Rhinokonjunktivitis', 2001, 0);
+INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid, catgroupid) VALUES (12, 103, 'Nahrungsmittelallergie', 2001, 0);
+INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid, catgroupid) VALUES (12, 199, 'sonstige Diagnose (Soforttyp)', 2001, 0);
 INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid, catgroupid) VALUES (14, 0, 'keine Angabe', 2001, 0);
 INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid, catgroupid) VALUES (14, 1, 'Verdacht auf Kontaktallergie', 2001, 0);
 INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid, catgroupid) VALUES (14, 2, 'Ausschlussdiagnostik', 2001, 0);
