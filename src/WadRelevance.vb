@@ -311,8 +311,8 @@ Public Class WadRelevance
                 Else
                     oDb.AddValue("blockid", SqlNumber(oRow.Cells(nColBlockId).Value.ToString))
                     oDb.AddValue("[position]", SqlNumber(oRow.Cells(nColPosition).Value.ToString))
-                    oDb.AddValue("testartid", SqlNumber(oRow.Cells(nColTestartId).Value.ToString))
                 End If
+                oDb.AddValue("testartid", SqlNumber(oRow.Cells(nColTestartId).Value.ToString))
                 oDb.AddValue("relevanceid", If(dicRelevance.ContainsKey(sRelevance), dicRelevance(sRelevance), "0"))
                 oDb.AddValue("contactid", If(dicContact.ContainsKey(sContact), dicContact(sContact), "0"))
                 oDb.AddValue("kltx_rel_id", SqlNumber(sKltxId))

@@ -25,7 +25,7 @@ CREATE TABLE [tblPatchTest] ([fallid] LONG, [blockid] LONG, [datepatchtest] DATE
 CREATE TABLE [tblReaction] ([fallid] LONG, [blockid] LONG, [position] LONG, [timeid] TEXT(10), [reactid] LONG);
 CREATE TABLE [tblReading] ([fallid] LONG, [blockid] LONG, [timeid] TEXT(10), [readingnoteid] LONG);
 CREATE TABLE [tblReadingNote] ([readingnoteid] LONG NOT NULL PRIMARY KEY, [days] LONG, [comment] TEXT(255));
-CREATE TABLE [tblBewert] ([fallid] LONG, [substanceid] LONG, [relevanceid] LONG, [contactid] LONG, [kltx_rel_id] LONG);
+CREATE TABLE [tblBewert] ([fallid] LONG, [substanceid] LONG, [testartid] LONG, [relevanceid] LONG, [contactid] LONG, [kltx_rel_id] LONG);
 CREATE TABLE [tblPatBewert] ([fallid] LONG, [blockid] LONG, [position] LONG, [testartid] LONG, [relevanceid] LONG, [contactid] LONG, [kltx_rel_id] LONG);
 CREATE TABLE [tblBewertExtended] ([fallid] LONG);
 CREATE TABLE [tblFreeText] ([kltxid] LONG, [lineno] LONG, [textfield] TEXT(255));

@@ -28,7 +28,7 @@ CREATE TABLE [tblPatchTest] ([fallid] INT NULL, [blockid] INT NULL, [datepatchte
 CREATE TABLE [tblReaction] ([fallid] INT NULL, [blockid] INT NULL, [position] INT NULL, [timeid] NVARCHAR(10) NULL, [reactid] INT NULL);
 CREATE TABLE [tblReading] ([fallid] INT NULL, [blockid] INT NULL, [timeid] NVARCHAR(10) NULL, [readingnoteid] INT NULL);
 CREATE TABLE [tblReadingNote] ([readingnoteid] INT NOT NULL PRIMARY KEY, [days] INT NULL, [comment] NVARCHAR(255) NULL);
-CREATE TABLE [tblBewert] ([fallid] INT NULL, [substanceid] INT NULL, [relevanceid] INT NULL, [contactid] INT NULL, [kltx_rel_id] INT NULL);
+CREATE TABLE [tblBewert] ([fallid] INT NULL, [substanceid] INT NULL, [testartid] INT NULL, [relevanceid] INT NULL, [contactid] INT NULL, [kltx_rel_id] INT NULL);
 CREATE TABLE [tblPatBewert] ([fallid] INT NULL, [blockid] INT NULL, [position] INT NULL, [testartid] INT NULL, [relevanceid] INT NULL, [contactid] INT NULL, [kltx_rel_id] INT NULL);
 CREATE TABLE [tblBewertExtended] ([fallid] INT NULL);
 CREATE TABLE [tblFreeText] ([kltxid] INT NULL, [lineno] INT NULL, [textfield] NVARCHAR(255) NULL);

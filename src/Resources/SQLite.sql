@@ -25,7 +25,7 @@ CREATE TABLE tblPatchTest (fallid INTEGER, blockid INTEGER, datepatchtest DATE);
 CREATE TABLE tblReaction (fallid INTEGER, blockid INTEGER, position INTEGER, timeid NVARCHAR(10), reactid INTEGER);
 CREATE TABLE tblReading (fallid INTEGER, blockid INTEGER, timeid NVARCHAR(10), readingnoteid INTEGER);
 CREATE TABLE tblReadingNote (readingnoteid INTEGER PRIMARY KEY, days INTEGER, comment NVARCHAR(255));
-CREATE TABLE tblBewert (fallid INTEGER, substanceid INTEGER, relevanceid INTEGER, contactid INTEGER, kltx_rel_id INTEGER);
+CREATE TABLE tblBewert (fallid INTEGER, substanceid INTEGER, testartid INTEGER, relevanceid INTEGER, contactid INTEGER, kltx_rel_id INTEGER);
 CREATE TABLE tblPatBewert (fallid INTEGER, blockid INTEGER, position INTEGER, testartid INTEGER, relevanceid INTEGER, contactid INTEGER, kltx_rel_id INTEGER);
 CREATE TABLE tblBewertExtended (fallid INTEGER);
 CREATE TABLE tblFreeText (kltxid INTEGER, lineno INTEGER, textfield NVARCHAR(255));
