@@ -927,22 +927,6 @@ Public Class WadAdditionalQuestionsEdit
 
     End Sub
 
-    Private Function SqlNumber(ByVal sValue As String) As String
-
-        ' only whole numbers are placed into SQL statements
-        Dim nValue As Long
-        ' Only whole numbers reach SQL text. Example: "42" gives "42", while "4.2", "" or "abc"
-        ' give "NULL".
-        If Long.TryParse(sValue, Globalization.NumberStyles.Integer, Globalization.CultureInfo.InvariantCulture, nValue) Then
-            Return nValue.ToString(Globalization.CultureInfo.InvariantCulture)
-        End If
-
-        ' In SQL a comparison with NULL is never true, so a statement using this value matches no
-        ' rows.
-        Return "NULL"
-
-    End Function
-
     ''' <summary>
     ''' Returns True when tblAna_data holds any answer for this question. It runs the same query as
     ''' IsDataInUse(sID).

@@ -19,6 +19,22 @@ Public Module WadFunctions
     ' Help keys of the forms and their topic ids in the help file.
     Private ReadOnly asHelpKeys() As String = {"HELP_Startdialog", "HELP_Anamnese", "HELP_Anamnese2", "HELP_Tattoo", "HELP_Zusatzfragen", "HELP_WadJob", "HELP_PatientBlockAdd", "HELP_KlinikBlockadd", "HELP_WadBlockSelect", "HELP_WadTestSubstanceSelect", "HELP_Klartextblock", "HELP_WadFreetext", "WadReactionComment", "HELP_Relevanzbewertung", "HELP_Abschludokumentation", "HELP_WADQmCase", "HELP_Testblockverwaltung", "HELP_testreihedeaktivieren", "HELP_testreihenliste", "HELP_testsubstanzlisteBlock", "HELP_testsubstanzlisteFilter", "HELP_testart_relevanz", "HELP_zusatzfragenverwaltung", "HELP_zugangsberechtigung", "HELP_benutzerberechtigung", "HELP_testprotokollform", "HELP_datatransfer", "HELP_WadReports", "HELP_WadReportsName", "HELP_DB_Test", "HELP_Telemetry", "HELP_changelog1"}
 
+    Friend Function SqlNumber(ByVal sValue As String) As String
+
+        ' only whole numbers are placed into SQL statements
+        Dim nValue As Long
+        ' Only whole numbers reach SQL text. Example: "42" gives "42", while "4.2", "" or "abc"
+        ' give "NULL".
+        If Long.TryParse(sValue, Globalization.NumberStyles.Integer, Globalization.CultureInfo.InvariantCulture, nValue) Then
+            Return nValue.ToString(Globalization.CultureInfo.InvariantCulture)
+        End If
+
+        ' In SQL a comparison with NULL is never true, so a statement using this value matches no
+        ' rows.
+        Return "NULL"
+
+    End Function
+
 #Region " Database update "
 
     ''' <summary>

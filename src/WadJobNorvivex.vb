@@ -87,7 +87,7 @@ Public Class WadJobNorvivex
     ''' <summary>Text of a catalog value (tblSelectionCat) in the language; "" when none.</summary>
     Private Function CatText(ByVal sValue As String, ByVal sCatId As String) As String
         Dim sData() As String = Nothing
-        If SqlNumber(sValue) = "-1" Then Return ""
+        If SqlNumber(sValue) = "NULL" Then Return ""
         Using oDb As New Database(tConnection, "tblSelectionCat")
             oDb.SqlDataSet("SELECT cattext FROM tblSelectionCat WHERE catid = " & sCatId & " AND catvalue = " & SqlNumber(sValue) &
                            " AND LangID = " & SqlNumber(sLanguageId) & " ")
@@ -97,12 +97,6 @@ Public Class WadJobNorvivex
             End If
         End Using
         Return ""
-    End Function
-
-    Private Shared Function SqlNumber(ByVal sValue As String) As String
-        Dim nValue As Long
-        If Long.TryParse(sValue, nValue) Then Return nValue.ToString
-        Return "-1"
     End Function
 
     Private Sub pbClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbClose.Click

@@ -373,12 +373,6 @@ Public Class WadReaction
     End Function
 
     ''' <summary>Ids and language numbers go into the SQL as whole numbers only.</summary>
-    Private Shared Function SqlNumber(ByVal sValue As String) As String
-        Dim nValue As Long
-        If Long.TryParse(sValue, nValue) Then Return nValue.ToString
-        Return "-1"
-    End Function
-
 #End Region
 
 #Region "Events"

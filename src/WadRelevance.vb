@@ -325,12 +325,6 @@ Public Class WadRelevance
 
     End Function
 
-    Private Shared Function SqlNumber(ByVal sValue As String) As String
-        Dim nValue As Long
-        If Long.TryParse(sValue, nValue) Then Return nValue.ToString
-        Return "-1"
-    End Function
-
     Private Sub tblReaction_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles tblReaction.DataError
 
     End Sub
