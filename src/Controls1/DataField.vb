@@ -190,31 +190,6 @@ Namespace Global.Controls1
             End Set
         End Property
 
-        Private Function IsNumberField() As Boolean
-            Select Case DataFieldType
-                Case eFieldType.Int, eFieldType.IntegerNumber, eFieldType.Num, eFieldType.Number, eFieldType.NumbersOnly,
-                     eFieldType.Numeric, eFieldType.Decimal, eFieldType.Days
-                    Return True
-            End Select
-            Select Case FieldType
-                Case eFieldType2.INT, eFieldType2.Integer, eFieldType2.IntegerNumber, eFieldType2.Num, eFieldType2.Number,
-                     eFieldType2.FLOAT, eFieldType2.MONEY
-                    Return True
-            End Select
-            Return MaxValue > MinValue
-        End Function
-
-        ''' <summary>A number field takes digits only (and sign and decimal separator unless it is an integer field).</summary>
-        Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
-            If Not Me.ReadOnly AndAlso IsNumberField() AndAlso Not Char.IsControl(e.KeyChar) AndAlso Not Char.IsDigit(e.KeyChar) Then
-                Dim bInteger As Boolean = DataFieldType = eFieldType.Int OrElse DataFieldType = eFieldType.IntegerNumber OrElse
-                    DataFieldType = eFieldType.Days OrElse FieldType = eFieldType2.INT OrElse FieldType = eFieldType2.Integer
-                Dim sSeparator As String = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
-                If bInteger OrElse (e.KeyChar <> "-"c AndAlso e.KeyChar.ToString <> sSeparator) Then e.Handled = True
-            End If
-            MyBase.OnKeyPress(e)
-        End Sub
-
         ''' <summary>A number outside MinValue..MaxValue is set to the nearest bound (and marked when ErrorProvider is on).</summary>
         Protected Overrides Sub OnValidating(e As System.ComponentModel.CancelEventArgs)
             Dim nNumber As Double
