@@ -63,7 +63,6 @@ Public Class WadPatient
             bNew = True
             Me.sPatient = ""
             dfCountry.Text = sCountry
-            dtpBirthdate.MaxDate = Date.Now.Date
             dtpBirthdate.Value = Date.Now.Date
         Else
             bNew = False
@@ -134,7 +133,6 @@ Public Class WadPatient
         dfName.Text = sData(1)
         dfFirstName.Text = sData(2)
         dfBirthName.Text = sData(3)
-        dtpBirthdate.MaxDate = Date.Now.Date
         If Date.TryParse(sData(4), dtBirth) AndAlso dtBirth >= dtpBirthdate.MinDate AndAlso dtBirth <= dtpBirthdate.MaxDate Then
             dtpBirthdate.Value = dtBirth.Date
         End If

@@ -1,4 +1,4 @@
-Imports System.IO
+﻿Imports System.IO
 Imports System.Xml.Serialization
 Imports System.Drawing.Printing
 Imports System.Resources
@@ -618,18 +618,10 @@ Partial Public Class WinAlldat
     Public Sub CatchThreadException(ByVal sender As Object, ByVal e As ThreadExceptionEventArgs)
         If e Is Nothing Then Exit Sub
 
+        ' Mono ends the program on an exception thrown while this event runs (as the dialog's message
+        ' loop would run inside it), so the error dialog opens after the event has returned.
         If Not e.Exception.ToString().Contains("SetCurrentCellAddressCore") Then
-            If bReadOnlyInstall AndAlso Not String.IsNullOrWhiteSpace(sGlobalPath) Then
-                Using oErr As New ErrorLog(e.Exception.ToString(), Path.Combine(sGlobalPath, Application.ProductName & ".log"), nStyle)
-                    oErr.StartPosition = FormStartPosition.CenterParent
-                    oErr.ShowDialog()
-                End Using
-            Else
-                Using oErr As New ErrorLog(e.Exception.ToString(), "", nStyle)
-                    oErr.StartPosition = FormStartPosition.CenterParent
-                    oErr.ShowDialog()
-                End Using
-            End If
+            SynchronizationContext.Current.Post(Sub() SystemUnhandledException(sender, New UnhandledExceptionEventArgs(e.Exception, False)), Nothing)
         End If
     End Sub
 

@@ -14,7 +14,13 @@ Partial Public Class WinAlldat
    ''' so only ToString is used.
    ''' </summary>
    Public Sub SystemUnhandledException(ByVal sender As Object, ByVal e As UnhandledExceptionEventArgs)
-      If e IsNot Nothing Then
+      ' Forms are made on the UI thread only: another thread's exception goes to the log file alone.
+      If e IsNot Nothing AndAlso InvokeRequired Then
+         Dim sLogFile As String = If(bReadOnlyInstall AndAlso Not String.IsNullOrWhiteSpace(sGlobalPath), Path.Combine(sGlobalPath, Application.ProductName & ".log"), "")
+         Using oLog As New Log(sLogFile, 1, True)
+            oLog.WriteLog(Application.ProductName & " " & Application.ProductVersion & Environment.NewLine & e.ExceptionObject.ToString(), 1)
+         End Using
+      ElseIf e IsNot Nothing Then
          ' In a read-only install the log file goes to sGlobalPath, named after the product;
          ' otherwise ErrorLog gets an empty log path.
          If bReadOnlyInstall AndAlso Not String.IsNullOrWhiteSpace(sGlobalPath) Then
