@@ -414,24 +414,21 @@ Public Class WadDublicatePatients
 	Private Sub tblData_CellValueChanged(ByVal sender As Object, _
 										 ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) _
 										 Handles tblData.CellValueChanged
-		If tblData.CurrentCell.ColumnIndex = 0 Then
-			Dim nColumn As Integer = tblData.CurrentRow.Index
-			If CBool(tblData.Item(ColumnIndex:=0, RowIndex:= _
-								  tblData.CurrentRow.Index).Value) Then
-				tblData.Item(ColumnIndex:=1, RowIndex:= _
-							   tblData.CurrentRow.Index).Value = False
-			End If
+		' The cell that changed is e's: a tick is committed while another cell is current. Only a tick
+		' clears the other boxes, as Mono reports every value set, an unchanged one too.
+		If e.ColumnIndex = 0 Then
+			If CBool(tblData.Item(ColumnIndex:=0, RowIndex:=e.RowIndex).Value) Then
+				tblData.Item(ColumnIndex:=1, RowIndex:=e.RowIndex).Value = False
 
-			For i As Integer = 0 To tblData.RowCount - 1
-				If i <> nColumn Then
-					tblData.Item(ColumnIndex:=0, RowIndex:=i).Value = False
-				End If
-			Next
-		ElseIf tblData.CurrentCell.ColumnIndex = 1 Then
-			If CBool(tblData.Item(ColumnIndex:=1, RowIndex:= _
-								  tblData.CurrentRow.Index).Value) Then
-				tblData.Item(ColumnIndex:=0, RowIndex:= _
-							   tblData.CurrentRow.Index).Value = False
+				For i As Integer = 0 To tblData.RowCount - 1
+					If i <> e.RowIndex Then
+						tblData.Item(ColumnIndex:=0, RowIndex:=i).Value = False
+					End If
+				Next
+			End If
+		ElseIf e.ColumnIndex = 1 Then
+			If CBool(tblData.Item(ColumnIndex:=1, RowIndex:=e.RowIndex).Value) Then
+				tblData.Item(ColumnIndex:=0, RowIndex:=e.RowIndex).Value = False
 			End If
 		End If
 	End Sub
