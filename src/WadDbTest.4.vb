@@ -32,8 +32,8 @@ Partial Public Class WadDbTest
     Application.DoEvents()
     ' When the file is missing, sSqliteNet keeps whatever text it held before and dfSqliteNet is
     ' not updated.
-    If ExistFile(Path.Combine(GetBaseDirectory, "WinAlldatAldatra.db3")) Then
-      tConnection.sDataSource = Path.Combine(GetBaseDirectory, "WinAlldatAldatra.db3")
+    If ExistFile(Path.Combine(GetBaseDirectory, "WinAlldataldatra.db3")) Then
+      tConnection.sDataSource = Path.Combine(GetBaseDirectory, "WinAlldataldatra.db3")
       tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
       ' The error log path is only set here. The later blocks reuse tConnection and keep this
       ' value, so if this file is missing they run with whatever sErrorLogPath the new
@@ -74,7 +74,7 @@ Partial Public Class WadDbTest
           sSqliteNet += "----------------------------------------"
           sSqliteNet += Environment.NewLine
           ' Lower-casing is for display only; the connection uses the path as combined above.
-          dfSqliteNet.Text = Path.Combine(GetBaseDirectory, "WinAlldatAldatra.db3").ToLower
+          dfSqliteNet.Text = Path.Combine(GetBaseDirectory, "WinAlldataldatra.db3").ToLower
           Dim sData As String = oDatabase.SqlDataSet("SELECT ipatid FROM tblPatient")
           ' SqlDataSet is treated as returning error text: an empty or whitespace result means the
           ' SELECT worked, and anything else is shown as the error.
@@ -120,8 +120,8 @@ Partial Public Class WadDbTest
     ' This block checks the same file name as the first block, but in the directory of sDbPath.
     ' The two results differ only when that directory is not the program directory.
     Dim sDirectory As String = GetFileDirectory(sDbPath)
-    If ExistFile(Path.Combine(sDirectory, "WinAlldatAldatra.db3")) Then
-      tConnection.sDataSource = Path.Combine(sDirectory, "WinAlldatAldatra.db3")
+    If ExistFile(Path.Combine(sDirectory, "WinAlldataldatra.db3")) Then
+      tConnection.sDataSource = Path.Combine(sDirectory, "WinAlldataldatra.db3")
       tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
       Using oDatabase As New Database(tConnection, "tblPatient")
         sSqlitePath = "ConnectionString"
@@ -153,7 +153,7 @@ Partial Public Class WadDbTest
           sSqlitePath += Environment.NewLine
           sSqlitePath += "----------------------------------------"
           sSqlitePath += Environment.NewLine
-          dfSqlitePath.Text = Path.Combine(sDirectory, "WinAlldatAldatra.db3").ToLower
+          dfSqlitePath.Text = Path.Combine(sDirectory, "WinAlldataldatra.db3").ToLower
           Dim sData As String = oDatabase.SqlDataSet("SELECT ipatid FROM tblPatient")
           If String.IsNullOrWhiteSpace(sData) Then
             dfSqlitePathTest.Text = "Ok"
