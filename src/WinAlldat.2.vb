@@ -1,4 +1,4 @@
-﻿Imports System.IO
+Imports System.IO
 Imports System.Xml.Serialization
 Imports System.Drawing.Printing
 Imports System.Resources
