@@ -31,6 +31,8 @@ Partial Public Class WadOptions
     Private dicDefaultTimeTimeText As New Dictionary(Of String, String)
 
     Public Event ChangeDisableYears As ChangeDisableYearsEventHandler
+    ''' <summary>The manual KIS import: the main window imports through its case panel and returns the number of cases made.</summary>
+    Public Event KisImport(ByRef nCases As Integer)
 
 #End Region
 
@@ -802,12 +804,14 @@ Partial Public Class WadOptions
     End Sub
 
     ''' <summary>
-    ''' Manual import through the KIS plug-in; the number of imported records is shown.
+    ''' Manual import through the KIS plug-in, made into patients and cases as the case panel's
+    ''' Refresh does; the number of imported records is shown.
     ''' </summary>
     Private Sub pbKisImport_Click(ByVal sender As Object, ByVal e As EventArgs) Handles pbKisImport.Click
-        Dim oImport As New WadKisImport(tConnection, oOptions)
-        If oImport.Import() Then
-            MessageBox.Show(oImport.ImportedData.Count.ToString & " " & oLanguage.CT("Datensätze importiert"), oLanguage.CT("Manueller Import"), MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Dim nCases As Integer = 0
+        RaiseEvent KisImport(nCases)
+        If nCases > 0 Then
+            MessageBox.Show(nCases.ToString & " " & oLanguage.CT("Datensätze importiert"), oLanguage.CT("Manueller Import"), MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             MessageBox.Show(oLanguage.CT("Keine Daten importiert!"), oLanguage.CT("Manueller Import"), MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If

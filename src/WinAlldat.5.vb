@@ -366,6 +366,11 @@ Partial Public Class WinAlldat
         frmWadCase.RefreshActualPatient()
     End Sub
 
+    Private Sub frmOptions_KisImport(ByRef nCases As Integer) Handles frmOptions.KisImport
+        frmWadCase.SaveCase()
+        nCases = frmWadCase.ImportKis()
+    End Sub
+
 #End Region
 
 #Region "Datenbank"
