@@ -85,6 +85,9 @@ Partial Public Class WinAlldat
         sCmd &= "-extendedgender /extendedgender" & System.Environment.NewLine
         sHelp &= oLanguage.CT("Drittes Geschlecht anzeigen") & System.Environment.NewLine
 
+        sCmd &= "-kiscaseid /kiscaseid" & System.Environment.NewLine
+        sHelp &= oLanguage.CT("KIS-Fallnummer abfragen und anzeigen (F6)") & System.Environment.NewLine
+
         sCmd &= "-patientdefaultcountry /patientdefaultcountry" & System.Environment.NewLine
         sHelp &= oLanguage.CT("Länderkürzel als Standardwert für das Eingabefeld Land") & System.Environment.NewLine
 

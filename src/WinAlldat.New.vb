@@ -9,7 +9,7 @@ Partial Public Class WinAlldat
     ''' that takes a value reads the argument after it, unless that argument is a switch itself.
     ''' </summary>
     Private Shared ReadOnly asSwitches() As String = {"?", "x64", "sqlite", "sqlserver", "server", "globalpath", "dbpath", "jet", "norvivex", "languageid",
-        "transfername", "log", "pass", "report", "fw4", "update", "dbupdate", "dbbackup", "dbbackuppass", "dbtest", "localreport", "extendedgender",
+        "transfername", "log", "pass", "report", "fw4", "update", "dbupdate", "dbbackup", "dbbackuppass", "dbtest", "localreport", "extendedgender", "kiscaseid",
         "patientdefaultcountry", "systeminfo", "encrypt", "trustservercertificate", "nolanguage", "nolanguagetest", "localdbadmin",
         "localimportexportadmin", "locallanguageadmin", "telemetry", "dkgcopy", "te", "tv", "tk", "tp", "tl", "td", "repair", "clog"}
 
@@ -175,6 +175,7 @@ Partial Public Class WinAlldat
                     Case "dbtest" : bDbTest = True
                     Case "localreport" : bLocalReport = True
                     Case "extendedgender" : bExtendedGender = True
+                    Case "kiscaseid" : bKisCaseId = True
                     Case "patientdefaultcountry"
                         sPatientCountry = NextValue()
                         bPatientCountry = Not String.IsNullOrWhiteSpace(sPatientCountry)
