@@ -40,7 +40,7 @@ Partial Public Class EMail
                 If Not String.IsNullOrWhiteSpace(tMailClient.sSMTPApplication) Then oMessage.Headers.Add("X-Mailer", tMailClient.sSMTPApplication)
                 If tMailClient.bSMTPReadingTo Then oMessage.Headers.Add("Disposition-Notification-To", tMailClient.sSMTPMailAdress)
                 If tMailClient.bSMTPReceiptTo Then oMessage.Headers.Add("Return-Receipt-To", tMailClient.sSMTPMailAdress)
-                For Each sFile As String In If(sAttachment, "").Split(";"c)
+                For Each sFile As String In If(sAttachment, "").Split(","c)
                     If Not String.IsNullOrWhiteSpace(sFile) Then oMessage.Attachments.Add(New Attachment(sFile.Trim))
                 Next
 
