@@ -301,7 +301,14 @@ Partial Public Class WinAlldat
 #Region "Registry"
 
     Private Function ImportRegistry() As Boolean
-        Return ImportOptionsXml()
+        Dim bImport As Boolean = ImportOptionsXml()
+        ' The clinic name of -transfername is the transfer's mail subject and FTP folder, also after
+        ' the options are read again.
+        If bFtpTransferName Then
+            oOptions("FTPFolder") = sFtpTransferName
+            oOptions("SMTPSubject") = sFtpTransferName
+        End If
+        Return bImport
     End Function
 
     Private Function ImportOptionsXml() As Boolean
