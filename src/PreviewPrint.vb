@@ -315,7 +315,9 @@ Public Class PreviewPrint
                 oTimerTemp.Start()
 
                 ' Print runs before the form closes, so nTimePrinting and sTimePrinting hold the
-                ' time of this print once the caller regains control.
+                ' time of this print once the caller regains control. Under Mono the document keeps
+                ' the preview's controller after the preview, so the print gets a standard one.
+                Me.ppcPreview.Document.PrintController = New StandardPrintController
                 Me.ppcPreview.Document.Print()
 
                 oTimerTemp.Stop()
@@ -486,6 +488,7 @@ Public Class PreviewPrint
     Private Sub pbPrintSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Using oPrintDialog As New PrintDialog
             If oPrintDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                ppcPreview.Document.PrintController = New StandardPrintController
                 ppcPreview.Document.Print()
             End If
         End Using
