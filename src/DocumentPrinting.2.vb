@@ -321,6 +321,9 @@ Partial Public Class DocumentPrinting
         End If
 
         bPdf = False
+        ' No BeginPrint sets the page width here: the text's page is PrintTextChar characters wide,
+        ' and the columns share it by their widths.
+        nMaxX = PrintTextChar
         Dim sbText As New StringBuilder
         ' Text is measured with the printer's graphics so objects are laid out as they would be on
         ' paper.
