@@ -41,11 +41,10 @@ Partial Public Class WinAlldat
                     Else
                         Sd.InitialDirectory = Directorys.GetBaseDirectory()
                     End If
-                    ' The form is drawn into the bitmap before the save dialog opens, so the
-                    ' dialog itself never appears in the image.
-                    Using Bi As New Bitmap(Me.Width, Me.Height)
-                        Dim R As New Rectangle(New Point(0, 0), New Size(Me.Width, Me.Height))
-                        Me.DrawToBitmap(Bi, R)
+                    ' The window is copied from the screen before the save dialog opens, so the
+                    ' dialog itself never appears in the image (Mono's DrawToBitmap draws no child
+                    ' controls).
+                    Using Bi As Bitmap = Functions.ScreenShot(Me)
                         If Sd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                             Bi.Save(Sd.FileName, System.Drawing.Imaging.ImageFormat.Png)
                         End If
