@@ -864,6 +864,13 @@ Public Class ReportExportData
         e.Column.FillWeight = 1.0
     End Sub
 
+    ''' <summary>
+    ''' Mono shows no context menu set per row, so there a right click on a value opens it here.
+    ''' </summary>
+    Private Sub tblPreview_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles tblPreview.CellMouseClick
+        If e.Button = MouseButtons.Right AndAlso e.RowIndex > -1 AndAlso Functions.IsMono() Then cmsPreview.Show(Cursor.Position)
+    End Sub
+
     Private Sub tblPreview_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles tblPreview.ColumnHeaderMouseClick
         Dim nColumn As Integer
 
