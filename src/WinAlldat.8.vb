@@ -41,10 +41,13 @@ Partial Public Class WinAlldat
                     Else
                         Sd.InitialDirectory = Directorys.GetBaseDirectory()
                     End If
-                    ' The window is copied from the screen before the save dialog opens, so the
-                    ' dialog itself never appears in the image (Mono's DrawToBitmap draws no child
-                    ' controls).
-                    Using Bi As Bitmap = Functions.ScreenShot(Me)
+                    ' The window's client area is copied from the screen before the save dialog
+                    ' opens, so the dialog itself never appears in the image (Mono's DrawToBitmap
+                    ' draws no child controls).
+                    Using Bi As New Bitmap(Me.ClientSize.Width, Me.ClientSize.Height)
+                        Using G As Graphics = Graphics.FromImage(Bi)
+                            G.CopyFromScreen(Me.PointToScreen(Point.Empty), Point.Empty, Bi.Size)
+                        End Using
                         If Sd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                             Bi.Save(Sd.FileName, System.Drawing.Imaging.ImageFormat.Png)
                         End If
