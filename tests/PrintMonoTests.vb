@@ -1,0 +1,138 @@
+Imports System.Drawing.Printing
+Imports System.Reflection
+Imports System.Resources
+
+' Tests of printing from the preview, the block export as text, the art the forms read from the
+' resource sets and the statistics menu of the report data export (issue 16), none of which needs a
+' printer.
+Public Class PrintMonoTests
+
+    ' The block export's layout (WadTestblockMain2.pbBlockExport_Click): label and value rows, then
+    ' the block grid with its own column widths and hidden columns.
+    <Fact>
+    Public Sub BlockExportTextHoldsTheBlockAndItsSubstances()
+        Using oPrint As New DocumentPrinting, oGrid As New DataGridView With {.AllowUserToAddRows = False}
+            oPrint.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.Array
+            oPrint.tDocument.oData = New String() {"Block-Nr.:", "400"}
+            oPrint.tDocument.sColumnAlignments = "r,l"
+            oPrint.tDocument.sColumnWidths = "15,40"
+            oPrint.tDocument.sColumnVisibles = "v,v"
+            oPrint.AddDocument(oPrint.tDocument)
+            oPrint.tDocument.oData = New String() {"Blockbezeichnung:", "Klinikreihe Friseur"}
+            oPrint.AddDocument(oPrint.tDocument)
+            For Each sColumn As String In {"Position", "Substanz", "Intern", "Konzentration"}
+                oGrid.Columns.Add(sColumn, sColumn)
+            Next
+            oGrid.Rows.Add("1", "Duftstoff-Mix", "x", "8 %")
+            oGrid.Rows.Add("2", "Nickelsulfat", "y", "5 %")
+            oPrint.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.DataGridView
+            oPrint.tDocument.oData = oGrid
+            oPrint.tDocument.sColumnAlignments = "r,l,l,r"
+            oPrint.tDocument.sColumnWidths = "4,15,0,6"
+            oPrint.tDocument.sColumnVisibles = "v,v,h,v"
+            oPrint.AddDocument(oPrint.tDocument)
+
+            Dim sText As String = oPrint.PrintToText().ToString()
+            Assert.Matches("Block-Nr\.:\s+400", sText)
+            Assert.Contains("Klinikreihe Friseur", sText)
+            Assert.Matches("1\s+Duftstoff-Mix\s+8 %", sText)
+            Assert.Matches("2\s+Nickelsulfat\s+5 %", sText)
+            Assert.DoesNotContain("Intern", sText)
+        End Using
+    End Sub
+
+    ' Every image name that the code reads from a resource set by name.
+    <Fact>
+    Public Sub ImagesReadByNameExistInTheirResourceSets()
+        Dim oAssembly As Assembly = GetType(PreviewPrint).Assembly
+        Dim dicNames As New Dictionary(Of String, String()) From {
+            {"cynedex.Bitmaps", {"Search35x35", "Up32x32", "Down32x32", "NewRight20x20", "NewRightTransaction20x20",
+                                 "Page1_20x20", "Page2_20x20", "Page3_20x20", "Page4_20x20", "Page6_20x20", "Page8_20x20",
+                                 "Page1_red20x20", "Page2_red20x20", "Page3_red20x20", "Page4_red20x20", "Page6_red20x20", "Page8_red20x20"}},
+            {"cynedex.WadBitmaps", {"winalldatback", "winalldatbackessca"}},
+            {"cynedex.Logo", {"Logo"}}}
+        For Each kvSet As KeyValuePair(Of String, String()) In dicNames
+            Dim oManager As New ResourceManager(kvSet.Key, oAssembly)
+            For Each sName As String In kvSet.Value
+                Assert.True(TypeOf oManager.GetObject(sName) Is Image, kvSet.Key & ": " & sName)
+            Next
+        Next
+    End Sub
+
+    ' The preview renders the document first; OK in the print dialog then prints it with a
+    ' standard print controller, not with the preview's. BeginPrint cancels every pass, so no
+    ' page reaches a printer.
+    <Fact>
+    Public Sub PrintFromThePreviewUsesAStandardPrintController()
+        Dim lstControllers As New List(Of PrintController)
+        Dim oTimer As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler oTimer.Tick, Sub()
+                                    For Each frmDialog As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) Not TypeOf f Is PreviewPrint).ToList
+                                        If frmDialog.AcceptButton IsNot Nothing Then frmDialog.AcceptButton.PerformClick() Else frmDialog.Close()
+                                    Next
+                                End Sub
+        Using oDocument As New PrintDocument, frmPreview As New PreviewPrint(oDocument)
+            AddHandler oDocument.BeginPrint, Sub(s, e)
+                                                 lstControllers.Add(oDocument.PrintController)
+                                                 e.Cancel = True
+                                             End Sub
+            frmPreview.Show()
+            For nLoop As Integer = 1 To 20
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Next
+            Try
+                oTimer.Start()
+                frmPreview.pbPrint.PerformClick()
+            Finally
+                oTimer.Dispose()
+            End Try
+        End Using
+        Assert.True(lstControllers.Count > 1)
+        Assert.IsType(Of StandardPrintController)(lstControllers.Last)
+    End Sub
+
+    ' A right click on a value of the preview grid opens the menu with the column statistics.
+    <Fact>
+    Public Sub RightClickInTheExportGridOpensTheStatisticsMenu()
+        Dim sFolder As String = Path.Combine(Path.GetTempPath(), "cynedex-exportmenu-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(sFolder)
+        Dim sFile As String = Path.Combine(sFolder, "reports.db3")
+        Try
+            Dim oFrame As New Controls1.Frame
+            Using oReport As New Report(oFrame)
+                Assert.Equal("", oReport.CreateReport(sFile))
+                oReport.LoadReport(sFile, True)
+                oReport.Report = "Werte"
+                oReport.SaveReportOption()
+                oReport.Editable = True
+                oFrame.Controls.Add(New Controls1.DataField With {.Name = "dfName", .PrimaryKey = True})
+                oFrame.Controls.Add(New Controls1.DataField With {.Name = "dfValue", .DataFieldType = Controls1.DataField.eFieldType.Int, .Location = New Point(10, 40)})
+                Assert.Equal("", oReport.SaveReport())
+                oReport.LoadReport(sFile, "Werte", True)
+                oReport.NewData()
+                oFrame.Controls("dfName").Text = "Meier"
+                oFrame.Controls("dfValue").Text = "5"
+                Assert.Equal("", oReport.SaveData())
+
+                Using frmExport As New ReportExportData(oReport, Language.ControlStyle.Standard)
+                    frmExport.Show()
+                    frmExport.tcMain.SelectedTab = frmExport.tpPreview
+                    frmExport.pbPreview.PerformClick()
+                    Assert.Equal(1, frmExport.tblPreview.RowCount)
+                    Dim oArgs As New DataGridViewCellMouseEventArgs(1, 0, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+                    GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frmExport.tblPreview, {oArgs})
+                    Assert.True(frmExport.cmsPreview.Visible)
+                    Assert.True(frmExport.mnuAll.Available AndAlso frmExport.mnuFull.Available)
+                    frmExport.cmsPreview.Close()
+                End Using
+            End Using
+        Finally
+            Try
+                Directory.Delete(sFolder, True)
+            Catch
+            End Try
+        End Try
+    End Sub
+
+End Class
