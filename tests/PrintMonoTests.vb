@@ -67,8 +67,8 @@ Public Class PrintMonoTests
         Dim lstControllers As New List(Of PrintController)
         Dim oTimer As New System.Windows.Forms.Timer With {.Interval = 200}
         AddHandler oTimer.Tick, Sub()
-                                    For Each frmDialog As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) Not TypeOf f Is PreviewPrint).ToList
-                                        If frmDialog.AcceptButton IsNot Nothing Then frmDialog.AcceptButton.PerformClick() Else frmDialog.Close()
+                                    For Each frmDialog As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "DialogForm").ToList
+                                        frmDialog.AcceptButton.PerformClick()
                                     Next
                                 End Sub
         Using oDocument As New PrintDocument, frmPreview As New PreviewPrint(oDocument)
