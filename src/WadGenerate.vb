@@ -45,8 +45,15 @@ Public Class WadGenerate
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
-    ''' <remarks></remarks>
+    ''' <remarks>The values are read here on the UI thread and handed to the worker.</remarks>
     Private Sub pbGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbGenerate.Click
+
+        If bgwGenerate.IsBusy Then Exit Sub
+        pbGenerate.Enabled = False
+        pbStatus.Maximum = CInt(nudNumberOfPatients.Value)
+        pbStatus.Value = 0
+        bgwGenerate.WorkerReportsProgress = True
+        bgwGenerate.RunWorkerAsync(New Object() {CInt(nudNumberOfPatients.Value), CInt(nudTypPercent.Value), dtpFrom.Value.Date, dtpTo.Value.Date, cbDeleteCasesAndPatients.Checked})
 
     End Sub
 
@@ -55,16 +62,124 @@ Public Class WadGenerate
     ''' </summary>
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
-    ''' <remarks></remarks>
+    ''' <remarks>
+    ''' Each patient gets a generated person (NameGenerator, as in the pseudonymisation) and one case
+    ''' on a random day of the range, written as the patient dialog and the case panel write a new
+    ''' patient and case. Typ 4 cases are spread evenly: 20 patients at 30 % give 6 of them.
+    ''' </remarks>
     Private Sub bgwGenerate_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwGenerate.DoWork
+
+        Dim aArgs() As Object = CType(e.Argument, Object())
+        Dim nPatients As Integer = CInt(aArgs(0))
+        Dim nTyp4Percent As Integer = CInt(aArgs(1))
+        Dim dtFrom As Date = CDate(aArgs(2))
+        Dim nDays As Integer = CInt((CDate(aArgs(3)) - dtFrom).TotalDays)
+        Dim oGenerator As New NameGenerator()
+        Dim oRandom As New Random(Guid.NewGuid().GetHashCode())
+        Dim sError As String = ""
+        Dim asRow() As String = Nothing
+        Dim nPatient, nCase As Long
+
+        Using oDb As New Database(tConnection, "tblPatient")
+            If CBool(aArgs(4)) Then
+                ' The tables the renumberings below keep per case and per patient.
+                For Each sTable As String In {"tblAna_data", "tblAnamExtended", "tblBewert", "tblBewertExtended", "tblExportDataTmp", "tblFreeTextContext", "tblPatBewert", "tblPatblock", "tblPatblocksubst", "tblPatchTest", "tblReaction", "tblReadingNote", "tblReading", "tblCaseNorvivex", "tblCaseALDATRA", "tblOccupatHist", "tblExportDataLog", "tblPatientOld", "tblPatient"}
+                    oDb.DataTableName = sTable
+                    sError &= oDb.ExecuteSql("DELETE FROM " & sTable)
+                Next
+            End If
+
+            ' The next free numbers, as the patient dialog and the case panel take them.
+            oDb.DataTableName = "tblPatient"
+            oDb.SqlDataSet("SELECT MAX(ipatid) FROM tblPatient")
+            If oDb.DataRowCount > 0 Then oDb.GetDataRow(asRow, 0) : Long.TryParse(asRow(0), nPatient)
+            oDb.ClearDataSet()
+            oDb.SqlDataSet("SELECT MAX(fallid) FROM " & If(bNorvivex, "tblCaseNorvivex", "tblCaseALDATRA"))
+            If oDb.DataRowCount > 0 Then oDb.GetDataRow(asRow, 0) : Long.TryParse(asRow(0), nCase)
+            oDb.ClearDataSet()
+
+            For i As Integer = 0 To nPatients - 1
+                nPatient += 1
+                nCase += 1
+                Dim sSex As String = If(oRandom.Next(0, 2) = 0, "m", "w")
+                Dim oPerson As N_Generator = oGenerator.GenerateData(sSex)
+                Dim sDate As String = oDb.SQLDateString(dtFrom.AddDays(oRandom.Next(Math.Min(0, nDays), Math.Max(0, nDays) + 1)))
+                Dim sTyp As String = If((i + 1) * nTyp4Percent \ 100 > i * nTyp4Percent \ 100, "4", "1")
+
+                oDb.DataTableName = "tblPatient"
+                oDb.ClearValues()
+                oDb.AddValue("ipatid", nPatient.ToString)
+                oDb.AddValue("patname", oPerson.sName, True)
+                oDb.AddValue("patfirstname", oPerson.sFirstName, True)
+                oDb.AddValue("birthname", oPerson.sBirthName, True)
+                oDb.AddValue("birthdate", oDb.SQLDateString(oPerson.sBirthdateIso))
+                oDb.AddValue("sex", sSex.ToUpper, True)
+                oDb.AddValue("street", oPerson.sStreet & " " & oPerson.sHouseNumber, True)
+                oDb.AddValue("zipcode", oPerson.sZipCode, True)
+                oDb.AddValue("city", oPerson.sCity, True)
+                oDb.AddValue("phone_athome", oPerson.sPhone2, True)
+                oDb.AddValue("phone_work", oPerson.sPhone1, True)
+                oDb.AddValueDate("datecurrent", Date.Now.Date, False)
+                sError &= oDb.Insert(oDb.GetColumnString, oDb.GetValueString)
+
+                oDb.DataTableName = "tblCaseNorvivex"
+                oDb.ClearValues()
+                oDb.AddValue("fallid", nCase.ToString)
+                oDb.AddValue("ipatid", nPatient.ToString)
+                oDb.AddValue("dateconsultation", sDate)
+                oDb.AddValue("typ", sTyp)
+                If bNorvivex Then oDb.AddValue("status", "N", True) : oDb.AddValue("statement_of_agreement", "J", True)
+                For Each sColumn As String In {"atop_dermatitis", "rhin_allergica", "aller_astma", "kltx_letter_id", "occup1", "occup2", "occup2_duration", "prev_occup1", "Prev_occup1_duration", "prev_occup2", "prev_occup2_duration", "symptoms", "Site", "pattern", "secondary_spread", "diag_allergic", "diag_irritant", "diag_endogenous", "occ_factors", "endo_factors", "exo_factors", "leisure_1", "leisure_2", "leisure_3", "contactid_1", "contactid_2", "contactid_3", "semaphore"}
+                    oDb.AddValue(sColumn, "0")
+                Next
+                sError &= oDb.Insert(oDb.GetColumnString, oDb.GetValueString)
+
+                If Not bNorvivex Then
+                    oDb.DataTableName = "tblCaseALDATRA"
+                    oDb.ClearValues()
+                    oDb.AddValue("fallid", nCase.ToString)
+                    oDb.AddValue("ipatid", nPatient.ToString)
+                    oDb.AddValue("dateconsultation", sDate)
+                    oDb.AddValue("typ", sTyp)
+                    oDb.AddValue("status", "N", True)
+                    oDb.AddValue("statement_of_agreement", "J", True)
+                    For Each sColumn As String In {"eczema", "asthma", "rhinoconjunctivitis", "atop_score", "kltx_letter_id", "contactid_1", "contactid_2", "contactid_3", "diagid_a1", "loc_diag_1_id", "loc_diag_1b_id", "loc_diag_1c_id", "diagid_a2", "loc_diag_2_id", "loc_diag_2b_id", "loc_diag_2c_id", "cofactor", "cofactid", "ausser_fact", "occup_caused", "hobbyworker"}
+                        oDb.AddValue(sColumn, "0")
+                    Next
+                    sError &= oDb.Insert(oDb.GetColumnString, oDb.GetValueString)
+                End If
+
+                oDb.DataTableName = "tblAnamExtended"
+                oDb.ClearValues()
+                oDb.AddValue("fallid", nCase.ToString)
+                For Each sColumn As String In {"smoker", "tattoo_t1", "tattoo_t2"}
+                    oDb.AddValue(sColumn, "0")
+                Next
+                sError &= oDb.Insert(oDb.GetColumnString, oDb.GetValueString)
+
+                bgwGenerate.ReportProgress(i + 1)
+            Next
+        End Using
+        e.Result = sError
 
     End Sub
 
     Private Sub bgwGenerate_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgwGenerate.ProgressChanged
 
+        pbStatus.Value = Math.Min(e.ProgressPercentage, pbStatus.Maximum)
+
     End Sub
 
     Private Sub bgwGenerate_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwGenerate.RunWorkerCompleted
+
+        pbGenerate.Enabled = True
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Datensätze generieren", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf Not String.IsNullOrWhiteSpace(CStr(e.Result)) Then
+            MessageBox.Show(CStr(e.Result), "Datensätze generieren", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Else
+            MessageBox.Show(pbStatus.Maximum.ToString & " Patienten mit Fall generiert!", "Datensätze generieren")
+        End If
 
     End Sub
 
