@@ -82,7 +82,7 @@ Public Class WadGenerate
 
         Using oDb As New Database(tConnection, "tblPatient")
             If CBool(aArgs(4)) Then
-                ' The tables the renumberings below keep per case and per patient.
+                ' The tables of cases and patients, as the renumberings below and the case deletion know them.
                 For Each sTable As String In {"tblAna_data", "tblAnamExtended", "tblBewert", "tblBewertExtended", "tblExportDataTmp", "tblFreeTextContext", "tblPatBewert", "tblPatblock", "tblPatblocksubst", "tblPatchTest", "tblReaction", "tblReadingNote", "tblReading", "tblCaseNorvivex", "tblCaseALDATRA", "tblOccupatHist", "tblExportDataLog", "tblPatientOld", "tblPatient"}
                     oDb.DataTableName = sTable
                     sError &= oDb.ExecuteSql("DELETE FROM " & sTable)
