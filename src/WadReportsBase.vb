@@ -1068,10 +1068,10 @@ Public Class WadReportsBase
             Next
 
             ' ELSE '-' covers any row whose concentration_id is not in the distinct list read
-            ' above.
+            ' above. A CASE needs one WHEN at least: with no substance rows there is nothing to rewrite.
             sbAll.AppendLine("ELSE '-' END; ")
 
-            sAll &= dbRead.UpdateDatabaseScriptFast2(sbAll.ToString, False)
+            If dbRead.DataRowCount > 0 Then sAll &= dbRead.UpdateDatabaseScriptFast2(sbAll.ToString, False)
 
         End Using
 

@@ -48,8 +48,10 @@ Public Class ListsTests
         Dim oOldContext As SynchronizationContext = SynchronizationContext.Current
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Dim oTimer As New System.Windows.Forms.Timer With {.Interval = 200}
+        Dim sMessage As String = ""
         AddHandler oTimer.Tick, Sub()
                                     For Each frmBox As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
+                                        sMessage = CStr(frmBox.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frmBox))
                                         frmBox.Close()
                                     Next
                                 End Sub
@@ -59,6 +61,8 @@ Public Class ListsTests
             oBase.CreateReportsDatabase()
             oBase.CopyData()
             oTimer.Stop()
+            ' Cases without tested substances: no step of the update fails.
+            Assert.Equal("Datenaufbereitung abgeschlossen!", sMessage)
 
             Using frmLists As New WadReportsLists(tConnection, New Dictionary(Of String, Object), Date.Today.AddDays(-30), Date.Today, False, True, False)
                 frmLists.Show()
