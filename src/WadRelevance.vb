@@ -312,7 +312,7 @@ Public Class WadRelevance
                     oDb.AddValue("blockid", SqlNumber(oRow.Cells(nColBlockId).Value.ToString))
                     oDb.AddValue("[position]", SqlNumber(oRow.Cells(nColPosition).Value.ToString))
                 End If
-                oDb.AddValue("testartid", SqlNumber(oRow.Cells(nColTestartId).Value.ToString))
+                oDb.AddValue("testartid", oRow.Cells(nColTestartId).Value.ToString, True, True)
                 oDb.AddValue("relevanceid", If(dicRelevance.ContainsKey(sRelevance), dicRelevance(sRelevance), "0"))
                 oDb.AddValue("contactid", If(dicContact.ContainsKey(sContact), dicContact(sContact), "0"))
                 oDb.AddValue("kltx_rel_id", SqlNumber(sKltxId))

@@ -458,7 +458,7 @@ Partial Public Class WadTestblockMain
             oDB.AddValue("blockid", sBlockKey)
             oDB.AddValue("blocknr", sBlockNr, True)
             oDB.AddValue("blockname", dfBlockdef.Text.Trim(), True)
-            oDB.AddValue("testartid", dicDefTestart(coTestart.Text))
+            oDB.AddValue("testartid", dicDefTestart(coTestart.Text), True)
             oDB.AddValue("contactid", sContact, False, True)
             sError &= oDB.Insert(oDB.GetColumnString(), oDB.GetValueString())
             If bHfg Then oLogging.WriteLog("INSERT INTO tblPatBlock (" & oDB.GetColumnString() & ") VALUES (" & oDB.GetValueString() & ")", "-")
