@@ -157,6 +157,10 @@ Public Class WadPseudonymization
             sTable = sTable.Replace("'", "")
             If lstSource.Contains(sTable.ToLower) Then
                 SetStatus(oLanguage.CT("Kopiere") & " " & sTable, 5 + CInt(75 * nCount / asTarget.Length))
+                ' The schema script seeds the catalogues: the copy takes the rows of the source instead.
+                Using oTarget As New Database(tTarget, sTable)
+                    sError &= oTarget.ExecuteSql("DELETE FROM " & sTable)
+                End Using
                 Using oDatabase As New Database(tConnection, sTable)
                     Dim sCopyError As String = oDatabase.CopyTable(tConnection, tTarget, sTable)
                     If Not String.IsNullOrWhiteSpace(sCopyError) Then sError &= sTable & ": " & sCopyError & Environment.NewLine
