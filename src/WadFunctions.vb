@@ -207,10 +207,11 @@ Public Module WadFunctions
     Private Function IntegrityChecks(ByVal bNorvivex As Boolean) As List(Of String())
         Dim sCase As String = If(bNorvivex, "tblCaseNorvivex", "tblCaseALDATRA")
         Dim lstChecks As New List(Of String())
+        ' Cases without a patient first, so that the repair then removes their rows in the case tables.
+        lstChecks.Add({sCase, "ipatid NOT IN (SELECT ipatid FROM tblPatient)"})
         For Each sTable As String In asCaseTables
             lstChecks.Add({sTable, "fallid NOT IN (SELECT fallid FROM " & sCase & ")"})
         Next
-        lstChecks.Add({sCase, "ipatid NOT IN (SELECT ipatid FROM tblPatient)"})
         lstChecks.Add({"tblReaction", "NOT EXISTS (SELECT 1 FROM tblPatchTest WHERE tblPatchTest.fallid = tblReaction.fallid AND tblPatchTest.blockid = tblReaction.blockid)"})
         lstChecks.Add({"tblReadingNote", "readingnoteid NOT IN (SELECT readingnoteid FROM tblReading WHERE readingnoteid IS NOT NULL)"})
         lstChecks.Add({"tblFreeText", "kltxid NOT IN (SELECT kltxid FROM tblFreeTextContext WHERE kltxid IS NOT NULL) AND kltxid NOT IN (SELECT kltx_rel_id FROM tblPatBewert WHERE kltx_rel_id IS NOT NULL) AND kltxid NOT IN (SELECT kltx_rel_id FROM tblBewert WHERE kltx_rel_id IS NOT NULL)"})
