@@ -1,0 +1,225 @@
+' Rules of the data that a database created by the program's own schema script must hold: the
+' manufacturer row 0 of a series row, the relevance -100 of a test type, the keys of the question
+' editor, the test type of an Epikutantest case in the transfer, the rows of the pseudonymised
+' copy and the order of the integrity repair.
+Public Class DataRulesTests
+    Implements IDisposable
+
+    Private ReadOnly sFile As String = Path.Combine(Path.GetTempPath(), "datarules_" & Guid.NewGuid().ToString("N") & ".db3")
+    Private ReadOnly tConnection As DB_Connection
+    Private ReadOnly oOptions As New Dictionary(Of String, Object) From {{"language", "2001"}}
+
+    Public Sub New()
+        tConnection = New DB_Connection
+        tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
+        tConnection.sDataSource = sFile
+        tConnection.bCreateDatabaseFile = True
+        tConnection.sExternDllPath = AppDomain.CurrentDomain.BaseDirectory
+        Dim oManager As New Resources.ResourceManager("cynedex.Text", GetType(WadCase).Assembly)
+        Using oDb As New Database(tConnection, "")
+            Assert.Equal("", oDb.UpdateDatabaseScript(Crypt.DecompressString(Crypt.Base64DecodeBinary(oManager.GetObject("SQLite").ToString()), False), False))
+        End Using
+        tConnection.bCreateDatabaseFile = False
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If File.Exists(sFile) Then File.Delete(sFile)
+    End Sub
+
+    Private Shared Sub Run(ByVal tDb As DB_Connection, ByVal ParamArray asSql() As String)
+        Using oDb As New Database(tDb, "tblTemp")
+            For Each sSql As String In asSql
+                Assert.Equal("", oDb.ExecuteSql(sSql))
+            Next
+        End Using
+    End Sub
+
+    Private Shared Function Rows(ByVal tDb As DB_Connection, ByVal sSql As String) As String()
+        Dim lstRows As New List(Of String)
+        Dim asRow() As String = Nothing
+        Using oDb As New Database(tDb, "tblTemp")
+            Assert.Equal("", oDb.SqlDataSet(sSql))
+            For n As Integer = 0 To oDb.DataRowCount - 1
+                oDb.GetDataRow(asRow, n)
+                lstRows.Add(String.Join("|", asRow))
+            Next
+        End Using
+        Return lstRows.ToArray
+    End Function
+
+    ' Answers the dialogs that the forms open while a handler runs: an input box gets the next text
+    ' of asInput, a message box the answer eAnswer.
+    Private Shared Sub WithDialogs(ByVal asInput As Queue(Of String), ByVal eAnswer As DialogResult, ByVal oAction As Action)
+        Dim oOldContext As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        Dim oTimer As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler oTimer.Tick, Sub()
+                                    For Each frmOpen As Form In Application.OpenForms.Cast(Of Form).ToList
+                                        If TypeOf frmOpen Is WadAdditionalQuestionsImput AndAlso frmOpen.Visible Then
+                                            Dim frmInput As WadAdditionalQuestionsImput = DirectCast(frmOpen, WadAdditionalQuestionsImput)
+                                            frmInput.dfText.Text = asInput.Dequeue()
+                                            frmInput.pbSave.PerformClick()
+                                        ElseIf frmOpen.GetType.Name = "MessageBoxForm" Then
+                                                                            frmOpen.DialogResult = eAnswer
+                                        End If
+                                    Next
+                                End Sub
+        Try
+            oTimer.Start()
+            oAction()
+        Finally
+            oTimer.Dispose()
+            Threading.SynchronizationContext.SetSynchronizationContext(oOldContext)
+        End Try
+    End Sub
+
+    Private Function NewCase() As String
+        Using frmPatient As New WadPatient(tConnection, oOptions, False, "DE", False)
+            frmPatient.dfName.Text = "Muster"
+            frmPatient.dfFirstName.Text = "Anna"
+            frmPatient.coSex.SelectedIndex = 1
+            Assert.Equal("", frmPatient.SavePatient())
+        End Using
+        Dim sLog As String = ""
+        Using oCase As New WadCase(tConnection, 1.0F, oOptions, New Language, False, 2, "DE", False, False, New xxlTimer, sLog)
+            oCase.coPatient.SelectedIndex = 0
+            Assert.True(oCase.NewCase())
+        End Using
+        Return "1"
+    End Function
+
+    ' Testreihenverwaltung: "Zeile anhängen F6" and "Zeile einfügen F5" give rows of the manufacturer
+    ' row 0; the series with two substances is then offered on a case and taken into its test plan.
+    <Fact>
+    Public Sub SeriesRowsOfManufacturer0AndTheSeriesOnACase()
+        Run(tConnection, "INSERT INTO tblSubstance (substanceid, substancename) VALUES (900000, 'Nickelsulfat'), (900001, 'Kobaltchlorid')")
+        Using frmHost As New Form, oSeries As New WadTestblockMain2(1.0F, tConnection, oOptions, False, False, False)
+            frmHost.Controls.Add(oSeries)
+            frmHost.Show()
+            oSeries.dfBlockdef.Text = "Meine Reihe"
+            oSeries.coTestart.Text = "Epikutantest"
+            oSeries.pbAddRow.PerformClick()
+            oSeries.tblBlock.Item(1, 0).Value = "Kobaltchlorid"
+            oSeries.pbInsertRow.PerformClick()
+            oSeries.tblBlock.Item(1, 0).Value = "Nickelsulfat"
+            Assert.Equal({"Nickelsulfat|0|-", "Kobaltchlorid|0|-"},
+                         oSeries.tblBlock.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString & "|" & r.Cells(5).Value.ToString & "|" & r.Cells(7).Value.ToString).ToArray)
+            WithDialogs(Nothing, DialogResult.OK, Sub() oSeries.pbSaveBlock.PerformClick())
+        End Using
+        Assert.Equal({"Meine Reihe|A|2"}, Rows(tConnection, "SELECT blockname, testartid, (SELECT COUNT(*) FROM tblBlockSubst WHERE tblBlockSubst.blockid = tblBlock.blockid) FROM tblBlock"))
+
+        Dim sCase As String = NewCase()
+        Using frmBlock As New WadBlock(tConnection, sCase, oOptions, Date.Now)
+            frmBlock.Show()
+            Assert.Equal({"Meine Reihe|Epikutantest"}, frmBlock.tblBlock.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString & "|" & r.Cells(2).Value.ToString).ToArray)
+            frmBlock.tblBlock.Rows(0).Selected = True
+            frmBlock.pbAddBlock.PerformClick()
+            frmBlock.pbSave.PerformClick()
+        End Using
+        Assert.Equal({"Meine Reihe"}, Rows(tConnection, "SELECT blockname FROM tblPatchTest JOIN tblBlock ON tblPatchTest.blockid = tblBlock.blockid WHERE fallid = " & sCase))
+    End Sub
+
+    ' Beziehung Testart-Relevanz offers the relevance -100 and stores it for the chosen test type.
+    <Fact>
+    Public Sub TestTypeRelevanceIsAssigned()
+        Using frmRelevance As New WadSubstanceRelevance(tConnection, oOptions)
+            frmRelevance.Show()
+            Dim oCombo As DataGridViewComboBoxColumn = DirectCast(frmRelevance.tblData.Columns(3), DataGridViewComboBoxColumn)
+            Assert.Equal({"", "keine Relevanzbeurteilung"}, oCombo.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray)
+            Dim oRow As DataGridViewRow = frmRelevance.tblData.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(0).Value.ToString = "Pricktest")
+            oRow.Cells(3).Value = "keine Relevanzbeurteilung"
+            frmRelevance.pbSave.PerformClick()
+        End Using
+        Assert.Equal({"A|0", "F|0", "P|-100"}, Rows(tConnection, "SELECT testartid, relevanceid FROM tblTestArtCat ORDER BY testartid"))
+    End Sub
+
+    ' Zusatzfragenverwaltung: after renaming one answer, deleting the other and deleting a second
+    ' question, the tables hold exactly the question and the answer that the editor shows.
+    <Fact>
+    Public Sub QuestionEditorKeepsWhatItShows()
+        Dim asInput As New Queue(Of String)({"Beruf gewechselt?", "ja", "nein", "nicht mehr", "Haustiere?"})
+        Using frmEdit As New WadAdditionalQuestionsEdit(tConnection, oOptions, 0)
+            frmEdit.Show()
+            WithDialogs(asInput, DialogResult.Yes,
+                        Sub()
+                            frmEdit.pbAddRow.PerformClick()
+                            frmEdit.pbAddRow2.PerformClick()
+                            frmEdit.pbAddRow2.PerformClick()
+                            frmEdit.tblData.CurrentCell = frmEdit.tblData.Item(2, 1)
+                            frmEdit.pbRename.PerformClick()
+                            frmEdit.tblData.CurrentCell = frmEdit.tblData.Item(2, 0)
+                            frmEdit.pbDeleteRow2.PerformClick()
+                            frmEdit.pbAddRow.PerformClick()
+                            frmEdit.tblAnaText.ClearSelection()
+                            frmEdit.tblAnaText.CurrentCell = frmEdit.tblAnaText.Item(1, 1)
+                            frmEdit.tblAnaText.Rows(1).Selected = True
+                            frmEdit.pbDeleteRow.PerformClick()
+                        End Sub)
+        End Using
+        Assert.Equal({"100000|Beruf gewechselt?"}, Rows(tConnection, "SELECT addonfieldid, addonfieldtext FROM tblAna_text"))
+        Assert.Equal({"100000|0|nicht mehr"}, Rows(tConnection, "SELECT addonfieldid, auspr_codeid, auspr_text FROM tblAna_auspr"))
+        Using frmEdit As New WadAdditionalQuestionsEdit(tConnection, oOptions, 0)
+            frmEdit.Show()
+            Assert.Equal({"Beruf gewechselt?"}, frmEdit.tblAnaText.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString).ToArray)
+            Assert.Equal({"nicht mehr"}, frmEdit.tblData.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(2).Value.ToString).ToArray)
+        End Using
+    End Sub
+
+    ' Datenübertragung: a case with an Epikutantest block written by the patient block form counts,
+    ' and its export is written.
+    <Fact>
+    Public Sub EpikutantestCaseCountsInTheTransfer()
+        Dim sCase As String = NewCase()
+        Using frmHost As New Form, oBlock As New WadTestblockMain(1.0F, False, tConnection, oOptions, sCase, "")
+            frmHost.Controls.Add(oBlock)
+            frmHost.Show()
+            oBlock.dfBlockdef.Text = "Eigene Reihe"
+            oBlock.coTestart.Text = "Epikutantest"
+            oBlock.tblBlock.Rows.Add("1", "Nickelsulfat", "5", "", "", "Vas.", "", "")
+            Assert.True(oBlock.SaveData())
+        End Using
+        Using frmExport As New WadExport(tConnection, oOptions, "", 0, 0, True, True)
+            frmExport.Show()
+            Assert.Equal("1", frmExport.dfCases.Text)
+        End Using
+        Dim sPath As String = Path.Combine(Path.GetTempPath(), "datarules_export_" & Guid.NewGuid().ToString("N"))
+        Dim nCases As Integer
+        Dim oExport As New WadExportAndQm(tConnection, False, True)
+        oExport.CreateTransferData(sPath, nCases)
+        Assert.Equal(1, nCases)
+        Assert.True(File.Exists(Path.Combine(sPath, "DataExportAldatra.zip")))
+    End Sub
+
+    ' Pseudonymisierte Datenbankkopie: every table of the copy has the row count of the source.
+    <Fact>
+    Public Sub PseudonymisedCopyHasTheSourceRowCounts()
+        NewCase()
+        Dim sCopy As String = Path.Combine(Path.GetTempPath(), "datarules_copy_" & Guid.NewGuid().ToString("N") & ".db3")
+        Using frmCopy As New WadPseudonymization(tConnection, oOptions, 0, False, False)
+            Assert.Equal("", frmCopy.CreateCopy(sCopy))
+        End Using
+        Dim tCopy As DB_Connection = tConnection
+        tCopy.sDataSource = sCopy
+        Dim asTables() As String = Nothing
+        Using oDb As New Database(tConnection, "")
+            oDb.GetTables(asTables, False)
+        End Using
+        Dim sCount As String = String.Join(" UNION ALL ", asTables.Select(Function(s) "SELECT '" & s.Replace("'", "") & "', COUNT(*) FROM " & s.Replace("'", "")))
+        Assert.Equal(Rows(tConnection, sCount), Rows(tCopy, sCount))
+        File.Delete(sCopy)
+    End Sub
+
+    ' Datenbankintegrität reparieren: one repair removes a case without a patient with its patch
+    ' test and reading, and the next check finds no error.
+    <Fact>
+    Public Sub OneRepairLeavesACleanCheck()
+        Run(tConnection, "INSERT INTO tblCaseALDATRA (fallid, ipatid) VALUES (5, 77)",
+            "INSERT INTO tblPatchTest (fallid, blockid) VALUES (5, 1)",
+            "INSERT INTO tblReaction (fallid, blockid, position, timeid, reactid) VALUES (5, 1, 1, 'm', 3)")
+        Assert.Contains("Errors: 1", WadFunctions.CheckDatabaseIntegrity("Test", tConnection, False))
+        Dim sLog As String = ""
+        Assert.Equal("", WadFunctions.RepairDatabaseIntegity(tConnection, False, False, sLog))
+        Assert.Contains("Errors: 0", WadFunctions.CheckDatabaseIntegrity("Test", tConnection, False))
+    End Sub
+
+End Class
