@@ -12,35 +12,22 @@ Public Class CasePrintTests
 
     Public Sub New()
         Directory.CreateDirectory(sFolder)
-        tConnection = New DB_Connection
-        tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
-        tConnection.sDataSource = sFile
-        tConnection.bCreateDatabaseFile = True
-        Dim sScript As String = Crypt.DecompressString(Crypt.Base64DecodeBinary(
-            New Resources.ResourceManager("cynedex.Text", GetType(WadCase).Assembly).GetObject("SQLite").ToString()), False)
-        Using oDb As New Database(tConnection, "")
-            For Each sSql As String In sScript.Split({";" & vbLf, ";" & vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
-                If sSql.Trim <> "" Then Assert.Equal("", oDb.ExecuteSql(sSql))
-            Next
-            ' Case 7 of patient Muster with block 1 (Nickel, Kobalt) read at D2 and D3.
-            For Each sSql As String In {
-                "INSERT INTO tblPatient (ipatid, patname, patfirstname, birthdate) VALUES (1, 'Muster', 'Anna', '1970-02-01')",
-                "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, diagid_a1, diagid_a2) VALUES (7, 1, '2024-03-04', 1, 1)",
-                "INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid) VALUES (12, 1, 'Kontaktekzem', 2001)",
-                "INSERT INTO tblSubstance (substanceid, substancename) VALUES (10, 'Nickelsulfat'), (11, 'Kobaltchlorid')",
-                "INSERT INTO tblTestSubst (testsubstid, substanceid, concentration) VALUES (20, 10, 5), (21, 11, 1)",
-                "INSERT INTO tblTestArtCat (testartid, testart_def, langid) VALUES (1, 'Epikutantest', 2001)",
-                "INSERT INTO tblBlock (blockid, blocknr, blockname, testartid, block_from) VALUES (1000001, 1, 'Standardreihe', 1, '2000-01-01')",
-                "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1000001, 1, 20), (1000001, 2, 21)",
-                "INSERT INTO tblPatchTest (fallid, blockid, datepatchtest) VALUES (7, 1000001, '2024-03-04')",
-                "INSERT INTO tblReactionCat (reactid, react_symbol, react_definition, positive, langid) VALUES (1, '-', 'negativ', 0, 2001), (3, '++', 'stark positiv', 1, 2001)",
-                "INSERT INTO tblTimeCat (timeid, time, days, langid) VALUES ('2', '48 h', 2, 2001), ('3', '72 h', 3, 2001)",
-                "INSERT INTO tblReading (fallid, blockid, timeid) VALUES (7, 1000001, '2'), (7, 1000001, '3')",
-                "INSERT INTO tblReaction (fallid, blockid, position, timeid, reactid) VALUES (7, 1000001, 1, '2', 3), (7, 1000001, 1, '3', 3), (7, 1000001, 2, '2', 1)"}
-                Assert.Equal("", oDb.ExecuteSql(sSql))
-            Next
-        End Using
-        tConnection.bCreateDatabaseFile = False
+        tConnection = TestDatabase.Create(sFile)
+        ' Case 7 of patient Muster with block 1 (Nickel, Kobalt) read at D2 and D3.
+        Run(tConnection,
+            "INSERT INTO tblPatient (ipatid, patname, patfirstname, birthdate) VALUES (1, 'Muster', 'Anna', '1970-02-01')",
+            "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, diagid_a1, diagid_a2) VALUES (7, 1, '2024-03-04', 1, 1)",
+            "INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid) VALUES (12, 1, 'Kontaktekzem', 2001)",
+            "INSERT INTO tblSubstance (substanceid, substancename) VALUES (10, 'Nickelsulfat'), (11, 'Kobaltchlorid')",
+            "INSERT INTO tblTestSubst (testsubstid, substanceid, concentration) VALUES (20, 10, 5), (21, 11, 1)",
+            "INSERT INTO tblTestArtCat (testartid, testart_def, langid) VALUES (1, 'Epikutantest', 2001)",
+            "INSERT INTO tblBlock (blockid, blocknr, blockname, testartid, block_from) VALUES (1000001, 1, 'Standardreihe', 1, '2000-01-01')",
+            "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1000001, 1, 20), (1000001, 2, 21)",
+            "INSERT INTO tblPatchTest (fallid, blockid, datepatchtest) VALUES (7, 1000001, '2024-03-04')",
+            "INSERT INTO tblReactionCat (reactid, react_symbol, react_definition, positive, langid) VALUES (1, '-', 'negativ', 0, 2001), (3, '++', 'stark positiv', 1, 2001)",
+            "INSERT INTO tblTimeCat (timeid, time, days, langid) VALUES ('2', '48 h', 2, 2001), ('3', '72 h', 3, 2001)",
+            "INSERT INTO tblReading (fallid, blockid, timeid) VALUES (7, 1000001, '2'), (7, 1000001, '3')",
+            "INSERT INTO tblReaction (fallid, blockid, position, timeid, reactid) VALUES (7, 1000001, 1, '2', 3), (7, 1000001, 1, '3', 3), (7, 1000001, 2, '2', 1)")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

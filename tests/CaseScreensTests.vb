@@ -6,48 +6,12 @@ Public Class CaseScreensTests
     Implements IDisposable
 
     Private ReadOnly sFile As String = Path.Combine(Path.GetTempPath(), "casescreens_" & Guid.NewGuid().ToString("N") & ".db3")
-    Private ReadOnly tConnection As DB_Connection
+    Private ReadOnly tConnection As DB_Connection = TestDatabase.Create(sFile)
     Private ReadOnly oOptions As New Dictionary(Of String, Object) From {{"language", "2001"}, {"DefaultTime", "2|3|"}}
-
-    Public Sub New()
-        tConnection = New DB_Connection
-        tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
-        tConnection.sDataSource = sFile
-        tConnection.bCreateDatabaseFile = True
-        Dim sScript As String = Crypt.DecompressString(Crypt.Base64DecodeBinary(
-            New Resources.ResourceManager("cynedex.Text", GetType(WadPatient).Assembly).GetObject("SQLite").ToString()), False)
-        Using oDb As New Database(tConnection, "")
-            For Each sSql As String In sScript.Split({";" & vbLf, ";" & vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
-                If sSql.Trim <> "" Then Assert.Equal("", oDb.ExecuteSql(sSql))
-            Next
-        End Using
-        tConnection.bCreateDatabaseFile = False
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If File.Exists(sFile) Then File.Delete(sFile)
     End Sub
-
-    Private Sub Execute(ParamArray asSql() As String)
-        Using oDb As New Database(tConnection, "")
-            For Each sSql As String In asSql
-                Assert.Equal("", oDb.ExecuteSql(sSql))
-            Next
-        End Using
-    End Sub
-
-    Private Function Rows(ByVal sSql As String) As List(Of String)
-        Dim lstRows As New List(Of String)
-        Dim asRow() As String = Nothing
-        Using oDb As New Database(tConnection, "tblData")
-            Assert.Equal("", oDb.SqlDataSet(sSql))
-            For i As Integer = 0 To oDb.DataRowCount - 1
-                oDb.GetDataRow(asRow, i)
-                lstRows.Add(String.Join("|", asRow))
-            Next
-        End Using
-        Return lstRows
-    End Function
 
     Private Function NewPatient(ByVal sName As String, ByVal sFirstName As String, ByVal dtBirth As Date) As WadPatient
         Dim frmPatient As New WadPatient(tConnection, oOptions, False, "DE", False)
@@ -66,7 +30,7 @@ Public Class CaseScreensTests
             Assert.Equal("", frmPatient.SavePatient())
             sPatient = frmPatient.GetPatient()
         End Using
-        Assert.Equal({sPatient & "|Muster|Anna|W|DE|Bern"}, Rows("SELECT ipatid, patname, patfirstname, sex, country, city FROM tblPatient"))
+        Assert.Equal({sPatient & "|Muster|Anna|W|DE|Bern"}, Rows(tConnection, "SELECT ipatid, patname, patfirstname, sex, country, city FROM tblPatient"))
 
         Using frmPatient As New WadPatient(tConnection, sPatient, oOptions, False, "CH", False)
             Assert.Equal("Muster", frmPatient.dfName.Text)
@@ -74,7 +38,7 @@ Public Class CaseScreensTests
             frmPatient.dfCity.Text = "Basel"
             Assert.Equal("", frmPatient.SavePatient())
         End Using
-        Assert.Equal({sPatient & "|Muster|Basel|DE"}, Rows("SELECT ipatid, patname, city, country FROM tblPatient"))
+        Assert.Equal({sPatient & "|Muster|Basel|DE"}, Rows(tConnection, "SELECT ipatid, patname, city, country FROM tblPatient"))
     End Sub
 
     <Fact>
@@ -83,7 +47,7 @@ Public Class CaseScreensTests
             Assert.NotEqual("", frmPatient.SavePatient())
             Assert.Equal("", frmPatient.GetPatient())
         End Using
-        Assert.Empty(Rows("SELECT ipatid FROM tblPatient"))
+        Assert.Empty(Rows(tConnection, "SELECT ipatid FROM tblPatient"))
     End Sub
 
     <Fact>
@@ -106,15 +70,15 @@ Public Class CaseScreensTests
 
     <Fact>
     Public Sub ReadingSaveWritesGradesAndReadingsAndClearsThem()
-        Execute("INSERT INTO tblPatient (ipatid, patname) VALUES (1, 'Muster')",
-                "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation) VALUES (7, 1, '" & DateAndTime.Date2ISODate(Date.Now) & "')",
-                "INSERT INTO tblSubstance (substanceid, substancename) VALUES (10, 'Nickel'), (11, 'Kobalt')",
-                "INSERT INTO tblTestSubst (testsubstid, substanceid) VALUES (20, 10), (21, 11)",
-                "INSERT INTO tblBlock (blockid, blocknr, blockname) VALUES (1000001, '1', 'Standard')",
-                "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1000001, 1, 20), (1000001, 2, 21)",
-                "INSERT INTO tblPatchTest (fallid, blockid) VALUES (7, 1000001)",
-                "INSERT INTO tblReactionCat (reactid, react_symbol, positive, langid) VALUES (1, '-', 0, 2001), (3, '+', 1, 2001)",
-                "INSERT INTO tblTimeCat (timeid, time, days, langid) VALUES (2, 'D2', 2, 2001), (3, 'D3', 3, 2001)")
+        Run(tConnection, "INSERT INTO tblPatient (ipatid, patname) VALUES (1, 'Muster')",
+                         "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation) VALUES (7, 1, '" & DateAndTime.Date2ISODate(Date.Now) & "')",
+                         "INSERT INTO tblSubstance (substanceid, substancename) VALUES (10, 'Nickel'), (11, 'Kobalt')",
+                         "INSERT INTO tblTestSubst (testsubstid, substanceid) VALUES (20, 10), (21, 11)",
+                         "INSERT INTO tblBlock (blockid, blocknr, blockname) VALUES (1000001, '1', 'Standard')",
+                         "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1000001, 1, 20), (1000001, 2, 21)",
+                         "INSERT INTO tblPatchTest (fallid, blockid) VALUES (7, 1000001)",
+                         "INSERT INTO tblReactionCat (reactid, react_symbol, positive, langid) VALUES (1, '-', 0, 2001), (3, '+', 1, 2001)",
+                         "INSERT INTO tblTimeCat (timeid, time, days, langid) VALUES (2, 'D2', 2, 2001), (3, 'D3', 3, 2001)")
 
         Using frmReaction As New WadReaction(tConnection, "7", Date.Now, oOptions, "")
             Assert.Equal(2, frmReaction.tblData.RowCount)
@@ -123,8 +87,8 @@ Public Class CaseScreensTests
             frmReaction.tblData.Rows(1).Cells("time_3").Value = "-"
             Assert.Equal("", frmReaction.SaveData())
         End Using
-        Assert.Equal({"1000001|1|2|3", "1000001|2|3|1"}, Rows("SELECT blockid, position, timeid, reactid FROM tblReaction WHERE fallid = 7 ORDER BY position"))
-        Assert.Equal({"1000001|2", "1000001|3"}, Rows("SELECT blockid, timeid FROM tblReading WHERE fallid = 7 ORDER BY timeid"))
+        Assert.Equal({"1000001|1|2|3", "1000001|2|3|1"}, Rows(tConnection, "SELECT blockid, position, timeid, reactid FROM tblReaction WHERE fallid = 7 ORDER BY position"))
+        Assert.Equal({"1000001|2", "1000001|3"}, Rows(tConnection, "SELECT blockid, timeid FROM tblReading WHERE fallid = 7 ORDER BY timeid"))
 
         ' Reopened, the grades are shown again; a cleared grade removes the reaction and the
         ' reading of that time.
@@ -134,8 +98,8 @@ Public Class CaseScreensTests
             frmReaction.tblData.Rows(1).Cells("time_3").Value = ""
             Assert.Equal("", frmReaction.SaveData())
         End Using
-        Assert.Equal({"1000001|1|2|3"}, Rows("SELECT blockid, position, timeid, reactid FROM tblReaction WHERE fallid = 7"))
-        Assert.Equal({"1000001|2"}, Rows("SELECT blockid, timeid FROM tblReading WHERE fallid = 7"))
+        Assert.Equal({"1000001|1|2|3"}, Rows(tConnection, "SELECT blockid, position, timeid, reactid FROM tblReaction WHERE fallid = 7"))
+        Assert.Equal({"1000001|2"}, Rows(tConnection, "SELECT blockid, timeid FROM tblReading WHERE fallid = 7"))
     End Sub
 
 End Class

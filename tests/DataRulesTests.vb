@@ -6,46 +6,12 @@ Public Class DataRulesTests
     Implements IDisposable
 
     Private ReadOnly sFile As String = Path.Combine(Path.GetTempPath(), "datarules_" & Guid.NewGuid().ToString("N") & ".db3")
-    Private ReadOnly tConnection As DB_Connection
+    Private ReadOnly tConnection As DB_Connection = TestDatabase.Create(sFile)
     Private ReadOnly oOptions As New Dictionary(Of String, Object) From {{"language", "2001"}}
-
-    Public Sub New()
-        tConnection = New DB_Connection
-        tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
-        tConnection.sDataSource = sFile
-        tConnection.bCreateDatabaseFile = True
-        tConnection.sExternDllPath = AppDomain.CurrentDomain.BaseDirectory
-        Dim oManager As New Resources.ResourceManager("cynedex.Text", GetType(WadCase).Assembly)
-        Using oDb As New Database(tConnection, "")
-            Assert.Equal("", oDb.UpdateDatabaseScript(Crypt.DecompressString(Crypt.Base64DecodeBinary(oManager.GetObject("SQLite").ToString()), False), False))
-        End Using
-        tConnection.bCreateDatabaseFile = False
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If File.Exists(sFile) Then File.Delete(sFile)
     End Sub
-
-    Private Shared Sub Run(ByVal tDb As DB_Connection, ByVal ParamArray asSql() As String)
-        Using oDb As New Database(tDb, "tblTemp")
-            For Each sSql As String In asSql
-                Assert.Equal("", oDb.ExecuteSql(sSql))
-            Next
-        End Using
-    End Sub
-
-    Private Shared Function Rows(ByVal tDb As DB_Connection, ByVal sSql As String) As String()
-        Dim lstRows As New List(Of String)
-        Dim asRow() As String = Nothing
-        Using oDb As New Database(tDb, "tblTemp")
-            Assert.Equal("", oDb.SqlDataSet(sSql))
-            For n As Integer = 0 To oDb.DataRowCount - 1
-                oDb.GetDataRow(asRow, n)
-                lstRows.Add(String.Join("|", asRow))
-            Next
-        End Using
-        Return lstRows.ToArray
-    End Function
 
     ' Answers the dialogs that the forms open while a handler runs: an input box gets the next text
     ' of asInput, a message box the answer eAnswer.

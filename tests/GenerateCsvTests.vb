@@ -42,13 +42,9 @@ Public Class GenerateCsvTests
 
     <Fact>
     Public Sub GeneratorReplacesPatientsByNewOnesWithACaseEachInTheRangeAndTheTyp4Share()
-        Dim tConnection As New DB_Connection With {.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE, .sDataSource = Path.Combine(sFolder, "main.db3"), .bCreateDatabaseFile = True}
-        Using oDb As New Database(tConnection, "")
-            Assert.Equal("", oDb.UpdateDatabaseScript(Crypt.DecompressString(Crypt.Base64DecodeBinary(New Resources.ResourceManager("cynedex.Text", GetType(WadGenerate).Assembly).GetObject("SQLite").ToString()), False), False))
-            Assert.Equal("", oDb.ExecuteSql("INSERT INTO tblPatient (ipatid, patname) VALUES (7, 'Altbestand')"))
-            Assert.Equal("", oDb.ExecuteSql("INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, typ) VALUES (9, 7, '2020-01-01', 1)"))
-        End Using
-        tConnection.bCreateDatabaseFile = False
+        Dim tConnection As DB_Connection = TestDatabase.Create(Path.Combine(sFolder, "main.db3"))
+        Run(tConnection, "INSERT INTO tblPatient (ipatid, patname) VALUES (7, 'Altbestand')",
+                         "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, typ) VALUES (9, 7, '2020-01-01', 1)")
         Dim dtFrom As Date = Date.Today.AddDays(-60), dtTo As Date = Date.Today.AddDays(-30)
 
         Using frmGenerate As New WadGenerate(tConnection, New Dictionary(Of String, Object), False)

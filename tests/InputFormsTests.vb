@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Resources
 Imports System.Threading
 
 ' Forms that must keep what the user enters, on a new SQLite database made by the program's own
@@ -10,21 +9,13 @@ Public Class InputFormsTests
 
     Private ReadOnly sFolder As String = Path.Combine(Path.GetTempPath(), "inputforms_" & Guid.NewGuid().ToString("N"))
     Private ReadOnly sFile As String
-    Private ReadOnly tConnection As New DB_Connection
+    Private ReadOnly tConnection As DB_Connection
     Private ReadOnly oOptions As New Dictionary(Of String, Object) From {{"language", "2001"}}
 
     Public Sub New()
         Directory.CreateDirectory(sFolder)
         sFile = Path.Combine(sFolder, "WinAlldataldatra.db3")
-        tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
-        tConnection.sDataSource = sFile
-        tConnection.bCreateDatabaseFile = True
-        tConnection.sErrorLogPath = sFolder
-        Using oDb As New Database(tConnection, "")
-            Assert.Equal("", oDb.UpdateDatabaseScript(Crypt.DecompressString(Crypt.Base64DecodeBinary(
-                New ResourceManager("cynedex.Text", GetType(Crypt).Assembly).GetObject("SQLite").ToString()), False), False))
-        End Using
-        tConnection.bCreateDatabaseFile = False
+        tConnection = TestDatabase.Create(sFile, sFolder)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

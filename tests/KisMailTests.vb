@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Resources
 Imports System.Runtime.Serialization
 Imports System.Threading
 
@@ -10,18 +9,11 @@ Public Class KisMailTests
     Implements IDisposable
 
     Private ReadOnly sFolder As String = Path.Combine(Path.GetTempPath(), "kismail_" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly tConnection As New DB_Connection
+    Private ReadOnly tConnection As DB_Connection
 
     Public Sub New()
         Directory.CreateDirectory(sFolder)
-        tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
-        tConnection.sDataSource = Path.Combine(sFolder, "main.db3")
-        tConnection.bCreateDatabaseFile = True
-        tConnection.sErrorLogPath = sFolder
-        Using oDb As New Database(tConnection, "")
-            Assert.Equal("", oDb.UpdateDatabaseScript(Crypt.DecompressString(Crypt.Base64DecodeBinary(New ResourceManager("cynedex.Text", GetType(Crypt).Assembly).GetObject("SQLite").ToString()), False), False))
-        End Using
-        tConnection.bCreateDatabaseFile = False
+        tConnection = TestDatabase.Create(Path.Combine(sFolder, "main.db3"), sFolder)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -1,17 +1,8 @@
-Imports System.Resources
 Imports System.Threading
 
 ' The reports database (WadReportsBase) built from two cases of a new SQLite database, and the lists
 ' of WadReportsLists shown on it.
 Public Class ListsTests
-
-    Private Shared Sub Run(ByVal tConnection As DB_Connection, ByVal ParamArray asSql() As String)
-        Using oDb As New Database(tConnection, "tblTemp")
-            For Each sSql As String In asSql
-                Assert.Equal("", oDb.ExecuteSql(sSql))
-            Next
-        End Using
-    End Sub
 
     Private Shared Function ShownRows(ByVal frmLists As WadReportsLists, ByVal ParamArray asColumns() As String) As String()
         For i As Integer = 1 To 500
@@ -27,15 +18,7 @@ Public Class ListsTests
     Public Sub ReportDatabaseFromTwoCasesGivesTheRowsOfTheLists()
         Dim sDir As String = Path.Combine(Path.GetTempPath(), "lists_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(sDir)
-        Dim tConnection As New DB_Connection
-        tConnection.sDataSource = Path.Combine(sDir, "main.db3")
-        tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
-        tConnection.bCreateDatabaseFile = True
-        tConnection.sExternDllPath = AppDomain.CurrentDomain.BaseDirectory
-        tConnection.sErrorLogPath = sDir
-        Using oDb As New Database(tConnection, "")
-            Assert.Equal("", oDb.UpdateDatabaseScript(Crypt.DecompressString(Crypt.Base64DecodeBinary(New ResourceManager("cynedex.Text", GetType(Crypt).Assembly).GetObject("SQLite").ToString()), False), False))
-        End Using
+        Dim tConnection As DB_Connection = TestDatabase.Create(Path.Combine(sDir, "main.db3"), sDir)
         Dim sDay As String = Date.Today.AddDays(-10).ToString("yyyy-MM-dd")
         Run(tConnection,
             "INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (1, 'Muster', 'Erika', 'W', '1970-05-01'), (2, 'Beispiel', 'Max', 'M', '1980-01-01')",

@@ -5,27 +5,6 @@ Imports System.Resources
 ' built from the program's schema script.
 Public Class MenuFormsTests
 
-    Private Shared Function NewDatabase() As DB_Connection
-        Dim oManager As New ResourceManager("cynedex.Text", GetType(cynedex.Crypt).Assembly)
-        Dim tConnection As New DB_Connection
-        tConnection.sDataSource = Path.Combine(Path.GetTempPath(), "menuforms_" & Guid.NewGuid().ToString("N") & ".db3")
-        tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
-        tConnection.bCreateDatabaseFile = True
-        tConnection.sExternDllPath = AppDomain.CurrentDomain.BaseDirectory
-        Using oDb As New Database(tConnection, "")
-            Assert.Equal("", oDb.UpdateDatabaseScript(cynedex.Crypt.DecompressString(cynedex.Crypt.Base64DecodeBinary(oManager.GetObject("SQLite").ToString()), False), False))
-        End Using
-        Return tConnection
-    End Function
-
-    Private Shared Sub Run(ByVal tConnection As DB_Connection, ByVal ParamArray asSql() As String)
-        Using oDb As New Database(tConnection, "tblTemp")
-            For Each sSql As String In asSql
-                Assert.Equal("", oDb.ExecuteSql(sSql))
-            Next
-        End Using
-    End Sub
-
     Private Shared Function Scalar(ByVal tConnection As DB_Connection, ByVal sSql As String) As String
         Dim asRow() As String = Nothing
         Using oDb As New Database(tConnection, "tblTemp")
@@ -38,7 +17,7 @@ Public Class MenuFormsTests
     ' Case 1 is complete (typ 4, test series 'A' with a reading); case 2 (other patient) lacks the
     ' diagnosis.
     Private Shared Function CasesDatabase(Optional ByVal sBirth1 As String = "1970-05-01") As DB_Connection
-        Dim tConnection As DB_Connection = NewDatabase()
+        Dim tConnection As DB_Connection = TestDatabase.Create(Path.Combine(Path.GetTempPath(), "menuforms_" & Guid.NewGuid().ToString("N") & ".db3"))
         Dim sDay As String = Date.Today.AddDays(-10).ToString("yyyy-MM-dd")
         Run(tConnection,
             "INSERT INTO tblPatient (ipatid, patname, patfirstname, birthname, sex, birthdate, street, city) VALUES (1, 'Muster', 'Erika', 'Muster', 'W', '" & sBirth1 & "', 'Hauptstr. 1', 'Bonn')",
@@ -177,6 +156,7 @@ Public Class MenuFormsTests
         Dim oManager As New ResourceManager("cynedex.Text", GetType(cynedex.Crypt).Assembly)
         Dim tUpdate As DB_Connection = tConnection
         tUpdate.sDataSource = Path.Combine(Path.GetTempPath(), "menuforms_dkg_" & Guid.NewGuid().ToString("N") & ".db3")
+        tUpdate.bCreateDatabaseFile = True
         Using oDb As New Database(tUpdate, "")
             Assert.Equal("", oDb.UpdateDatabaseScript(cynedex.Crypt.DecompressString(cynedex.Crypt.Base64DecodeBinary(oManager.GetObject("DkgUpdateCreateSQLite").ToString()), False) &
                                                       Environment.NewLine & "CREATE TABLE tblLogBookDKG (ldate Date NOT NULL, ltyp NVARCHAR (1) NOT NULL, ltext NVARCHAR(60) NOT NULL);", False))

@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Resources
 
 ' Tests of the rules under the password administration (WadChangePWDAdmin) and the merge of
 ' duplicate patients (WadDublicatePatients). The password test writes the copy in the program
@@ -40,19 +39,11 @@ Public Class MiscFormsTests
     ' moves the second patient's case to the first and deletes the second patient.
     <Fact>
     Public Sub DuplicatePatientsAreListedAndMerged()
-        Dim oManager As New ResourceManager("cynedex.Text", GetType(cynedex.Crypt).Assembly)
-        Dim tConnection As New DB_Connection
-        tConnection.sDataSource = Path.Combine(Path.GetTempPath(), "misc_" & Guid.NewGuid().ToString("N") & ".db3")
-        tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
-        tConnection.bCreateDatabaseFile = True
-        tConnection.sExternDllPath = AppDomain.CurrentDomain.BaseDirectory
-        Using oDb As New Database(tConnection, "")
-            Assert.Equal("", oDb.UpdateDatabaseScript(cynedex.Crypt.DecompressString(cynedex.Crypt.Base64DecodeBinary(oManager.GetObject("SQLite").ToString()), False), False))
-            Assert.Equal("", oDb.ExecuteSql("INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (1, 'Muster', 'Erika', 'W', '1970-05-01')"))
-            Assert.Equal("", oDb.ExecuteSql("INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (2, 'Muster', 'Erika', 'W', '1970-05-01')"))
-            Assert.Equal("", oDb.ExecuteSql("INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (3, 'Muster', 'Max', 'M', '1970-05-01')"))
-            Assert.Equal("", oDb.ExecuteSql("INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, typ, status) VALUES (7, 2, '2024-01-10', 4, 'N')"))
-        End Using
+        Dim tConnection As DB_Connection = TestDatabase.Create(Path.Combine(Path.GetTempPath(), "misc_" & Guid.NewGuid().ToString("N") & ".db3"))
+        Run(tConnection, "INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (1, 'Muster', 'Erika', 'W', '1970-05-01')",
+                         "INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (2, 'Muster', 'Erika', 'W', '1970-05-01')",
+                         "INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (3, 'Muster', 'Max', 'M', '1970-05-01')",
+                         "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, typ, status) VALUES (7, 2, '2024-01-10', 4, 'N')")
 
         Using frm As New WadDublicatePatients(tConnection, New Dictionary(Of String, Object))
             frm.Show()

@@ -7,23 +7,8 @@ Public Class RoutineTests
     Implements IDisposable
 
     Private ReadOnly sFile As String = Path.Combine(Path.GetTempPath(), "routine_" & Guid.NewGuid().ToString("N") & ".db3")
-    Private ReadOnly tConnection As DB_Connection
+    Private ReadOnly tConnection As DB_Connection = TestDatabase.Create(sFile)
     Private ReadOnly oOptions As New Dictionary(Of String, Object) From {{"language", "2001"}}
-
-    Public Sub New()
-        tConnection = New DB_Connection
-        tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE
-        tConnection.sDataSource = sFile
-        tConnection.bCreateDatabaseFile = True
-        Dim sScript As String = Crypt.DecompressString(Crypt.Base64DecodeBinary(
-            New Resources.ResourceManager("cynedex.Text", GetType(WadCase).Assembly).GetObject("SQLite").ToString()), False)
-        Using oDb As New Database(tConnection, "")
-            For Each sSql As String In sScript.Split({";" & vbLf, ";" & vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
-                If sSql.Trim <> "" Then Assert.Equal("", oDb.ExecuteSql(sSql))
-            Next
-        End Using
-        tConnection.bCreateDatabaseFile = False
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If File.Exists(sFile) Then File.Delete(sFile)
