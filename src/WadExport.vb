@@ -9,6 +9,7 @@ Public Class WadExport
 
     Public Delegate Sub ChangeOptionsEventHandler(ByVal sender As Object, ByVal e As EventArgs)
     Public Event ChangeOptions As ChangeOptionsEventHandler
+    Public Event KisImport(ByRef nCases As Integer)
 
     Private oLanguage As New Language()
     Private tConnection As New DB_Connection
@@ -319,6 +320,11 @@ Public Class WadExport
     Private WithEvents frmQM As WadQm
     Private WithEvents frmOptions As WadOptions
     Private WithEvents oExportAndQm As WadExportAndQm
+
+    ' The options' manual KIS import is handed on to the owner, which imports as for its own options.
+    Private Sub frmOptions_KisImport(ByRef nCases As Integer) Handles frmOptions.KisImport
+        RaiseEvent KisImport(nCases)
+    End Sub
 
     Private Sub pbStartExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbStartExport.Click
         StartExport()

@@ -373,7 +373,7 @@ Partial Public Class WinAlldat
         frmWadCase.RefreshActualPatient()
     End Sub
 
-    Private Sub frmOptions_KisImport(ByRef nCases As Integer) Handles frmOptions.KisImport
+    Private Sub frmOptions_KisImport(ByRef nCases As Integer) Handles frmOptions.KisImport, frmExport.KisImport
         frmWadCase.SaveCase()
         nCases = frmWadCase.ImportKis()
     End Sub
