@@ -301,10 +301,10 @@ Public Class WadReactionComment
                         db.SqlDataSet(sqlNew)
                         db.GetDataRow(ReadingNoteID, 0)
 
-                        tblData.Item(3, i).Value = ReadingNoteID(0)
-
                         If ReadingNoteID Is Nothing OrElse ReadingNoteID(0).Length = 0 Then
                             tblData.Item(3, i).Value = "1"
+                        Else
+                            tblData.Item(3, i).Value = ReadingNoteID(0)
                         End If
 
                     End If
