@@ -23,7 +23,7 @@ CREATE TABLE [tblPatBlock] ([fallid] LONG, [blockid] LONG, [blocknr] LONG, [bloc
 CREATE TABLE [tblPatBlockSubst] ([fallid] LONG, [blockid] LONG, [position] LONG, [esubst_name] TEXT(255), [concentration] DOUBLE, [vehicleid] LONG);
 CREATE TABLE [tblPatchTest] ([fallid] LONG, [blockid] LONG, [datepatchtest] DATETIME);
 CREATE TABLE [tblReaction] ([fallid] LONG, [blockid] LONG, [position] LONG, [timeid] TEXT(10), [reactid] LONG);
-CREATE TABLE [tblReading] ([fallid] LONG, [blockid] LONG, [timeid] TEXT(10), [readingnoteid] LONG);
+CREATE TABLE [tblReading] ([fallid] LONG, [blockid] LONG, [timeid] TEXT(10), [readingnoteid] LONG, CONSTRAINT [pk_tblReading] PRIMARY KEY ([fallid], [blockid], [timeid]));
 CREATE TABLE [tblReadingNote] ([readingnoteid] LONG NOT NULL PRIMARY KEY, [days] LONG, [comment] TEXT(255));
 CREATE TABLE [tblBewert] ([fallid] LONG, [substanceid] LONG, [testartid] TEXT(10), [relevanceid] LONG, [contactid] LONG, [kltx_rel_id] LONG);
 CREATE TABLE [tblPatBewert] ([fallid] LONG, [blockid] LONG, [position] LONG, [testartid] TEXT(10), [relevanceid] LONG, [contactid] LONG, [kltx_rel_id] LONG);

@@ -26,7 +26,7 @@ CREATE TABLE [tblPatBlock] ([fallid] INT NULL, [blockid] INT NULL, [blocknr] INT
 CREATE TABLE [tblPatBlockSubst] ([fallid] INT NULL, [blockid] INT NULL, [position] INT NULL, [esubst_name] NVARCHAR(255) NULL, [concentration] FLOAT NULL, [vehicleid] INT NULL);
 CREATE TABLE [tblPatchTest] ([fallid] INT NULL, [blockid] INT NULL, [datepatchtest] DATETIME NULL);
 CREATE TABLE [tblReaction] ([fallid] INT NULL, [blockid] INT NULL, [position] INT NULL, [timeid] NVARCHAR(10) NULL, [reactid] INT NULL);
-CREATE TABLE [tblReading] ([fallid] INT NULL, [blockid] INT NULL, [timeid] NVARCHAR(10) NULL, [readingnoteid] INT NULL);
+CREATE TABLE [tblReading] ([fallid] INT NOT NULL, [blockid] INT NOT NULL, [timeid] NVARCHAR(10) NOT NULL, [readingnoteid] INT NULL, PRIMARY KEY ([fallid], [blockid], [timeid]));
 CREATE TABLE [tblReadingNote] ([readingnoteid] INT NOT NULL PRIMARY KEY, [days] INT NULL, [comment] NVARCHAR(255) NULL);
 CREATE TABLE [tblBewert] ([fallid] INT NULL, [substanceid] INT NULL, [testartid] NVARCHAR(10) NULL, [relevanceid] INT NULL, [contactid] INT NULL, [kltx_rel_id] INT NULL);
 CREATE TABLE [tblPatBewert] ([fallid] INT NULL, [blockid] INT NULL, [position] INT NULL, [testartid] NVARCHAR(10) NULL, [relevanceid] INT NULL, [contactid] INT NULL, [kltx_rel_id] INT NULL);

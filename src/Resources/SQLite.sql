@@ -23,7 +23,7 @@ CREATE TABLE tblPatBlock (fallid INTEGER, blockid INTEGER, blocknr INTEGER, bloc
 CREATE TABLE tblPatBlockSubst (fallid INTEGER, blockid INTEGER, position INTEGER, esubst_name NVARCHAR(255), concentration REAL, vehicleid INTEGER);
 CREATE TABLE tblPatchTest (fallid INTEGER, blockid INTEGER, datepatchtest DATE);
 CREATE TABLE tblReaction (fallid INTEGER, blockid INTEGER, position INTEGER, timeid NVARCHAR(10), reactid INTEGER);
-CREATE TABLE tblReading (fallid INTEGER, blockid INTEGER, timeid NVARCHAR(10), readingnoteid INTEGER);
+CREATE TABLE tblReading (fallid INTEGER, blockid INTEGER, timeid NVARCHAR(10), readingnoteid INTEGER, PRIMARY KEY (fallid, blockid, timeid));
 CREATE TABLE tblReadingNote (readingnoteid INTEGER PRIMARY KEY, days INTEGER, comment NVARCHAR(255));
 CREATE TABLE tblBewert (fallid INTEGER, substanceid INTEGER, testartid NVARCHAR(10), relevanceid INTEGER, contactid INTEGER, kltx_rel_id INTEGER);
 CREATE TABLE tblPatBewert (fallid INTEGER, blockid INTEGER, position INTEGER, testartid NVARCHAR(10), relevanceid INTEGER, contactid INTEGER, kltx_rel_id INTEGER);
