@@ -137,6 +137,13 @@ Namespace Global.Controls1
         Public Property SelectedText As String
         Public Property SelectionStart As Integer
         Public Property SelectionLength As Integer
+
+        ' Mono leaves ChangingText set when the text written here is the one already shown; the next
+        ' typed text then counts as the control's own, is not marked UserEdit and Value ignores it.
+        Protected Overrides Sub UpdateEditText()
+            MyBase.UpdateEditText()
+            ChangingText = False
+        End Sub
     End Class
 
     Public Class TabControl
