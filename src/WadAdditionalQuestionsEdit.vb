@@ -1958,7 +1958,7 @@ Public Class WadAdditionalQuestionsEdit
                         ' The new row is appended at the end. If that fails, Add is used and the
                         ' first row is selected instead.
                         tblAnaText.Rows.InsertRange(tblAnaText.RowCount, tAddRow)
-                        tblAnaText.Rows(tblAnaText.RowCount - 1).Cells(1).Selected = True
+                        tblAnaText.CurrentCell = tblAnaText.Rows(tblAnaText.RowCount - 1).Cells(1)
                     Catch
                         tblAnaText.Rows.Add(tAddRow)
                         tblAnaText.Rows(0).Cells(1).Selected = True
