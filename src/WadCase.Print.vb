@@ -141,13 +141,14 @@ Partial Public Class WadCase
         oPrint.tDocument.oData = dsBlock
         oPrint.tDocument.sColumnAlignments = "r,l,r,r,l,l,c"
         oPrint.tDocument.sColumnVisibles = If(bVehicleText, "v,v,v,h,v,h,v", "v,v,v,h,v,v")
-        oPrint.tDocument.sColumnWidths = If(bVehicleText, "3,30,8,0,5,0,8", "3,30,8,0,5,8")
+        oPrint.tDocument.sColumnWidths = If(bVehicleText, "3,30,8,0,5,0", "3,30,8,0,5")
         oPrint.tDocument.sFontStyles = "r"
         oPrint.tDocument.dicColumnHeaderNames = New Dictionary(Of Integer, String) From {
             {0, oLanguage.CT("Po")}, {1, oLanguage.CT("Substanz")}, {2, oLanguage.CT("Konz")}, {4, oLanguage.CT("Veh")}}
         If dsBlock.Tables.Count > 0 Then
             For nColumn As Integer = If(bVehicleText, 6, 5) To dsBlock.Tables(0).Columns.Count - 1
                 oPrint.tDocument.dicColumnHeaderNames.Add(nColumn, dsBlock.Tables(0).Columns(nColumn).ColumnName)
+                oPrint.tDocument.sColumnWidths &= ",8"
             Next
         End If
         oPrint.tDocument.bLongNameSubFooter = True
