@@ -407,7 +407,7 @@ Partial Public Class DocumentPrinting
     Private Sub GenerateText(sText As String, ByRef oGraphics As Graphics)
         lstRTFLines.Clear()
 
-        dfData.Text = sText
+        dfData.Text = sText.Replace(vbCrLf, vbLf).Replace(vbCr, vbLf)
         For Each sLine As String In dfData.Lines
             Dim t As SizeF
             t = oGraphics.MeasureString(sLine, dfData.Font)
@@ -443,7 +443,7 @@ Partial Public Class DocumentPrinting
     Private Sub GenerateTextHF(sText As String, ByRef oGraphics As Graphics)
         lstRTFLinesHF.Clear()
 
-        dfDataHF.Text = sText
+        dfDataHF.Text = sText.Replace(vbCrLf, vbLf).Replace(vbCr, vbLf)
         For Each sLine As String In dfDataHF.Lines
             Dim t As SizeF
             t = oGraphics.MeasureString(sLine, dfDataHF.Font)
