@@ -19,7 +19,8 @@ Partial Public Class Database
     End Sub
 
     ''' <summary>
-    ''' Works on a copy of the connection profile; msTable is the table that SqlDataSet fills.
+    ''' Works on a copy of the connection profile; msTable is the table that SqlDataSet fills
+    ''' ("Table", the data adapter's default name, when none is given).
     ''' The provider DLLs are looked for in sExternDllPath, else in the program folder.
     ''' </summary>
     Public Sub New(ByVal mtConnection As DB_Connection, Optional ByVal msTable As String = "")
@@ -29,7 +30,7 @@ Partial Public Class Database
         bTransaction = tConnection.bTransaction
         dbDataSet = New DataSet
         dbDataSetSchema = New DataSet
-        DataTableName = If(msTable, "")
+        DataTableName = If(String.IsNullOrEmpty(msTable), "Table", msTable)
         nCommandTimeout = 30
         sLastError = ""
         ClearValues()

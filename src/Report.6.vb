@@ -439,7 +439,7 @@ Partial Public Class Report
         ''' before its next sibling, and siblings run top to bottom, then left to right.
         ''' </summary>
         Private Function GetColumnSubOrder(ByVal sControlName As String, ByRef lsColumns As List(Of String), ByVal bDataColumnsOnly As Boolean, ByVal bGroupNameOnly As Boolean) As Boolean
-            Using dbMisc As New Database(tConnection, "REPORT_BASE")
+            Using dbMisc As New Database(tConnection)
                 If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
                     dbMisc.SqlDataSet("SELECT [NAME], CONTROL_TYPE, VALUE_SUB_FORMAT, SUB_CONTROL_NAME FROM " _
                                 & ReportDatabaseSchema & ".REPORT_BASE WHERE REPORT = '" _
@@ -493,7 +493,7 @@ Partial Public Class Report
         End Function
 
         Private Function ControlHasCildren(ByVal sControlName As String) As Boolean
-            Using dbMisc As New Database(tConnection, "REPORT_BASE")
+            Using dbMisc As New Database(tConnection)
                 If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
                     dbMisc.SqlDataSet("SELECT [NAME] FROM " & ReportDatabaseSchema & ".REPORT_BASE WHERE PARENT = '" & sControlName & "' AND REPORT = '" & Replace(Me.Report, "'", "''") & "'")
                 Else
