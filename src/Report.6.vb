@@ -528,7 +528,7 @@ Partial Public Class Report
         End Function
 
         Public Function GetRadioButtonGroupMembers() As String(,)
-            GetRadioButtonGroupMembers = Nothing
+            Dim sResult(,) As String = Nothing
             Using dbMisc As New Database(tConnection)
                 If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
                     dbMisc.SqlDataSet("SELECT SUB_CONTROL_NAME, [NAME] FROM " & ReportDatabaseSchema & ".REPORT_BASE " _
@@ -542,15 +542,16 @@ Partial Public Class Report
                 If dbMisc.DataRowCount > 0 Then
                     ' One row per group member: column 0 is SUB_CONTROL_NAME and column 1 is NAME.
                     ' The result is Nothing when no rows are found.
-                    ReDim GetRadioButtonGroupMembers(dbMisc.DataRowCount - 1, 1)
+                    ReDim sResult(dbMisc.DataRowCount - 1, 1)
                     Dim arValue() As String = Nothing
                     For i As Integer = 0 To dbMisc.DataRowCount - 1
                         dbMisc.GetDataRow(arValue, i)
-                        GetRadioButtonGroupMembers(i, 0) = arValue(0)
-                        GetRadioButtonGroupMembers(i, 1) = arValue(1)
+                        sResult(i, 0) = arValue(0)
+                        sResult(i, 1) = arValue(1)
                     Next i
                 End If
             End Using
+            Return sResult
         End Function
 
         Public Function GetRadioButtonGroupMembersText() As String(,)
@@ -583,7 +584,7 @@ Partial Public Class Report
         End Function
 
         Public Function GetRadioButtonGroupMembersAll() As String(,)
-            GetRadioButtonGroupMembersAll = Nothing
+            Dim sResult(,) As String = Nothing
             Using dbMisc As New Database(tConnection)
                 If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
                     dbMisc.SqlDataSet("SELECT SUB_CONTROL_NAME, [NAME], CONTROL_TEXT FROM " & ReportDatabaseSchema & ".REPORT_BASE " _
@@ -597,16 +598,17 @@ Partial Public Class Report
                 If dbMisc.DataRowCount > 0 Then
                     ' Columns are SUB_CONTROL_NAME, NAME and CONTROL_TEXT. The result is Nothing
                     ' when no rows are found.
-                    ReDim GetRadioButtonGroupMembersAll(dbMisc.DataRowCount - 1, 2)
+                    ReDim sResult(dbMisc.DataRowCount - 1, 2)
                     Dim arValue() As String = Nothing
                     For i As Integer = 0 To dbMisc.DataRowCount - 1
                         dbMisc.GetDataRow(arValue, i)
-                        GetRadioButtonGroupMembersAll(i, 0) = arValue(0)
-                        GetRadioButtonGroupMembersAll(i, 1) = arValue(1)
-                        GetRadioButtonGroupMembersAll(i, 2) = arValue(2)
+                        sResult(i, 0) = arValue(0)
+                        sResult(i, 1) = arValue(1)
+                        sResult(i, 2) = arValue(2)
                     Next i
                 End If
             End Using
+            Return sResult
         End Function
 
         ''' <summary>
