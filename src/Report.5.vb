@@ -409,6 +409,10 @@ Partial Public Class Report
         oTempRoot = Me.Root
         Me.LoadDataControls(oTempRoot)
         Me.Root = oTempRoot
+        ' The row of the loaded record (for example a search hit) goes to the listeners.
+        For Each kvpData As KeyValuePair(Of Integer, String) In Me.dicData
+            If kvpData.Value = sGuid Then RaiseEvent ActualRow(Me, New IntegerEventArgs With {.nInteger = kvpData.Key})
+        Next
 
         If String.IsNullOrWhiteSpace(Me.sInternError) Then
             Dim tLoaded As IntegerEventArgs
