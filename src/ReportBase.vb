@@ -260,7 +260,7 @@ Public Class ReportBase
     End Sub
 
     Private Sub mnuSaveData_Click(sender As Object, e As EventArgs) Handles mnuSaveData.Click
-        ShowResult(oReport.SaveData())
+        oReport.SaveData()
         ShowState()
     End Sub
 
