@@ -118,7 +118,7 @@ Public Class OfficeImput
 
     Private Function ReadCsv() As List(Of String())
         Dim lstRows As New List(Of String())
-        Dim sSeparator As String = CultureInfo.CurrentCulture.TextInfo.ListSeparator
+        Dim sSeparator As String = ";"
         Using oParser As New FileIO.TextFieldParser(FileName, Encoding.UTF8)
             oParser.SetDelimiters(sSeparator)
             oParser.HasFieldsEnclosedInQuotes = True

@@ -73,7 +73,7 @@ Public Class ReportCsvImport
             oImport.FileName = dfImport.Text
             oImport.Header = False
             oImport.MaxRow = 1
-            oImport.MaxColumn = System.IO.File.ReadLines(dfImport.Text).DefaultIfEmpty("").First.Split(CChar(Globalization.CultureInfo.CurrentCulture.TextInfo.ListSeparator)).Length
+            oImport.MaxColumn = System.IO.File.ReadLines(dfImport.Text).DefaultIfEmpty("").First.Split(";"c).Length
             If Not oImport.StartImport() Then
                 MessageBox.Show(oImport.ImportError, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
@@ -86,7 +86,7 @@ Public Class ReportCsvImport
     Private Sub pbInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbInfo.Click
         MessageBox.Show(oLanguage.CT("Die Import-Datei ist eine Textdatei (UTF-8) mit einem Datensatz je Zeile:") & Environment.NewLine &
                         "- " & oLanguage.CT("die erste Zeile enthält die Spaltennamen,") & Environment.NewLine &
-                        "- " & oLanguage.CT("Trennzeichen ist") & " """ & Globalization.CultureInfo.CurrentCulture.TextInfo.ListSeparator & """," & Environment.NewLine &
+                        "- " & oLanguage.CT("Trennzeichen ist") & " "";""," & Environment.NewLine &
                         "- " & oLanguage.CT("Werte mit Trennzeichen oder Zeilenumbruch stehen in Anführungszeichen,") & Environment.NewLine &
                         "- " & oLanguage.CT("Kontrollkästchen: 1, true oder x = angekreuzt.") & Environment.NewLine &
                         oLanguage.CT("Spalten, die wie ein Eingabefeld heißen (wie im Datenexport), werden diesem zugeordnet; die übrigen unter ""Zuordnung Eingabefelder"" wählen."),

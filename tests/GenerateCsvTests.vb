@@ -93,7 +93,7 @@ Public Class GenerateCsvTests
             oReport.LoadReport(sReportFile, "Test", True)
 
             ' Columns as the data export names them, in another order, one the report does not know.
-            Dim s As String = Globalization.CultureInfo.CurrentCulture.TextInfo.ListSeparator
+            Dim s As String = ";"
             Dim sCsv As String = Path.Combine(sFolder, "import.csv")
             File.WriteAllLines(sCsv, {"dfValue" & s & "Extra" & s & "dfName" & s & "cbFlag", "12" & s & "a" & s & "Meier" & s & "1", "30" & s & "b" & s & """Huber" & s & " Anna""" & s & "0", "" & s & "c" & s & "Kunz" & s & "x"})
 
@@ -110,7 +110,7 @@ Public Class GenerateCsvTests
         Using oReport As New Report(New Controls1.Frame)
             oReport.LoadReport(sReportFile, "Test", True)
             Assert.Equal(3, oReport.NumberOfRows)
-            For Each sName As String In {"Meier", "Huber" & Globalization.CultureInfo.CurrentCulture.TextInfo.ListSeparator & " Anna", "Kunz"}
+            For Each sName As String In {"Meier", "Huber; Anna", "Kunz"}
                 Dim dicFound As Dictionary(Of Integer, String) = oReport.Search(sName, False, False, False, "")
                 Assert.Equal(1, dicFound.Count)
                 oReport.LoadData(dicFound.Values.First)
