@@ -653,6 +653,8 @@ Public Class WadAdditionalQuestionsEdit
             ' #####################################################################################
             ' Define Table columns
             ' #####################################################################################
+            ' Under Mono a grid whose current cell is kept takes no new columns after Clear.
+            tblData.CurrentCell = Nothing
             Try
                 tblData.Columns.Clear()
             Catch

@@ -222,7 +222,9 @@ Public Class WadTestblockDeactivate
             Dim sError As String = oDb.ExecuteSql(sSQL)
             If String.IsNullOrWhiteSpace(sError) Then
                 ' PopulateBlock adds the "Deactivate" column again, so the old one is removed
-                ' first; otherwise a second column with the same name would appear.
+                ' first; otherwise a second column with the same name would appear. Under Mono the
+                ' current cell is cleared before, or the new data source is not taken.
+                Me.tblBlock.CurrentCell = Nothing
                 Me.tblBlock.Columns.Remove("Deactivate")
                 PopulateBlock()
                 Return True

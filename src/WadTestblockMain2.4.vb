@@ -63,6 +63,8 @@ Partial Public Class WadTestblockMain2
          ' leaves the grid as it was and the function returns False.
          If String.IsNullOrWhiteSpace(coBlock.SqlDataSet(sSql)) Then
 
+            ' Under Mono a grid whose current cell is kept takes no new columns after Clear.
+            tblBlock.CurrentCell = Nothing
             ' A failed Clear is tried once more.
             Try
                tblBlock.Columns.Clear()
