@@ -1,7 +1,9 @@
 Imports System.Diagnostics
 
 ' Tests of the case's print entry points (WadCase.Print) against a SQLite database made from the
-' program's own create script; each test gets a fresh file and output folder.
+' program's own create script, and the page layout of the test protocol: every reading column inside
+' the page, and the header lines of the options each on its own line. Each test gets a fresh file and
+' output folder.
 <Collection("LanguageDatabase")>
 Public Class CasePrintTests
     Implements IDisposable
@@ -13,26 +15,34 @@ Public Class CasePrintTests
     Public Sub New()
         Directory.CreateDirectory(sFolder)
         tConnection = TestDatabase.Create(sFile)
-        ' Case 7 of patient Muster with block 1 (Nickel, Kobalt) read at D2 and D3.
+        ' Case 7 of patient Muster with block 1 (Nickelsulfat).
         Run(tConnection,
             "INSERT INTO tblPatient (ipatid, patname, patfirstname, birthdate) VALUES (1, 'Muster', 'Anna', '1970-02-01')",
             "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, diagid_a1, diagid_a2) VALUES (7, 1, '2024-03-04', 1, 1)",
-            "INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid) VALUES (12, 1, 'Kontaktekzem', 2001)",
-            "INSERT INTO tblSubstance (substanceid, substancename) VALUES (10, 'Nickelsulfat'), (11, 'Kobaltchlorid')",
-            "INSERT INTO tblTestSubst (testsubstid, substanceid, concentration) VALUES (20, 10, 5), (21, 11, 1)",
-            "INSERT INTO tblTestArtCat (testartid, testart_def, langid) VALUES (1, 'Epikutantest', 2001)",
+            "INSERT INTO tblSubstance (substanceid, substancename) VALUES (10, 'Nickelsulfat')",
+            "INSERT INTO tblTestSubst (testsubstid, substanceid, concentration) VALUES (20, 10, 5)",
             "INSERT INTO tblBlock (blockid, blocknr, blockname, testartid, block_from) VALUES (1000001, 1, 'Standardreihe', 1, '2000-01-01')",
-            "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1000001, 1, 20), (1000001, 2, 21)",
-            "INSERT INTO tblPatchTest (fallid, blockid, datepatchtest) VALUES (7, 1000001, '2024-03-04')",
-            "INSERT INTO tblReactionCat (reactid, react_symbol, react_definition, positive, langid) VALUES (1, '-', 'negativ', 0, 2001), (3, '++', 'stark positiv', 1, 2001)",
-            "INSERT INTO tblTimeCat (timeid, time, days, langid) VALUES ('2', '48 h', 2, 2001), ('3', '72 h', 3, 2001)",
-            "INSERT INTO tblReading (fallid, blockid, timeid) VALUES (7, 1000001, '2'), (7, 1000001, '3')",
-            "INSERT INTO tblReaction (fallid, blockid, position, timeid, reactid) VALUES (7, 1000001, 1, '2', 3), (7, 1000001, 1, '3', 3), (7, 1000001, 2, '2', 1)")
+            "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1000001, 1, 20)",
+            "INSERT INTO tblPatchTest (fallid, blockid, datepatchtest) VALUES (7, 1000001, '2024-03-04')")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If File.Exists(sFile) Then File.Delete(sFile)
         If Directory.Exists(sFolder) Then Directory.Delete(sFolder, True)
+    End Sub
+
+    ' Kobaltchlorid beside Nickelsulfat in block 1, both read at D2 and D3 of the test's own catalogues.
+    Private Sub ReadAtD2AndD3()
+        Run(tConnection,
+            "INSERT INTO tblSelectionCat (catid, catvalue, cattext, langid) VALUES (12, 1, 'Kontaktekzem', 2001)",
+            "INSERT INTO tblSubstance (substanceid, substancename) VALUES (11, 'Kobaltchlorid')",
+            "INSERT INTO tblTestSubst (testsubstid, substanceid, concentration) VALUES (21, 11, 1)",
+            "INSERT INTO tblTestArtCat (testartid, testart_def, langid) VALUES (1, 'Epikutantest', 2001)",
+            "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1000001, 2, 21)",
+            "INSERT INTO tblReactionCat (reactid, react_symbol, react_definition, positive, langid) VALUES (1, '-', 'negativ', 0, 2001), (3, '++', 'stark positiv', 1, 2001)",
+            "INSERT INTO tblTimeCat (timeid, time, days, langid) VALUES ('2', '48 h', 2, 2001), ('3', '72 h', 3, 2001)",
+            "INSERT INTO tblReading (fallid, blockid, timeid) VALUES (7, 1000001, '2'), (7, 1000001, '3')",
+            "INSERT INTO tblReaction (fallid, blockid, position, timeid, reactid) VALUES (7, 1000001, 1, '2', 3), (7, 1000001, 1, '3', 3), (7, 1000001, 2, '2', 1)")
     End Sub
 
     Private Function OpenCase(ByVal oOptions As Dictionary(Of String, Object)) As WadCase
@@ -46,6 +56,7 @@ Public Class CasePrintTests
     ' both substances and their readings under the reading times in it.
     <Fact>
     Public Sub ProtocolIsWrittenAsPdfWithTheSubstances()
+        ReadAtD2AndD3()
         Dim oOptions As New Dictionary(Of String, Object) From {
             {"language", "2001"}, {"KisSystem", "1"}, {"KisOutput", sFolder}, {"KisOutputFormat", "0"}, {"KisFormatstring", "%F_%N"}}
         Using oCase As WadCase = OpenCase(oOptions)
@@ -69,6 +80,7 @@ Public Class CasePrintTests
     ' reaction's substance.
     <Fact>
     Public Sub FolderForFindingsTakesNoProtocol()
+        ReadAtD2AndD3()
         Dim oOptions As New Dictionary(Of String, Object) From {
             {"language", "2001"}, {"KisSystem", "1"}, {"KisOutput", sFolder}, {"KisOutputFormat", "1"}, {"KisFormatstring", "%F"}}
         Using oCase As WadCase = OpenCase(oOptions)
@@ -85,37 +97,56 @@ Public Class CasePrintTests
     ' a second import of the same KIS case makes no second case.
     <Fact>
     Public Sub KisImportMakesPatientAndCase()
-        Dim sBase As String = AppDomain.CurrentDomain.BaseDirectory
-        Dim sSource As String = sBase
-        Do Until File.Exists(Path.Combine(sSource, "src", "bin", "Debug", "net48", "winalldatimport.dll"))
-            sSource = Path.GetDirectoryName(sSource.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
-        File.Copy(Path.Combine(sSource, "src", "bin", "Debug", "net48", "winalldatimport.dll"), Path.Combine(sBase, "winalldatimport.dll"), True)
-        Dim sImport As String = Path.Combine(sBase, "KIS", "Import")
-        Directory.CreateDirectory(sImport)
+        ReadAtD2AndD3()
         Dim sRecord As String = "<KisRecord><adminid>P-77</adminid><kiscaseid>K-1</kiscaseid><patname>Beispiel</patname>" &
                                 "<patfirstname>Berta</patfirstname><birthdate>19800315</birthdate><sex>W</sex><dateconsultation>" &
                                 Date.Now.AddDays(-1).ToString("yyyyMMdd") & "</dateconsultation></KisRecord>"
-        Try
-            Using oCase As WadCase = OpenCase(New Dictionary(Of String, Object) From {{"language", "2001"}})
-                File.WriteAllText(Path.Combine(sImport, "1.xml"), sRecord)
-                Assert.Equal(1, oCase.ImportKis())
-                File.WriteAllText(Path.Combine(sImport, "1.xml"), sRecord)
-                Assert.Equal(0, oCase.ImportKis())
-            End Using
-            Using oDb As New Database(tConnection, "tblData")
-                Dim asRow() As String = Nothing
-                Assert.Equal("", oDb.SqlDataSet("SELECT patname, birthdate, sex, fallidkis, dateconsultation FROM tblCaseALDATRA LEFT JOIN tblPatient ON (tblCaseALDATRA.ipatid = tblPatient.ipatid) WHERE adminid = 'P-77'"))
-                Assert.Equal(1, oDb.DataRowCount)
-                oDb.GetDataRow(asRow, 0)
-                Assert.Equal({"Beispiel", "W", "K-1"}, {asRow(0), asRow(2), asRow(3)})
-                Assert.Equal(New Date(1980, 3, 15), CDate(asRow(1)).Date)
-                Assert.Equal(Date.Now.AddDays(-1).Date, CDate(asRow(4)).Date)
-            End Using
-        Finally
-            Directory.Delete(Path.Combine(sBase, "KIS"), True)
-            File.Delete(Path.Combine(sBase, "winalldatimport.dll"))
-        End Try
+        TestKis.WithImportFolder(
+            Sub(sImport)
+                Using oCase As WadCase = OpenCase(New Dictionary(Of String, Object) From {{"language", "2001"}})
+                    File.WriteAllText(Path.Combine(sImport, "1.xml"), sRecord)
+                    Assert.Equal(1, oCase.ImportKis())
+                    File.WriteAllText(Path.Combine(sImport, "1.xml"), sRecord)
+                    Assert.Equal(0, oCase.ImportKis())
+                End Using
+                Using oDb As New Database(tConnection, "tblData")
+                    Dim asRow() As String = Nothing
+                    Assert.Equal("", oDb.SqlDataSet("SELECT patname, birthdate, sex, fallidkis, dateconsultation FROM tblCaseALDATRA LEFT JOIN tblPatient ON (tblCaseALDATRA.ipatid = tblPatient.ipatid) WHERE adminid = 'P-77'"))
+                    Assert.Equal(1, oDb.DataRowCount)
+                    oDb.GetDataRow(asRow, 0)
+                    Assert.Equal({"Beispiel", "W", "K-1"}, {asRow(0), asRow(2), asRow(3)})
+                    Assert.Equal(New Date(1980, 3, 15), CDate(asRow(1)).Date)
+                    Assert.Equal(Date.Now.AddDays(-1).Date, CDate(asRow(4)).Date)
+                End Using
+            End Sub)
+    End Sub
+
+    ' The page layout of the test protocol as PDF into the KIS output folder with the header
+    ' sHeader, block 1 read at the seeded times 48h, 72h and 96h: +, ++, +++.
+    Private Function ProtocolText(ByVal sHeader As String) As String
+        Run(tConnection,
+            "INSERT INTO tblReading (fallid, blockid, timeid) VALUES (7, 1000001, 'm'), (7, 1000001, 'o'), (7, 1000001, 'q')",
+            "INSERT INTO tblReaction (fallid, blockid, position, timeid, reactid) VALUES (7, 1000001, 1, 'm', 3), (7, 1000001, 1, 'o', 4), (7, 1000001, 1, 'q', 5)")
+        Using oCase As WadCase = OpenCase(New Dictionary(Of String, Object) From {
+            {"language", "2001"}, {"KisSystem", "1"}, {"KisOutput", sFolder}, {"KisOutputFormat", "0"}, {"KisFormatstring", "%F"}, {"Header", sHeader}})
+            oCase.PrintProtocol(True)
+        End Using
+        Return PdfText(Path.Combine(sFolder, "7_Testprotokoll.pdf"))
+    End Function
+
+    ' Three reading columns share the page with the fixed columns: each with its grade on the page.
+    <Fact>
+    Public Sub EveryReadingColumnIsOnThePage()
+        Dim sText As String = ProtocolText("")
+        Assert.Matches("48h\s+72h\s+96h", sText)
+        Assert.Matches("Nickelsulfat\s+\S+ %\s+\+\s+\+\+\s+\+\+\+", sText)
+    End Sub
+
+    ' The options store the header lines joined by a lone CR; they print as two lines.
+    <Fact>
+    Public Sub HeaderLinesJoinedByCrPrintAsTwoLines()
+        Dim sText As String = ProtocolText("Hautklinik Teststadt" & vbCr & "Allergieambulanz" & vbCr)
+        Assert.Matches("Hautklinik Teststadt *\r?\n *Allergieambulanz", sText)
     End Sub
 
     Private Shared Function PdfText(ByVal sPdf As String) As String

@@ -1,7 +1,7 @@
 ' Rules of the data that a database created by the program's own schema script must hold: the
 ' manufacturer row 0 of a series row, the relevance -100 of a test type, the keys of the question
 ' editor, the test type of an Epikutantest case in the transfer, the rows of the pseudonymised
-' copy and the order of the integrity repair.
+' copy, the order of the integrity repair and the comment of the readings (issue 21).
 Public Class DataRulesTests
     Implements IDisposable
 
@@ -52,6 +52,43 @@ Public Class DataRulesTests
             Assert.True(oCase.NewCase())
         End Using
         Return "1"
+    End Function
+
+    ' Saves the patient block "Eigene Reihe" (Epikutantest) of case sCase with the rows aoRows.
+    Private Sub SavePatientBlock(ByVal sCase As String, ByVal ParamArray aoRows()() As Object)
+        Using frmHost As New Form, oBlock As New WadTestblockMain(1.0F, False, tConnection, oOptions, sCase, "")
+            frmHost.Controls.Add(oBlock)
+            frmHost.Show()
+            oBlock.dfBlockdef.Text = "Eigene Reihe"
+            oBlock.coTestart.Text = "Epikutantest"
+            For Each aoRow() As Object In aoRows
+                oBlock.tblBlock.Rows.Add(aoRow)
+            Next
+            Assert.True(oBlock.SaveData())
+        End Using
+    End Sub
+
+    ' A new case with a patient block of two substances read at 48h and 72h; returns the block id.
+    Private Function ReadCase() As String
+        Dim sCase As String = NewCase()
+        SavePatientBlock(sCase, {"1", "Nickelsulfat", "5", "", "", "Vas.", "", ""}, {"2", "Duftstoff-Mix", "8", "", "", "Vas.", "", ""})
+        Using frmReaction As New WadReaction(tConnection, sCase, Date.Now, oOptions, "")
+            frmReaction.tblData.Rows(0).Cells("time_m").Value = "+"
+            frmReaction.tblData.Rows(0).Cells("time_o").Value = "++"
+            Assert.Equal("", frmReaction.SaveData())
+            Return frmReaction.tblData.Rows(0).Cells(0).Value.ToString
+        End Using
+    End Function
+
+    ' Opens the comment dialog of block sBlockId, writes sComment at 48h and saves; returns the rows it listed.
+    Private Function SaveComment(ByVal sBlockId As String, ByVal sComment As String) As Integer
+        Using frmComment As New WadReactionComment(oOptions, tConnection, "1", sBlockId)
+            frmComment.Show()
+            Dim nRows As Integer = frmComment.tblData.RowCount
+            frmComment.tblData.Item(2, 0).Value = sComment
+            frmComment.pbSave.PerformClick()
+            Return nRows
+        End Using
     End Function
 
     ' Testreihenverwaltung: "Zeile anhängen F6" and "Zeile einfügen F5" give rows of the manufacturer
@@ -136,14 +173,7 @@ Public Class DataRulesTests
     <Fact>
     Public Sub EpikutantestCaseCountsInTheTransfer()
         Dim sCase As String = NewCase()
-        Using frmHost As New Form, oBlock As New WadTestblockMain(1.0F, False, tConnection, oOptions, sCase, "")
-            frmHost.Controls.Add(oBlock)
-            frmHost.Show()
-            oBlock.dfBlockdef.Text = "Eigene Reihe"
-            oBlock.coTestart.Text = "Epikutantest"
-            oBlock.tblBlock.Rows.Add("1", "Nickelsulfat", "5", "", "", "Vas.", "", "")
-            Assert.True(oBlock.SaveData())
-        End Using
+        SavePatientBlock(sCase, {"1", "Nickelsulfat", "5", "", "", "Vas.", "", ""})
         Using frmExport As New WadExport(tConnection, oOptions, "", 0, 0, True, True)
             frmExport.Show()
             Assert.Equal("1", frmExport.dfCases.Text)
@@ -186,6 +216,27 @@ Public Class DataRulesTests
         Dim sLog As String = ""
         Assert.Equal("", WadFunctions.RepairDatabaseIntegity(tConnection, False, False, sLog))
         Assert.Contains("Errors: 0", WadFunctions.CheckDatabaseIntegrity("Test", tConnection, False))
+    End Sub
+
+    ' The comment dialog of the readings: the first comment of the database gets id 1.
+    <Fact>
+    Public Sub FirstCommentOfTheDatabaseGetsId1()
+        SaveComment(ReadCase(), "Ablesung verschoben")
+        Assert.Equal({"1|0|Ablesung verschoben"}, TestDatabase.Rows(tConnection, "SELECT readingnoteid, days, comment FROM tblReadingNote"))
+    End Sub
+
+    ' A comment saved twice keeps one reading per time.
+    <Fact>
+    Public Sub CommentSavedTwiceKeepsOneReadingPerTime()
+        Dim sBlockId As String = ReadCase()
+        Assert.Equal(2, SaveComment(sBlockId, "Ablesung verschoben"))
+        Assert.Equal(2, SaveComment(sBlockId, "Ablesung nachgeholt"))
+        Assert.Equal({"m|1|Ablesung nachgeholt", "o||"}, TestDatabase.Rows(tConnection,
+            "SELECT timeid, tblReading.readingnoteid, comment FROM tblReading LEFT JOIN tblReadingNote ON tblReading.readingnoteid = tblReadingNote.readingnoteid ORDER BY timeid"))
+        Using frmQm As New WadQmCase(tConnection, oOptions, "1", Nothing)
+            frmQm.Show()
+            Assert.Equal("2", frmQm.tblTimeId.Rows(0).Cells(1).Value.ToString)
+        End Using
     End Sub
 
 End Class

@@ -6,23 +6,14 @@ Public Class GenerateCsvTests
     Implements IDisposable
 
     Private ReadOnly sFolder As String = Path.Combine(Path.GetTempPath(), "cynedex-gencsv-" & Guid.NewGuid.ToString("N"))
-    Private ReadOnly oOldContext As SynchronizationContext = SynchronizationContext.Current
-    Private ReadOnly oTimer As New System.Windows.Forms.Timer With {.Interval = 200}
+    Private ReadOnly oDialogs As New DialogTimer
 
     Public Sub New()
         Directory.CreateDirectory(sFolder)
-        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-        AddHandler oTimer.Tick, Sub()
-                                    For Each frmBox As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
-                                        frmBox.Close()
-                                    Next
-                                End Sub
-        oTimer.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        oTimer.Dispose()
-        SynchronizationContext.SetSynchronizationContext(oOldContext)
+        oDialogs.Dispose()
         Try
             Directory.Delete(sFolder, True)
         Catch
@@ -79,19 +70,7 @@ Public Class GenerateCsvTests
     <Fact>
     Public Sub CsvOfThreeLinesBecomesThreeRecordsThatTheSearchFinds()
         Dim sReportFile As String = Path.Combine(sFolder, "reports.db3")
-        Dim oFrame As New Controls1.Frame
-        Using oReport As New Report(oFrame)
-            Assert.Equal("", oReport.CreateReport(sReportFile))
-            oReport.LoadReport(sReportFile, True)
-            oReport.Report = "Test"
-            oReport.SaveReportOption()
-            oReport.Editable = True
-            oFrame.Controls.Add(New Controls1.DataField With {.Name = "dfName", .PrimaryKey = True, .Location = New Point(10, 10)})
-            oFrame.Controls.Add(New Controls1.CheckBox With {.Name = "cbFlag", .Text = "Flag", .Location = New Point(10, 40)})
-            oFrame.Controls.Add(New Controls1.DataField With {.Name = "dfValue", .Location = New Point(10, 70)})
-            Assert.Equal("", oReport.SaveReport())
-            oReport.LoadReport(sReportFile, "Test", True)
-
+        Using oReport As Report = TestReport.Create(sReportFile, New Controls1.DataField With {.Name = "dfValue", .Location = New Point(10, 70)})
             ' Columns as the data export names them, in another order, one the report does not know.
             Dim s As String = ";"
             Dim sCsv As String = Path.Combine(sFolder, "import.csv")

@@ -21,25 +21,18 @@ Public Class ReportTests
 
     ''' <summary>Creates the database, designs report "Test" (key field, check box, number field) and saves one entry.</summary>
     Private Sub DesignAndSave(ByVal sName As String, ByVal bFlag As Boolean, Optional ByVal sValue As String = "")
-        Dim oFrame As New Controls1.Frame
-        Using oReport As New Report(oFrame)
-            If Not File.Exists(sFile) Then
-                Assert.Equal("", oReport.CreateReport(sFile))
-                oReport.LoadReport(sFile, True)
-                oReport.Report = "Test"
-                oReport.SaveReportOption()
-                oReport.Editable = True
-                oFrame.Controls.Add(New Controls1.DataField With {.Name = "dfName", .PrimaryKey = True, .Location = New Point(10, 10)})
-                oFrame.Controls.Add(New Controls1.CheckBox With {.Name = "cbFlag", .Text = "Flag", .Location = New Point(10, 40)})
-                oFrame.Controls.Add(New Controls1.DataField With {.Name = "dfValue", .DataFieldType = Controls1.DataField.eFieldType.Int, .Location = New Point(10, 70)})
-                Dim sSave As String = oReport.SaveReport()
-                Assert.True(sSave = "", sSave)
-            End If
+        Dim oReport As Report
+        If File.Exists(sFile) Then
+            oReport = New Report(New Controls1.Frame)
             oReport.LoadReport(sFile, "Test", True)
+        Else
+            oReport = TestReport.Create(sFile, New Controls1.DataField With {.Name = "dfValue", .DataFieldType = Controls1.DataField.eFieldType.Int, .Location = New Point(10, 70)})
+        End If
+        Using oReport
             oReport.NewData()
-            oFrame.Controls("dfName").Text = sName
-            CType(oFrame.Controls("cbFlag"), Controls1.CheckBox).Checked = bFlag
-            oFrame.Controls("dfValue").Text = sValue
+            oReport.Root.Controls("dfName").Text = sName
+            CType(oReport.Root.Controls("cbFlag"), Controls1.CheckBox).Checked = bFlag
+            oReport.Root.Controls("dfValue").Text = sValue
             Assert.Equal("", oReport.SaveData())
         End Using
     End Sub

@@ -8,32 +8,14 @@ Public Class ReportViewerTests
 
     Private ReadOnly sFolder As String = Path.Combine(Path.GetTempPath(), "cynedex-viewer-" & Guid.NewGuid.ToString("N"))
     Private ReadOnly sFile As String = Path.Combine(sFolder, "reports.db3")
-    Private ReadOnly oOldContext As SynchronizationContext = SynchronizationContext.Current
-    Private ReadOnly oTimer As New System.Windows.Forms.Timer With {.Interval = 200}
-    Private ReadOnly lstBoxes As New List(Of Form)
-    Private oDialogAction As Action(Of Form) = Nothing
+    Private ReadOnly oDialogs As New DialogTimer
 
     Public Sub New()
         Directory.CreateDirectory(sFolder)
-        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-        AddHandler oTimer.Tick, Sub()
-                                    For Each frmOpen As Form In Application.OpenForms.Cast(Of Form).ToList
-                                        If frmOpen.GetType.Name = "MessageBoxForm" Then
-                                            If Not lstBoxes.Contains(frmOpen) Then lstBoxes.Add(frmOpen)
-                                            frmOpen.Close()
-                                        ElseIf oDialogAction IsNot Nothing AndAlso frmOpen.Modal Then
-                                            Dim oAction As Action(Of Form) = oDialogAction
-                                            oDialogAction = Nothing
-                                            oAction(frmOpen)
-                                        End If
-                                    Next
-                                End Sub
-        oTimer.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        oTimer.Dispose()
-        SynchronizationContext.SetSynchronizationContext(oOldContext)
+        oDialogs.Dispose()
         Try
             Directory.Delete(sFolder, True)
         Catch
@@ -42,21 +24,11 @@ Public Class ReportViewerTests
 
     ''' <summary>Creates the database with report "Test" (key field, check box) and saves one entry per name.</summary>
     Private Function CreateReport(ByVal ParamArray asNames() As String) As Report
-        Dim oFrame As New Controls1.Frame
-        Dim oReport As New Report(oFrame)
-        Assert.Equal("", oReport.CreateReport(sFile))
-        oReport.LoadReport(sFile, True)
-        oReport.Report = "Test"
-        oReport.SaveReportOption()
-        oReport.Editable = True
-        oFrame.Controls.Add(New Controls1.DataField With {.Name = "dfName", .PrimaryKey = True, .Location = New Point(10, 10)})
-        oFrame.Controls.Add(New Controls1.CheckBox With {.Name = "cbFlag", .Text = "Flag", .Location = New Point(10, 40)})
-        Assert.Equal("", oReport.SaveReport())
-        oReport.LoadReport(sFile, "Test", True)
+        Dim oReport As Report = TestReport.Create(sFile)
         For Each sName As String In asNames
             oReport.NewData()
-            oFrame.Controls("dfName").Text = sName
-            CType(oFrame.Controls("cbFlag"), Controls1.CheckBox).Checked = sName.Length > 4
+            oReport.Root.Controls("dfName").Text = sName
+            CType(oReport.Root.Controls("cbFlag"), Controls1.CheckBox).Checked = sName.Length > 4
             Assert.Equal("", oReport.SaveData())
         Next
         Return oReport
@@ -119,13 +91,13 @@ Public Class ReportViewerTests
             Dim sThird As String = fnName()
             Assert.Equal("Datensatz 3 / 3", frmViewer.lbStatus.Text)
 
-            oDialogAction = Sub(frmSearch)
-                                With CType(frmSearch, ReportSearch)
-                                    .dfSearch.Text = sSecond
-                                    .pbSearch.PerformClick()
-                                    .mnuClose.PerformClick()
-                                End With
-                            End Sub
+            oDialogs.DialogAction = Sub(frmSearch)
+                                        With CType(frmSearch, ReportSearch)
+                                            .dfSearch.Text = sSecond
+                                            .pbSearch.PerformClick()
+                                            .mnuClose.PerformClick()
+                                        End With
+                                    End Sub
             frmViewer.mnuSearch.PerformClick()
             Assert.Equal(sSecond, fnName())
             Assert.Equal("Datensatz 2 / 3", frmViewer.lbStatus.Text)
@@ -140,10 +112,10 @@ Public Class ReportViewerTests
         CreateReport("Meier").Dispose()
         Using frmViewer As ReportBase = OpenViewer()
             frmViewer.mnuNewData.PerformClick()
-            lstBoxes.Clear()
+            oDialogs.Boxes.Clear()
             frmViewer.mnuSaveData.PerformClick()
             WaitFor(Function() False)
-            Assert.Equal(1, lstBoxes.Count)
+            Assert.Equal(1, oDialogs.Boxes.Count)
         End Using
     End Sub
 

@@ -40,3 +40,83 @@ Public Module TestDatabase
     End Function
 
 End Module
+
+' A new report database sFile with report "Test" of a key field dfName, a check box cbFlag and the
+' further controls aoControls, designed and saved as the report editor does, and loaded for entry.
+Public Module TestReport
+
+    Public Function Create(ByVal sFile As String, ByVal ParamArray aoControls() As Control) As Report
+        Dim oFrame As New Controls1.Frame
+        Dim oReport As New Report(oFrame)
+        Assert.Equal("", oReport.CreateReport(sFile))
+        oReport.LoadReport(sFile, True)
+        oReport.Report = "Test"
+        oReport.SaveReportOption()
+        oReport.Editable = True
+        oFrame.Controls.Add(New Controls1.DataField With {.Name = "dfName", .PrimaryKey = True, .Location = New Point(10, 10)})
+        oFrame.Controls.Add(New Controls1.CheckBox With {.Name = "cbFlag", .Text = "Flag", .Location = New Point(10, 40)})
+        oFrame.Controls.AddRange(aoControls)
+        Dim sSave As String = oReport.SaveReport()
+        Assert.True(sSave = "", sSave)
+        oReport.LoadReport(sFile, "Test", True)
+        Return oReport
+    End Function
+
+End Module
+
+' Runs oAction with the KIS plug-in of the program's build beside the tests and the folder KIS\Import
+' that it reads (handed to oAction); both are removed again afterwards.
+Public Module TestKis
+
+    Public Sub WithImportFolder(ByVal oAction As Action(Of String))
+        Dim sBase As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim sSource As String = sBase
+        Do Until File.Exists(Path.Combine(sSource, "src", "bin", "Debug", "net48", "winalldatimport.dll"))
+            sSource = Path.GetDirectoryName(sSource.TrimEnd(Path.DirectorySeparatorChar))
+        Loop
+        File.Copy(Path.Combine(sSource, "src", "bin", "Debug", "net48", "winalldatimport.dll"), Path.Combine(sBase, "winalldatimport.dll"), True)
+        Dim sImport As String = Path.Combine(sBase, "KIS", "Import")
+        Directory.CreateDirectory(sImport)
+        Try
+            oAction(sImport)
+        Finally
+            Directory.Delete(Path.Combine(sBase, "KIS"), True)
+            File.Delete(Path.Combine(sBase, "winalldatimport.dll"))
+        End Try
+    End Sub
+
+End Module
+
+' While it lives, on the forms' synchronization context, a timer closes every message box that opens
+' (keeping it in Boxes) and hands the next modal dialog once to DialogAction.
+Public Class DialogTimer
+    Implements IDisposable
+
+    Public ReadOnly Boxes As New List(Of Form)
+    Public DialogAction As Action(Of Form) = Nothing
+    Private ReadOnly oOldContext As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
+    Private ReadOnly oTimer As New System.Windows.Forms.Timer With {.Interval = 200}
+
+    Public Sub New()
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        AddHandler oTimer.Tick, Sub()
+                                    For Each frmOpen As Form In Application.OpenForms.Cast(Of Form).ToList
+                                        If frmOpen.GetType.Name = "MessageBoxForm" Then
+                                            If Not Boxes.Contains(frmOpen) Then Boxes.Add(frmOpen)
+                                            frmOpen.Close()
+                                        ElseIf DialogAction IsNot Nothing AndAlso frmOpen.Modal Then
+                                            Dim oAction As Action(Of Form) = DialogAction
+                                            DialogAction = Nothing
+                                            oAction(frmOpen)
+                                        End If
+                                    Next
+                                End Sub
+        oTimer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        oTimer.Dispose()
+        Threading.SynchronizationContext.SetSynchronizationContext(oOldContext)
+    End Sub
+
+End Class
