@@ -2128,7 +2128,7 @@ Public Class WadAdditionalQuestionsEdit
                     tAddRow.CreateCells(tblAnaText2, sId, sInput, DateTime.Now.ToShortDateString, "", "", 1, "", "")
                     Try
                         tblAnaText2.Rows.InsertRange(tblAnaText2.RowCount, tAddRow)
-                        tblAnaText2.Rows(tblAnaText2.RowCount - 1).Cells(1).Selected = True
+                        tblAnaText2.CurrentCell = tblAnaText2.Rows(tblAnaText2.RowCount - 1).Cells(1)
                     Catch
                         tblAnaText2.Rows.Add(tAddRow)
                         tblAnaText2.Rows(0).Cells(1).Selected = True

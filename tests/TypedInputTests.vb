@@ -49,4 +49,21 @@ Public Class TypedInputTests
         Assert.Equal({"Raucher|nein, nie", "Haustiere|Katze"}, Rows(tConnection, "SELECT addonfieldtext, auspr_text FROM tblAna_text JOIN tblAna_auspr ON tblAna_auspr.addonfieldid = tblAna_text.addonfieldid ORDER BY tblAna_text.addonfieldid"))
     End Sub
 
+    ' Zusatzfragenverwaltung, tab IVDK/NORVIVEX-Zusatzfragen: the same, on the network questions.
+    <Fact>
+    Public Sub NewNetworkQuestionsFirstAnswerIsItsOwn()
+        Using oDialogs As New DialogTimer, frmEdit As New WadAdditionalQuestionsEdit(tConnection, New Dictionary(Of String, Object) From {{"language", "2001"}}, 0)
+            frmEdit.Show()
+            frmEdit.tcMain.SelectedTab = frmEdit.tpAdditionalQuestionsIvdk
+            For Each oStep In {(frmEdit.pbAdd2Row, "Frage A"), (frmEdit.pbAdd2Row2, "Antwort A1"), (frmEdit.pbAdd2Row, "Frage B"), (frmEdit.pbAdd2Row2, "Antwort B1")}
+                oDialogs.DialogAction = Sub(frmInput As WadAdditionalQuestionsImput)
+                                            frmInput.dfText.Text = oStep.Item2
+                                            frmInput.pbSave.PerformClick()
+                                        End Sub
+                oStep.Item1.PerformClick()
+            Next
+        End Using
+        Assert.Equal({"Frage A|Antwort A1", "Frage B|Antwort B1"}, Rows(tConnection, "SELECT addonfieldtext, auspr_text FROM tblAna_text JOIN tblAna_auspr ON tblAna_auspr.addonfieldid = tblAna_text.addonfieldid ORDER BY tblAna_text.addonfieldid"))
+    End Sub
+
 End Class
