@@ -839,7 +839,7 @@ Partial Public Class DocumentPrinting
                     dfData.Rtf = sText
                     sText = dfData.Text
                 End If
-                For Each sLine As String In sText.Replace(vbCrLf, vbLf).Split(CChar(vbLf))
+                For Each sLine As String In sText.Replace(vbCrLf, vbLf).Replace(vbCr, vbLf).Split(CChar(vbLf))
                     Select Case ColumnValue(tObject.sColumnAlignments, 0, "l")
                         Case "r"
                             sbDocument.AppendLine(sLine.Trim.PadLeft(PrintTextChar))

@@ -121,16 +121,17 @@ Public Class CasePrintTests
             End Sub)
     End Sub
 
-    ' The page layout of the test protocol as PDF into the KIS output folder with the header
-    ' sHeader, block 1 read at the seeded times 48h, 72h and 96h: +, ++, +++.
-    Private Function ProtocolText(ByVal sHeader As String) As String
+    ' The page layout of the test protocol as PDF (bText: as text file) into the KIS output folder
+    ' with the header sHeader, block 1 read at the seeded times 48h, 72h and 96h: +, ++, +++.
+    Private Function ProtocolText(ByVal sHeader As String, Optional ByVal bText As Boolean = False) As String
         Run(tConnection,
             "INSERT INTO tblReading (fallid, blockid, timeid) VALUES (7, 1000001, 'm'), (7, 1000001, 'o'), (7, 1000001, 'q')",
             "INSERT INTO tblReaction (fallid, blockid, position, timeid, reactid) VALUES (7, 1000001, 1, 'm', 3), (7, 1000001, 1, 'o', 4), (7, 1000001, 1, 'q', 5)")
         Using oCase As WadCase = OpenCase(New Dictionary(Of String, Object) From {
-            {"language", "2001"}, {"KisSystem", "1"}, {"KisOutput", sFolder}, {"KisOutputFormat", "0"}, {"KisFormatstring", "%F"}, {"Header", sHeader}})
+            {"language", "2001"}, {"KisSystem", If(bText, "3", "1")}, {"KisOutput", sFolder}, {"KisOutputFormat", "0"}, {"KisFormatstring", "%F"}, {"Header", sHeader}})
             oCase.PrintProtocol(True)
         End Using
+        If bText Then Return File.ReadAllText(Path.Combine(sFolder, "7_Testprotokoll.txt"))
         Return PdfText(Path.Combine(sFolder, "7_Testprotokoll.pdf"))
     End Function
 
@@ -147,6 +148,13 @@ Public Class CasePrintTests
     Public Sub HeaderLinesJoinedByCrPrintAsTwoLines()
         Dim sText As String = ProtocolText("Hautklinik Teststadt" & vbCr & "Allergieambulanz" & vbCr)
         Assert.Matches("Hautklinik Teststadt *\r?\n *Allergieambulanz", sText)
+    End Sub
+
+    ' The same header lines in a text file: each its own line, no lone CR left.
+    <Fact>
+    Public Sub HeaderLinesJoinedByCrAreTwoLinesInText()
+        Dim asLines() As String = ProtocolText("Hautklinik Teststadt" & vbCr & "Allergieambulanz" & vbCr, True).Replace(vbCrLf, vbLf).Split(CChar(vbLf))
+        Assert.Equal({"Hautklinik Teststadt", "Allergieambulanz"}, asLines.Take(2).Select(Function(sLine) sLine.Trim(" "c)))
     End Sub
 
     Private Shared Function PdfText(ByVal sPdf As String) As String
