@@ -80,6 +80,7 @@ Public Class ReportBase
     End Sub
 
     Public Sub OpenDatabase(ByVal sFile As String)
+        nActualRow = 0
         oReport.LoadReport(sFile, True)
         FillReports()
         ShowState()

@@ -153,4 +153,24 @@ Public Class ReportViewerTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ReopeningTheDatabaseShowsTheFirstRecordAsRecordOne()
+        CreateReport("Meier", "Huber", "Kunz").Dispose()
+        Using frmViewer As ReportBase = OpenViewer()
+            Dim fnName As Func(Of String) = Function() frmViewer.frRoot.Controls("dfName").Text
+            Dim sFirst As String = fnName()
+            frmViewer.mnuNext.PerformClick()
+            Dim sSecond As String = fnName()
+            frmViewer.mnuNext.PerformClick()
+            Assert.Equal("Datensatz 3 / 3", frmViewer.lbStatus.Text)
+
+            frmViewer.OpenDatabase(sFile)
+            Assert.Equal(sFirst, fnName())
+            Assert.Equal("Datensatz 1 / 3", frmViewer.lbStatus.Text)
+            frmViewer.mnuNext.PerformClick()
+            Assert.Equal(sSecond, fnName())
+            Assert.Equal("Datensatz 2 / 3", frmViewer.lbStatus.Text)
+        End Using
+    End Sub
+
 End Class
