@@ -75,6 +75,7 @@ Partial Public Class Report
                 oHandler3.Add(oControl)
                 AddHandler CType(oControl, Windows.Forms.CheckBox).CheckedChanged, AddressOf Control_Validated
             Case "Controls1.RadioButton"
+                CType(oControl, Controls1.RadioButton).GroupName = tData.sSubControlName
                 oHandler3.Add(oControl)
                 AddHandler CType(oControl, Windows.Forms.RadioButton).CheckedChanged, AddressOf Control_Validated
             Case "Controls1.NumericUpDown"
@@ -152,6 +153,7 @@ Partial Public Class Report
         Dim nIndex As Integer = 0
         Dim sSubType As String = ""
         Dim nMaxLength As Integer = 0
+        Dim sSubControlName As String = ""
         Select Case oControl.GetType.ToString
             Case "Controls1.DataField"
                 With CType(oControl, Controls1.DataField)
@@ -166,6 +168,8 @@ Partial Public Class Report
                     nIndex = .PrimaryKeyIndex
                     If .PrimayKeyList Then sSubType = "PrimaryKeyList"
                 End With
+            Case "Controls1.RadioButton"
+                sSubControlName = CType(oControl, Controls1.RadioButton).GroupName
         End Select
         Dim sText As String = oControl.Text
         If TypeOf oControl Is TextBoxBase OrElse TypeOf oControl Is Windows.Forms.ComboBox Then sText = ""
@@ -184,7 +188,8 @@ Partial Public Class Report
         dbData.AddValue("PRIMARY_KEY", sKey, False)
         dbData.AddValue("PRIMARY_INDEX", nIndex.ToString, False)
         dbData.AddValue("MAX_LENGTH", nMaxLength.ToString, False)
-        lstUpdate.Add(dbData.Insert("REPORT, [NAME], PARENT, CONTROL_TYPE, CONTROL_SUB_TYPE, LOCATION_X, LOCATION_Y, SIZE_WIDTH, SIZE_HEIGHT, ANCOR, CONTROL_TEXT, PRIMARY_KEY, PRIMARY_INDEX, MAX_LENGTH", dbData.GetValueString, True) & ";")
+        dbData.AddValue("SUB_CONTROL_NAME", sSubControlName, True)
+        lstUpdate.Add(dbData.Insert("REPORT, [NAME], PARENT, CONTROL_TYPE, CONTROL_SUB_TYPE, LOCATION_X, LOCATION_Y, SIZE_WIDTH, SIZE_HEIGHT, ANCOR, CONTROL_TEXT, PRIMARY_KEY, PRIMARY_INDEX, MAX_LENGTH, SUB_CONTROL_NAME", dbData.GetValueString, True) & ";")
         If oControl.HasChildren AndAlso Not TypeOf oControl Is Controls1.DataField Then ControlsSaveControls(oControl.Controls)
     End Sub
 

@@ -35,6 +35,7 @@ Partial Class ReportBase
         Me.mnuAddLabel = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuAddField = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuAddCheckBox = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuAddRadioButton = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSaveReport = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.mnuReportInfo = New System.Windows.Forms.ToolStripMenuItem()
@@ -124,6 +125,11 @@ Partial Class ReportBase
         Me.mnuAddCheckBox.Name = "mnuAddCheckBox"
         Me.mnuAddCheckBox.Text = "Kontrollkästchen einfügen"
         '
+        'mnuAddRadioButton
+        '
+        Me.mnuAddRadioButton.Name = "mnuAddRadioButton"
+        Me.mnuAddRadioButton.Text = "Optionsfeld einfügen"
+        '
         'mnuSaveReport
         '
         Me.mnuSaveReport.Name = "mnuSaveReport"
@@ -146,7 +152,7 @@ Partial Class ReportBase
         '
         'mnuReport
         '
-        Me.mnuReport.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuNewReport, Me.mnuDesign, Me.mnuAddLabel, Me.mnuAddField, Me.mnuAddCheckBox, Me.mnuSaveReport, Me.mnuSeparator2, Me.mnuReportInfo, Me.mnuDatabaseInfo, Me.mnuExportDbInfo})
+        Me.mnuReport.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuNewReport, Me.mnuDesign, Me.mnuAddLabel, Me.mnuAddField, Me.mnuAddCheckBox, Me.mnuAddRadioButton, Me.mnuSaveReport, Me.mnuSeparator2, Me.mnuReportInfo, Me.mnuDatabaseInfo, Me.mnuExportDbInfo})
         Me.mnuReport.Name = "mnuReport"
         Me.mnuReport.Text = "Bericht"
         '
@@ -295,6 +301,7 @@ Partial Class ReportBase
     Friend WithEvents mnuAddLabel As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuAddField As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuAddCheckBox As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAddRadioButton As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSaveReport As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuReportInfo As System.Windows.Forms.ToolStripMenuItem

@@ -110,6 +110,7 @@ Public Class ReportBase
         mnuAddLabel.Enabled = oReport.Editable
         mnuAddField.Enabled = oReport.Editable
         mnuAddCheckBox.Enabled = oReport.Editable
+        mnuAddRadioButton.Enabled = oReport.Editable
         mnuSaveReport.Enabled = oReport.Editable
         Me.Text = "Report Viewer" & If(bReport, " - " & oReport.Report, "")
         lbStatus.Text = If(bReport, oLanguage.CT("Datensatz") & " " & (nActualRow + 1).ToString & " / " & oReport.NumberOfRows.ToString, "")
@@ -218,6 +219,14 @@ Public Class ReportBase
         Dim sText As String = InputBox(oLanguage.CT("Text"), Me.Text)
         If sText = "" Then Return
         AddControl(New Controls1.CheckBox With {.AutoSize = True}, sText)
+    End Sub
+
+    Private Sub mnuAddRadioButton_Click(sender As Object, e As EventArgs) Handles mnuAddRadioButton.Click
+        Dim sText As String = InputBox(oLanguage.CT("Text"), Me.Text)
+        If sText = "" Then Return
+        Dim sGroup As String = InputBox(oLanguage.CT("Gruppe"), Me.Text)
+        If sGroup = "" Then Return
+        AddControl(New Controls1.RadioButton With {.AutoSize = True, .GroupName = sGroup}, sText)
     End Sub
 
     Private Shared Function HasPrimaryKey(ByVal oParent As Control) As Boolean

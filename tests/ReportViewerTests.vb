@@ -153,4 +153,43 @@ Public Class ReportViewerTests
         End Using
     End Sub
 
+    ''' <summary>Option buttons of one group saved with the report's layout keep their group in REPORT_BASE.</summary>
+    <Fact>
+    Public Sub SavedOptionButtonsKeepTheirGroup()
+        Using oReport As Report = TestReport.Create(sFile, New Controls1.RadioButton With {.Name = "rbBlau", .Text = "blau", .GroupName = "Farbe", .Location = New Point(10, 70)},
+                                                    New Controls1.RadioButton With {.Name = "rbRot", .Text = "rot", .GroupName = "Farbe", .Location = New Point(10, 100)})
+            Assert.Equal({"rbBlau|Farbe", "rbRot|Farbe"}, TestDatabase.Rows(oReport.Connection, "SELECT [NAME], SUB_CONTROL_NAME FROM REPORT_BASE WHERE CONTROL_TYPE = 'Controls1.RadioButton' ORDER BY [NAME]"))
+        End Using
+    End Sub
+
+    ''' <summary>The group of a stored option button is loaded back into its GroupName.</summary>
+    <Fact>
+    Public Sub LoadedOptionButtonsGetTheirGroup()
+        Using oReport As Report = CreateReport()
+            TestDatabase.Run(oReport.Connection, "INSERT INTO REPORT_BASE (REPORT, [NAME], CONTROL_TYPE, CONTROL_TEXT, SUB_CONTROL_NAME) VALUES ('Test', 'rbJa', 'Controls1.RadioButton', 'ja', 'Allergie')")
+            oReport.LoadReport(sFile, "Test", True)
+            Assert.Equal("Allergie", CType(oReport.Root.Controls("rbJa"), Controls1.RadioButton).GroupName)
+        End Using
+    End Sub
+
+    ''' <summary>Bericht > Optionsfeld einfügen in design mode asks for the text and the group of the new option button.</summary>
+    <Fact>
+    Public Sub TheDesignerAddsAnOptionButtonWithTextAndGroup()
+        CreateReport().Dispose()
+        Using frmViewer As ReportBase = OpenViewer()
+            frmViewer.mnuDesign.PerformClick()
+            Dim qAnswers As New Queue(Of String)({"rot", "Farbe", "blau", "Farbe"})
+            Dim fnAnswer As Action(Of Form) = Nothing
+            fnAnswer = Sub(frmInput)
+                           frmInput.Controls.OfType(Of TextBox).First.Text = qAnswers.Dequeue
+                           If qAnswers.Count > 0 Then oDialogs.DialogAction = fnAnswer
+                           CType(frmInput.AcceptButton, Button).PerformClick()
+                       End Sub
+            oDialogs.DialogAction = fnAnswer
+            frmViewer.mnuReport.DropDownItems("mnuAddRadioButton").PerformClick()
+            frmViewer.mnuReport.DropDownItems("mnuAddRadioButton").PerformClick()
+            Assert.Equal({"rot|Farbe", "blau|Farbe"}, frmViewer.frRoot.Controls.OfType(Of Controls1.RadioButton).Select(Function(r) r.Text & "|" & r.GroupName).ToArray)
+        End Using
+    End Sub
+
 End Class
