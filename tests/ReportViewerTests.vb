@@ -153,8 +153,8 @@ Public Class ReportViewerTests
         End Using
     End Sub
 
-    <Fact>
     ''' <summary>Datei > Datenbank öffnen while the last record is shown starts again at the first.</summary>
+    <Fact>
     Public Sub ReopeningTheDatabaseShowsTheFirstRecordAsRecordOne()
         CreateReport("Meier", "Huber", "Kunz").Dispose()
         Using frmViewer As ReportBase = OpenViewer()
