@@ -904,7 +904,7 @@ Partial Public Class DocumentPrinting
     End Sub
 
     Private Function HtmlText(ByVal sText As String) As String
-        Return HTMLConverter.HTMLEncode(If(sText, ""), NetHtmlEncode, 40).Replace(vbCrLf, "<br>").Replace(vbLf, "<br>")
+        Return HTMLConverter.HTMLEncode(If(sText, ""), NetHtmlEncode, 40).Replace(vbCrLf, "<br>").Replace(vbLf, "<br>").Replace(vbCr, "<br>")
     End Function
 
     Private Shared Function HtmlAlign(ByVal sAlign As String) As String

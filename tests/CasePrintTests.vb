@@ -121,17 +121,18 @@ Public Class CasePrintTests
             End Sub)
     End Sub
 
-    ' The page layout of the test protocol as PDF (bText: as text file) into the KIS output folder
-    ' with the header sHeader, block 1 read at the seeded times 48h, 72h and 96h: +, ++, +++.
-    Private Function ProtocolText(ByVal sHeader As String, Optional ByVal bText As Boolean = False) As String
+    ' The page layout of the test protocol as PDF into the KIS output folder
+    ' (sExtension txt: as text file, html: as HTML file) with the header sHeader, block 1 read at the seeded
+    ' times 48h, 72h and 96h: +, ++, +++.
+    Private Function ProtocolText(ByVal sHeader As String, Optional ByVal sExtension As String = "pdf") As String
         Run(tConnection,
             "INSERT INTO tblReading (fallid, blockid, timeid) VALUES (7, 1000001, 'm'), (7, 1000001, 'o'), (7, 1000001, 'q')",
             "INSERT INTO tblReaction (fallid, blockid, position, timeid, reactid) VALUES (7, 1000001, 1, 'm', 3), (7, 1000001, 1, 'o', 4), (7, 1000001, 1, 'q', 5)")
         Using oCase As WadCase = OpenCase(New Dictionary(Of String, Object) From {
-            {"language", "2001"}, {"KisSystem", If(bText, "3", "1")}, {"KisOutput", sFolder}, {"KisOutputFormat", "0"}, {"KisFormatstring", "%F"}, {"Header", sHeader}})
+            {"language", "2001"}, {"KisSystem", If(sExtension = "txt", "3", If(sExtension = "html", "6", "1"))}, {"KisOutput", sFolder}, {"KisOutputFormat", "0"}, {"KisFormatstring", "%F"}, {"Header", sHeader}})
             oCase.PrintProtocol(True)
         End Using
-        If bText Then Return File.ReadAllText(Path.Combine(sFolder, "7_Testprotokoll.txt"))
+        If sExtension <> "pdf" Then Return File.ReadAllText(Path.Combine(sFolder, "7_Testprotokoll." & sExtension))
         Return PdfText(Path.Combine(sFolder, "7_Testprotokoll.pdf"))
     End Function
 
@@ -153,8 +154,15 @@ Public Class CasePrintTests
     ' The same header lines in a text file: each its own line, no lone CR left.
     <Fact>
     Public Sub HeaderLinesJoinedByCrAreTwoLinesInText()
-        Dim asLines() As String = ProtocolText("Hautklinik Teststadt" & vbCr & "Allergieambulanz" & vbCr, True).Replace(vbCrLf, vbLf).Split(CChar(vbLf))
+        Dim asLines() As String = ProtocolText("Hautklinik Teststadt" & vbCr & "Allergieambulanz" & vbCr, "txt").Replace(vbCrLf, vbLf).Split(CChar(vbLf))
         Assert.Equal({"Hautklinik Teststadt", "Allergieambulanz"}, asLines.Take(2).Select(Function(sLine) sLine.Trim(" "c)))
+    End Sub
+
+    ' The same header lines in an HTML file: a <br> between them, no CR left inside the paragraph.
+    <Fact>
+    Public Sub HeaderLinesJoinedByCrAreTwoLinesInHtml()
+        Dim sHtml As String = ProtocolText("Hautklinik Teststadt" & vbCr & "Allergieambulanz" & vbCr, "html")
+        Assert.Matches("Teststadt<br>Allergieambulanz<br></p>", sHtml)
     End Sub
 
     Private Shared Function PdfText(ByVal sPdf As String) As String
