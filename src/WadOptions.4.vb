@@ -798,7 +798,7 @@ Partial Public Class WadOptions
     End Sub
 
     Private Sub pbKisImportOptions_Click(ByVal sender As Object, ByVal e As EventArgs) Handles pbKisImportOptions.Click, pbKisExportOptions.Click
-        Using frmMapping As New ImportExportDataMapping(tConnection, oOptions, sGlobalPath, sender Is pbKisExportOptions)
+        Using frmMapping As New ImportExportDataMapping(tConnection, oOptions, If(String.IsNullOrWhiteSpace(sGlobalPath), Directorys.GetBaseDirectory(), sGlobalPath), sender Is pbKisExportOptions)
             frmMapping.ShowDialog()
         End Using
     End Sub

@@ -106,4 +106,19 @@ Public Class HandlersTests
         End Using
         Assert.Equal({"20m", "72h", "120h"}, ReadTimes())
     End Sub
+
+    ' Optionen > KIS > "Datenexport Feldzuordnung" when the program runs without -globalpath (WinAlldat
+    ' hands on a Nothing global path): the mapping dialog opens (its options database in the program folder).
+    <Fact>
+    Public Sub KisMappingWithoutGlobalPath_OpensTheDialog()
+        Dim sTitle As String = Nothing
+        Using oDialogs As New DialogTimer With {.DialogAction = Sub(frmOpen)
+                                                                    sTitle = frmOpen.Text
+                                                                    frmOpen.Close()
+                                                                End Sub},
+              frm As New WadOptions(tConnection, New Dictionary(Of String, Object), Nothing, 0, 0, 0, True)
+            GetType(WadOptions).GetMethod("pbKisImportOptions_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, {frm.pbKisExportOptions, EventArgs.Empty})
+        End Using
+        Assert.Equal("Dateiexport Feldzuordnung", sTitle)
+    End Sub
 End Class
