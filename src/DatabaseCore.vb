@@ -745,6 +745,7 @@ Partial Public Class Database
                 sb.AppendLine(String.Join(sSeparator, dTable.Columns.Cast(Of DataColumn).Select(Function(c) If(bQuoteText, """" & c.ColumnName.Replace("""", """""") & """", c.ColumnName))))
             End If
             For Each dRow As DataRow In dTable.Rows
+                If dRow.RowState = DataRowState.Deleted Then Continue For
                 Dim lstCells As New List(Of String)
                 For Each oValue As Object In dRow.ItemArray
                     If oValue Is DBNull.Value Then
@@ -1130,9 +1131,11 @@ Partial Public Class Database
             Dim asTable(dTable.Rows.Count)() As String
             asTable(0) = dTable.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToArray
             For i As Integer = 0 To dTable.Rows.Count - 1
+                If dTable.Rows(i).RowState = DataRowState.Deleted Then Continue For
                 Dim n As Integer = i
                 asTable(i + 1) = Enumerable.Range(0, dTable.Columns.Count).Select(Function(c) GetDataRowItem(c, n)).ToArray
             Next
+            asTable = asTable.Where(Function(r) r IsNot Nothing).ToArray
             File.WriteAllText(sFile, "<html><head><meta charset=""utf-8""><title>" & HTMLConverter.HTMLEncode(sDataTableName) & "</title></head><body>" &
                               Environment.NewLine & HTMLConverter.Table2Html(asTable, bBorder) & "</body></html>", Encoding.UTF8)
             Return True

@@ -154,6 +154,23 @@ Public Class DatabaseTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub CsvAndHtmlOfTheTableLeaveOutADeletedRow()
+        Dim sHtml As String = Path.Combine(sFolder, "table.html")
+        Dim sCsv As String = ""
+        Using db As New Database(tConnection, "tblPatient")
+            Assert.Equal("", InsertPatient(db, "1", "Alpha"))
+            Assert.Equal("", InsertPatient(db, "2", "Beta"))
+            Assert.Equal("", db.SqlDataSet("SELECT ipatid, name FROM tblPatient ORDER BY ipatid"))
+            db.GetDataSet.Tables("tblPatient").Rows(0).Delete()
+            Assert.Equal("", db.GetDataRowCSV(sCsv, ";", True, True, "", False))
+            Assert.True(db.WriteHTMLData(sHtml, True))
+        End Using
+        Assert.Equal("""ipatid"";""name""" & Environment.NewLine & "2;""Beta""" & Environment.NewLine, sCsv)
+        Assert.Contains("Beta", File.ReadAllText(sHtml))
+        Assert.DoesNotContain("&nbsp;", File.ReadAllText(sHtml))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
             Directory.Delete(sFolder, True)
