@@ -813,6 +813,7 @@ Partial Public Class SmallSqlEditor
                 oPrintDocument.Landscape = True
                 oPrintDocument.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.DataSet
                 oPrintDocument.tDocument.oData = e.Result
+                oPrintDocument.tDocument.bHeader = True
                 oPrintDocument.AddDocument(oPrintDocument.tDocument)
                 oPrintDocument.Print()
                 lbStatus.Text = ""

@@ -473,6 +473,7 @@ Partial Public Class WadReportsLists
         tPrint.Preview = True
         tPrint.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.DataGridView
         tPrint.tDocument.oData = tblData
+        tPrint.tDocument.bHeader = True
         tPrint.AddDocument(tPrint.tDocument)
         Return tPrint
     End Function

@@ -1,5 +1,6 @@
 Imports System.Drawing.Printing
 Imports ClosedXML.Excel
+Imports System.Reflection
 
 ' Tests of printing to PDF (DocumentPrinting), spreadsheet export (OfficeOutput, ODF) and import (OfficeImput).
 Public Class PrintingTests
@@ -111,6 +112,27 @@ Public Class PrintingTests
             oOutput.ExportSource = Grid({"Nickel", "1", ""})
             Assert.False(oOutput.StartExport())
             Assert.NotEqual("", oOutput.OfficeError)
+        End Using
+    End Sub
+
+    ' Berichte und Listen's print and HTML export (ListDocument) and the SQL editor's print
+    ' (bgwPrint_RunWorkerCompleted, its preview closed) put the column names above the rows.
+    <Fact>
+    Public Sub ListAndSqlEditorPrintsHaveTheColumnHeadings()
+        Using frmLists As New WadReportsLists(Nothing, Nothing, Date.Today, Date.Today, False, True, False)
+            frmLists.tblData.Columns.Add("patname", "Nachname")
+            frmLists.tblData.Rows.Add("Hoffmann")
+            Using oPrint As DocumentPrinting = CType(GetType(WadReportsLists).GetMethod("ListDocument", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frmLists, Nothing), DocumentPrinting)
+                Assert.Matches("Nachname[\s\S]*Hoffmann", oPrint.PrintToHtml().ToString)
+            End Using
+        End Using
+        Dim oSet As New DataSet
+        oSet.Tables.Add("tblPatient").Columns.Add("Wohnort")
+        oSet.Tables(0).Rows.Add("Berlin")
+        Using frmEditor As New SmallSqlEditor(New Dictionary(Of String, DB_Connection)), oTimer As New DialogTimer With {.DialogAction = Sub(f) f.Close()}
+            GetType(SmallSqlEditor).GetMethod("bgwPrint_RunWorkerCompleted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frmEditor, {Nothing, New ComponentModel.RunWorkerCompletedEventArgs(oSet, Nothing, False)})
+            Dim oPrint As DocumentPrinting = CType(GetType(SmallSqlEditor).GetProperty("oPrintDocument", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frmEditor), DocumentPrinting)
+            Assert.Matches("Wohnort[\s\S]*Berlin", oPrint.PrintToHtml().ToString)
         End Using
     End Sub
 
