@@ -63,9 +63,11 @@ Public NotInheritable Class DateAndTime
     End Function
 
     ''' <summary>
-    ''' Local date text (current culture) to a Date. Throws like CDate when the text is no date.
+    ''' Local date text (current culture) to a Date; a blank text gives the default Date. Throws like
+    ''' CDate when the text is no date.
     ''' </summary>
     Public Shared Function String2Date(ByVal sDate As String) As Date
+        If String.IsNullOrWhiteSpace(sDate) Then Return Nothing
         Return Date.Parse(sDate, Globalization.CultureInfo.CurrentCulture)
     End Function
 

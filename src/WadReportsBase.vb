@@ -174,7 +174,8 @@ Public Class WadReportsBase
 
                 dbTable.GetDataRow(sArrDate, 1)
 
-                If dArrMinMaxDate(0) > DateAndTime.String2Date(sArrDate(0)) Then dArrMinMaxDate(0) = DateAndTime.String2Date(sArrDate(0))
+                ' A row of NULLs (an empty table) gives the default Date, which is no earliest date.
+                If dArrMinMaxDate(0).Year = 1 OrElse (sArrDate(0) <> "" AndAlso dArrMinMaxDate(0) > DateAndTime.String2Date(sArrDate(0))) Then dArrMinMaxDate(0) = DateAndTime.String2Date(sArrDate(0))
                 If dArrMinMaxDate(1) < DateAndTime.String2Date(sArrDate(1)) Then dArrMinMaxDate(1) = DateAndTime.String2Date(sArrDate(1))
 
             ElseIf dbTable.DataRowCount = 1 Then

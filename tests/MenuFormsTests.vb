@@ -178,4 +178,22 @@ Public Class MenuFormsTests
         Assert.Equal("03/2026 DKG-Blöcke modifiziert", Scalar(tConnection, "SELECT ltext FROM tblLogBookSys"))
     End Sub
 
+    ' Berichte und Listen opens on a report database with a case and no patch test, with the case's
+    ' date range and the lists button on.
+    <Fact>
+    Public Sub ReportsReopenWithoutPatchTests()
+        Dim tConnection As DB_Connection = CasesDatabase()
+        tConnection.sErrorLogPath = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "menuforms_" & Guid.NewGuid().ToString("N"))).FullName
+        Dim oBase As New WadReportsBase(tConnection, "2001", False, True)
+        oBase.CreateReportsDatabase()
+        ' A case as Aktualisieren writes it, and no patch test.
+        Run(oBase.GetConnection(), "INSERT INTO tblReportCaseData (fallid, dateconsultation) VALUES (1, '2026-03-02 00:00:00')")
+        Using frmReports As New WadReports(tConnection, New Dictionary(Of String, Object), False, True)
+            frmReports.Show()
+            Assert.True(frmReports.pbLists.Enabled)
+            Assert.Equal(New Date(2026, 3, 2), frmReports.dtpFrom.MinDate)
+            Assert.Equal(New Date(2026, 3, 2), frmReports.dtpTo.MaxDate)
+        End Using
+    End Sub
+
 End Class
