@@ -410,7 +410,7 @@ Partial Public Class WadReportsLists
     End Sub
 
     ''' <summary>
-    ''' A chosen column offers its values (of the shown list) as filter texts.
+    ''' A chosen column offers its values (of the shown list) as filter texts, dates as the reports database holds them.
     ''' </summary>
     Private Sub coColums_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles coColums1.SelectedIndexChanged, coColums2.SelectedIndexChanged, coColums3.SelectedIndexChanged, coColums4.SelectedIndexChanged, coColums5.SelectedIndexChanged, coColums6.SelectedIndexChanged
         Dim aoColumn() As Controls1.ComboBox = {coColums1, coColums2, coColums3, coColums4, coColums5, coColums6}
@@ -420,7 +420,7 @@ Partial Public Class WadReportsLists
         aoFilter(n).Text = ""
         Dim oColumn As DataGridViewColumn = tblData.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) c.HeaderText = aoColumn(n).Text)
         If oColumn Is Nothing Then Exit Sub
-        aoFilter(n).Items.AddRange(tblData.Rows.Cast(Of DataGridViewRow).Select(Function(r) If(r.Cells(oColumn.Index).Value Is Nothing, "", r.Cells(oColumn.Index).Value.ToString)).
+        aoFilter(n).Items.AddRange(tblData.Rows.Cast(Of DataGridViewRow).Select(Function(r) If(r.Cells(oColumn.Index).Value Is Nothing, "", If(TypeOf r.Cells(oColumn.Index).Value Is Date, CDate(r.Cells(oColumn.Index).Value).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture), r.Cells(oColumn.Index).Value.ToString))).
                                    Where(Function(s) s <> "").Distinct.OrderBy(Function(s) s).Take(1000).Cast(Of Object).ToArray)
     End Sub
 

@@ -59,4 +59,32 @@ Public Class ListsTests
         End Try
     End Sub
 
+    ' The filter list of a date column offers a day shown in the list: picked, it keeps the case of that
+    ' day, exact and not exact.
+    <Fact>
+    Public Sub DateOfferedInTheFilterKeepsTheRowsOfThatDay()
+        Dim sDir As String = Path.Combine(Path.GetTempPath(), "lists_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(sDir)
+        Dim tConnection As DB_Connection = TestDatabase.Create(Path.Combine(sDir, "main.db3"), sDir)
+        Run(tConnection,
+            "INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (1, 'Muster', 'Erika', 'W', '1970-05-01'), (2, 'Beispiel', 'Max', 'M', '1980-01-01')",
+            "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, typ, station) VALUES (1, 1, '" & Date.Today.AddDays(-10).ToString("yyyy-MM-dd") & "', 4, ''), (2, 2, '" & Date.Today.AddDays(-5).ToString("yyyy-MM-dd") & "', 1, '')")
+        Using New DialogTimer
+            Dim oBase As New WadReportsBase(tConnection, "2001", False, True)
+            oBase.CreateReportsDatabase()
+            oBase.CopyData()
+            Using frmLists As New WadReportsLists(tConnection, New Dictionary(Of String, Object), Date.Today.AddDays(-30), Date.Today, False, True, False)
+                frmLists.Show()
+                Assert.Equal({"1", "2"}, ShownRows(frmLists, "fallid"))
+                frmLists.coColums1.SelectedItem = frmLists.tblData.Columns("dateconsultation").HeaderText
+                frmLists.coFilter1.SelectedIndex = 0
+                For Each bExact As Boolean In {True, False}
+                    frmLists.cbExact1.Checked = bExact
+                    frmLists.pbRefresh.PerformClick()
+                    Assert.Equal({"1"}, ShownRows(frmLists, "fallid"))
+                Next
+            End Using
+        End Using
+    End Sub
+
 End Class
