@@ -13,19 +13,21 @@ Public Class ListsTests
         Return frmLists.tblData.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", asColumns.Select(Function(c) r.Cells(c).Value.ToString))).ToArray
     End Function
 
-    ' Case 1 lies on station D1, case 2 has no station (ambulant).
+    ' Case 1 lies on station D1, case 2 has no station (ambulant) and a later day; the day of case 1
+    ' offered in the date column's filter keeps its row, exact and not exact.
     <Fact>
     Public Sub ReportDatabaseFromTwoCasesGivesTheRowsOfTheLists()
         Dim sDir As String = Path.Combine(Path.GetTempPath(), "lists_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(sDir)
         Dim tConnection As DB_Connection = TestDatabase.Create(Path.Combine(sDir, "main.db3"), sDir)
         Dim sDay As String = Date.Today.AddDays(-10).ToString("yyyy-MM-dd")
+        Dim sDay2 As String = Date.Today.AddDays(-5).ToString("yyyy-MM-dd")
         Run(tConnection,
             "INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (1, 'Muster', 'Erika', 'W', '1970-05-01'), (2, 'Beispiel', 'Max', 'M', '1980-01-01')",
             "INSERT INTO tblOccupatHist (ipatid, occupid) VALUES (1, 51), (2, 52)",
             "INSERT INTO tblStationCat (station, station_def, activeflag, langid) VALUES ('D1', 'Station D1', 1, 2001)",
-            "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, typ, station) VALUES (1, 1, '" & sDay & "', 4, 'D1'), (2, 2, '" & sDay & "', 1, '')",
-            "INSERT INTO tblPatchTest (fallid, blockid, datepatchtest) VALUES (1, 100, '" & sDay & "'), (2, 100, '" & sDay & "')")
+            "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, typ, station) VALUES (1, 1, '" & sDay & "', 4, 'D1'), (2, 2, '" & sDay2 & "', 1, '')",
+            "INSERT INTO tblPatchTest (fallid, blockid, datepatchtest) VALUES (1, 100, '" & sDay & "'), (2, 100, '" & sDay2 & "')")
 
         ' CopyData ends with a message box, closed here when it shows.
         Dim oOldContext As SynchronizationContext = SynchronizationContext.Current
@@ -50,32 +52,6 @@ Public Class ListsTests
             Using frmLists As New WadReportsLists(tConnection, New Dictionary(Of String, Object), Date.Today.AddDays(-30), Date.Today, False, True, False)
                 frmLists.Show()
                 Assert.Equal({"1|Muster|W|Station D1", "2|Beispiel|M|-"}, ShownRows(frmLists, "fallid", "patname", "sex", "stationname"))
-                frmLists.coLists.SelectedIndex = 9
-                Assert.Equal({"2|Beispiel"}, ShownRows(frmLists, "fallid", "patname"))
-            End Using
-        Finally
-            oTimer.Dispose()
-            SynchronizationContext.SetSynchronizationContext(oOldContext)
-        End Try
-    End Sub
-
-    ' The filter list of a date column offers a day shown in the list: picked, it keeps the case of that
-    ' day, exact and not exact.
-    <Fact>
-    Public Sub DateOfferedInTheFilterKeepsTheRowsOfThatDay()
-        Dim sDir As String = Path.Combine(Path.GetTempPath(), "lists_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(sDir)
-        Dim tConnection As DB_Connection = TestDatabase.Create(Path.Combine(sDir, "main.db3"), sDir)
-        Run(tConnection,
-            "INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (1, 'Muster', 'Erika', 'W', '1970-05-01'), (2, 'Beispiel', 'Max', 'M', '1980-01-01')",
-            "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, typ, station) VALUES (1, 1, '" & Date.Today.AddDays(-10).ToString("yyyy-MM-dd") & "', 4, ''), (2, 2, '" & Date.Today.AddDays(-5).ToString("yyyy-MM-dd") & "', 1, '')")
-        Using New DialogTimer
-            Dim oBase As New WadReportsBase(tConnection, "2001", False, True)
-            oBase.CreateReportsDatabase()
-            oBase.CopyData()
-            Using frmLists As New WadReportsLists(tConnection, New Dictionary(Of String, Object), Date.Today.AddDays(-30), Date.Today, False, True, False)
-                frmLists.Show()
-                Assert.Equal({"1", "2"}, ShownRows(frmLists, "fallid"))
                 frmLists.coColums1.SelectedItem = frmLists.tblData.Columns("dateconsultation").HeaderText
                 frmLists.coFilter1.SelectedIndex = 0
                 For Each bExact As Boolean In {True, False}
@@ -83,8 +59,13 @@ Public Class ListsTests
                     frmLists.pbRefresh.PerformClick()
                     Assert.Equal({"1"}, ShownRows(frmLists, "fallid"))
                 Next
+                frmLists.coLists.SelectedIndex = 9
+                Assert.Equal({"2|Beispiel"}, ShownRows(frmLists, "fallid", "patname"))
             End Using
-        End Using
+        Finally
+            oTimer.Dispose()
+            SynchronizationContext.SetSynchronizationContext(oOldContext)
+        End Try
     End Sub
 
 End Class
