@@ -99,17 +99,8 @@ Public Class PrintMonoTests
         Directory.CreateDirectory(sFolder)
         Dim sFile As String = Path.Combine(sFolder, "reports.db3")
         Try
-            Dim oFrame As New Controls1.Frame
-            Using oReport As New Report(oFrame)
-                Assert.Equal("", oReport.CreateReport(sFile))
-                oReport.LoadReport(sFile, True)
-                oReport.Report = "Werte"
-                oReport.SaveReportOption()
-                oReport.Editable = True
-                oFrame.Controls.Add(New Controls1.DataField With {.Name = "dfName", .PrimaryKey = True})
-                oFrame.Controls.Add(New Controls1.DataField With {.Name = "dfValue", .DataFieldType = Controls1.DataField.eFieldType.Int, .Location = New Point(10, 40)})
-                Assert.Equal("", oReport.SaveReport())
-                oReport.LoadReport(sFile, "Werte", True)
+            Using oReport As Report = TestReport.Create(sFile, New Controls1.DataField With {.Name = "dfValue", .DataFieldType = Controls1.DataField.eFieldType.Int, .Location = New Point(10, 70)})
+                Dim oFrame As Control = oReport.Root
                 oReport.NewData()
                 oFrame.Controls("dfName").Text = "Meier"
                 oFrame.Controls("dfValue").Text = "5"
