@@ -167,6 +167,7 @@ Public Class CopyDatabase
         ' opened later by a double-click gets it with no transaction and an empty database name.
         tConnectionDestination.bTransaction = False
         tConnectionDestination.sDatabase = ""
+        ' Errors are ignored: an existing destination already holds these tables and indexes.
         Using oDatabaseDestination As Database = New Database(tConnectionDestination, "")
             Call String.IsNullOrWhiteSpace(oDatabaseDestination.UpdateDatabaseScript(sCreateScript, False))
         End Using
@@ -179,7 +180,8 @@ Public Class CopyDatabase
         ' Every "|" splits, so no single update statement may contain that character.
         Dim aUpdate() As String = sUpdateScript.Split("|")
         For Each sScript As String In aUpdate
-            ' Skips the empty pieces left by a trailing break or blank lines.
+            ' Skips the empty pieces left by a trailing break or blank lines. A line that fails, such
+            ' as a block name comment or a change the destination already has, is passed over.
             If Not String.IsNullOrWhiteSpace(sScript) Then
                 dbDestination.ExecuteSQL(sScript)
 
@@ -271,12 +273,15 @@ Public Class CopyDatabase
     Private Sub bgwCopy_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwCopy.RunWorkerCompleted
         oTimer.Stop()
         lbStat.Text = oTimer.TimerResultAutoExtended2()
+        If e.Error IsNot Nothing Then
+            lbStat.Text = e.Error.Message
+        End If
 
         ' The button comes back and the bar resets after every run, whether it was started by
         ' click or automatically.
         pbStart.Enabled = True
         pbStatus.Value = 0
-        If bClose Then
+        If bClose AndAlso e.Error Is Nothing Then
             Me.Close()
         End If
     End Sub
@@ -307,6 +312,15 @@ Public Class CopyDatabase
 
     Private Sub tblData_LostFocus(sender As Object, e As EventArgs) Handles tblData.LostFocus
         tblData.ShowCellToolTips = False
+    End Sub
+
+    ''' <summary>
+    ''' The window stays open while the copy is still running.
+    ''' </summary>
+    Private Sub CopyDatabase_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If bgwCopy.IsBusy Then
+            e.Cancel = True
+        End If
     End Sub
 
     ''' <summary>
