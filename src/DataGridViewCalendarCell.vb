@@ -89,15 +89,19 @@ Public Class DataGridViewCalendarCell
         ElseIf Not bMaxDate Then
             ctl.FormatString(Me.Style.Format, Me.dtMinDate)
         Else
-            ctl.FormatString(Me.Style.Format, Me.dtMinDate, Me.dtMaxDate)
+            ctl.FormatString(Me.Style.Format, If(bMinDate, Me.dtMinDate, DateTimePicker.MinimumDateTime), Me.dtMaxDate)
         End If
 
         ' CType fails for Nothing, DBNull or a non-date value, and the picker rejects dates
-        ' outside MinDate..MaxDate. Either way the exception is swallowed and the picker keeps the
-        ' value it already held.
+        ' outside MinDate..MaxDate. Either way the picker starts from the current date, kept
+        ' inside its MinDate..MaxDate range.
         Try
             ctl.Value = CType(Me.Value, DateTime)
         Catch ex As Exception
+            Dim dtStart As DateTime = DateTime.Now
+            If dtStart < ctl.MinDate Then dtStart = ctl.MinDate
+            If dtStart > ctl.MaxDate Then dtStart = ctl.MaxDate
+            ctl.Value = dtStart
         End Try
 
     End Sub
@@ -161,9 +165,10 @@ Public Class DataGridViewCalendarCell
             Return dtMinDate
         End Get
         Set(ByVal Value As DateTime)
-            ' Only stored. The picker sees the new bound on the next InitializeEditingControl, and
+            ' Stored and flagged. The picker sees the new bound on the next InitializeEditingControl, and
             ' only through the overload the flags select.
             dtMinDate = Value
+            bMinDate = True
         End Set
     End Property
 
@@ -177,6 +182,7 @@ Public Class DataGridViewCalendarCell
         End Get
         Set(ByVal Value As DateTime)
             dtMaxDate = Value
+            bMaxDate = True
         End Set
     End Property
 
@@ -243,9 +249,9 @@ Class DataGridViewCalendarEditingControl
     ''' <value>Value.</value>
     Public Property EditingControlFormattedValue() As Object Implements IDataGridViewEditingControl.EditingControlFormattedValue
         Get
-            ' Uses the current culture's short date pattern, not CustomFormat, and drops the time
-            ' of day.
-            Return Me.Value.ToShortDateString()
+            ' Uses the current culture's general date and time pattern, not CustomFormat, and
+            ' keeps the time of day.
+            Return Me.Value.ToString(CultureInfo.CurrentCulture)
         End Get
         Set(ByVal Value As Object)
             ' Only strings are taken. DateTime.Parse uses the current culture and throws
@@ -263,7 +269,7 @@ Class DataGridViewCalendarEditingControl
     Public Function GetEditingControlFormattedValue( _
     ByVal context As DataGridViewDataErrorContexts) _
     As Object Implements IDataGridViewEditingControl.GetEditingControlFormattedValue
-        Return Me.Value.ToShortDateString()
+        Return Me.Value.ToString(CultureInfo.CurrentCulture)
 
     End Function
 
