@@ -23,7 +23,7 @@ Public Class DataGridViewMaskedTextBoxColumn
         Set(ByVal value As System.Windows.Forms.DataGridViewCell)
             ' Ensure that the cell used for the template is a MaskedTextBoxCell.
             If (value IsNot Nothing) AndAlso _
-            Not value.GetType().IsAssignableFrom(GetType(DataGridViewMaskedTextBoxCell)) Then
+            Not GetType(DataGridViewMaskedTextBoxCell).IsAssignableFrom(value.GetType()) Then
                 ' Rejects a template of another cell type before it reaches the base.
                 Throw New InvalidCastException("Must be a MaskedTextBoxCell")
             End If
@@ -266,5 +266,9 @@ Class DataGridViewMaskedTextBoxEditingControl
         Me.EditingControlDataGridView.NotifyCurrentCellDirty(True)
         ' Raises TextChanged with the same arguments.
         MyBase.OnTextChanged(eventargs)
+    End Sub
+
+    Protected Overrides Sub OnTextChanged(ByVal e As System.EventArgs)
+        OnValueChanged(e)
     End Sub
 End Class
