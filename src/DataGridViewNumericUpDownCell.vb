@@ -21,7 +21,7 @@ Public Class DataGridViewNumericUpDownColumn
         Set(ByVal value As System.Windows.Forms.DataGridViewCell)
             ' Ensure that the cell used for the template is a NumericUpDownCell.
             If (value IsNot Nothing) AndAlso _
-            Not value.GetType().IsAssignableFrom(GetType(DataGridViewNumericUpDownCell)) Then
+            Not GetType(DataGridViewNumericUpDownCell).IsAssignableFrom(value.GetType()) Then
                 Throw New InvalidCastException("Must be a NumericUpDownCell")
             End If
             MyBase.CellTemplate = value
@@ -109,10 +109,15 @@ Public Class DataGridViewNumericUpDownCell
             ' is skipped.
             ctl.DecimalPlaces = nDecimalPlaces
 
-            ' Nothing, DBNull and values outside Minimum..Maximum throw. The catch leaves the
-            ' editor on its previous value, clamped to the new range.
+            ' Nothing, DBNull and values outside Minimum..Maximum throw. The catch sets the
+            ' editor to this cell's value clamped to the range, or to Minimum if it is not a number.
             ctl.Value = CDec(Me.Value)
         Catch ex As Exception
+            ctl.Value = ctl.Minimum
+            Dim d As Decimal
+            If Me.Value IsNot Nothing AndAlso Decimal.TryParse(Convert.ToString(Me.Value), d) Then
+                ctl.Value = Math.Min(Math.Max(d, ctl.Minimum), ctl.Maximum)
+            End If
         End Try
     End Sub
 
