@@ -23,7 +23,7 @@ Public Class DataGridViewTextCheckBoxColumn
         Set(ByVal value As System.Windows.Forms.DataGridViewCell)
             ' Ensure that the cell used for the template is a DataGridViewTextCheckBoxCell.
             If (value IsNot Nothing) AndAlso _
-           Not value.GetType().IsAssignableFrom(GetType(DataGridViewTextCheckBoxCell)) Then
+           Not GetType(DataGridViewTextCheckBoxCell).IsAssignableFrom(value.GetType()) Then
                 Throw New InvalidCastException("Must be a TextCheckboxCell")
             End If
             MyBase.CellTemplate = value
@@ -88,10 +88,11 @@ Public Class DataGridViewTextCheckBoxCell
         MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, elementState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts)
         ' An unset Font is filled from the cell style on first paint and stored in the cell.
         If Font Is Nothing Then Font = cellStyle.Font
+        Dim textColor As System.Drawing.Color = Color
         If Enabled Then
-            If Color.IsEmpty Then Color = cellStyle.ForeColor
+            If textColor.IsEmpty Then textColor = cellStyle.ForeColor
         Else
-            Color = System.Drawing.Color.Gray
+            textColor = System.Drawing.Color.Gray
         End If
         GetContentBounds(rowIndex)
         Dim pt As New Point
@@ -100,6 +101,8 @@ Public Class DataGridViewTextCheckBoxCell
         ' a box ending at 30 puts the caption at X 132.
         pt.X = cellBounds.X + ContentBounds.Right + 2
         ' The caption drawn is ToolTipText.
-        graphics.DrawString(ToolTipText, Font, New SolidBrush(Color), pt)
+        Using brush As New SolidBrush(textColor)
+            graphics.DrawString(ToolTipText, Font, brush, pt)
+        End Using
     End Sub
 End Class
