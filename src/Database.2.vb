@@ -105,7 +105,7 @@ Partial Public Class Database
                 ' A path that starts with exactly two backslashes gets two more, so "\\srv\a.db"
                 ' becomes "\\\\srv\a.db". The change is stored in the profile. Because the result
                 ' starts with four backslashes, repeated calls do not prefix it again.
-                If tConnection.sDataSource.Trim.StartsWith("\\") AndAlso (tConnection.sDataSource.Trim.StartsWith("\\\\") = False) Then
+                If (String.IsNullOrEmpty(tConnection.sDataSource) = False) AndAlso tConnection.sDataSource.Trim.StartsWith("\\") AndAlso (tConnection.sDataSource.Trim.StartsWith("\\\\") = False) Then
                     tConnection.sDataSource = "\\" & tConnection.sDataSource.Trim
                 End If
 
@@ -171,7 +171,7 @@ Partial Public Class Database
             If (String.IsNullOrEmpty(sConnectionString) = False) Then sConnectionString &= ";"
             ' Any ".dbc" after the first character of the path selects the machine collation.
             ' Everything else gets general.
-            If tConnection.sDataSource.ToLower.IndexOf(".dbc") > 0 Then
+            If (String.IsNullOrEmpty(tConnection.sDataSource) = False) AndAlso tConnection.sDataSource.ToLower.IndexOf(".dbc") > 0 Then
                 sConnectionString &= "Collating Sequence=machine"
             Else
                 sConnectionString &= "Collating Sequence=general"
