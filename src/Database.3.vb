@@ -84,8 +84,8 @@ Partial Public Class Database
         nLen = (asValues.Length - 1) * 2 + 1
         For i As Integer = 0 To asValues.Length - 1
             If asValues(i) Is Nothing Then
-                ReDim Preserve aCommand(nLen - 2)
-                nPos = nPos - 2 'deveria ser 1, mas foi encontrado -2 para funcionar !!!
+                nLen = nLen - 2
+                ReDim Preserve aCommand(nLen)
             Else
                 aCommand(nPos) = PrepareInsert(sColumnNames, asValues(i))
                 ' The value is wrapped in a one-element array because PrepareUpdate takes an array
@@ -161,8 +161,8 @@ Partial Public Class Database
         nLen = (asValues.Length - 1) * 2 + 1
         For i As Integer = 0 To asValues.Length - 1
             If asValues(i) Is Nothing Then
-                ReDim Preserve aCommand(nLen - 2)
-                nPos = nPos - 2 'deveria ser 1, mas foi encontrado -2 para funcionar !!!
+                nLen = nLen - 2
+                ReDim Preserve aCommand(nLen)
             Else
                 ' Here the update comes first in each pair, the reverse of the InsertUpdate array
                 ' overload.
@@ -228,7 +228,9 @@ Partial Public Class Database
                             sqlConnection.Open()
                             oConnection = sqlConnection
                         Else
+                            sqlConnection.Dispose()
                             sqlConnection = oConnection
+                            sqlCommand.Connection = sqlConnection
                         End If
                         nLastRows = sqlDataAdapter.Fill(dbDataSet, sDataTableName)
                     Catch ex As Exception
@@ -262,7 +264,9 @@ Partial Public Class Database
                             oleDbConnection.Open()
                             oConnection = oleDbConnection
                         Else
+                            oleDbConnection.Dispose()
                             oleDbConnection = oConnection
+                            oleDbCommand.Connection = oleDbConnection
                         End If
                         nLastRows = oleDbDataAdapter.Fill(dbDataSet, sDataTableName)
                     Catch ex As Exception
@@ -291,7 +295,9 @@ Partial Public Class Database
                             odbcConnection.Open()
                             oConnection = odbcConnection
                         Else
+                            odbcConnection.Dispose()
                             odbcConnection = oConnection
+                            odbcCommand.Connection = odbcConnection
                         End If
                         nLastRows = odbcDataAdapter.Fill(dbDataSet, sDataTableName)
                     Catch ex As Exception
@@ -347,7 +353,9 @@ Partial Public Class Database
                             oracleConnection.GetType().InvokeMember("Open", BindingFlags.InvokeMethod, Nothing, oracleConnection, Nothing)
                             oConnection = oracleConnection
                         Else
+                            oracleConnection.GetType().InvokeMember("Dispose", BindingFlags.InvokeMethod, Nothing, oracleConnection, Nothing)
                             oracleConnection = oConnection
+                            oraCommand.GetType().InvokeMember("Connection", BindingFlags.SetProperty, Nothing, oraCommand, {oracleConnection})
                         End If
                         ' A late-bound Fill returns Object, so the row count is cast to Integer.
                         nLastRows = CType(oraDataAdapter.GetType.InvokeMember("Fill", BindingFlags.InvokeMethod, Nothing, oraDataAdapter, {dbDataSet, sDataTableName }), Integer)
@@ -402,7 +410,9 @@ Partial Public Class Database
                             sqliteConnection.GetType().InvokeMember("Open", BindingFlags.InvokeMethod, Nothing, sqliteConnection, Nothing)
                             oConnection = sqliteConnection
                         Else
+                            sqliteConnection.GetType().InvokeMember("Dispose", BindingFlags.InvokeMethod, Nothing, sqliteConnection, Nothing)
                             sqliteConnection = oConnection
+                            sqlterCommand.GetType().InvokeMember("Connection", BindingFlags.SetProperty, Nothing, sqlterCommand, {sqliteConnection})
                         End If
                         nLastRows = CType(sqlDataAdapter.GetType.InvokeMember("Fill", BindingFlags.InvokeMethod, Nothing, sqlDataAdapter, {dbDataSet, sDataTableName }), Integer)
                     Catch ex As Exception
