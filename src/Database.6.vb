@@ -50,27 +50,26 @@ Partial Public Class Database
             ReDim asCsvLine(asNames.Length - 1)
             Dim nIndex As Integer = 0
             For n As Integer = 0 To asTmp.Length - 1
-                Select Case asTypes(n).Trim().ToLower()
+                If nIndex > asCsvLine.Length - 1 Then
+                    sError &= "MORE FIELDS THAN COLUMNS "
+                    Exit For
+                End If
+                Select Case asTypes(nIndex).Trim().ToLower()
                     Case "r"
-                        asCsvLine(nIndex) = asCsvLine(n)
+                        asCsvLine(nIndex) = asTmp(n)
                         nIndex += 1
                     Case "t"
-                        If (Functions.CountChars(asTmp(n), """"c) Mod 2) = 0 Then
-                            If asCsvLine(nIndex) IsNot Nothing Then
-                                asCsvLine(nIndex) &= sDelimiter & asCsvLine(n)
-                            Else
-                                asCsvLine(nIndex) = asCsvLine(n)
-                            End If
-                            nIndex += 1
+                        If asCsvLine(nIndex) IsNot Nothing Then
+                            asCsvLine(nIndex) &= sDelimiter & asTmp(n)
                         Else
-                            If asCsvLine(nIndex) IsNot Nothing Then
-                                asCsvLine(nIndex) &= sDelimiter & asCsvLine(n)
-                            Else
-                                asCsvLine(nIndex) = asCsvLine(n)
-                            End If
+                            asCsvLine(nIndex) = asTmp(n)
+                        End If
+                        ' The text field ends with the piece that makes its quotes an even count.
+                        If (Functions.CountChars(asCsvLine(nIndex), """"c) Mod 2) = 0 Then
+                            nIndex += 1
                         End If
                     Case "d"
-                        asCsvLine(nIndex) = asCsvLine(n)
+                        asCsvLine(nIndex) = asTmp(n)
                         nIndex += 1
                     Case Else
                 End Select
@@ -100,6 +99,7 @@ Partial Public Class Database
                                     sError &= "COLUMN " & asNames(n) & " Is EMPTY "
                                 Case Else
                             End Select
+                            sValues &= "''"
                         Else
                             sValues &= asCsvLine(n)
                         End If
@@ -166,8 +166,8 @@ Partial Public Class Database
                         End If
                     Case Else
                 End Select
-            Catch
-                sValues &= asCsvLine(n)
+            Catch ex As Exception
+                sError &= "COLUMN " & asNames(n) & " " & ex.Message & " "
             End Try
         Next
         Return sValues
@@ -184,7 +184,7 @@ Partial Public Class Database
         Dim sbResult As New StringBuilder
 
         If bUseCsv1Structure Then
-            If sCsvString1.EndsWith(System.Environment.NewLine) Then
+            If sCsvString1 IsNot Nothing AndAlso sCsvString1.EndsWith(System.Environment.NewLine) Then
                 sbResult.Append(sCsvString1)
             Else
                 sbResult.AppendLine(sCsvString1)
@@ -195,7 +195,7 @@ Partial Public Class Database
             sDelimiter1 = sDelimiter2
             sDelimiter2 = sTmp
         Else
-            If sCsvString2.EndsWith(System.Environment.NewLine) Then
+            If sCsvString2 IsNot Nothing AndAlso sCsvString2.EndsWith(System.Environment.NewLine) Then
                 sbResult.Append(sCsvString2)
             Else
                 sbResult.AppendLine(sCsvString2)
@@ -326,6 +326,8 @@ Partial Public Class Database
                 sIsoDate = "'" & sIsoDate & " " & sTime & "'"
             Case DB_Connection.eDatabaseType.DB_ACCESS
                 sIsoDate = "#" & sIsoDate & " " & sTime & "#"
+            Case DB_Connection.eDatabaseType.DB_ODBC
+                sIsoDate = "#" & sIsoDate & " " & sTime & "#"
             Case DB_Connection.eDatabaseType.DB_ORACLE, DB_Connection.eDatabaseType.DB_ORACLE_OLEDB, DB_Connection.eDatabaseType.DB_ORACLE_NATIVE
                 sIsoDate = "TO_DATE('" & sIsoDate & " " & sTime & "', 'YYYY-MM-DD HH24:MI:SS')"
             Case DB_Connection.eDatabaseType.DB_DB2
@@ -375,6 +377,8 @@ Partial Public Class Database
             Case DB_Connection.eDatabaseType.DB_SQLITE
                 sIsoDate = "'" & sIsoDate & " " & sTime & "'"
             Case DB_Connection.eDatabaseType.DB_ACCESS
+                sIsoDate = "#" & sIsoDate & " " & sTime & "#"
+            Case DB_Connection.eDatabaseType.DB_ODBC
                 sIsoDate = "#" & sIsoDate & " " & sTime & "#"
             Case DB_Connection.eDatabaseType.DB_ORACLE, DB_Connection.eDatabaseType.DB_ORACLE_OLEDB, DB_Connection.eDatabaseType.DB_ORACLE_NATIVE
                 sIsoDate = "TO_DATE('" & sIsoDate & " " & sTime & "', 'YYYY-MM-DD HH24:MI:SS')"
