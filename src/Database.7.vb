@@ -65,7 +65,7 @@ Partial Public Class Database
                 tEngine.GetType().InvokeMember("Repair", Reflection.BindingFlags.InvokeMethod, Nothing, tEngine, New Object() {Nothing, 1})
                 tEngine.GetType().InvokeMember("Compact", Reflection.BindingFlags.InvokeMethod, Nothing, tEngine, New Object(0) {})
 
-                If Not tEngine Is Nothing Then Marshal.ReleaseComObject(tEngine)
+                If TypeOf tEngine Is IDisposable Then DirectCast(tEngine, IDisposable).Dispose()
 
                 Return True
 
@@ -152,7 +152,7 @@ Partial Public Class Database
         Try
             ' If the key is missing, OpenSubKey returns Nothing and the loop throws; the Catch
             ' then returns an empty list.
-            Dim tRegKey As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\MSSQLServer\Client\ConnectTo", False)
+            Using tRegKey As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\MSSQLServer\Client\ConnectTo", False)
             Dim sValueName As String
             Dim sValue As String
 
@@ -172,6 +172,7 @@ Partial Public Class Database
                 tSQLServerAliaseCollection.Add(sSQLServerAliase)
 
             Next sValueName
+            End Using
         Catch
         End Try
 
@@ -210,7 +211,7 @@ Partial Public Class Database
 
                 ' sys.master_files.size counts 8 KB pages, so 128 pages give 128 * 8192 = 1048576
                 ' bytes.
-                sSQL = "SELECT type_desc, physical_name, m.size * 8192 AS Size, create_date FROM sys.master_files m "
+                sSQL = "SELECT type_desc, physical_name, CAST(m.size AS BIGINT) * 8192 AS Size, create_date FROM sys.master_files m "
                 sSQL = sSQL & "INNER JOIN sys.databases d ON d.database_id = m.database_id WHERE d.name = '" & Replace(tConnection.sDatabase, "'", "''") & "' "
 
                 If String.IsNullOrWhiteSpace(SqlDataSet(sSQL)) Then
