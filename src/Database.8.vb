@@ -492,7 +492,7 @@ Partial Public Class Database
                                         oTextBoxColumn.Items.Add(sTmpCombo(0))
 
                                         If nCount = 0 Then
-                                            oTextBoxColumn.ValueMember = sTmpCombo(0)
+                                            oTextBoxColumn.ValueMember = String.Empty
                                         End If
                                     Next
 
@@ -558,9 +558,8 @@ Public Structure DB_Connection
 #Region " Struct Overrides "
     ' Define the is-equal-to operator.
     Public Overrides Function Equals(ByVal obj As Object) As Boolean
-        ' Comparing with an object of another type throws InvalidCastException instead of
-        ' returning False. Nothing converts to a default instance, and the check below then
-        ' returns False.
+        ' An object of another type, and Nothing, return False.
+        If Not TypeOf obj Is DB_Connection Then Return False
         Dim structObj As DB_Connection 'If my structure is big, and I unbox a lot of times, I pay some perfomance hit. you should be considerate here
         'I have modified this from the original post in order to handle possible null obj
         structObj = CType(obj, DB_Connection)
@@ -569,8 +568,8 @@ Public Structure DB_Connection
             ' bEncrypt and bTrustServerCertificate take no part in this comparison or in the hash.
             ' A new field has to be added here and in GetHashCode by hand.
             Equals = (Me.sConnectionString = structObj.sConnectionString) AndAlso _
-                 (Me.sConnectionString = structObj.sConnectionString) AndAlso _
-                 (Me.sConnectionString = structObj.sConnectionString) AndAlso _
+                 (Me.sProvider = structObj.sProvider) AndAlso _
+                 (Me.sServer = structObj.sServer) AndAlso _
                  (Me.sDSN = structObj.sDSN) AndAlso _
                  (Me.sDatabase = structObj.sDatabase) AndAlso _
                  (Me.sVersion = structObj.sVersion) AndAlso _
@@ -607,41 +606,41 @@ Public Structure DB_Connection
     End Function
 
     Overrides Function GetHashCode() As Integer
-        ' Every string field must be non-Nothing, or this throws NullReferenceException. A
+        ' A string field that is Nothing hashes like "", as Equals treats them alike. A
         ' default-constructed DB_Connection has all its strings set to Nothing. Boolean fields
         ' hash to 1 or 0, so two fields that are both True cancel out in the XOR. For example,
         ' bLog and bErrorLog both True add nothing.
-        Return Me.sConnectionString.GetHashCode() Xor _
-                Me.sProvider.GetHashCode() Xor _
-                Me.sServer.GetHashCode() Xor _
-                Me.sDSN.GetHashCode() Xor _
-                Me.sDatabase.GetHashCode() Xor _
-                Me.sVersion.GetHashCode() Xor _
-                Me.sUserId.GetHashCode() Xor _
-                Me.sGlobalUserId.GetHashCode() Xor _
-                Me.sPassword.GetHashCode() Xor _
+        Return If(Me.sConnectionString, "").GetHashCode() Xor _
+                If(Me.sProvider, "").GetHashCode() Xor _
+                If(Me.sServer, "").GetHashCode() Xor _
+                If(Me.sDSN, "").GetHashCode() Xor _
+                If(Me.sDatabase, "").GetHashCode() Xor _
+                If(Me.sVersion, "").GetHashCode() Xor _
+                If(Me.sUserId, "").GetHashCode() Xor _
+                If(Me.sGlobalUserId, "").GetHashCode() Xor _
+                If(Me.sPassword, "").GetHashCode() Xor _
                 Me.bGlobalPassword.GetHashCode() Xor _
-                Me.sDataSource.GetHashCode() Xor _
-                Me.sTimeOut.GetHashCode() Xor _
-                Me.sExpandConnectionString.GetHashCode() Xor _
+                If(Me.sDataSource, "").GetHashCode() Xor _
+                If(Me.sTimeOut, "").GetHashCode() Xor _
+                If(Me.sExpandConnectionString, "").GetHashCode() Xor _
                 Me.nDatabaseTypeIndex.GetHashCode() Xor _
                 Me.nODBCDatabaseTypeIndex.GetHashCode() Xor _
                 Me.bLog.GetHashCode() Xor _
                 Me.bTimestampLogOnly.GetHashCode() Xor _
                 Me.bErrorLog.GetHashCode() Xor _
-                Me.sErrorLogPath.GetHashCode() Xor _
+                If(Me.sErrorLogPath, "").GetHashCode() Xor _
                 Me.bConnection.GetHashCode() Xor _
                 Me.bTrustedConnection.GetHashCode() Xor _
                 Me.bTransaction.GetHashCode() Xor _
                 Me.bInMemory.GetHashCode() Xor _
                 Me.bCreateDatabaseFile.GetHashCode() Xor _
-                Me.sExternDllPath.GetHashCode() Xor _
-                Me.sSID.GetHashCode() Xor _
-                Me.sReserve1.GetHashCode() Xor _
-                Me.sReserve2.GetHashCode() Xor _
-                Me.sReserve3.GetHashCode() Xor _
-                Me.sReserve4.GetHashCode() Xor _
-                Me.sReserve5.GetHashCode()
+                If(Me.sExternDllPath, "").GetHashCode() Xor _
+                If(Me.sSID, "").GetHashCode() Xor _
+                If(Me.sReserve1, "").GetHashCode() Xor _
+                If(Me.sReserve2, "").GetHashCode() Xor _
+                If(Me.sReserve3, "").GetHashCode() Xor _
+                If(Me.sReserve4, "").GetHashCode() Xor _
+                If(Me.sReserve5, "").GetHashCode()
     End Function
 
     Public Shared Operator =(ByVal left As DB_Connection, ByVal right As DB_Connection) As Boolean
@@ -727,8 +726,8 @@ Public Structure CSV_IMPORT
 
     ' Define the is-equal-to operator.
     Public Overrides Function Equals(ByVal obj As Object) As Boolean
-        ' The same cast rule as DB_Connection.Equals applies: another type throws
-        ' InvalidCastException, and Nothing returns False.
+        ' As in DB_Connection.Equals, another type and Nothing return False.
+        If Not TypeOf obj Is CSV_IMPORT Then Return False
         Dim structObj As CSV_IMPORT 'If my structure is big, and I unbox a lot of times, I pay some perfomance hit. you should be considerate here
         'I have modified this from the original post in order to handle possible null obj
         structObj = CType(obj, CSV_IMPORT)
@@ -769,7 +768,7 @@ Public Structure CSV_IMPORT
                 Me.bHasColumnErrors.GetHashCode() Xor _
                 Me.nColumnDiff.GetHashCode() Xor _
                 Me.bHasErrors.GetHashCode() Xor _
-                Me.oCsvErrors.GetHashCode()
+                If(Me.oCsvErrors Is Nothing, 0, Me.oCsvErrors.Count).GetHashCode()
     End Function
 
     Public Shared Operator =(ByVal left As CSV_IMPORT, ByVal right As CSV_IMPORT) As Boolean
@@ -820,8 +819,8 @@ Public Class DataGridViewCalendarColumn
 
             ' Ensure that the cell used for the template is a CalendarCell.
             If value IsNot Nothing AndAlso _
-                Not value.GetType().IsAssignableFrom( _
-                    GetType(DataGridViewCalendarCell)) Then
+                Not GetType(DataGridViewCalendarCell).IsAssignableFrom( _
+                    value.GetType()) Then
                 ' Nothing passes this check and is handed to the base property unchanged.
                 Throw New InvalidCastException("Must be a CalendarCell")
             End If
