@@ -231,6 +231,7 @@ Friend NotInheritable Class Directorys
                 If Environment.OSVersion.Version.Major > 5 Then
                     'wie bei windows 7
                     sRet = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Temp")
+                    If bBackflash Then sRet &= System.IO.Path.DirectorySeparatorChar
                 Else
                     'wie bei XP
                     Dim sPath As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
@@ -368,6 +369,9 @@ Friend NotInheritable Class Directorys
                                 End If
                             Case "-536805376"
                                 If fSec.AccessControlType = AccessControlType.Allow Then
+                                    bRead = True
+                                    bWrite = True
+                                    bExecute = True
                                 End If
                             Case "ReadAndExecute, Synchronize"
                                 If fSec.AccessControlType = AccessControlType.Allow Then
@@ -405,10 +409,15 @@ Friend NotInheritable Class Directorys
                 ' :::.FullControll Vollzugriffs
                 ' :::.268435456 Vollzugriff
                 ' :::.-1610612736 Read And Execute
-                ' :::.-536805376 WriteAttributes
+                ' :::.-536805376 Read, Write, Execute and Delete
             Next
             ' The last run is written here because the loop only flushes on a change of identity.
-            sRet.Add(sUser & " " & sResult)
+            If Not String.IsNullOrWhiteSpace(sUser) Then
+                If bRead Then sResult &= "R"
+                If bWrite Then sResult &= "W"
+                If bExecute Then sResult &= "X"
+                sRet.Add(sUser & " " & sResult)
+            End If
         Catch
             ' Any failure, including a missing folder or denied access to the ACL, yields an empty
             ' list rather than a partial one.
@@ -464,8 +473,8 @@ Friend NotInheritable Class Directorys
                         sTemp = Path.Combine(sTemp, asPath(i))
                         If Not ExistFolder(sTemp) Then
                             Using p As New Process
-                                p.StartInfo.FileName = "MKDIR"
-                                p.StartInfo.Arguments = """" & sTemp & """"
+                                p.StartInfo.FileName = "cmd.exe"
+                                p.StartInfo.Arguments = "/c mkdir """ & sTemp & """"
                                 p.StartInfo.WindowStyle = ProcessWindowStyle.Normal
                                 p.Start()
                             End Using
@@ -542,8 +551,8 @@ Friend NotInheritable Class Directorys
                         sTemp = Path.Combine(sTemp, asPath(i))
                         If Not ExistFolder(sTemp) Then
                             Using p As New Process
-                                p.StartInfo.FileName = "MKDIR"
-                                p.StartInfo.Arguments = """" & sTemp & """"
+                                p.StartInfo.FileName = "cmd.exe"
+                                p.StartInfo.Arguments = "/c mkdir """ & sTemp & """"
                                 p.StartInfo.WindowStyle = ProcessWindowStyle.Normal
                                 p.Start()
                             End Using
@@ -558,6 +567,7 @@ Friend NotInheritable Class Directorys
                             End If
                         End If
                     Next i
+                    Return True
                 Else
                     Return False
                 End If
@@ -651,7 +661,7 @@ Friend NotInheritable Class Directorys
             ' A trailing dummy segment makes the first Parent step land on the folder itself, so
             ' its own name is collected. Example: "C:\a\b" becomes "C:\a\b\Empty", whose parents
             ' give "b", "a", "C:\".
-            If sFolder.Substring(sFolder.Length - 1, 1) <> System.IO.Path.DirectorySeparatorChar Then sFolder = System.IO.Path.Combine(sFolder, "Empty")
+            If sFolder.Substring(sFolder.Length - 1, 1) <> System.IO.Path.DirectorySeparatorChar Then sFolder = System.IO.Path.Combine(sFolder, "Empty") Else sFolder &= "Empty"
             Dim sLevel() As String = Nothing
             Dim oObj As New DirectoryInfo(sFolder)
             Dim idxLevel As Integer = 0
@@ -1022,6 +1032,7 @@ Friend NotInheritable Class Directorys
             ' The order is depth first: sFolder, the first child, that child's descendants, then
             ' the next child.
             For Each sTemp As String In GetDirectoryInDirectory(sFolder)
+                If String.IsNullOrEmpty(sTemp) Then Continue For
                 Dim sSubDirs() As String = GetDirectoryInDirectory(sTemp, True)
                 Dim idx As Integer = sReturn.Length - 1
                 If (sSubDirs.Length - 1 >= 0) Then
@@ -1089,7 +1100,7 @@ Friend NotInheritable Class Directorys
                 ' disk. Other spellings of the same folder are not detected.
                 If sSource.ToLower().Trim = sDestination.ToLower().Trim Then Return True
                 If Not ExistFolder(sDestination) Then
-                    CreateFolder(sDestination)
+                    CreateFolder(GetParentDirectory(sDestination))
                 End If
                 Directory.Move(sSource, sDestination)
                 Return True
