@@ -141,8 +141,8 @@ Partial Public Class DocumentPrinting
                 End If
                 If dialog.ShowDialog() = DialogResult.OK Then
                     If MeasurePrintTime = True Then
-                        oTimer.Restart()
-                        oTimerFullPrinting.Restart()
+                        oTimer.Start()
+                        oTimerFullPrinting.Start()
                     End If
                     ' The dialog's printer settings replace the document's and can bring their own
                     ' margins. The current margins are copied out and written back so the layout
