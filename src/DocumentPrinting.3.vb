@@ -92,7 +92,7 @@ Partial Public Class DocumentPrinting
                 Dim sText(0) As String
                 ' The state is exported as the strings "true", "null" or "false", not as a Boolean
                 ' column.
-                Select Case CInt(tActualObject.oData)
+                Select Case CInt(tDocument.oData)
                     Case CheckState.Checked
                         sText(0) = "true"
                     Case CheckState.Indeterminate
@@ -128,7 +128,7 @@ Partial Public Class DocumentPrinting
             Case Document.DocumentType.RadioButton
                 Dim sText(0) As String
                 ' Only Checked and Unchecked are mapped; any other value leaves the cell Nothing.
-                Select Case CInt(tActualObject.oData)
+                Select Case CInt(tDocument.oData)
                     Case CheckState.Checked
                         sText(0) = "true"
                     Case CheckState.Unchecked
@@ -160,7 +160,7 @@ Partial Public Class DocumentPrinting
                 Loop Until String.IsNullOrEmpty(sError)
 
             Case Document.DocumentType.DataGridView
-                Using tabletoprint As DataTable = TryCast(DirectCast(tDocument.oData, DataGridView).DataSource, DataTable)
+                Dim tabletoprint As DataTable = TryCast(DirectCast(tDocument.oData, DataGridView).DataSource, DataTable)
 
                     Dim nName As Integer = 2
                     Dim sError As String = ""
@@ -197,8 +197,6 @@ Partial Public Class DocumentPrinting
                             End If
                         End Try
                     Loop Until String.IsNullOrEmpty(sError)
-
-                End Using
 
             Case Document.DocumentType.DataSet
                 Dim nName As Integer = 2
@@ -276,10 +274,11 @@ Partial Public Class DocumentPrinting
         Dim asColumnNames() As String
         If Not String.IsNullOrWhiteSpace(sColumnNames) Then
             asColumnNames = sColumnNames.Split(CChar(","))
-            If asTable.Length < asColumnNames.Length Then
+            If asTable.Length > asColumnNames.Length Then
+                Dim nNames As Integer = asColumnNames.Length
                 ReDim Preserve asColumnNames(asTable.Length - 1)
 
-                For nLoop = asColumnNames.Length - 1 To asTable.Length - 1
+                For nLoop = nNames To asTable.Length - 1
                     asColumnNames(nLoop) = "Column" & nLoop.ToString
                 Next
             End If
@@ -313,7 +312,7 @@ Partial Public Class DocumentPrinting
     End Function
 
     Private Function PrintCenter(ByRef sText As String, ByRef oFont As Font, ByRef oGraphics As Graphics) As Single
-        Return (nMaxX + nMinX - (oGraphics.MeasureString(sText, oFont).Width / 2)) / 2
+        Return (nMaxX + nMinX - oGraphics.MeasureString(sText, oFont).Width) / 2
     End Function
 
     Private Function PrintRight(ByRef sText As String, ByRef oFont As Font, ByRef oGraphics As Graphics) As Single
@@ -727,14 +726,14 @@ Partial Public Class DocumentPrinting
     Private Function FillCenter(sText As String, nLength As Integer) As String
         sText = sText.Trim
 
-        ' The fill is worked out from the length before any cutting.
-        Dim nFillLength As Integer = nLength - sText.Length + 1
-
         If Not DisableShortText Then
             If sText.Length > (nLength - 1) And nLength > 2 Then
                 sText = sText.Substring(0, nLength - 3) & ".."
             End If
         End If
+
+        ' The fill is worked out from the length after any cutting.
+        Dim nFillLength As Integer = nLength - sText.Length + 1
         ' Convert.ToInt32 rounds halves to even, e.g. width 10 and "abc" give fill 8, left 4,
         ' result "   abc    "; a fill of 5 gives left 2, a fill of 7 gives left 4.
         Dim nFillLeft As Integer = Convert.ToInt32(nFillLength / 2)
