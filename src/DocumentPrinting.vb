@@ -314,7 +314,7 @@ Partial Public Class DocumentPrinting
     End Sub
 
     Public Sub AddDocument(ByVal tNewDocument As Document)
-        If tDocument.nDocumentType = Document.DocumentType.NewDocument Then
+        If tNewDocument.nDocumentType = Document.DocumentType.NewDocument Then
             lstHeaderList.Add(lstHeader)
             lstHeader2List.Add(lstHeader2)
             lstFooterList.Add(lstFooter)
