@@ -8,12 +8,12 @@ Partial Public Class EMail
 
         ' Only the file name is examined, never the file's content, so a renamed file gets the
         ' type of its new extension. The extension is lower-cased and then every dot is
-        ' removed, not just a leading one. For example, if the helper yields ".JPG", ToLower
+        ' removed, not just a leading one. For example, if the helper yields ".JPG", ToLowerInvariant
         ' gives ".jpg" and Replace gives "jpg", which reaches the image/jpeg case below.
-        ' ToLower follows the current thread culture, so under a Turkish culture "GIF" lowers
-        ' to "gıf" with a dotless i and falls through to the default. If the helper returns
-        ' Nothing, ToLower throws here before any case is tried.
-        Dim sExlt As String = Files.GetFileExtension(sFileName).ToLower.Replace(".", "")
+        ' ToLowerInvariant ignores the current thread culture, so "GIF" lowers to "gif" even
+        ' under a Turkish culture. If the helper returns
+        ' Nothing, ToLowerInvariant throws here before any case is tried.
+        Dim sExlt As String = Files.GetFileExtension(sFileName).ToLowerInvariant.Replace(".", "")
         ' Select Case compares whole strings and takes the first Case that matches. So "doc"
         ' never catches "docx", and an extension listed twice would only ever reach its
         ' earlier entry. Every label is lower-case with no dot. A label with a capital letter
@@ -107,8 +107,8 @@ Partial Public Class EMail
 
             Case "c"                                        ' text/plain 
                 Return "text/plain"
-            Case "cat"                                      ' application/nd.ms-pkiseccat 
-                Return "application/nd.ms-pkiseccat"
+            Case "cat"                                      ' application/vnd.ms-pkiseccat 
+                Return "application/vnd.ms-pkiseccat"
             Case "cdf"                                      ' application/x-cdf 
                 Return "application/x-cdf"
             Case "cer"                                      ' application/x-x509-ca-cert 
@@ -178,7 +178,7 @@ Partial Public Class EMail
             Case "dv"                                       ' video/x-dv 
                 Return "video/x-dv"
             Case "dwf"                                      ' drawing/x-dwf (old) 
-                Return "drawing/x-dwf (old)"
+                Return "drawing/x-dwf"
             Case "dwg"                                      ' application/acad 
                 Return "application/acad"
             Case "dxf"                                      ' application/dxf 
