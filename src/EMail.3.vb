@@ -26,15 +26,20 @@ Partial Public Class EMail
             oTCPClient = New TcpClient
             oTCPClient.SendTimeout = 2500
             oTCPClient.ReceiveTimeout = 2500
-            oTCPClient.Connect(tMailClient.sSMTPServer, CInt(465))
+            Try
+                oTCPClient.Connect(tMailClient.sSMTPServer, CInt(465))
 
-            oSslStream = New SslStream(oTCPClient.GetStream(), False)
-            oSslStream.ReadTimeout = 2500
-            oSslStream.WriteTimeout = 2500
+                oSslStream = New SslStream(oTCPClient.GetStream(), False)
+                oSslStream.ReadTimeout = 2500
+                oSslStream.WriteTimeout = 2500
 
-            ' The handshake checks the server certificate against this host name, and a failed
-            ' handshake throws out of this function because it is not inside a Try.
-            oSslStream.AuthenticateAsClient(tMailClient.sSMTPServer)
+                ' The handshake checks the server certificate against this host name; a failed
+                ' handshake closes the connection and throws out of this function.
+                oSslStream.AuthenticateAsClient(tMailClient.sSMTPServer)
+            Catch
+                oTCPClient.Close()
+                Throw
+            End Try
 
 
             'Only For the Event
@@ -252,6 +257,8 @@ Partial Public Class EMail
                         ' about 750 ms in pauses.
                         System.Threading.Thread.Sleep(250)
                     End While
+                    If nTotalSend < nTotalLength Then Exit Try
+                    bSendMail = False
                     WriteToServer(Convert.ToChar(13) & Convert.ToChar(10) & "." & Convert.ToChar(13) & Convert.ToChar(10))
                     s = ""
                     ' Blocks until a non-empty line arrives; there is no upper limit on the number
@@ -271,8 +278,8 @@ Partial Public Class EMail
 
             Catch eX As Exception
                 oMail.sError = eX.Message.ToString()
-                ' The spooled file is deleted on failure as well as on success.
-                Files.DeleteFile(oFileInfoToSend.FullName)
+                ' The spooled file is kept on failure and deleted here only after a successful send.
+                If bSendMail Then Files.DeleteFile(oFileInfoToSend.FullName)
             End Try
 
             Try
@@ -648,10 +655,10 @@ Partial Public Class EMail
         Else
             oCallback = CType(oCallbackState, SMTPCallbackData)
         End If
-        Me.oSslStream.EndWrite(ar)
 
         Dim oE As New SMTPSentPercentEventArgs
         Try
+            Me.oSslStream.EndWrite(ar)
 
             ' Example with nBuffer 1024 and nMax 6000: nWritten goes 1024, 2048, 3072, 4096, 5120.
             ' At 5120 only 880 bytes remain, so the rest is written in one call and EndCallback
@@ -672,7 +679,10 @@ Partial Public Class EMail
                 ' chunk being written.
                 Me.oSslStream.BeginWrite(Me.asSendData, oCallback.nWritten - oCallback.nBuffer, oCallback.nBuffer, AddressOf SendCallback, oCallback)
             End If
-        Catch
+        Catch eX As Exception
+            Me.bLog = oCallback.bLog
+            Me.sSMTPSendError = eX.Message
+            Me.bDataTransmit = False
         End Try
 
 
@@ -691,7 +701,14 @@ Partial Public Class EMail
         ' the data has already been handed over.
         Me.asSendData = New Byte(0) {}
 
-        Me.oSslStream.EndWrite(ar)
+        Try
+            Me.oSslStream.EndWrite(ar)
+        Catch eX As Exception
+            Me.bLog = oCallback.bLog
+            Me.sSMTPSendError = eX.Message
+            Me.bDataTransmit = False
+            Return
+        End Try
 
         Me.oSslStream.Flush()
 
