@@ -41,10 +41,11 @@ Partial Public Class EMail
             ' EHLO Server -> Ruft die genutzten Befehle ab
             WriteToServer("EHLO " + tMailClient.sSMTPServer + Convert.ToChar(13) + Convert.ToChar(10))
             ' ReadLineFromServer returns "" both for an empty line and for a timeout or error, so
-            ' this takes up to 10000 reads to get the first non-empty one.
+            ' this reads until the first non-empty one, stopping once a receive timeout has passed.
+            Dim swRead As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
             For n As Integer = 1 To 10000
                 sRead = ReadLineFromServer()
-                If Not String.IsNullOrEmpty(sRead) Then Exit For
+                If Not String.IsNullOrEmpty(sRead) OrElse swRead.ElapsedMilliseconds >= oTCPClient.ReceiveTimeout Then Exit For
             Next
 
             ' Lesen aus dem Stream bis kein Text mehr vorhanden
@@ -87,9 +88,10 @@ Partial Public Class EMail
                 ' EHLO Server -> Ruft die genutzten Befehle ab
                 WriteToServer("EHLO " + tMailClient.sSMTPServer + Convert.ToChar(13) + Convert.ToChar(10))
                 sRead = ""
+                Dim swRead As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
                 For n As Integer = 1 To 10000
                     sRead = ReadLineFromServer()
-                    If Not String.IsNullOrEmpty(sRead) Then Exit For
+                    If Not String.IsNullOrEmpty(sRead) OrElse swRead.ElapsedMilliseconds >= oTCPClient.ReceiveTimeout Then Exit For
                 Next
                 If Not (String.IsNullOrEmpty(sRead) OrElse sRead = ".") Then
                     ' A port is listed only if a non-empty line other than "." arrived, so a port
@@ -210,9 +212,10 @@ Partial Public Class EMail
                 ' EHLO Server -> Ruft die genutzten Befehle ab
                 WriteToServer("EHLO " + tMailClient.sSMTPServer + Convert.ToChar(13) + Convert.ToChar(10))
                 sRead = ""
+                Dim swRead As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
                 For n As Integer = 1 To 10000
                     sRead = ReadLineFromServer()
-                    If Not String.IsNullOrEmpty(sRead) Then Exit For
+                    If Not String.IsNullOrEmpty(sRead) OrElse swRead.ElapsedMilliseconds >= oTCPClient.ReceiveTimeout Then Exit For
                 Next
                 If Not (String.IsNullOrEmpty(sRead) OrElse sRead = ".") Then
                     sMSG += "TCP (Port 587)" + Convert.ToChar(13) + Convert.ToChar(10)
@@ -360,6 +363,7 @@ Partial Public Class EMail
         ' IMAP needs a tagged LOGOUT with the next counter value; two lines are read, for the
         ' untagged BYE and the tagged reply, and then the counter restarts at 0. Callers here wrap
         ' this method in Try because the write throws when no stream is open.
+        Try
         If oClassStat = STAT.IMAP OrElse oClassStat = STAT.IMAPSSL Then
 
             nIMAPCounter += 1
@@ -373,8 +377,11 @@ Partial Public Class EMail
             WriteToServer("QUIT" + Convert.ToChar(13) + Convert.ToChar(10))
             ReadLineFromServer()
         End If
-        oTCPClient.Close()
-        oTCPClient = Nothing
+        Finally
+            If oSslStream IsNot Nothing Then oSslStream.Close()
+            If oTCPClient IsNot Nothing Then oTCPClient.Close()
+            oTCPClient = Nothing
+        End Try
 
     End Sub
 #End Region
@@ -496,18 +503,18 @@ Partial Public Class EMail
 
         sText = Regex.Replace(sText, "<[^>]*>", [String].Empty, RegexOptions.IgnoreCase)
 
-        ' Drops "&" together with the next two to six characters of any kind; for example "Tom &
-        ' Jerry" becomes "Tom ".
-        sText = Regex.Replace(sText, "&(.{2,6})", [String].Empty, RegexOptions.IgnoreCase)
+        ' Drops leftover entities such as "&nbsp;"; a plain "&" in the text, as in "Tom &
+        ' Jerry", stays.
+        sText = Regex.Replace(sText, "&(#?[a-z0-9]{2,6});", [String].Empty, RegexOptions.IgnoreCase)
 
         sText = sText.Replace("\n", "\r")
 
-        sText = Regex.Replace(sText, "(\r)( )+(\r)", "\r\r", RegexOptions.IgnoreCase)
-        sText = Regex.Replace(sText, "(\t)( )+(\t)", "\t\t", RegexOptions.IgnoreCase)
-        sText = Regex.Replace(sText, "(\t)( )+(\r)", "\t\r", RegexOptions.IgnoreCase)
-        sText = Regex.Replace(sText, "(\r)( )+(\t)", "\r\t", RegexOptions.IgnoreCase)
-        sText = Regex.Replace(sText, "(\r)(\t)+(\r)", "\r\r", RegexOptions.IgnoreCase)
-        sText = Regex.Replace(sText, "(\r)(\t)+", "\r\t", RegexOptions.IgnoreCase)
+        sText = Regex.Replace(sText, "(\\r)( )+(\\r)", "\r\r", RegexOptions.IgnoreCase)
+        sText = Regex.Replace(sText, "(\\t)( )+(\\t)", "\t\t", RegexOptions.IgnoreCase)
+        sText = Regex.Replace(sText, "(\\t)( )+(\\r)", "\t\r", RegexOptions.IgnoreCase)
+        sText = Regex.Replace(sText, "(\\r)( )+(\\t)", "\r\t", RegexOptions.IgnoreCase)
+        sText = Regex.Replace(sText, "(\\r)(\\t)+(\\r)", "\r\r", RegexOptions.IgnoreCase)
+        sText = Regex.Replace(sText, "(\\r)(\\t)+", "\r\t", RegexOptions.IgnoreCase)
 
 
         Dim sbreaks As String = "\r\r\r"
