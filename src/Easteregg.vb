@@ -47,7 +47,9 @@ Public Class Easteregg
       ' picMap gets its own copy because Update disposes the bitmap it returned on the next call.
       Using ms As New IO.MemoryStream
         i.Save(ms, Imaging.ImageFormat.Bmp)
+        Dim oOld As Image = picMap.Image
         picMap.Image = Image.FromStream(ms)
+        If oOld IsNot Nothing Then oOld.Dispose()
       End Using
       i.Dispose()
       picMap.Refresh()
