@@ -336,7 +336,7 @@ Partial Public Class EditLanguage
 
             ' SaveSettings issues only an update keyed on the language name, so it follows
             ' WriteLanguageSettings.
-            SaveSettings(coLanguage.Text)
+            SaveSettings(oLanguageSettings.sActualLanguage)
 
             ' INSERT OR IGNORE is SQLite syntax. When this call returns a non-blank string, the
             ' plain INSERT below runs instead, with bracketed names in the form Access expects.
@@ -353,7 +353,8 @@ Partial Public Class EditLanguage
                 dbLanguage2.ExecuteSql("INSERT INTO LANGUAGE_REPLACEMENTS SELECT '" & oLanguageSettings.sActualLanguage.Replace("'", "''") & "' AS [LANGUAGE], [CONTROL], CONTROL_TEXT, REPLACEMENT " & dbLanguage.GetInsertLogString() & " FROM LANGUAGE_REPLACEMENTS WHERE [LANGUAGE] = '" & sActualLanguage.Replace("'", "''") & "' ORDER BY ROWID")
             End If
 
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, oLanguage.CT("Fehler"), MessageBoxButtons.OK, MessageBoxIcon.Stop)
         End Try
 
         coLanguage.Items.Clear()
@@ -402,7 +403,8 @@ Partial Public Class EditLanguage
 
                     End If
                 Next
-            Catch
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, oLanguage.CT("Fehler"), MessageBoxButtons.OK, MessageBoxIcon.Stop)
             End Try
 
             Try'Table2
@@ -422,7 +424,8 @@ Partial Public Class EditLanguage
 
                     End If
                 Next
-            Catch
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, oLanguage.CT("Fehler"), MessageBoxButtons.OK, MessageBoxIcon.Stop)
             End Try
 
             Try'Table3
@@ -447,7 +450,8 @@ Partial Public Class EditLanguage
                     End If
 
                 Next
-            Catch
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, oLanguage.CT("Fehler"), MessageBoxButtons.OK, MessageBoxIcon.Stop)
             End Try
 
             Try
@@ -467,7 +471,8 @@ Partial Public Class EditLanguage
 
                     End If
                 Next
-            Catch
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, oLanguage.CT("Fehler"), MessageBoxButtons.OK, MessageBoxIcon.Stop)
             End Try
 
             SaveSettings(coLanguage.Text)
@@ -524,7 +529,7 @@ Partial Public Class EditLanguage
                 Next
 
                 ' Falls back to the first listed language if GetDefaultLanguage throws. The grids
-                ' are still filled from the default language.
+                ' are filled from the language shown in the combo.
                 Try
                     coLanguage.Text = oLanguage.GetDefaultLanguage()
                 Catch
@@ -534,7 +539,7 @@ Partial Public Class EditLanguage
                     End Try
                 End Try
 
-                PopulateLanguage(oLanguage.GetDefaultLanguage(), "", 0)
+                PopulateLanguage(coLanguage.Text, "", 0)
 
                 MessageBox.Show(oLanguage.CT("Sprache") & " " & sEms & " " & oLanguage.CT("gelöscht!"), _
                     oLanguage.CT("Sprache löschen"), MessageBoxButtons.OK, MessageBoxIcon.Information)
