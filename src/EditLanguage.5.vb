@@ -251,6 +251,7 @@ Partial Public Class EditLanguage
 				db1.UpdateDatabaseScriptFast2(sSQLScript.ToString, False)
 				sSQLScript = Nothing
 			Catch
+				Throw
 			End Try
 		End Using
 	End Sub
@@ -259,6 +260,9 @@ Partial Public Class EditLanguage
 		Me.PopulateLanguage(Me.coLanguage.Text, "", 0)
 		Me.bPopulate = False
 		Me.prbStat.Visible = False
+		If e.Error IsNot Nothing Then
+			MessageBox.Show(e.Error.Message, Me.oLanguage.CT("Aktualisierung"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+		End If
 	End Sub
 
 	''' <summary>
