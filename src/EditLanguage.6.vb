@@ -114,6 +114,7 @@ Partial Public Class EditLanguage
                     ' ToString throw and is skipped. A duplicate text makes Add throw, and the
                     ' first entry is kept.
                     Dim adRep As New Dictionary(Of String, String)
+                    Me.Invoke(New MethodInvoker(Sub()
                     For I As Integer = 0 To tblLanguage2.Rows.Count - 1
                         Try
                             Dim sTemp As String = tblLanguage2.Rows(I).Cells(3).Value.ToString
@@ -123,6 +124,7 @@ Partial Public Class EditLanguage
                         Catch
                         End Try
                     Next
+                    End Sub))
                     ' Each row becomes one UPDATE statement. "|" in a cell becomes a line break,
                     ' and single quotes are doubled for the SQL literal. A row that throws, for
                     ' example from a missing cell, is left out without notice.
@@ -164,7 +166,11 @@ Partial Public Class EditLanguage
     ''' Reloads the grids after the import with the current combo text and sort mode 0.
     ''' </summary>
     Private Sub bgwSpreadsheetImport_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles bgwSpreadsheetImport.RunWorkerCompleted
-        PopulateLanguage(coLanguage.Text, "", 0)
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, oLanguage.CT("Datenimport"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Else
+            PopulateLanguage(coLanguage.Text, "", 0)
+        End If
         bPopulate = False
         prbStat.Visible = False
         oImport?.Dispose()
