@@ -193,10 +193,12 @@ Public Class ErrorLog
         Try
 
             Dim sCommandline As String = ""
-            For Each sArg As String In Environment.GetCommandLineArgs()
+            ' The first entry is the program path, which the new process already gets. Under Mono
+            ' the process is the mono runtime, so the program path stays as its first argument.
+            For Each sArg As String In Environment.GetCommandLineArgs().Skip(If(Functions.IsMono, 0, 1))
                 ' The separator goes only between entries, never before the first.
                 If Not String.IsNullOrWhiteSpace(sCommandline) Then
-                    sCommandline &= " ,"
+                    sCommandline &= " "
                 End If
                 sCommandline &= sArg
             Next

@@ -117,8 +117,8 @@ Partial Public Class WinAlldat
     End Sub
 
     ''' <summary>
-    ''' Reads the switches of the command line into their fields. A restart passes the arguments
-    ''' joined by " ,", so a leading comma is dropped. Returns True for -? (show the switches).
+    ''' Reads the switches of the command line into their fields. A leading comma is dropped (an
+    ''' older restart joined the arguments by " ,"). Returns True for -? (show the switches).
     ''' </summary>
     Private Function ReadCommandLine() As Boolean
         Dim bShowParams As Boolean = False
