@@ -197,7 +197,7 @@ Public Class ExportData
 
         If bNoError = False Then
             ' Vorgang abgebrochen
-            MessageBox.Show(oLanguage.CT("Vorgang abgebrochen!"), oLanguage.CT("Datenexport"), MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            MessageBox.Show(oLanguage.CT("Vorgang abgebrochen!") & If(String.IsNullOrWhiteSpace(sError), "", Environment.NewLine & sError), oLanguage.CT("Datenexport"), MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
 
 
             ' Buttons aktivieren
@@ -236,8 +236,8 @@ Public Class ExportData
             typArgObjekt.sSchemaNew = ""
             typArgObjekt.sSchemaSource = ""
             typArgObjekt.bDeleteOnly = cbDeleteOnly.Checked
-            ' Clearing "inkl. gelöscht" restricts the export to rows with DELETED = 0.
-            typArgObjekt.bNoDelete = Not cbDelete.Checked
+            ' Clearing both "inkl. gelöscht" and "nur gelöscht" restricts the export to rows with DELETED = 0.
+            typArgObjekt.bNoDelete = Not cbDelete.Checked AndAlso Not cbDeleteOnly.Checked
 
             ' Kopierzeiträume festlegen
             If cbDate.Checked Then
@@ -518,7 +518,8 @@ Public Class ExportData
     ''' Beendet den Backupvorgang
     ''' </summary>
     Private Sub bgwExport_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwCopy.RunWorkerCompleted
-        Dim oCopyResult As COPY_RESULT = CType(e.Result, COPY_RESULT)
+        ' If DoWork threw, reading e.Result would throw that error again; it is shown as a copy error.
+        Dim oCopyResult As COPY_RESULT = If(e.Error Is Nothing, CType(e.Result, COPY_RESULT), New COPY_RESULT With {.sError = e.Error.Message})
 
         ' Wird eine verschlüsselte Datei oder eine unverschlüsselte Datei erzeugt
         If Not String.IsNullOrWhiteSpace(sFile) AndAlso Not String.IsNullOrWhiteSpace(sTempFile) AndAlso String.IsNullOrWhiteSpace(oCopyResult.sError) Then
@@ -546,6 +547,10 @@ Public Class ExportData
             ' Während des Kopierens ist ein Fehler aufgetreten
             MessageBox.Show(oLanguage.CT("Während der Erstellung ist ein Fehler aufgetreten:") &
                         Environment.NewLine & oCopyResult.sError, Me.Text)
+            If Not String.IsNullOrWhiteSpace(sTempFile) Then
+                Application.DoEvents()
+                DeleteFile(sTempFile)
+            End If
         Else
             ' Without a password the export was written directly to the chosen file, so the
             ' destination data source is that file.
