@@ -13,7 +13,7 @@ Friend NotInheritable Class Files
         ' Null, empty or whitespace names return False before GetFileData is called.
         If Not String.IsNullOrWhiteSpace(sFileName) Then
             Try
-                If GetFileData(sFileName).tAttributes = IO.FileAttributes.Directory Then
+                If Not ExistFile(sFileName) OrElse (GetFileData(sFileName).tAttributes And IO.FileAttributes.Directory) = IO.FileAttributes.Directory Then
                     Return False
                 Else
                     Return True
@@ -212,6 +212,8 @@ Friend NotInheritable Class Files
                     If ExistFile(sDestination) Then
                         If Files.DeleteFile(sDestination) = True Then
                             System.IO.File.Move(sSource, sDestination)
+                        Else
+                            Return False
                         End If
                     Else
                         System.IO.File.Move(sSource, sDestination)
@@ -244,6 +246,9 @@ Friend NotInheritable Class Files
                     If ExistFile(sDestination) Then
                         If Files.DeleteFile(sDestination) = True Then
                             System.IO.File.Move(sSource, sDestination)
+                        Else
+                            sError = New IO.IOException().Message
+                            Return False
                         End If
                     Else
                         System.IO.File.Move(sSource, sDestination)
@@ -505,6 +510,9 @@ Friend NotInheritable Class Files
             ' share none of them, so a rule granting any single write bit counts as a write rule.
             If (ACRule.FileSystemRights And System.Security.AccessControl.FileSystemRights.[Write]) = 0 Then Continue For
             If WinPrincipal.IsInRole(ACRule.IdentityReference.Value) Then
+                If ACRule.AccessControlType = System.Security.AccessControl.AccessControlType.Deny Then
+                    Return False
+                End If
                 bRight = True
             Else
                 ' Identities the system cannot turn into an account name come back as SID strings
@@ -560,6 +568,7 @@ Friend NotInheritable Class Files
             Try
                 Dim fiFile As New System.IO.FileInfo(sFileName)
                 Return fiFile.Length
+            Catch errFileNotFound As IO.FileNotFoundException
             Catch errArgumentNull As ArgumentNullException
             Catch errArgument As ArgumentException
             Catch errSecurity As Security.SecurityException
@@ -673,7 +682,8 @@ Friend NotInheritable Class Files
 
     Public Shared Function GetFileVersion(ByVal sFileName As String) As String
         Try
-            Return System.Diagnostics.FileVersionInfo.GetVersionInfo(sFileName).FileVersion.ToString()
+            Dim sVersion As String = System.Diagnostics.FileVersionInfo.GetVersionInfo(sFileName).FileVersion
+            If sVersion IsNot Nothing Then Return sVersion
         Catch errArgumentNull As ArgumentNullException
         Catch errArgument As ArgumentException
         Catch errFileNotFound As IO.FileNotFoundException
