@@ -115,7 +115,7 @@ Partial Class Functions
     Public Shared Function ScreenShot(oForm As Form, oGrid As DataGridView, Optional ByVal sFile As String = "", Optional ByVal oFormat As ImageFormat = Nothing) As Bitmap
         Dim oBitmap As New Bitmap(oGrid.Width, oGrid.Height)
         Dim oGraphics As Graphics = Graphics.FromImage(oBitmap)
-        oGraphics.CopyFromScreen(oForm.Left + oGrid.Left + SystemInformation.Border3DSize.Width, oForm.Top + SystemInformation.Border3DSize.Height + SystemInformation.CaptionHeight, 0, 0, oBitmap.Size)
+        oGraphics.CopyFromScreen(oForm.Left + oGrid.Left + SystemInformation.Border3DSize.Width, oForm.Top + oGrid.Top + SystemInformation.Border3DSize.Height + SystemInformation.CaptionHeight, 0, 0, oBitmap.Size)
         oGraphics.Dispose()
         If sFile.Trim.Length > 0 Then
             If oFormat Is Nothing Then oFormat = ImageFormat.Bmp
@@ -129,20 +129,22 @@ Partial Class Functions
     ''' second attempt asks for registered program 1. Returns False only when both attempts throw.
     ''' </summary>
     Public Shared Function OpenApplication(sFile As String) As Boolean
+        Dim sOrgFile As String = sFile
         Try
             Using oProcess As New Process()
                 sFile = CreateOpenString(sFile, -1)
                 ' A command starting with a quote is split at the closing quote: the program path
-                ' inside the quotes, and everything after it as arguments. Otherwise it splits at
-                ' the first space, and a command with no space makes Substring throw, which lands
-                ' in the Catch.
+                ' inside the quotes, and everything after it as arguments. An existing file, such as
+                ' an executable path returned as it is, starts without arguments. Any other command
+                ' splits at the first space, and a command with no space makes Substring throw,
+                ' which lands in the Catch.
                 If sFile.StartsWith("""") Then
                     sFile = sFile.Substring(1)
                     oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(Chr(34)))
                     oProcess.StartInfo.Arguments = sFile.Substring(sFile.IndexOf(Chr(34)) + 1)
                 Else
-                    oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(" "))
-                    oProcess.StartInfo.Arguments = sFile.Substring(sFile.IndexOf(" ") + 1)
+                    oProcess.StartInfo.FileName = If(IO.File.Exists(sFile), sFile, sFile.Substring(0, sFile.IndexOf(" ")))
+                    oProcess.StartInfo.Arguments = If(IO.File.Exists(sFile), "", sFile.Substring(sFile.IndexOf(" ") + 1))
                 End If
                 oProcess.StartInfo.WindowStyle = ProcessWindowStyle.Normal
                 oProcess.Start()
@@ -150,7 +152,7 @@ Partial Class Functions
         Catch
             Try
                 Using oProcess As New Process()
-                    sFile = CreateOpenString(sFile, 1)
+                    sFile = CreateOpenString(sOrgFile, 1)
                     If sFile.StartsWith("""") Then
                         sFile = sFile.Substring(1)
                         oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(Chr(34)))
@@ -159,7 +161,6 @@ Partial Class Functions
                         oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(" "))
                         oProcess.StartInfo.Arguments = sFile.Substring(sFile.IndexOf(" ") + 1)
                     End If
-                    oProcess.StartInfo.FileName = CreateOpenString(sFile, 2)
                     oProcess.StartInfo.WindowStyle = ProcessWindowStyle.Normal
                     oProcess.Start()
                 End Using
@@ -174,6 +175,7 @@ Partial Class Functions
     ''' and oWinStyle is applied to the started window.
     ''' </summary>
     Public Shared Function OpenApplication(sFile As String, oWinStyle As ProcessWindowStyle) As Boolean
+        Dim sOrgFile As String = sFile
         Try
             Using oProcess As New Process()
                 sFile = CreateOpenString(sFile)
@@ -182,8 +184,8 @@ Partial Class Functions
                     oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(Chr(34)))
                     oProcess.StartInfo.Arguments = sFile.Substring(sFile.IndexOf(Chr(34)) + 1)
                 Else
-                    oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(" "))
-                    oProcess.StartInfo.Arguments = sFile.Substring(sFile.IndexOf(" ") + 1)
+                    oProcess.StartInfo.FileName = If(IO.File.Exists(sFile), sFile, sFile.Substring(0, sFile.IndexOf(" ")))
+                    oProcess.StartInfo.Arguments = If(IO.File.Exists(sFile), "", sFile.Substring(sFile.IndexOf(" ") + 1))
                 End If
                 oProcess.StartInfo.WindowStyle = oWinStyle
                 oProcess.Start()
@@ -192,7 +194,7 @@ Partial Class Functions
         Catch
             Try
                 Using oProcess As New Process()
-                    sFile = CreateOpenString(sFile)
+                    sFile = CreateOpenString(sOrgFile)
                     If sFile.StartsWith("""") Then
                         sFile = sFile.Substring(1)
                         oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(Chr(34)))
@@ -305,8 +307,10 @@ Partial Class Functions
 
         Dim oKey As RegistryKey = Registry.ClassesRoot.OpenSubKey(sExtention & "\OpenWithProgids", False)
         If Not oKey Is Nothing Then asAppList_1 = oKey.GetValueNames()
+        oKey?.Close()
         oKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\FileExts\" & sExtention & "\OpenWithProgids", False)
         If Not oKey Is Nothing Then asAppList_2 = oKey.GetValueNames()
+        oKey?.Close()
         Dim nCount As Integer = 0
         If Not asAppList_1 Is Nothing Then nCount += asAppList_1.Length
         If Not asAppList_2 Is Nothing Then nCount += asAppList_2.Length
@@ -320,6 +324,7 @@ Partial Class Functions
     ''' </summary>
     Public Shared Sub OpenPdfPage(sFile As String, nPageNumber As Integer, Optional ByVal sReaderName As String = "")
         Dim asPdfReader As String() = GetApplicationList(".pdf")
+        If asPdfReader Is Nothing Then Exit Sub
         If Not String.IsNullOrEmpty(sReaderName) Then sReaderName = sReaderName.ToLower
         For Each sReader As String In asPdfReader
             If String.IsNullOrEmpty(sReaderName) Then
@@ -387,6 +392,7 @@ Partial Class Functions
     End Sub
     Public Shared Sub OpenPdfPage(sFile As String, sSearch As String, Optional ByVal sReaderName As String = "")
         Dim asPdfReader As String() = GetApplicationList(".pdf")
+        If asPdfReader Is Nothing Then Exit Sub
         If Not String.IsNullOrEmpty(sReaderName) Then sReaderName = sReaderName.ToLower
         For Each sReader As String In asPdfReader
             If Not String.IsNullOrEmpty(sReaderName) Then
@@ -402,7 +408,7 @@ Partial Class Functions
                     Exit For
                 End If
             Else
-                If sReaderName.Contains("adobe") OrElse sReaderName.Contains("acro") Then
+                If sReader.ToLower.Contains("adobe") OrElse sReader.ToLower.Contains("acro") Then
                     Using oProcess As New Process()
                         oProcess.StartInfo.FileName = sReader
                         oProcess.StartInfo.Arguments = " /A search=""" & sSearch & """ """ & sFile & """"
@@ -439,21 +445,25 @@ Partial Class Functions
             ' command line. Any exception in this lookup returns "".
             sApplication = Registry.GetValue("HKEY_CLASSES_ROOT\" & sExtention, "", Nothing).ToString
             If String.IsNullOrEmpty(sApplication) Then Return ("")
-            sApplication = Registry.GetValue("HKEY_CLASSES_ROOT\" & sApplication & "\shell\Open\command", "", Nothing).ToString
-            Dim oProgIdsKey As Object = Registry.ClassesRoot.OpenSubKey(sExtention & "\OpenWithProgids", False)
+            sApplication = Registry.GetValue("HKEY_CLASSES_ROOT\" & sApplication & "\shell\Open\command", "", Nothing)?.ToString
+            Dim oProgIdsKey As RegistryKey = Registry.ClassesRoot.OpenSubKey(sExtention & "\OpenWithProgids", False)
+            Dim bHasProgIds As Boolean = oProgIdsKey IsNot Nothing
+            oProgIdsKey?.Close()
             ' With -1 the default open command of the extension's ProgID wins. The numbered
             ' OpenWithProgids entries are consulted only for other numbers, or when that command
             ' is empty.
             If nApplicationNumber = -1 AndAlso Not String.IsNullOrEmpty(sApplication) Then Return sApplication
-            If String.IsNullOrEmpty(sApplication) Or oProgIdsKey IsNot Nothing Then
+            If String.IsNullOrEmpty(sApplication) Or bHasProgIds Then
                 Dim nAppCounter As Integer = 0
                 Try
-                    Dim asAppList_1 As String() = Registry.ClassesRoot.OpenSubKey(sExtention & "\OpenWithProgids", False).GetValueNames()
+                    Dim asAppList_1 As String() = New String() {}
+                    Using oAppKey As RegistryKey = Registry.ClassesRoot.OpenSubKey(sExtention & "\OpenWithProgids", False)
+                        If oAppKey IsNot Nothing Then asAppList_1 = oAppKey.GetValueNames()
+                    End Using
                     For Each sAppKey As String In asAppList_1
                         ' Registry.GetValue gives Nothing when this ProgID has no
-                        ' shell\Open\command key. ToString on it then throws, and that ends the
-                        ' enumeration in the empty Catch below.
-                        sApplication = Registry.GetValue("HKEY_CLASSES_ROOT\" & sAppKey & "\shell\Open\command", "", Nothing).ToString
+                        ' shell\Open\command key, and such an entry is skipped.
+                        sApplication = Registry.GetValue("HKEY_CLASSES_ROOT\" & sAppKey & "\shell\Open\command", "", Nothing)?.ToString
                         ' The counter advances for every value name, including skipped .dll
                         ' handlers. So index n means the n-th ProgID across the machine-wide list
                         ' followed by the per-user list, which is the same order
@@ -461,9 +471,12 @@ Partial Class Functions
                         If sApplication IsNot Nothing AndAlso Not sApplication.ToLower.Contains(".dll") AndAlso nAppCounter = nApplicationNumber Then Return sApplication
                         nAppCounter += 1
                     Next
-                    Dim asAppList_2 As String() = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\FileExts\" & sExtention & "\OpenWithProgids", False).GetValueNames()
+                    Dim asAppList_2 As String() = New String() {}
+                    Using oAppKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\FileExts\" & sExtention & "\OpenWithProgids", False)
+                        If oAppKey IsNot Nothing Then asAppList_2 = oAppKey.GetValueNames()
+                    End Using
                     For Each sAppKey As String In asAppList_2
-                        sApplication = Registry.GetValue("HKEY_CLASSES_ROOT\" & sAppKey & "\shell\Open\command", "", Nothing).ToString
+                        sApplication = Registry.GetValue("HKEY_CLASSES_ROOT\" & sAppKey & "\shell\Open\command", "", Nothing)?.ToString
                         If sApplication IsNot Nothing AndAlso Not sApplication.ToLower.Contains(".dll") AndAlso nAppCounter = nApplicationNumber Then Return sApplication
                         nAppCounter += 1
                     Next
@@ -517,6 +530,7 @@ Partial Class Functions
             End Try
 
         Catch
+        Finally
             Provider?.Dispose()
         End Try
 
