@@ -178,6 +178,8 @@ Public Structure HiLoCalc
             Dim gr As Graphics = Graphics.FromImage(bmpTest)
             gr.DrawImage(picBitmap, rect, 0, 0, picBitmap.Width, picBitmap.Height, GraphicsUnit.Pixel, am)
             gr.Dispose()
+            picBitmap.Dispose()
+            picBitmap = bmpTest
         End Try
 
         ' CInt rounds half to even, so a height of 25 gives 2. The loops below run to this count
@@ -344,6 +346,7 @@ Public Structure HiLoCalc
             objStringBuilder.Append(Environment.NewLine)
         Next y
 
+        oBitmap.Dispose()
         Return objStringBuilder.ToString
 
     End Function
@@ -370,7 +373,9 @@ Public Shared Function GetPerformanceCounterLanguage() As String
 
     ' get current user langauge
     Try
-        sCurrentLanguageCode = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Control Panel\International", False).GetValue("Locale").ToString
+        Using oInternationalKey As RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Control Panel\International", False)
+            sCurrentLanguageCode = oInternationalKey.GetValue("Locale").ToString
+        End Using
         ' Keeps the last two digits of the Locale value with a leading "0", matching Perflib
         ' subkey names. For example, "00000409" becomes "009".
         sCurrentLanguageCode = "0" & sCurrentLanguageCode.Substring(sCurrentLanguageCode.Length - 2, 2)
@@ -379,10 +384,13 @@ Public Shared Function GetPerformanceCounterLanguage() As String
     End Try
 
     Try
-        For Each sPerflibLanguageCode As String In Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\Perflib", False).GetSubKeyNames
+        Using oPerflibKey As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\Perflib", False)
+        For Each sPerflibLanguageCode As String In oPerflibKey.GetSubKeyNames
             ' The Counter value alternates index and name, so the name for an index is the next
             ' element.
-            sCounterName = CType(Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\Perflib\" & sPerflibLanguageCode, False).GetValue("Counter"), String())
+            Using oLanguageKey As RegistryKey = oPerflibKey.OpenSubKey(sPerflibLanguageCode, False)
+                sCounterName = CType(oLanguageKey.GetValue("Counter"), String())
+            End Using
             If sCounterName IsNot Nothing Then
                 sCounterCategoryName = ""
                 sCounterCounterName = ""
@@ -411,7 +419,7 @@ Public Shared Function GetPerformanceCounterLanguage() As String
                             ' The first working subkey is taken.
                             sLanguageCode = sPerflibLanguageCode
                         Else
-                            If Not String.IsNullOrEmpty(sLanguageCode) AndAlso String.IsNullOrEmpty(sPerflibLanguageCode) AndAlso sPerflibLanguageCode <> "009" AndAlso sLanguageCode <> sCurrentLanguageCode Then
+                            If Not String.IsNullOrEmpty(sLanguageCode) AndAlso Not String.IsNullOrEmpty(sPerflibLanguageCode) AndAlso sPerflibLanguageCode <> "009" AndAlso sLanguageCode <> sCurrentLanguageCode Then
                                 sLanguageCode = sPerflibLanguageCode
                             End If
                         End If
@@ -421,6 +429,7 @@ Public Shared Function GetPerformanceCounterLanguage() As String
                 End Try
             End If
         Next
+        End Using
     Catch
         ' ignore
     End Try
@@ -439,7 +448,9 @@ Public Shared Function GetPerformanceCounterName(ByVal sLanguage As String, ByVa
     Dim sCounterNumber As String = ""
 
     Try
-        sCounterName = CType(Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\Perflib\" & "009", False).GetValue("Counter"), String())
+        Using oEnglishKey As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\Perflib\" & "009", False)
+            sCounterName = CType(oEnglishKey.GetValue("Counter"), String())
+        End Using
         For nCounterNumber = 0 To sCounterName.Length - 1
             ' The index is the element before the name. If several entries match, the last one
             ' wins. A match at position 0 throws and yields "".
@@ -461,7 +472,9 @@ Public Shared Function GetPerformanceCounterName(ByVal sLanguage As String, ByVa
     Dim nCounterNumberEntry As Integer
 
     Try
-        sCounterName = CType(Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\Perflib\" & sLanguage, False).GetValue("Counter"), String())
+        Using oLanguageKey As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\Perflib\" & sLanguage, False)
+            sCounterName = CType(oLanguageKey.GetValue("Counter"), String())
+        End Using
         For nCounterNumberEntry = 0 To sCounterName.Length - 1
             ' The first matching index wins. An index in the last slot throws and returns "".
             If sCounterName(nCounterNumberEntry).Trim = nCounterNumber.ToString Then Return sCounterName(nCounterNumberEntry + 1)
@@ -719,8 +732,8 @@ End Sub
     Public Shared Function SetDefaultBrowser(ByVal sBrowserName As String) As Boolean
         Dim listBrowser As New List(Of String)
         Try
-            Dim objRegistryKeyCUList As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Clients\StartMenuInternet", False)
-            Dim objRegistryKeyCU As RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\Clients\StartMenuInternet", True)
+            Using objRegistryKeyCUList As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Clients\StartMenuInternet", False)
+            Using objRegistryKeyCU As RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\Clients\StartMenuInternet", True)
             If objRegistryKeyCUList IsNot Nothing AndAlso objRegistryKeyCU IsNot Nothing Then
                 Dim aCUSubKeys As String() = objRegistryKeyCU.GetSubKeyNames
                 ' All per-user entries are removed before copying, so only the chosen browser
@@ -731,11 +744,15 @@ End Sub
                 Dim aSubKeys As String() = objRegistryKeyCUList.GetSubKeyNames
                 For Each sSubKey In aSubKeys
                     If sSubKey.Contains(sBrowserName) Then
-                        objRegistryKeyCU.CreateSubKey(sSubKey)
-                        CopyRegistryEnties(objRegistryKeyCUList.OpenSubKey(sSubKey), objRegistryKeyCU.OpenSubKey(sSubKey, True))
+                        objRegistryKeyCU.CreateSubKey(sSubKey).Close()
+                        Using oSourceKey As RegistryKey = objRegistryKeyCUList.OpenSubKey(sSubKey), oDestinationKey As RegistryKey = objRegistryKeyCU.OpenSubKey(sSubKey, True)
+                            CopyRegistryEnties(oSourceKey, oDestinationKey)
+                        End Using
                     End If
                 Next sSubKey
             End If
+            End Using
+            End Using
         Catch
             Return False
         End Try
@@ -750,9 +767,9 @@ End Sub
         Dim oValue As Object
         Dim oValueKind As RegistryValueKind
         For Each sValueName In oSource.GetValueNames
-            ' GetValue expands REG_EXPAND_SZ data, so the copy holds the expanded text under the
-            ' ExpandString kind.
-            oValue = oSource.GetValue(sValueName)
+            ' REG_EXPAND_SZ data is read unexpanded, so the copy keeps the environment
+            ' placeholders under the ExpandString kind.
+            oValue = oSource.GetValue(sValueName, Nothing, RegistryValueOptions.DoNotExpandEnvironmentNames)
             oValueKind = oSource.GetValueKind(sValueName)
             oDestination.SetValue(sValueName, oValue, oValueKind)
         Next sValueName
@@ -762,6 +779,8 @@ End Sub
             Dim objRegistryKeySource As RegistryKey = oSource.OpenSubKey(SourceSubKey, False)
             Dim objRegistryKeyDestination As RegistryKey = oDestination.CreateSubKey(SourceSubKey)
             CopyRegistryEnties(objRegistryKeySource, objRegistryKeyDestination)
+            objRegistryKeySource.Close()
+            objRegistryKeyDestination.Close()
         Next SourceSubKey
     End Sub
 
