@@ -101,7 +101,7 @@ Friend Partial Class Functions
 				End Select
 			Case eOperationSystem.Windows_98, eOperationSystem.Windows_98SE
 				Select Case GetOperationSystem()
-					Case "Windows 98", "Windows 98SE"
+					Case "Windows 98", "Windows 98 SE"
 						Return True
 					Case Else
 						Return False
@@ -916,7 +916,7 @@ Friend Partial Class Functions
 				Case "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "."
 					'Numbers + decimal point Character
 				Case Else
-					If sDecimal.Substring(0, 1) <> "-" Then
+					If i <> 0 OrElse sDecimal.Substring(i, 1) <> "-" Then
 						Return False
 					End If
 			End Select
@@ -955,7 +955,7 @@ Friend Partial Class Functions
 				Case "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "."
 					'Numbers + decimal point Character
 				Case Else
-					If sDecimal.Substring(0, 1) <> "-" Then
+					If i <> 0 OrElse sDecimal.Substring(i, 1) <> "-" Then
 						Return False
 					End If
 			End Select
@@ -1021,7 +1021,7 @@ Friend Partial Class Functions
 	''' <remarks></remarks>
 	Public Shared Function IsHexNumber(ByVal sHexValue As String) As Boolean
 		Dim aa As Long
-		Return System.Int64.TryParse(sHexValue, aa)
+		Return System.Int64.TryParse(sHexValue, aa) OrElse System.Int64.TryParse(sHexValue, System.Globalization.NumberStyles.HexNumber, System.Globalization.CultureInfo.InvariantCulture, aa)
 	End Function
 
 	''' <summary>
