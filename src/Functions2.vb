@@ -213,9 +213,9 @@ Public Class Functions2
             sql = sql & " FROM OPTIONS WHERE GLOBAL_FLAG != 0 OR OWNERS = '" & SqlText(sOptionsParam) & "'"
             sql = sql & " OR (GLOBAL_FLAG = 0 AND USER_FLAG = 0 AND OWNERS = '" & SqlText(SystemInformation.ComputerName) & "')"
             MyDB.SqlDataSet(sql)
-            ' Runs from 0 through DataRowCount inclusive, and a GetDataRow failure there is not
+            ' Runs from 0 through DataRowCount - 1, and a GetDataRow failure there is not
             ' caught. The row's flags are columns 3 (GLOBAL_FLAG) and 4 (USER_FLAG) of the SELECT.
-            For i As Integer = 0 To MyDB.DataRowCount
+            For i As Integer = 0 To MyDB.DataRowCount - 1
                 MyDB.GetDataRow(sRowData, i)
                 Try
                     If Not CBool(sRowData(3)) And Not CBool(sRowData(4)) Then
