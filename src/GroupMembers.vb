@@ -154,9 +154,9 @@ Public Class GroupMembers
 
                 'Einfügen
                 Dim oRow As DataGridViewRow
-                ' Length counts every element of the 2D array, so with two columns it is twice the
-                ' row count: 5 rows give 10, and z runs from 0 to 4.
-                For z As Integer = 0 To CInt(sMember.Length / 2) - 1
+                ' GetLength(0) is the row count of the 2D array, whatever the number of columns:
+                ' 5 rows give 5, and z runs from 0 to 4.
+                For z As Integer = 0 To sMember.GetLength(0) - 1
                     oRow = New DataGridViewRow
                     oRow.CreateCells(tblData)
                     ' The dictionary only serves as a set, so each group name is counted once
