@@ -130,20 +130,21 @@ Public Class ImportExportDataMapping
         ofdLoad.FileName = ""
         ofdLoad.Title = oLanguage.CT("Beispieldatei auswählen")
         If ofdLoad.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim oTextSelection As New TextSelection(ofdLoad.FileName)
+            Using oTextSelection As New TextSelection(ofdLoad.FileName)
             If oTextSelection.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                 tblData.Rows.Clear()
                 dfSampleFieldSequence.Text = ""
-                ' The field was cleared on the line before, so line feeds are replaced with an
-                ' empty string and the chosen lines join into one. CR is dropped and char 11
-                ' becomes a line feed first, so "a;b" CR LF "c" gives "a;bc".
-                dfSampleFieldSequence.Text = oTextSelection.SelectedText.Replace(Convert.ToChar(13), "").Replace(Convert.ToChar(11), Convert.ToChar(10)).Replace(Convert.ToChar(10), dfSampleFieldSequence.Text.Trim)
+                ' Line feeds are replaced with the delimiter, so the chosen lines join into one.
+                ' CR is dropped and char 11 becomes a line feed first, so "a;b" CR LF "c" with ";"
+                ' gives "a;b;c".
+                dfSampleFieldSequence.Text = oTextSelection.SelectedText.Replace(Convert.ToChar(13), "").Replace(Convert.ToChar(11), Convert.ToChar(10)).Replace(Convert.ToChar(10), coMappingCsvDelimiter.Text.Trim)
                 If rbMappingHl7.Checked Then
                     ' HL7 components are split at "|" like fields, because the delimiter is forced
                     ' to "|" for HL7.
                     dfSampleFieldSequence.Text = dfSampleFieldSequence.Text.Replace("^"c, "|"c)
                 End If
             End If
+            End Using
             If String.IsNullOrWhiteSpace(dfSampleFieldSequence.Text) Then
                 MessageBox.Show(oLanguage.CT("Keine Zeile mit Spalten ausgewählt!"), oLanguage.CT("Keine Daten!"), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
@@ -328,6 +329,8 @@ Public Class ImportExportDataMapping
         Dim oField As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
 
         Try
+            ' A field already in the row goes back into the menu first.
+            MnuDelete_Click(sender, e)
             tblData.SelectedRows(0).Cells(2).Value = oField.Name
             mnuFields.Items.Remove(oField)
             oHandler.Remove(oField)
