@@ -93,7 +93,7 @@ Public Class KisExport
                 ' Send can run twice.
                 Try
                     Dim test = ov.Data
-                    test.ipatid = lstExportData2.fallid
+                    test.ipatid = lstExportData2.ipatid
                     test.adminid = lstExportData2.adminid
                     test.fallid = lstExportData2.fallid
                     test.kiscaseid = lstExportData2.kiscaseid
