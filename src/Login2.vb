@@ -60,6 +60,7 @@ Public Class Login2
     End Function
 
     Private Sub pbOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbOk.Click
+        DialogResult = DialogResult.OK
         Close()
     End Sub
 
@@ -73,11 +74,11 @@ Public Class Login2
     End Sub
 
     ''' <summary>
-    ''' Hides the base ShowDialog and returns the field text once the dialog closes. Cancel clears
-    ''' it first, so the caller gets "".
+    ''' Hides the base ShowDialog and returns the field text when the dialog closes through OK.
+    ''' Cancel clears it first, and any other close returns "", so the caller gets "".
     ''' </summary>
     Public Overloads Function ShowDialog() As String
-        MyBase.ShowDialog()
+        If MyBase.ShowDialog() <> DialogResult.OK Then Return ""
         Return dfPassword.Text
     End Function
 
