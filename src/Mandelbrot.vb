@@ -4,6 +4,7 @@ Imports System.Runtime.InteropServices
 Public Class Mandelbrot
 
     Private tWerte As eWerte
+    Private dObVersatz As Decimal ' shift of Ob by the last strip
 
     Private Structure eWerte
         Dim max As Int32
@@ -64,6 +65,7 @@ Public Class Mandelbrot
         End Get
         Set(value As Decimal)
             tWerte.ob = value
+            dObVersatz = 0
         End Set
     End Property
 
@@ -93,9 +95,12 @@ Public Class Mandelbrot
     ''' strip heights below Ob.
     ''' </summary>
     Sub Grenzen2(maxx As Int32, maxy As Int32, Optional nProcessor As Int32 = 1, Optional nProcessorNumber As Int32 = 1)
+        ' Ob is first moved back by the shift of the previous call.
+        tWerte.ob += dObVersatz
+        dObVersatz = 0
         If nProcessor > 1 Then
-            ' The factor rounded / exact strip height stretches ur so that a strip's share of |ob|
-            ' + |ur| matches the rows it really gets. For example, 601 rows on 2 processors gives
+            ' The factor rounded / exact strip height stretches ur so that a strip's share of
+            ' ob - ur matches the rows it really gets. For example, 601 rows on 2 processors gives
             ' 301 / 300.5.
             tWerte.ur = tWerte.ob - (tWerte.re - tWerte.li) * (maxy / maxx) * (CInt(Math.Round(maxy / nProcessor, 0, MidpointRounding.AwayFromZero)) / (maxy / nProcessor))
             tWerte.maxy = CInt(Math.Round(maxy / nProcessor, 0, MidpointRounding.AwayFromZero))
@@ -103,28 +108,18 @@ Public Class Mandelbrot
             tWerte.ur = tWerte.ob - (tWerte.re - tWerte.li) * (maxy / maxx)
             tWerte.maxy = maxy
         End If
-        Dim obwert As Decimal = tWerte.ob
-        Dim unwert As Decimal = tWerte.ur
-        ' |ob| + |ur| equals the full height ob - ur only while ob >= 0 >= ur, as with the
-        ' defaults.
-        If obwert < 0 Then
-            obwert *= -1
-        End If
-        If unwert < 0 Then
-            unwert *= -1
-        End If
-
-        ' Ob is shifted in place. A second call on the same instance shifts it again from the
-        ' already moved value.
+        ' Ob is shifted in place. The shift is kept in dObVersatz and taken back by the next
+        ' call.
         If nProcessorNumber > 1 Then
-            tWerte.ob -= ((obwert + unwert) / nProcessor) * (nProcessorNumber - 1)
+            dObVersatz = ((tWerte.ob - tWerte.ur) / nProcessor) * (nProcessorNumber - 1)
+            tWerte.ob -= dObVersatz
         End If
         ' ur is recomputed from the full maxy, not the strip. Only dy uses it, so every strip
         ' steps per row exactly as the whole image would. With the defaults at 800 x 600 and Res =
         ' 1, dx = 4.4 / 800 = 0.0055 and dy = -3.3 / 600 = -0.0055.
         tWerte.ur = tWerte.ob - (tWerte.re - tWerte.li) * (maxy / maxx)
         tWerte.dx = (tWerte.re - tWerte.li) / maxx * tWerte.res
-        tWerte.dy = (tWerte.ur - tWerte.ob) / (maxy * tWerte.res)
+        tWerte.dy = (tWerte.ur - tWerte.ob) / maxy * tWerte.res
         tWerte.maxx = maxx
 
     End Sub
@@ -132,7 +127,7 @@ Public Class Mandelbrot
     Sub Grenzen(maxx As Integer, maxy As Integer)
         tWerte.ur = tWerte.ob - (tWerte.re - tWerte.li) * (maxy / maxx)
         tWerte.dx = (tWerte.re - tWerte.li) / maxx * tWerte.res
-        tWerte.dy = (tWerte.ur - tWerte.ob) / (maxy * tWerte.res)
+        tWerte.dy = (tWerte.ur - tWerte.ob) / maxy * tWerte.res
         tWerte.maxx = maxx
         tWerte.maxy = maxy
     End Sub
