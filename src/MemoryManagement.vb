@@ -67,6 +67,8 @@ Friend NotInheritable Class MemoryManagement
             prs.MaxWorkingSet = prs.MinWorkingSet
           End If
         Catch
+        Finally
+          prs.Dispose()
         End Try
       Next
     End If
