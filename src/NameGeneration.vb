@@ -19,11 +19,12 @@ Public Structure N_Generator
     Public sPhone2 As String
 
     ''' <summary>
-    ''' An obj of another type throws InvalidCastException at CType before the Nothing check.
-    ''' Nothing converts to a default N_Generator and returns False. VB's = treats a Nothing field
+    ''' An obj of another type returns False before the CType.
+    ''' Nothing is not an N_Generator and returns False. VB's = treats a Nothing field
     ''' and "" as equal.
     ''' </summary>
     Public Overrides Function Equals(obj As Object) As Boolean
+        If Not TypeOf obj Is N_Generator Then Return False
         Dim other As N_Generator = CType(obj, N_Generator)
         If obj IsNot Nothing Then
             Return sName = other.sName AndAlso sFirstName = other.sFirstName AndAlso sBirthName = other.sBirthName AndAlso sBirthdateIso = other.sBirthdateIso AndAlso sStreet = other.sStreet AndAlso sHouseNumber = other.sHouseNumber AndAlso sZipCode = other.sZipCode AndAlso sCity = other.sCity AndAlso sPhone1 = other.sPhone1 AndAlso sPhone2 = other.sPhone2
@@ -33,12 +34,12 @@ Public Structure N_Generator
     End Function
 
     ''' <summary>
-    ''' Every field must be non-Nothing here, otherwise NullReferenceException is thrown; a New
-    ''' N_Generator with no fields set throws. Fields with equal text cancel in the XOR, e.g. sName
+    ''' A Nothing field hashes like "", as Equals treats both as equal, so a New
+    ''' N_Generator with no fields set also hashes. Fields with equal text cancel in the XOR, e.g. sName
     ''' = sBirthName.
     ''' </summary>
     Public Overrides Function GetHashCode() As Integer
-        Return sName.GetHashCode() Xor sFirstName.GetHashCode() Xor sBirthName.GetHashCode() Xor sBirthdateIso.GetHashCode() Xor sStreet.GetHashCode() Xor sHouseNumber.GetHashCode() Xor sZipCode.GetHashCode() Xor sCity.GetHashCode() Xor sPhone1.GetHashCode() Xor sPhone2.GetHashCode()
+        Return If(sName, "").GetHashCode() Xor If(sFirstName, "").GetHashCode() Xor If(sBirthName, "").GetHashCode() Xor If(sBirthdateIso, "").GetHashCode() Xor If(sStreet, "").GetHashCode() Xor If(sHouseNumber, "").GetHashCode() Xor If(sZipCode, "").GetHashCode() Xor If(sCity, "").GetHashCode() Xor If(sPhone1, "").GetHashCode() Xor If(sPhone2, "").GetHashCode()
     End Function
 
     Public Shared Operator =(left As N_Generator, right As N_Generator) As Boolean
