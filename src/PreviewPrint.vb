@@ -503,6 +503,10 @@ Public Class PreviewPrint
         coPage.Items.Clear()
 
         Dim n As Integer = 0
+        Dim nRows As Integer = ppcPreview.Rows
+        Dim nColumns As Integer = ppcPreview.Columns
+        ppcPreview.Rows = 1
+        ppcPreview.Columns = 1
 
         ' The page count relies on StartPage not rising past the last page it can reach. Once an
         ' increment no longer raises it, StartPage falls behind n and n is taken as the page
@@ -513,6 +517,9 @@ Public Class PreviewPrint
 
             n += 1
         Loop Until ppcPreview.StartPage < n Or n > 9999
+
+        ppcPreview.Rows = nRows
+        ppcPreview.Columns = nColumns
 
         nMaxPage = n
 
@@ -548,8 +555,8 @@ Public Class PreviewPrint
 
         ' Prüfen ob ein Standardpapierformat vorhanden
         If ppcPreview.Document.DefaultPageSettings.PaperSize.Kind = PaperKind.Custom Then
-            ' PaperSize takes hundredths of an inch, so this size is 850 by 1100.
-            Dim oPaperSize As New PaperSize("A4", 8.5 * 100, 11.0 * 100)
+            ' PaperSize takes hundredths of an inch, so this size is 827 by 1169.
+            Dim oPaperSize As New PaperSize("A4", 827, 1169)
             oPaperSize.PaperName = PaperKind.A4.ToString
             ppcPreview.Document.DefaultPageSettings.PaperSize = oPaperSize
         End If
