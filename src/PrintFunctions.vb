@@ -37,6 +37,7 @@ Public Class PrintFunctions
                 sRet = sRet.Split(",")(0)
             End If
         End If
+        If Not pKey Is Nothing Then pKey.Close()
         Return sRet
     End Function
 
@@ -64,17 +65,19 @@ Public Class PrintFunctions
         Dim pKey As Microsoft.Win32.RegistryKey = _
             Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows NT\CurrentVersion\PrinterPorts", False)
         ' The machine-wide key is read only when the user key is missing, not when it exists
-        ' without subkeys.
+        ' without values.
         If Not pKey Is Nothing Then
-            For Each sPrinter As String In pKey.GetSubKeyNames()
+            For Each sPrinter As String In pKey.GetValueNames()
                 oRet.Add(sPrinter)
             Next
+            pKey.Close()
         Else
             pKey = Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\Print\Printers", False)
             If Not pKey Is Nothing Then
                 For Each sPrinter As String In pKey.GetSubKeyNames()
                     oRet.Add(sPrinter)
                 Next
+                pKey.Close()
             End If
         End If
         Return oRet
