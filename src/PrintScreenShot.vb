@@ -24,6 +24,11 @@ Public Class PrintScreenShot
             oPrintDoc.Print()
          End If
       End If
+      oImage.Dispose()
+      oImage = Nothing
+      oPrintPreviewDlg.Dispose()
+      oPrintDialog.Dispose()
+      oPrintDoc.Dispose()
    End Sub
 
    Public Sub Print(oBitmap As Bitmap, Optional bPreview As Boolean = False)
@@ -50,6 +55,9 @@ Public Class PrintScreenShot
             oPrintDoc.Print()
          End If
       End If
+      oPrintPreviewDlg.Dispose()
+      oPrintDialog.Dispose()
+      oPrintDoc.Dispose()
    End Sub
 
    Private Sub OnPrintPage(obj As Object, ppea As PrintPageEventArgs)
