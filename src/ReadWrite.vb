@@ -17,7 +17,7 @@ Public Class ReadWrite : Implements IDisposable
     Private sFilenameStored As String = String.Empty
     ''' <summary>
     ''' Encoding.Default is the system ANSI code page on .NET Framework. It governs text
-    ''' reading, writing and ReadURLToByte until CodePage is set.
+    ''' reading and writing until CodePage is set.
     ''' </summary>
     Private oCodePage As System.Text.Encoding = System.Text.Encoding.Default
     ''' <summary>
@@ -192,13 +192,12 @@ Public Class ReadWrite : Implements IDisposable
         Using oRead As ReadWrite = New ReadWrite(sFileName)
             asValue = oRead.ReadFileToByte(asCodePage.Length)
         End Using
-        If (asValue Is Nothing) Then
+        If (asValue Is Nothing) OrElse (asValue.Length < asCodePage.Length) Then
             Return False
         End If
 
-        ' ReadBytes returns fewer bytes than asked near the end of a file. The loop is
-        ' therefore bounded by asValue, which is never longer than asCodePage, so both indexes
-        ' stay in range.
+        ' ReadBytes returns fewer bytes than asked near the end of a file, so a file shorter
+        ' than the mark cannot carry it.
         For nPos As Integer = 0 To asValue.Length - 1
             If Not asCodePage(nPos) = asValue(nPos) Then
                 Return False
@@ -217,7 +216,7 @@ Public Class ReadWrite : Implements IDisposable
         Using oRead As ReadWrite = New ReadWrite(sFileName)
             asValue = oRead.ReadFileToByte(asCodePage.Length)
         End Using
-        If (asValue Is Nothing) Then
+        If (asValue Is Nothing) OrElse (asValue.Length < asCodePage.Length) Then
             Return False
         End If
 
@@ -239,7 +238,7 @@ Public Class ReadWrite : Implements IDisposable
         Using oRead As ReadWrite = New ReadWrite(sFileName)
             asValue = oRead.ReadFileToByte(asCodePage.Length)
         End Using
-        If (asValue Is Nothing) Then
+        If (asValue Is Nothing) OrElse (asValue.Length < asCodePage.Length) Then
             Return False
         End If
 
@@ -261,7 +260,7 @@ Public Class ReadWrite : Implements IDisposable
         Using oRead As ReadWrite = New ReadWrite(sFileName)
             asValue = oRead.ReadFileToByte(asCodePage.Length)
         End Using
-        If (asValue Is Nothing) Then
+        If (asValue Is Nothing) OrElse (asValue.Length < asCodePage.Length) Then
             Return False
         End If
 
@@ -283,7 +282,7 @@ Public Class ReadWrite : Implements IDisposable
         Using oRead As ReadWrite = New ReadWrite(sFileName)
             asValue = oRead.ReadFileToByte(asCodePage.Length)
         End Using
-        If (asValue Is Nothing) Then
+        If (asValue Is Nothing) OrElse (asValue.Length < asCodePage.Length) Then
             Return False
         End If
 
@@ -306,7 +305,7 @@ Public Class ReadWrite : Implements IDisposable
             asValue = oRead.ReadFileToByte(asCodePage.Length)
         End Using
 
-        If (asValue Is Nothing) Then
+        If (asValue Is Nothing) OrElse (asValue.Length < asCodePage.Length) Then
             Return False
         End If
 
@@ -329,7 +328,7 @@ Public Class ReadWrite : Implements IDisposable
             asValue = oRead.ReadFileToByte(asCodePage.Length)
         End Using
 
-        If (asValue Is Nothing) Then
+        If (asValue Is Nothing) OrElse (asValue.Length < asCodePage.Length) Then
             Return False
         End If
 
@@ -352,7 +351,7 @@ Public Class ReadWrite : Implements IDisposable
             asValue = oRead.ReadFileToByte(asCodePage.Length)
         End Using
 
-        If (asValue Is Nothing) Then
+        If (asValue Is Nothing) OrElse (asValue.Length < asCodePage.Length) Then
             Return False
         End If
 
@@ -375,7 +374,7 @@ Public Class ReadWrite : Implements IDisposable
             asValue = oRead.ReadFileToByte(asCodePage.Length)
         End Using
 
-        If (asValue Is Nothing) Then
+        If (asValue Is Nothing) OrElse (asValue.Length < asCodePage.Length) Then
             Return False
         End If
 
@@ -399,7 +398,7 @@ Public Class ReadWrite : Implements IDisposable
             asValue = oRead.ReadFileToByte(asCodePage.Length)
         End Using
 
-        If (asValue Is Nothing) Then
+        If (asValue Is Nothing) OrElse (asValue.Length < asCodePage.Length) Then
             Return False
         End If
 
@@ -788,7 +787,7 @@ Public Class ReadWrite : Implements IDisposable
     ''' <param name="nBlockSize">The blocksize for read.</param>
     ''' <returns>True if open successfully, else false and LastError is set.</returns>
     Public Function OpenBlockReader(ByVal sFileName As String, ByVal nBlockSize As Integer) As Boolean
-        If Files.ExistFile(sFilenameStored) = True Then
+        If Files.ExistFile(sFileName) = True Then
             Try
                 ' Any previous reader is closed, so block reading starts at offset 0.
                 If Not oReader Is Nothing Then oReader.Close()
@@ -1087,7 +1086,7 @@ Public Class ReadWrite : Implements IDisposable
                 If Not oHead Is Nothing Then
                     ' HEAD asks for the headers only, so no body is transferred.
                     oHead.Method = "HEAD"
-                    Dim oResponse As WebResponse = oHead.GetResponse()
+                    Using oResponse As WebResponse = oHead.GetResponse()
                     If Not oResponse Is Nothing Then
                         Dim oHeaders As WebHeaderCollection = oResponse.Headers
                         If Not oHeaders Is Nothing Then
@@ -1110,6 +1109,7 @@ Public Class ReadWrite : Implements IDisposable
                             Next
                         End If
                     End If
+                    End Using
                 End If
             Else
                 ' The implicit cast to HttpWebRequest holds for http and https URLs.
@@ -1117,7 +1117,7 @@ Public Class ReadWrite : Implements IDisposable
                 If Not oHead Is Nothing Then
                     oHead.UserAgent = "Mozilla/5.0 (compatible; MSIE 9.0; Windows NT 6.1; Trident/5.0)"
                     oHead.Method = "HEAD"
-                    Dim oResponse As WebResponse = oHead.GetResponse()
+                    Using oResponse As WebResponse = oHead.GetResponse()
                     If Not oResponse Is Nothing Then
                         Dim oHeaders As WebHeaderCollection = oResponse.Headers
                         If Not oHeaders Is Nothing Then
@@ -1136,6 +1136,7 @@ Public Class ReadWrite : Implements IDisposable
                             Next
                         End If
                     End If
+                    End Using
                 End If
             End If
         Catch oEx As UriFormatException
@@ -1202,9 +1203,12 @@ Public Class ReadWrite : Implements IDisposable
                 Dim oHead As WebRequest = WebRequest.Create(sURL)
                 If Not oHead Is Nothing Then
                     oHead.Method = "HEAD"
-                    ' The cast needs an HttpWebResponse. LastModified comes from the response
+                    ' Only an HttpWebResponse carries LastModified, which comes from the response
                     ' headers of the HEAD request.
-                    Return DirectCast(oHead.GetResponse(), System.Net.HttpWebResponse).LastModified
+                    Using oResponse As WebResponse = oHead.GetResponse()
+                        Dim oHttpResponse As HttpWebResponse = TryCast(oResponse, HttpWebResponse)
+                        If oHttpResponse IsNot Nothing Then Return oHttpResponse.LastModified
+                    End Using
                 End If
             Else
                 Dim oHead As HttpWebRequest = WebRequest.Create(sURL)
@@ -1213,7 +1217,9 @@ Public Class ReadWrite : Implements IDisposable
                     ' string is sent.
                     oHead.UserAgent = "Mozilla/5.0 (compatible; MSIE 9.0; Windows NT 6.1; Trident/5.0)"
                     oHead.Method = "HEAD"
-                    Return DirectCast(oHead.GetResponse(), System.Net.HttpWebResponse).LastModified
+                    Using oResponse As WebResponse = oHead.GetResponse()
+                        Return DirectCast(oResponse, System.Net.HttpWebResponse).LastModified
+                    End Using
                 End If
             End If
         Catch oEx As UriFormatException
@@ -1519,11 +1525,12 @@ Public Class ReadWrite : Implements IDisposable
             oHead.Method = "GET"
             Dim oResponse As WebResponse = oHead.GetResponse()
             If Not oResponse Is Nothing Then
-                Using oFile As StreamReader = New StreamReader(oResponse.GetResponseStream, oCodePage)
+                Using oStream As Stream = oResponse.GetResponseStream(), oFile As MemoryStream = New MemoryStream()
                     If Not oFile Is Nothing Then
-                        ' The bytes come from encoding the decoded text with CodePage, so
-                        ' CodePage must be set before the call.
-                        asValue = oCodePage.GetBytes(oFile.ReadToEnd())
+                        ' The bytes are copied from the response stream as they are, without
+                        ' any decoding.
+                        oStream.CopyTo(oFile)
+                        asValue = oFile.ToArray()
                     Else
                         Return Nothing
                     End If
@@ -1604,11 +1611,12 @@ Public Class ReadWrite : Implements IDisposable
             oHead.Method = "GET"
             Dim oResponse As WebResponse = oHead.GetResponse()
             If Not oResponse Is Nothing Then
-                Using oFile As StreamReader = New StreamReader(oResponse.GetResponseStream, oCodePage)
+                Using oStream As Stream = oResponse.GetResponseStream(), oFile As MemoryStream = New MemoryStream()
                     If Not oFile Is Nothing Then
-                        ' As in the overload without a proxy, the result is the decoded text
-                        ' encoded again with CodePage.
-                        asValue = oCodePage.GetBytes(oFile.ReadToEnd())
+                        ' As in the overload without a proxy, the bytes are copied from the
+                        ' response stream as they are.
+                        oStream.CopyTo(oFile)
+                        asValue = oFile.ToArray()
                     Else
                         Return Nothing
                     End If
