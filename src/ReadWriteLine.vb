@@ -106,8 +106,10 @@ Public Class ReadWriteLine
                     End If
                     Me.oStreamWriter = New StreamWriter(sFileName, True, Me.oCodePage)
 
+                Case eFileType.Closed
+                    ' Nothing is opened, any previously open file has already been closed.
                 Case Else
-                    ' Every type other than the two write types opens a reader.
+                    ' Every other type opens a reader.
                     Me.oStreamReader = New StreamReader(sFileName, oCodePage)
             End Select
 
@@ -123,6 +125,8 @@ Public Class ReadWriteLine
         Catch ex As System.ObjectDisposedException
             bReturn = False
         Catch ex As NotSupportedException
+            bReturn = False
+        Catch ex As UnauthorizedAccessException
             bReturn = False
         End Try
         Return bReturn
