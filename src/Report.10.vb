@@ -593,6 +593,7 @@ Partial Public Class Report
                 ' The Else branch below treats a missing bitmap as a cleared picture.
                 If dataframe.AllowDragDrop AndAlso Not dataframe.Bitmap Is Nothing Then
                     Dim bImageSizeChanged As Boolean = False
+                    Dim bLongValueAdded As Boolean = False
                     If bSizeToFit Then       'Bild vom Original in die gewünschte Grösse in der PictureBox überführen
                         ' The bitmap is shrunk only if it is larger than the control in height or
                         ' width. A picture that fits is stored unchanged.
@@ -623,6 +624,7 @@ Partial Public Class Report
                             ' the stored one.
                             If bSizeToFit AndAlso bImageSizeChanged Then
                                 dbData.AddValue("REPORT_LONG_VALUE", Crypt.Base64EncodeBinary(mstream.ToArray), True)
+                                bLongValueAdded = True
                             End If
 
 
@@ -678,6 +680,7 @@ Partial Public Class Report
                                                 bWriteToDatabase = False
                                             Else
                                                 dbData.AddValue("REPORT_LONG_VALUE", Crypt.Base64EncodeBinary(mstream.ToArray), True)
+                                                bLongValueAdded = True
                                             End If
                                         End If
                                     End If
@@ -691,10 +694,14 @@ Partial Public Class Report
                             ' The change flags are cleared as they are consumed, so the next save
                             ' does not write the same picture again. Without a change and without
                             ' format conversion, a known picture is not rewritten.
-                            If bNewData Then
+                            If bLongValueAdded Then
+                                dataframe.DragDropImageChange = False
+                                dataframe.CopyPasteImageChange = False
+                            ElseIf bNewData Then
                                 If dataframe.DragDropImageChange OrElse dataframe.CopyPasteImageChange Then
                                     dataframe.DragDropImageChange = False
                                     dataframe.CopyPasteImageChange = False
+                                    bWriteToDatabase = True
                                     dbData.AddValue("REPORT_LONG_VALUE", Crypt.Base64EncodeBinary(mstream.ToArray), True)
                                 Else
                                     If Not bChangePictureImageFormat Then
@@ -729,6 +736,8 @@ Partial Public Class Report
                         Else
                             dbData.AddValue("REPORT_LONG_VALUE", "", True)
                         End If
+                    Else
+                        bWriteToDatabase = False
                     End If
                 End If
 
