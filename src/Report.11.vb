@@ -94,44 +94,44 @@ Partial Public Class Report
                     ' the duplicate-name error when copies are inserted.
                     Dim sNewGuid As Guid = Guid.NewGuid()
                     Dim sNewControlNamenen As String = sNewGuid.ToString()
-                    ' OldName is overwritten only when it already holds a value. An empty OldName
-                    ' stays empty after the rename.
-                    If Not String.IsNullOrEmpty(.OldName) Then .OldName = .Name
+                    ' OldName is set only while it is still empty, so the first name is kept
+                    ' across later renames.
+                    If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
             Case "Controls1.RichTextBoxPrintCtrl"
                 With DirectCast(oControl, Controls1.RichTextBoxPrintCtrl)
                     Dim sNewGuid As Guid = Guid.NewGuid()
                     Dim sNewControlNamenen As String = sNewGuid.ToString()
-                    If Not String.IsNullOrEmpty(.OldName) Then .OldName = .Name
+                    If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
             Case "Controls1.MaskedTextBox"
                 With DirectCast(oControl, Controls1.MaskedTextBox)
                     Dim sNewGuid As Guid = Guid.NewGuid()
                     Dim sNewControlNamenen As String = sNewGuid.ToString()
-                    If Not String.IsNullOrEmpty(.OldName) Then .OldName = .Name
+                    If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
             Case "Controls1.ComboBox"
                 With DirectCast(oControl, Controls1.ComboBox)
                     Dim sNewGuid As Guid = Guid.NewGuid()
                     Dim sNewControlNamenen As String = sNewGuid.ToString()
-                    If Not String.IsNullOrEmpty(.OldName) Then .OldName = .Name
+                    If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
             Case "Controls1.CheckBox"
                 With DirectCast(oControl, Controls1.CheckBox)
                     Dim sNewGuid As Guid = Guid.NewGuid()
                     Dim sNewControlNamenen As String = sNewGuid.ToString()
-                    If Not String.IsNullOrEmpty(.OldName) Then .OldName = .Name
+                    If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
             Case "Controls1.ToggleSwitch"
                 With DirectCast(oControl, Controls1.ToggleSwitch)
                     Dim sNewGuid As Guid = Guid.NewGuid()
                     Dim sNewControlNamenen As String = sNewGuid.ToString()
-                    If Not String.IsNullOrEmpty(.OldName) Then .OldName = .Name
+                    If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
             Case "Controls1.RadioButton"
@@ -143,7 +143,7 @@ Partial Public Class Report
                     End If
                     Dim sNewGuid As Guid = Guid.NewGuid()
                     Dim sNewControlNamenen As String = sNewGuid.ToString()
-                    If Not String.IsNullOrEmpty(.OldName) Then .OldName = .Name
+                    If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
             Case "Controls1.PushButton"
@@ -151,14 +151,14 @@ Partial Public Class Report
                 With DirectCast(oControl, Controls1.NumericUpDown)
                     Dim sNewGuid As Guid = Guid.NewGuid()
                     Dim sNewControlNamenen As String = sNewGuid.ToString()
-                    If Not String.IsNullOrEmpty(.OldName) Then .OldName = .Name
+                    If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
             Case "Controls1.DateTimePicker"
                 With DirectCast(oControl, Controls1.DateTimePicker)
                     Dim sNewGuid As Guid = Guid.NewGuid()
                     Dim sNewControlNamenen As String = sNewGuid.ToString()
-                    If Not String.IsNullOrEmpty(.OldName) Then .OldName = .Name
+                    If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
             Case "Controls1.TabControl"
