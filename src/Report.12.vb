@@ -43,6 +43,7 @@ Partial Public Class Report
                             If .PrimayKeyList = True Then
                                 If bNoPrimaryKeyListReset = False Then
                                     CType(oControl, Controls1.ComboBox).Text = sText
+                                    Exit Sub
                                 End If
                             End If
                         End With
