@@ -180,17 +180,18 @@ Partial Public Class Report
         ' Picks, for each PRIMARY_KEY and REPORT pair stored more than once without a foreign key,
         ' the oldest DATE_UPDATED, and the loop deletes the rows carrying that timestamp. A group
         ' of three rows with distinct timestamps loses one row per call, so it takes two calls to
-        ' get down to one.
-        sSql = "SELECT GROUP_ID, REPORT, MIN(DATE_UPDATED) FROM REPORT_INDEX " & _
+        ' get down to one. Rows that all share one timestamp are left, so none is lost.
+        sSql = "SELECT PRIMARY_KEY, REPORT, MIN(DATE_UPDATED) FROM REPORT_INDEX " & _
                "WHERE FOREIGN_KEY IS NULL OR FOREIGN_KEY = '' " & _
-               "GROUP BY PRIMARY_KEY, REPORT HAVING COUNT(PRIMARY_KEY) > 1"
+               "GROUP BY PRIMARY_KEY, REPORT HAVING COUNT(PRIMARY_KEY) > 1 AND MIN(DATE_UPDATED) < MAX(DATE_UPDATED)"
         Using dbIndex As New Database(tConnection, "REPORT_INDEX")
             sInternError &= dbIndex.SqlDataSet(sSql)
             For N As Integer = 0 To dbIndex.DataRowCount - 1
                 sInternError &= dbIndex.GetDataRow(aReport, N)
                 'delete doubles so that only one is left
                 sInternError &= dbIndex.ExecuteSql("DELETE FROM REPORT_INDEX " & _
-                                                   "WHERE GROUP_ID = '" & Replace(aReport(0), "'", "''") & "' " & _
+                                                   "WHERE PRIMARY_KEY = '" & Replace(aReport(0), "'", "''") & "' " & _
+                                                   "AND (FOREIGN_KEY IS NULL OR FOREIGN_KEY = '') " & _
                                                    "AND REPORT = '" & Replace(aReport(1), "'", "''") & "' " & _
                                                    "AND DATE_UPDATED =" & dbIndex.SQLDateTimeString(CDate(aReport(2))))
             Next
