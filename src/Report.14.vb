@@ -597,7 +597,7 @@ Partial Public Class Report
                             Dim sFilter As String = ""
                             Dim aFilter() As String = .FileFilter.Split("|"c)
 
-                            Dim oSfd As New SaveFileDialog
+                            Using oSfd As New SaveFileDialog
 
                             For Each sItem As String In aFilter
                                 Dim sExt As String = ""
@@ -638,8 +638,10 @@ Partial Public Class Report
                             If oSfd.ShowDialog() = DialogResult.OK Then
                                 PrintActualData(oSfd.FileName)
                             End If
-                        Catch
-
+                            End Using
+                        Catch ex As Exception
+                            MessageBox.Show(ex.ToString)
+                            Exit Sub
                         End Try
                     Else
                         PrintActualData()
