@@ -41,7 +41,7 @@ Partial Public Class Report
             If bPrimaryKey Then
                 ' The join has to be added before the WHERE clause and the ORDER BY after it,
                 ' which is why bPrimaryKey is tested twice.
-                sSqlStr = sSqlStr & " LEFT JOIN REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID) "
+                sSqlStr = Replace(sSqlStr, "SELECT DISTINCT REPORT.GROUP_ID ", "SELECT DISTINCT REPORT.GROUP_ID, REPORT_INDEX.PRIMARY_KEY ") & " LEFT JOIN REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID) "
             End If
 
             'select deleted data yes or no
@@ -102,7 +102,7 @@ Partial Public Class Report
             If dbData.DataRowCount() > 0 Then
                 For m As Integer = 0 To oExportDataSet.Tables.Count - 1
                     Dim oDataRow As DataRow = oExportDataSet.Tables(m).NewRow()
-                    oExportTable.Rows.Add(oDataRow)
+                    oExportDataSet.Tables(m).Rows.Add(oDataRow)
                 Next
             End If
 
@@ -535,6 +535,7 @@ Partial Public Class Report
             .WindowsFormsWidth = Me.Root.Width
 
         End With
+        Try
 
         ' The extension is compared in lower case, so ".PDF" and ".pdf" behave alike. Spreadsheet,
         ' HTML and text output set bFile and DisableShortText, while XML and PDF do not.
@@ -576,8 +577,9 @@ Partial Public Class Report
                 End If
                 oPrintDocument.PrintToPdf(sFile)
         End Select
-
-        oPrintDocument.Dispose()
+        Finally
+            oPrintDocument.Dispose()
+        End Try
 
         Return True
     End Function
