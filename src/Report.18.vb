@@ -101,11 +101,12 @@ Partial Public Class Report
 
                 Case "Controls1.RichTextBoxPrintCtrl"
                     Dim oRichText As New Controls1.RichTextBoxPrintCtrl
-                    oRichText.Rtf = ExtractLongText(tIntenData.sLongValue, True, oRichText.Name)
+                    oRichText.Rtf = ExtractLongText(tIntenData.sLongValue, True, oControl.Name)
                     oPrintDocument.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.RTF
                     oPrintDocument.tDocument.sColumnAlignments = "l"
                     oPrintDocument.tDocument.oData = oRichText.Rtf
                     oPrintDocument.AddDocument(oPrintDocument.tDocument)
+                    oRichText.Dispose()
 
                 Case "Controls1.MaskedTextBox"
                     If Not String.IsNullOrWhiteSpace(tIntenData.sLongValue) Then
@@ -141,9 +142,9 @@ Partial Public Class Report
                     oPrintDocument.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.CheckBox
                     oPrintDocument.tDocument.nWindowsFormsPos = oControl.Left
                     oPrintDocument.tDocument.sColumnAlignments = "l"
-                    ' sValence must be an integer string. 0, 1 and 2 map to Unchecked, Checked and
-                    ' Indeterminate.
-                    oPrintDocument.tDocument.oData = CType(CInt(tIntenData.sValence), CheckState)
+                    ' sValence is an integer string or empty (printed as Unchecked). 0, 1 and 2 map
+                    ' to Unchecked, Checked and Indeterminate.
+                    oPrintDocument.tDocument.oData = If(String.IsNullOrWhiteSpace(tIntenData.sValence), CheckState.Unchecked, CType(CInt(tIntenData.sValence), CheckState))
                     oPrintDocument.AddDocument(oPrintDocument.tDocument)
 
                     ' The caption entry does not set nWindowsFormsPos, so it keeps the checkbox's
@@ -157,7 +158,7 @@ Partial Public Class Report
                     oPrintDocument.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.CheckBox
                     oPrintDocument.tDocument.nWindowsFormsPos = oControl.Left
                     oPrintDocument.tDocument.sColumnAlignments = "l"
-                    oPrintDocument.tDocument.oData = CType(CInt(tIntenData.sValence), CheckState)
+                    oPrintDocument.tDocument.oData = If(String.IsNullOrWhiteSpace(tIntenData.sValence), CheckState.Unchecked, CType(CInt(tIntenData.sValence), CheckState))
                     oPrintDocument.AddDocument(oPrintDocument.tDocument)
 
                     oPrintDocument.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.SimpleText
@@ -167,18 +168,18 @@ Partial Public Class Report
 
                 Case "Controls1.RadioButton"
                     oPrintDocument.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.RadioButton
-                    oPrintDocument.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.SimpleText
+                    oPrintDocument.tDocument.nWindowsFormsPos = oControl.Left
                     oPrintDocument.tDocument.sColumnAlignments = "l"
-                    ' sReportValue must be a string CBool accepts, such as "True", "False" or a
-                    ' number.
-                    If CBool(tIntenData.sReportValue) Then
+                    ' sReportValue is empty (printed as unchecked) or a string CBool accepts, such
+                    ' as "True", "False" or a number.
+                    If Not String.IsNullOrWhiteSpace(tIntenData.sReportValue) AndAlso CBool(tIntenData.sReportValue) Then
                         oPrintDocument.tDocument.oData = CheckState.Checked
                     Else
                         oPrintDocument.tDocument.oData = CheckState.Unchecked
                     End If
                     oPrintDocument.AddDocument(oPrintDocument.tDocument)
 
-                    oPrintDocument.tDocument.nWindowsFormsPos = oControl.Left
+                    oPrintDocument.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.SimpleText
                     oPrintDocument.tDocument.sColumnAlignments = "l"
                     oPrintDocument.tDocument.oData = tControlData.sControlText.Trim
                     oPrintDocument.AddDocument(oPrintDocument.tDocument)
