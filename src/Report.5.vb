@@ -112,7 +112,8 @@ Partial Public Class Report
                                     End If
                                     ' A non-empty return from ExecuteSql is error text. The fields
                                     ' are reset from sDatarows and a second update is tried,
-                                    ' writing the value decrypted with the old password. The error
+                                    ' writing the value decrypted with the old password and
+                                    ' encrypted again with the new one. The error
                                     ' is recorded only if that second update also fails.
                                     If Not String.IsNullOrWhiteSpace(sSql) Then
                                         sGroupId = sDatarows(0)
@@ -122,6 +123,8 @@ Partial Public Class Report
                                         sControlType = sDatarows(4)
                                         sReportLongValue = sReportLongValue.Substring(5)
                                         sReportLongValue = Crypt.DecryptBase642String(sReportLongValue, sOldPassword, sKeyfile, True, sHash1 & sHash4 & sGroupId & sName, nRounds, False)
+                                        sReportLongValue = Crypt.EncryptString2Base64(sReportLongValue, sNewPassword, sKeyfile, True, sHash1 & sHash4 & sGroupId & sName, nRounds, False)
+                                        sReportLongValue = "H5sIA" & sReportLongValue
                                         bEncripted = True
                                         If Not String.IsNullOrWhiteSpace(Me.ReportDatabaseSchema) Then
                                             sSql = dbLoadData.ExecuteSql("UPDATE " & Me.ReportDatabaseSchema & ".REPORT SET REPORT_VALUE = '', REPORT_LONG_VALUE = '" & SqlText(sReportLongValue) & "' " & sUpdate & " WHERE REPORT = '" & SqlText(Me.Report) & "' AND NAME = '" & SqlText(sName) & "' AND GROUP_ID = '" & SqlText(sGroupId) & "' ")
@@ -150,6 +153,7 @@ Partial Public Class Report
                                         Else
                                             sReportValue = tRichText.Text
                                         End If
+                                        tRichText.Dispose()
                                         sReportLongValue = CompressLongText(sReportLongValue, "", False)
                                     Else
                                         If sReportLongValue.Length > 255 Then
@@ -192,6 +196,7 @@ Partial Public Class Report
                                             Else
                                                 sReportValue = tRichText.Text
                                             End If
+                                            tRichText.Dispose()
                                             sReportLongValue = CompressLongText(sReportLongValue, "", False)
                                         Else
                                             If sReportLongValue.Length > 255 Then
@@ -281,9 +286,11 @@ Partial Public Class Report
                             End If
                         Next
                     End Using
+                End If
+                If String.IsNullOrWhiteSpace(dbDatarow) Then
                     ' The options row is written once after the loop, even when bPartialError is
-                    ' set. It is inside the DataRowCount > 0 block, so a report with no matching
-                    ' rows keeps its old CRYPT and CRYPT_HASH.
+                    ' set. It is skipped only when the SELECT returned error text, so a report
+                    ' with no matching rows still gets its new CRYPT and CRYPT_HASH.
                     Dim sPasswd1 As String
                     sPasswd1 = ""
                     Dim sOptionsUpdate As String
