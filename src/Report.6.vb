@@ -197,13 +197,13 @@ Partial Public Class Report
                     Case PrimaryKeySortFormat.ASC_DATE_UPDATED
                         ' Sorting by update date joins REPORT and groups by GROUP_ID, so each
                         ' record is placed by the latest DATE_UPDATED among its REPORT rows.
-                        sOrderBy = " GROUP BY REPORT.GROUP_ID ORDER BY MAX(REPORT.DATE_UPDATED)"
+                        sOrderBy = " GROUP BY REPORT_INDEX.GROUP_ID, REPORT_INDEX.PRIMARY_KEY ORDER BY MAX(REPORT.DATE_UPDATED)"
                         sLinkTable = " LEFT JOIN REPORT ON (REPORT_INDEX.GROUP_ID = REPORT.GROUP_ID) "
                         ' The schema variant of the join. It is used only by the schema branches
                         ' below.
                         sSchemaLinkTable = " LEFT JOIN " & ReportDatabaseSchema & ".REPORT ON (REPORT_INDEX.GROUP_ID = REPORT.GROUP_ID) "
                     Case PrimaryKeySortFormat.DESC_DATE_UPDATED
-                        sOrderBy = " GROUP BY REPORT.GROUP_ID ORDER BY MAX(REPORT.DATE_UPDATED) DESC"
+                        sOrderBy = " GROUP BY REPORT_INDEX.GROUP_ID, REPORT_INDEX.PRIMARY_KEY ORDER BY MAX(REPORT.DATE_UPDATED) DESC"
                         sLinkTable = " LEFT JOIN REPORT ON (REPORT_INDEX.GROUP_ID = REPORT.GROUP_ID) "
                         sSchemaLinkTable = " LEFT JOIN " & ReportDatabaseSchema & ".REPORT ON (REPORT_INDEX.GROUP_ID = REPORT.GROUP_ID) "
                     Case Else
@@ -668,8 +668,8 @@ Partial Public Class Report
                             ' For a sub form, the index row takes its dates from the parent's
                             ' REPORT rows, whose GROUP_ID is the foreign key: the earliest
                             ' DATE_ADDED and the latest DATE_UPDATED.
-                            sSql &= "UPDATE REPORT_INDEX SET DATE_ADDED =  (SELECT MIN(DATE_ADDED) FROM REPORT WHERE GROUP_ID = '" & sActualForeignKeyId
-                            sSql &= "'), DATE_UPDATED = (SELECT MAX(DATE_UPDATED) FROM REPORT WHERE GROUP_ID = '" & sActualForeignKeyId
+                            sSql &= "UPDATE " & If(String.IsNullOrWhiteSpace(ReportDatabaseSchema), "", ReportDatabaseSchema & ".") & "REPORT_INDEX SET DATE_ADDED =  (SELECT MIN(DATE_ADDED) FROM " & If(String.IsNullOrWhiteSpace(ReportDatabaseSchema), "", ReportDatabaseSchema & ".") & "REPORT WHERE GROUP_ID = '" & sActualForeignKeyId
+                            sSql &= "'), DATE_UPDATED = (SELECT MAX(DATE_UPDATED) FROM " & If(String.IsNullOrWhiteSpace(ReportDatabaseSchema), "", ReportDatabaseSchema & ".") & "REPORT WHERE GROUP_ID = '" & sActualForeignKeyId
                             sSql &= "') WHERE  GROUP_ID = '" & ActualGuid & "' AND FOREIGN_KEY = '" & sActualForeignKeyId & "' "
                             sInternError &= dbData.ExecuteSql(sSql)
                         Else
