@@ -28,7 +28,7 @@ Partial Public Class Report
                 bEmptyKey = False
             End If
             If sActualPrimaryKey.Trim <> "" AndAlso Not dicPrimaryKeys.ContainsKey(sActualPrimaryKey) Then
-                dicPrimaryKeys.Remove(sActualPrimaryKey)
+                dicPrimaryKeys.Remove(GetActualPrimaryKey(ActualGuid))
                 ' Nothing is written once sInternError holds text, so an earlier error stops
                 ' further index writes.
                 If String.IsNullOrWhiteSpace(sInternError) Then
