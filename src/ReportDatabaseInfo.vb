@@ -102,7 +102,12 @@ Public Class ReportDatabaseInfo
   End Sub
 
   Private Sub bgwStart_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwStart.RunWorkerCompleted
-    ' If DoWork threw, reading e.Result rethrows that error here.
+    ' If DoWork threw, reading e.Result rethrows that error here, so it is not read in that case.
+    If e.Error IsNot Nothing Then
+      Me.pgbLoad.Visible = False
+      Me.pbCancel.Focus()
+      Return
+    End If
     Dim oResult As Dictionary(Of String, String) = DirectCast(e.Result, Dictionary(Of String, String))
 
     ' Every key read here must have been added in DoWork, or the lookup throws.
