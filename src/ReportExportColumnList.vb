@@ -53,8 +53,8 @@ Public Class ReportExportColumnList
         End If
 
         lbStatus.Text = oLanguage.CT("Anzahl Spalten:") & " " & tblData.Rows.Count.ToString
-        ' This counts stored keys, not matched rows, until the first selection change.
-        lbCount.Text = oLanguage.CT("Ausgewählte Spalten:") & " " & dicColumns.Count.ToString
+        ' This counts the rows actually selected, as the selection change handler does.
+        lbCount.Text = oLanguage.CT("Ausgewählte Spalten:") & " " & tblData.SelectedRows.Count.ToString
 
     End Sub
 
