@@ -364,10 +364,10 @@ Public Class ReportExportData
 
                 ' When a preview exists, the 255-column limit is checked before the save dialog,
                 ' so the user is not asked for a file that cannot be written. The check counts the
-                ' columns of ExportDataSet.
+                ' columns of the preview grid.
                 If tblPreview.Columns.Count > 0 Then
-                    If oReport.ExportDataSet.Tables(0).Columns.Count > 255 Then
-                        MessageBox.Show(oLanguage.CT("Es werden nur bis zu 255 Spalten unterstützt! Reduzieren Sie die Spaltenanzahl oder wechseln Sie das Ausgabeformat!"), oReport.ExportDataSet.Tables(0).Columns.Count.ToString & " " & oLanguage.CT("Spalten!"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    If tblPreview.Columns.Count > 255 Then
+                        MessageBox.Show(oLanguage.CT("Es werden nur bis zu 255 Spalten unterstützt! Reduzieren Sie die Spaltenanzahl oder wechseln Sie das Ausgabeformat!"), tblPreview.Columns.Count.ToString & " " & oLanguage.CT("Spalten!"), MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                         pbCancel.Enabled = True
                         pbExport.Enabled = True
@@ -720,6 +720,9 @@ Public Class ReportExportData
     ''' </summary>
     Private Sub pbPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbPreview.Click
         Dim bMultiselect As Boolean
+
+        ' pbExport is disabled while an export runs, and the grid must not be rebuilt then.
+        If Not pbExport.Enabled Then Exit Sub
 
         ' The multi-select state is saved so it can be restored after rebinding.
         bMultiselect = mnuMultiselect.Checked
