@@ -224,6 +224,7 @@ Public Class ReportExportDataStatistics
                         If sTableName.Length > 30 Then
                             sTableName = sTableName.Substring(0, 30)
                         End If
+                        oOfficeOutput.TableName = sTableName
                         oOfficeOutput.ExportSource = tblPercentageFrequency
                         If Not oOfficeOutput.StartExport Then
                             oOfficeOutput.StopExport()
@@ -246,6 +247,7 @@ Public Class ReportExportDataStatistics
                         If sTableName.Length > 30 Then
                             sTableName = sTableName.Substring(0, 30)
                         End If
+                        oOfficeOutput.TableName = sTableName
                         oOfficeOutput.ExportSource = tblPercentageFrequency
                         If Not oOfficeOutput.StartExport Then
                             oOfficeOutput.StopExport()
