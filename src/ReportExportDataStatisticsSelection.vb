@@ -91,6 +91,9 @@ Public Class ReportExportDataStatisticsSelection
                             Exit While
                         Else
                             oExport.StopExport()
+                            pbClose.Enabled = True
+                            pbExport.Enabled = True
+                            pbExport2.Enabled = True
                             Exit Sub
                         End If
                     End While
@@ -118,10 +121,17 @@ Public Class ReportExportDataStatisticsSelection
                         oExport.ExportSource = Calculate()
                         If Not oExport.StartExport Then
                             oExport.StopExport()
+                            pbClose.Enabled = True
+                            pbExport.Enabled = True
+                            pbExport2.Enabled = True
                         End If
                     End If
 
             End Select
+        Else
+            pbClose.Enabled = True
+            pbExport.Enabled = True
+            pbExport2.Enabled = True
         End If
     End Sub
 
@@ -172,6 +182,9 @@ Public Class ReportExportDataStatisticsSelection
                             Exit While
                         Else
                             oExport.StopExport()
+                            pbClose.Enabled = True
+                            pbExport.Enabled = True
+                            pbExport2.Enabled = True
                             Exit Sub
                         End If
                     End While
@@ -198,10 +211,17 @@ Public Class ReportExportDataStatisticsSelection
                         oExport.ExportSource = Calculate()
                         If Not oExport.StartExport Then
                             oExport.StopExport()
+                            pbClose.Enabled = True
+                            pbExport.Enabled = True
+                            pbExport2.Enabled = True
                         End If
                     End If
 
             End Select
+        Else
+            pbClose.Enabled = True
+            pbExport.Enabled = True
+            pbExport2.Enabled = True
         End If
     End Sub
 
@@ -333,7 +353,7 @@ Public Class ReportExportDataStatisticsSelection
             tblExport.Rows.Add("", "", "")
             tblExport.Rows.Add("", "", "")
 
-            tblExport.Rows.Add(oLanguage.CT("Summe"), oStatistics.Sum.ToString, "")
+            tblExport.Rows.Add(oLanguage.CT("Summe"), If(bExcel, oStatistics.Sum.ToString.Replace(","c, "."c), oStatistics.Sum.ToString), "")
 
             ' For Excel the decimal comma from ToString is replaced by a dot, so 3,5 is written as
             ' 3.5. The .ods path keeps the culture's format.
