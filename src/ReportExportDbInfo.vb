@@ -108,6 +108,10 @@ Public Class ReportExportDbInfo
     Private Sub bgwStart_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwStart.RunWorkerCompleted
         ' This runs on the UI thread, so the controls are filled here and never in DoWork. Every
         ' key read below must have been added in DoWork, or Item throws KeyNotFoundException.
+        If e.Error IsNot Nothing Then
+            pgbLoad.Visible = False
+            Return
+        End If
         Dim dctReportData As Dictionary(Of String, String) = CType(e.Result, Dictionary(Of String, String))
         dfActualDataEntries.Text = dctReportData.Item("dfActualDataEntries")
         dfActualPrimaryKeys.Text = dctReportData.Item("dfActualPrimaryKeys")
