@@ -18,10 +18,13 @@ Public Class ReportInfo
 
         If oReport Is Nothing Then
             pbOk.Enabled = False
+            pgbLoad.Visible = False
         End If
 
         lbMissingPrimaryKeys.Visible = False
         dfMissingPrimaryKeys.Visible = False
+
+        If oReport Is Nothing Then Exit Sub
 
         dfReport.Text = oReport.Report
         dfGroup.Text = oReport.GroupName
@@ -97,6 +100,12 @@ Public Class ReportInfo
     End Sub
 
     Private Sub bgwStart_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwStart.RunWorkerCompleted
+        ' If DoWork threw, reading e.Result rethrows that error here, so it is not read in that case.
+        If e.Error IsNot Nothing Then
+            pgbLoad.Visible = False
+            pbCancel.Focus()
+            Return
+        End If
         Dim oLocHash As Dictionary(Of String, String) = e.Result
 
         dfActualDataEntries.Text = oLocHash("dfActualDataEntries")
