@@ -170,7 +170,7 @@ Partial Public Class ReportIni
                     coDatabaseType.SelectedIndex = i
                     ' Remembers the stored trusted flag so that switching back to SQL Server
                     ' restores it.
-                    bTrustedConnectionStore = CType(asParams(10), Boolean)
+                    If Not asParams(10) Is Nothing Then bTrustedConnectionStore = CType(asParams(10), Boolean)
                     Exit For
                 ElseIf sDatabaseType.ToUpper.Contains("DB_POSTGRESQL") AndAlso coDatabaseType.Items(i).ToString = "PostgreSQL" Then
                     coDatabaseType.SelectedIndex = i
