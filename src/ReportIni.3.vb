@@ -320,7 +320,8 @@ Partial Public Class ReportIni
     End Sub
 
     Private Sub bgwChangePwd_RunWorkerCompleted(sender As System.Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwChangePwd.RunWorkerCompleted
-        Dim tResult As CHANGE_PWD_RESULT = e.Result
+        Dim tResult As New CHANGE_PWD_RESULT
+        If e.Error Is Nothing Then tResult = e.Result
         If Not tResult.bResult Then
             MessageBox.Show(oLanguage.CT("Kennwort konnte nicht geändert werden!"), oLanguage.CT("Report"))
         Else
