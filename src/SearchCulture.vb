@@ -46,8 +46,9 @@ Public Class SearchCulture
             If obj Is Nothing Then
                 val = New CULTURE
                 comparand = val
+            ElseIf Not TypeOf obj Is CULTURE Then
+                Return False
             Else
-                ' An argument that is not a CULTURE makes this cast throw.
                 comparand = CType(obj, CULTURE)
             End If
 
@@ -68,10 +69,10 @@ Public Class SearchCulture
         End Function
 
         Public Overrides Function GetHashCode() As Integer
-            Return sNativeName.GetHashCode() Xor
-                sDisplayName.GetHashCode() Xor
-                sId.GetHashCode() Xor
-                sIdGroup.GetHashCode() Xor
+            Return If(sNativeName, "").GetHashCode() Xor
+                If(sDisplayName, "").GetHashCode() Xor
+                If(sId, "").GetHashCode() Xor
+                If(sIdGroup, "").GetHashCode() Xor
                 bRightToLeft.GetHashCode()
         End Function
 
