@@ -25,6 +25,7 @@ Partial Public Class SmallSqlEditor
 
     Private WithEvents bgwSQL As New BackgroundWorker
     Private WithEvents bgwSQL2 As New BackgroundWorker
+    Private dbResult As Database
     Private WithEvents bgwPrint As New BackgroundWorker
     Private WithEvents oPrintDocument As New DocumentPrinting(0)
 
@@ -293,18 +294,20 @@ Partial Public Class SmallSqlEditor
         Dim oData As New BGW_SQL
         oData = CType(e.Argument, BGW_SQL)
         Dim oReturn As New BGW_SQL_Return
-        ' Replaces the form-wide dbData from the worker thread. The completed handler reads its
-        ' DataSet, so this assignment has to stay here and not move to a local instance.
-        dbData = New Database(oData.tConnection, oData.sTableName)
-        dbData.DataTableName = oData.sTableName
-        oReturn.sError = dbData.SqlDataSet(oData.sSQL)
-        oReturn.nRows = dbData.GetLastRows
+        ' The worker fills its own Database instance. The completed handler takes it over as the
+        ' form-wide dbData, so the UI thread does not use it while the query runs.
+        Dim dbWork As New Database(oData.tConnection, oData.sTableName)
+        dbWork.DataTableName = oData.sTableName
+        oReturn.sError = dbWork.SqlDataSet(oData.sSQL)
+        oReturn.nRows = dbWork.GetLastRows
+        dbResult = dbWork
         e.Result = oReturn
     End Sub
 
     Private Sub bgwSQL_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwSQL.RunWorkerCompleted
         Dim oReturn As New BGW_SQL_Return
         oReturn = CType(e.Result, BGW_SQL_Return)
+        dbData = dbResult
         lbStatus.AutoSize = True
         If Not String.IsNullOrWhiteSpace(oReturn.sError) Then lbStatus.Text = oLanguage.CT("Fehler") & ": " & oReturn.sError
         sGlobalError = oReturn.sError
@@ -339,6 +342,7 @@ Partial Public Class SmallSqlEditor
             If dbData.GetDataSet.Tables.Count > 0 Then
                 Using dtTableSchema As DataTable = dbData.GetDataSet.Tables(0)
                     Try
+                        coColumns.Items.Clear()
                         For nColumn As Integer = 0 To dtTableSchema.Columns.Count - 1
                             coColumns.Items.Add(dtTableSchema.Columns(nColumn).ColumnName)
                         Next
@@ -547,9 +551,9 @@ Partial Public Class SmallSqlEditor
             ElseIf Not String.IsNullOrWhiteSpace(sColumns) Then
                 sColumns &= " "
             End If
-            ' Every "*" in the editor is replaced, not only the one after SELECT. With columns A
+            ' Only the "*" of a select list (after SELECT, DISTINCT or TOP n) is replaced. With columns A
             ' and B and no bracketing, "SELECT * FROM T" becomes "SELECT A, B FROM T".
-            dfEditor.Text = dfEditor.Text.Replace("*", sColumns)
+            dfEditor.Text = System.Text.RegularExpressions.Regex.Replace(dfEditor.Text, "(\bselect\s+(?:distinct\s+)?(?:top\s+\d+\s+)?)\*", Function(m As System.Text.RegularExpressions.Match) m.Groups(1).Value & sColumns, System.Text.RegularExpressions.RegexOptions.IgnoreCase)
         Catch
         End Try
     End Sub
