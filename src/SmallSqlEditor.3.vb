@@ -1,4 +1,5 @@
 Imports Controls1
+Imports System.Text.RegularExpressions
 
 Partial Public Class SmallSqlEditor
     Inherits System.Windows.Forms.Form
@@ -55,8 +56,8 @@ Partial Public Class SmallSqlEditor
                 sColumn &= " "
             End If
 
-            ' Every "*" in the editor text is replaced, not only the one after SELECT.
-            dfEditor.Text = dfEditor.Text.Replace("*", sColumn)
+            ' Only the "*" of a select list (after SELECT, DISTINCT or TOP n) is replaced.
+            dfEditor.Text = Regex.Replace(dfEditor.Text, "(\bselect\s+(?:distinct\s+)?(?:top\s+\d+\s+)?)\*", Function(m As Match) m.Groups(1).Value & sColumn, RegexOptions.IgnoreCase)
         Catch
             'ignore
         End Try
@@ -64,7 +65,7 @@ Partial Public Class SmallSqlEditor
 
     Private Sub mnuTablename_Click(sender As Object, e As EventArgs) Handles mnuTablename.Click
         For i As Integer = 0 To coColumns.Items.Count - 1 Step 1
-            dfEditor.Text = dfEditor.Text.Replace(coColumns.Items(i).ToString(), coTables.Text.Trim() & "." & coColumns.Items(i).ToString())
+            dfEditor.Text = Regex.Replace(dfEditor.Text, "(?<![\w.])" & Regex.Escape(coColumns.Items(i).ToString()) & "(?!\w)", Function(m As Match) coTables.Text.Trim() & "." & m.Value)
         Next
     End Sub
 
@@ -305,7 +306,7 @@ Partial Public Class SmallSqlEditor
                                     ' Words after the first are glued on without spaces until one
                                     ' holds ")", e.g. "decimal (10, 2) NOT NULL" gives
                                     ' "decimal(10,2)".
-                                    For ix As Integer = 1 To sValues.Length - 1 Step 1
+                                    For ix As Integer = 1 To sColumnsInfo.Length - 1 Step 1
                                         sTyp &= sColumnsInfo(ix)
                                         If sColumnsInfo(ix).Contains(")") Then Exit For
                                     Next
