@@ -231,7 +231,7 @@ Public Class TextViewer
             End If
             dfEditor.ScrollToCaret()
             dfEditor.Focus()
-            dfEditor.Select(nFindPos, dfSearch.Text.Length)
+            dfEditor.Select(nFindPos, sSearchText.Length)
         Catch
         End Try
     End Sub
@@ -299,14 +299,23 @@ Public Class TextViewer
     End Sub
 
     Private Sub Print()
-        Dim oPreviewPrint As New PreviewPrint(oPrintDocument)
-        oPreviewPrint.ShowDialog()
+        Using oPreviewPrint As New PreviewPrint(oPrintDocument)
+            oPreviewPrint.ShowDialog()
+        End Using
     End Sub
 
     Private nCheckPrint As Integer
     Private nStartPage As Integer
     Private nNumPages As Integer
     Private nPageNumber As Integer
+
+    Private Sub oPrintDocument_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles oPrintDocument.BeginPrint
+        If oPrintDialog.PrinterSettings.PrintRange = Printing.PrintRange.Selection Then
+            nCheckPrint = dfEditor.SelectionStart
+        Else
+            nCheckPrint = 0
+        End If
+    End Sub
     ''' <summary>
     ''' nCheckPrint carries the position between PrintPage calls. The value returned by
     ''' dfEditor.Print is used as the position to continue from.
