@@ -50,7 +50,9 @@ Public Class Voxelspace
     ' Heights come from the greyscale copy. Raycast reads the first byte of each pixel, which
     ' Greyscale made equal to the other two.
     Picture1 = DirectCast(Greyscale(Picture1), Bitmap)
-    Picture2 = New Bitmap(Picture2, New Size(1024, 1024))
+    Dim oLogo As Bitmap = Picture2
+    Picture2 = New Bitmap(oLogo, New Size(1024, 1024))
+    oLogo.Dispose()
 
     '' load the files into a byte array
     MAPSIZE = Picture1.Width
@@ -98,12 +100,11 @@ Public Class Voxelspace
     deltaX /= Length
     deltaY /= Length
 
-    Dim Max As Integer = Me.OutputHeight - 1
+    Dim Max As Integer = Me.OutputHeight
 
     ' *** Performace Optimalisatie - Blokvariabelen vooraf bepaalt *** ===
     Dim iOutputWidth As Integer = Me.OutputWidth * 3
     Dim imapsize_1 As Integer = MAPSIZE - 1
-    Dim iOutputHeight_1 As Integer = Me.OutputHeight - 1
     Dim index, i, L, imax As Integer, yProj As Double
 
     Line = (Line * 3)
@@ -116,11 +117,11 @@ Public Class Voxelspace
       yProj = Fix((CInt(Camera.Height - HeightPicture(index)) / (Math.Abs(D) * i) * 100) - Camera.Tilt)
       If yProj < 0 Then yProj = 0
 
-      ' Only rows from yProj down to Max are painted, since rows below Max already hold nearer
-      ' terrain.
-      If yProj < iOutputHeight_1 Then
+      ' Only rows from yProj down to just above Max are painted, since Max and the rows below it
+      ' already hold nearer terrain.
+      If yProj < Max Then
         imax = CInt(yProj)
-        For L = imax To Max
+        For L = imax To Max - 1
           imax = L * iOutputWidth + Line
           ResultPicture(imax) = ColorPicture(index)
           ResultPicture(imax + 1) = ColorPicture(index + 1)
@@ -165,7 +166,9 @@ Public Class Voxelspace
     Dim bd As BitmapData = oBitmap.LockBits(New Rectangle(0, 0, oBitmap.Width, oBitmap.Height), ImageLockMode.ReadWrite, PixelFormat.Format24bppRgb)
     Dim ptr As IntPtr = bd.Scan0
     Dim iLength As Integer = bd.Stride * bd.Height
-    Marshal.Copy(ResultPicture, 0, ptr, ResultPicture.Length - 1)
+    For iRow As Integer = 0 To OutputHeight - 1
+      Marshal.Copy(ResultPicture, iRow * OutputWidth * 3, IntPtr.Add(ptr, iRow * bd.Stride), OutputWidth * 3)
+    Next
     oBitmap.UnlockBits(bd)
 
     Return oBitmap
