@@ -172,7 +172,7 @@ Public Class WadAdditionalQuestions
                         tblData.Rows.Add(sOutput(0), sOutput(1), sOutput2(1), sOutput2(2))
                         If oOptions.ContainsKey("HFG") Then
                             If oOptions("HFG") Then
-                                dicOldValues.Add(sOutput(0), sOutput(1))
+                                dicOldValues.Add(sOutput(0), sOutput2(1))
                             End If
                         End If
 
