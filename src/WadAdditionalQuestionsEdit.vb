@@ -1237,7 +1237,9 @@ Public Class WadAdditionalQuestionsEdit
                     ' The image is a square of cell height minus 6, centred horizontally and 3 px
                     ' from the top. Example: a cell at X 100, 40 wide and 22 high gets a 16×16
                     ' image at X 112.
-                    e.Graphics.DrawImage(CType(resourceManager.GetObject("Up32x32"), Drawing.Image), New Rectangle(e.CellBounds.X + (e.CellBounds.Width / 2) - ((e.CellBounds.Height - 6) / 2), e.CellBounds.Y + 3, e.CellBounds.Height - 6, e.CellBounds.Height - 6))
+                    Using oImage As Drawing.Image = CType(resourceManager.GetObject("Up32x32"), Drawing.Image)
+                        e.Graphics.DrawImage(oImage, New Rectangle(e.CellBounds.X + (e.CellBounds.Width / 2) - ((e.CellBounds.Height - 6) / 2), e.CellBounds.Y + 3, e.CellBounds.Height - 6, e.CellBounds.Height - 6))
+                    End Using
 
                 Case 5
 
@@ -1249,7 +1251,9 @@ Public Class WadAdditionalQuestionsEdit
 
                     Dim resourceManager As Resources.ResourceManager
                     resourceManager = New Resources.ResourceManager(System.Reflection.Assembly.GetExecutingAssembly().FullName.Split(","c)(0).Replace(" "c, "_"c) & ".Bitmaps", Me.GetType.Assembly)
-                    e.Graphics.DrawImage(CType(resourceManager.GetObject("Down32x32"), Drawing.Image), New Rectangle(e.CellBounds.X + (e.CellBounds.Width / 2) - ((e.CellBounds.Height - 6) / 2), e.CellBounds.Y + 3, e.CellBounds.Height - 6, e.CellBounds.Height - 6))
+                    Using oImage As Drawing.Image = CType(resourceManager.GetObject("Down32x32"), Drawing.Image)
+                        e.Graphics.DrawImage(oImage, New Rectangle(e.CellBounds.X + (e.CellBounds.Width / 2) - ((e.CellBounds.Height - 6) / 2), e.CellBounds.Y + 3, e.CellBounds.Height - 6, e.CellBounds.Height - 6))
+                    End Using
 
             End Select
         End If
@@ -1595,13 +1599,14 @@ Public Class WadAdditionalQuestionsEdit
 
         ' A row is written when its text in column 2 differs from the copy in column 3, which is
         ' taken at load time. Every row is written while the move column is visible, because a
-        ' reorder may have changed the text at any position.
+        ' reorder may have changed the text at any position. Every row is also written when rows
+        ' are deleted, because the remaining rows may have moved to other codes.
         Using oDatabase As New Database(tConnection, "tblAna_auspr")
 
             ' save every line
             For nCounter As Integer = 0 To tblData.RowCount - 1
                 ' Button Column changed !
-                If tblData.Item(2, nCounter).Value.ToString <> tblData.Item(3, nCounter).Value.ToString Or tblData.Columns(4).Visible = True Then
+                If tblData.Item(2, nCounter).Value.ToString <> tblData.Item(3, nCounter).Value.ToString Or tblData.Columns(4).Visible = True Or bDelete Then
                     ' clear values
                     Call oDatabase.ClearValues()
 
@@ -1678,7 +1683,7 @@ Public Class WadAdditionalQuestionsEdit
             ' save every line
             For nCounter As Integer = 0 To tblData2.RowCount - 1
                 ' Button Column changed !
-                If tblData2.Item(2, nCounter).Value.ToString <> tblData2.Item(3, nCounter).Value.ToString Or tblData2.Columns(4).Visible = True Then
+                If tblData2.Item(2, nCounter).Value.ToString <> tblData2.Item(3, nCounter).Value.ToString Or tblData2.Columns(4).Visible = True Or bDelete Then
                     ' clear values
                     Call oDatabase.ClearValues()
 
@@ -1808,7 +1813,7 @@ Public Class WadAdditionalQuestionsEdit
                             Call oDatabase.GetDataRow(aSingleHistoryRow, nCount)
                             aHistoryRows += aSingleHistoryRow + Environment.NewLine
                         Next
-                        Call oLogging.WriteLog(sSql)
+                        Call oLogging.WriteLog(sSql, aHistoryRows)
                     End If
 
                     ' Execute
@@ -1901,7 +1906,7 @@ Public Class WadAdditionalQuestionsEdit
                             Call oDatabase.GetDataRow(aSingleHistoryRow, nCount)
                             aHistoryRows += aSingleHistoryRow + Environment.NewLine
                         Next
-                        Call oLogging.WriteLog(sSql)
+                        Call oLogging.WriteLog(sSql, aHistoryRows)
                     End If
 
                     ' Execute
@@ -2110,7 +2115,7 @@ Public Class WadAdditionalQuestionsEdit
         ' Anamnesetyp hinzufügen
         ' ####################################################
 
-        Using oImput As New WadAdditionalQuestionsImput(False, 0)
+        Using oImput As New WadAdditionalQuestionsImput(False, nStyle)
 
             ' Get Input
             Dim sInput As String = oImput.ShowDialog
