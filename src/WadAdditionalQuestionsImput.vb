@@ -37,6 +37,7 @@ Public Class WadAdditionalQuestionsImput
 #End Region
 
     Private Sub pbSave_Click(sender As Object, e As EventArgs) Handles pbSave.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 
@@ -51,7 +52,7 @@ Public Class WadAdditionalQuestionsImput
     ''' same empty string as Cancel.
     ''' </summary>
     Public Function ShowDialog() As String
-        MyBase.ShowDialog()
+        If MyBase.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return ""
         Return dfText.Text.Trim
     End Function
 
