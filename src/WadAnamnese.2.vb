@@ -194,6 +194,7 @@ Partial Public Class WadAnamnese
     ''' caller must have created the control with a consultation date first.
     ''' </summary>
     Public Sub LoadWadAnamnese()
+        Dim bFirstLoad As Boolean = Not bStart
         ' Is formula already loaded?
         If bStart = False Then
             LoadAnamnese()
@@ -255,12 +256,14 @@ Partial Public Class WadAnamnese
         End If
 
         ' 05.08.2015
-        If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions("HFG")) Then
-            ' The gender text is appended to frJob.Text on every call, unlike the load step above,
-            ' which is guarded by bStart.
-            frJob.Text += " " + WadFunctions.GetGenderString(tConnection, bNorvivex, True, bExtendedGender, sLanguageId)
-        Else
-            frJob.Text += " " + WadFunctions.GetGenderString(tConnection, bNorvivex, False, bExtendedGender, sLanguageId)
+        If bFirstLoad Then
+            If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions("HFG")) Then
+                ' The gender text is appended to frJob.Text only on the first call, like the load
+                ' step above, which is guarded by bStart.
+                frJob.Text += " " + WadFunctions.GetGenderString(tConnection, bNorvivex, True, bExtendedGender, sLanguageId)
+            Else
+                frJob.Text += " " + WadFunctions.GetGenderString(tConnection, bNorvivex, False, bExtendedGender, sLanguageId)
+            End If
         End If
     End Sub
 
