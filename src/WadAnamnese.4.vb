@@ -98,7 +98,7 @@ Partial Public Class WadAnamnese
     End Sub
 
     Private Sub LöschenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles mnuDelete.Click
-        If Not String.IsNullOrWhiteSpace(dfEditor.SelectedText) Then
+        If Not String.IsNullOrEmpty(dfEditor.SelectedText) Then
             dfEditor.SelectedText = ""
         Else
             Try
