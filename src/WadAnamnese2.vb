@@ -265,9 +265,7 @@ Public Class WadAnamnese2
     Private Sub df2A_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles df2A.TextChanged
         If bStart Then
             HasUnsaveData = True
-            ' Typing in df2A turns column writing back on, even when the column check failed at
-            ' load.
-            bHasColumnsImmunmodulation = True
+            ' Typing in df2A marks the I-fields as changed.
             bHasUnsaveDataImmunmodulation = True
         End If
     End Sub
@@ -393,7 +391,7 @@ Public Class WadAnamnese2
             End If
 
             If Integer.TryParse(dfK2.Text.Trim, nValue2) Then
-                If nValue1 = 0 Then
+                If nValue2 = 0 Then
                     oDatabase.AddValue("weight_k2", "", False, True)
                 Else
                     oDatabase.AddValue("weight_k2", nValue2.ToString, False, True)
