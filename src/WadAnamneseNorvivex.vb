@@ -416,7 +416,7 @@ Public Class WadAnamneseNorvivex
                         ' cache and to all four code, text and level lists, so the stored code can
                         ' still be shown and selected.
                         Dim sObsolete As String = GetObsoleteJob(sCatId, sNumber)
-                        If sObsolete IsNot Nothing Then
+                        If Not String.IsNullOrEmpty(sObsolete) Then
                             ' ContainsKey above ensures this Add never meets an existing key.
                             dic17.Add(sNumber, sObsolete)
                             coJob1.Items.Add(sNumber)
@@ -429,10 +429,10 @@ Public Class WadAnamneseNorvivex
                             coJob4Text.Items.Add(sObsolete)
                             sObsolete = GetObsoleteJobCatlevel(sCatId, sNumber)
                             If sObsolete IsNot Nothing Then
-                                coJob1a.Items.Add(sNumber)
-                                coJob2a.Items.Add(sNumber)
-                                coJob3a.Items.Add(sNumber)
-                                coJob4a.Items.Add(sNumber)
+                                coJob1a.Items.Add(sObsolete)
+                                coJob2a.Items.Add(sObsolete)
+                                coJob3a.Items.Add(sObsolete)
+                                coJob4a.Items.Add(sObsolete)
                             End If
                             Return dic17(sNumber)
                         Else
