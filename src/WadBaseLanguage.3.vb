@@ -449,8 +449,8 @@ Partial Public Class WadBaseLanguage
     End Sub
     ''' <summary>
     ''' ShowDialog blocks until the form closes, so edits made in the open dialog are finished
-    ''' before the second FormChangeLanguage call. The Language instance is disposed here. The form
-    ''' itself is left to the caller. Callers pass CType(...) expressions, so ByRef gets a
+    ''' before the second FormChangeLanguage call. The Language instance is disposed here, and so
+    ''' is the form once it has been shown. Callers pass CType(...) expressions, so ByRef gets a
     ''' temporary, and a reassignment of oForm would not reach the caller's variable.
     ''' </summary>
     Private Sub LShow(ByRef oForm As Form)
@@ -478,6 +478,7 @@ Partial Public Class WadBaseLanguage
                 ' pass.
                 oForm.ShowDialog()
             End If
+            oForm.Dispose()
         End Using
     End Sub
 
@@ -487,6 +488,7 @@ Partial Public Class WadBaseLanguage
     ''' back on.
     ''' </summary>
     Private Sub rbTextPosition_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbTextPosition.CheckedChanged
+        If Not rbTextPosition.Checked Then Return
         pbAll.Enabled = False
         pbAll.BackColor = SystemColors.Control
         Using _language As New Language
@@ -497,6 +499,7 @@ Partial Public Class WadBaseLanguage
     End Sub
 
     Private Sub rbText_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbText.CheckedChanged
+        If Not rbText.Checked Then Return
         pbAll.Enabled = False
         pbAll.BackColor = SystemColors.Control
         Using _language As New Language
@@ -510,6 +513,7 @@ Partial Public Class WadBaseLanguage
     ''' SystemColors.Control.
     ''' </summary>
     Private Sub rbDefault_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbDefault.CheckedChanged
+        If Not rbDefault.Checked Then Return
         pbAll.Enabled = True
         pbAll.BackColor = System.Drawing.Color.Red
     End Sub
