@@ -226,7 +226,10 @@ Public Class WadBlock
             End Try
 
             If (Me.oOptions.ContainsKey("ExamdateAsTestdate")) AndAlso (CType(Me.oOptions("ExamdateAsTestdate"), Boolean)) Then
-                dtpDateOfTest.Value = dtBefund
+                Try
+                    dtpDateOfTest.Value = dtConsultation
+                Catch
+                End Try
             End If
         End Using
 
@@ -565,17 +568,23 @@ Public Class WadBlock
                     End Using
                 Else
                     Dim sDate As String = DateAndTime.Date2ISODate(Me.dtpDateOfTest.Value)
+                    For Each row As DataGridViewRow In tblBlockPatient.Rows()
+                        If (row.Cells(4).Value.ToString = sBlockID) Then
+                            sDate = DateAndTime.Date2ISODate(DateAndTime.String2Date(row.Cells(5).Value.ToString))
+                            Exit For
+                        End If
+                    Next
                     Dim sSql As String = "DELETE FROM tblPatchTest WHERE fallid = " + sCase + " AND blockid = " + sBlockID + " "
 
                     Using oDatabase As Database = New Database(tConnection, "tblPatchTest")
                         If (Me.oOptions.ContainsKey("HFG")) AndAlso (CType(Me.oOptions("HFG"), Boolean)) Then
-                            oDatabase.SqlDataSet("SELECT * FROM tblPatBlock WHERE blockid = " + sBlockID + " AND fallid = " + sCase + " ")
+                            oDatabase.SqlDataSet("SELECT * FROM tblPatchTest WHERE blockid = " + sBlockID + " AND fallid = " + sCase + " ")
                             Dim sRow As String = ""
                             For i As Integer = 0 To oDatabase.DataRowCount - 1
                                 oDatabase.GetDataRow(sRow, i)
                                 sLogging += sRow + Environment.NewLine
                             Next
-                            oLogging.WriteLog(sSql)
+                            oLogging.WriteLog(sSql, sLogging)
                         End If
                         If (String.IsNullOrWhiteSpace(oDatabase.ExecuteSql(sSql))) Then
                             Select Case tConnection.nDatabaseTypeIndex      '' Datenbank-typ ermitteln (0 = SQL-Server, 1 = MS-Access, 2 = ...)
@@ -643,6 +652,9 @@ Public Class WadBlock
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub tblBlock_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles tblBlock.CellMouseDoubleClick
+        If (e.RowIndex < 0) Then
+            Return
+        End If
         AddBlock(Me.tblBlock(5, e.RowIndex).Value.ToString)
     End Sub
 
@@ -712,7 +724,7 @@ Public Class WadBlock
 
                 sError += oDatabase.ExecuteSql(Sql)
                 If (Not String.IsNullOrWhiteSpace(sError)) Then
-                    bSuccess = True         'Wenn kein Blattbereich betroffen wurde kann nicht in der Schleife neu gesetzt werden
+                    bSuccess = False        'Wenn kein Blattbereich betroffen wurde kann nicht in der Schleife neu gesetzt werden
                 End If
             Next
 
@@ -737,7 +749,7 @@ Public Class WadBlock
 
                     If (Me.oOptions.ContainsKey("HFG")) AndAlso (CType(Me.oOptions("HFG"), Boolean)) Then
                         Dim sLogging As String = ""
-                        oDatabase.SqlDataSet("SELECT * FROM tblPatchTest WHERE datepatchtest = " + sTestDate + " AND fallid = " + sCase + " AND blockid = " + tRow.Cells(4).Value.ToString + " ")
+                        oDatabase.SqlDataSet("SELECT * FROM tblPatchTest WHERE fallid = " + sCase + " AND blockid = " + tRow.Cells(4).Value.ToString + " ")
                         Dim sRow As String = ""
                         For i As Integer = 0 To oDatabase.DataRowCount - 1
                             oDatabase.GetDataRow(sRow, i)
@@ -829,7 +841,7 @@ Public Class WadBlock
                 sSql += "LEFT JOIN tblSelectionCat ON (tblBlock.contactid = tblSelectionCat.catvalue AND tblSelectionCat.catid = 11 AND tblSelectionCat.LangID = " + Me.sLanguageId + ")) "
                 sSql += "LEFT JOIN tblSelectionCat AS tblSelectionCat2 ON (tblSelectionCat2.catvalue = 0 AND tblSelectionCat2.catid = 11 AND tblSelectionCat2.LangID = tblSelectionCat.LangID)) "
                 sSql += "LEFT JOIN tblPatchTest ON (tblReaction.fallid = tblPatchTest.fallid AND tblReaction.blockid = tblPatchTest.blockid)) "
-                sSql += "WHERE tblTestartCat.testart_def <>'' AND tblReaction.fallid = " + sActualCase + " "
+                sSql += "WHERE tblTestartCat.testart_def <>'' AND tblReaction.fallid = " + sActualCase + " AND tblReaction.blockid = " + sBlockId + " "
                 If (Me.oOptions.ContainsKey("HFG")) AndAlso (CType(Me.oOptions("HFG"), Boolean)) Then
                     Dim sLogging As String = ""
                     oDatabase.SqlDataSet("SELECT * FROM tblBewert WHERE fallid = " + sActualCase + " AND substanceid IN (" + sSql + ") ")
@@ -914,6 +926,7 @@ Public Class WadBlock
                         tDatabase.GetDataRow(sLogging, 0)
                         oLogging.WriteLog(sSql, sLogging)
                     End If
+                    tDatabase.ExecuteSql(sSql)
 
                     Dim sTableNames() As String = Nothing
                     tDatabase.GetTables(sTableNames, False)
@@ -942,8 +955,8 @@ Public Class WadBlock
                         tDatabase.GetDataRow(sLogging, 0)
                         oLogging.WriteLog(sSql, sLogging)
                     End If
+                    tDatabase.ExecuteSql(sSql)
                 End If
-                tDatabase.ExecuteSql(sSql)
             End If
         End Using
     End Sub
