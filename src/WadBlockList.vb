@@ -150,6 +150,7 @@ Public Class WadBlockList
 
     Private Sub PopulateBlock(ByVal bActual As Boolean)
 
+        dbBlock?.Dispose()
         dbBlock = New Database(tConnection, "tblBlock")
 
         Dim nLanguageId As Long = 0
@@ -279,7 +280,9 @@ Public Class WadBlockList
                 End Using
             End If
 
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Application.ProductName, _
+                            MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
