@@ -67,7 +67,9 @@ Public Class WadBlockSelect
     End Sub
 
     Private Sub pbSave_Click(sender As System.Object, e As System.EventArgs) Handles pbSave.Click
-        Me.SelectedBlock = tblBlock.SelectedCells(0).Value.ToString
+        If tblBlock.SelectedCells.Count > 0 Then
+            Me.SelectedBlock = tblBlock.SelectedCells(0).Value.ToString
+        End If
         Me.Close()
     End Sub
     Private Sub pbCancel_Click(sender As System.Object, e As System.EventArgs) Handles pbCancel.Click
@@ -135,6 +137,9 @@ Public Class WadBlockSelect
     Private Sub PopulateBlock()
         Dim i As Integer = 0
         Dim iMax As Integer = 400
+        If bDkg Then
+            iMax = 1
+        End If
         Dim iBlocknr As Integer = 0
         Dim saRow() As String = Nothing
         Dim iLangId As Integer = 0
@@ -199,7 +204,9 @@ Public Class WadBlockSelect
     End Sub
 
     Private Sub tblBlock_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles tblBlock.CellDoubleClick
-        Me.SelectedBlock = tblBlock.SelectedCells(0).Value.ToString
+        If tblBlock.SelectedCells.Count > 0 Then
+            Me.SelectedBlock = tblBlock.SelectedCells(0).Value.ToString
+        End If
         Me.Close()
     End Sub
 
