@@ -79,7 +79,7 @@ Partial Public Class WadCase
         sSql = sSql & "UNION "
         ' tblPatBewert Utype 2
         Select Case tConnection.nDatabaseTypeIndex
-            Case DB_Connection.eDatabaseType.MsAccess, DB_Connection.eDatabaseType.MsSql
+            Case DB_Connection.eDatabaseType.MsAccess
                 sSql = sSql & "SELECT DISTINCT tblPatblocksubst.esubst_name AS substancename, tblTestartCat.testart_def,  " & _
                        "tblRelevanceCat.relevance_def, iif(isnull(tblSelectionCat.catvalue), 0, tblSelectionCat.catvalue), " & _
                        "iif(isnull(tblSelectionCat.cattext), " & _
