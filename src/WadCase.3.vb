@@ -605,6 +605,7 @@ Partial Public Class WadCase
 
     Private Sub PopulateRelevance()
 
+        Dim dbOld As Database = dbReaction
         dbReaction = New Database(tConnection, "tblReaction")
         dbReaction.SetDataSet(GetRelevance(False, True, False, False))
 
@@ -623,6 +624,9 @@ Partial Public Class WadCase
         End Try
 
         tblReaction.DataSource = dbReaction.GetDataSet.Tables("tblReaction")
+        If dbOld IsNot Nothing Then
+            dbOld.Dispose()
+        End If
 
         tblReaction.Refresh()
 
