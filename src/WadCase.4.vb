@@ -151,6 +151,8 @@ Partial Public Class WadCase
         End If
     End Sub
 
+    Private bPopulateCaseRetry As Boolean = False
+
     Private Function PopulateCaseData() As Boolean
         bDataChange = False
         If Options.ContainsKey("StationInput") Then
@@ -181,7 +183,7 @@ Partial Public Class WadCase
                 ' future consultations can be shown.
                 dtpConsultation.MinDate = String2Date("01.01.1970")
 
-                If String2Date(strArr(0)) > dtpConsultation.MaxDate Then
+                If String2Date(strArr(0)) > DateTime.Now.AddDays(90) Then
                     dtpConsultation.MaxDate = String2Date(strArr(0))
                 Else
                     dtpConsultation.MaxDate = DateTime.Now.AddDays(90)
@@ -224,10 +226,20 @@ Partial Public Class WadCase
                 bReturn = True
             Else
                 ' If there is no row or the query fails, the database is updated and the load is
-                ' retried through recursion.
-                UpdateDb(tConnection, oOptions, Me.GetType.Assembly)
-                bDataChange = True
-                bReturn = PopulateCaseData()
+                ' retried once through recursion.
+                If Not bPopulateCaseRetry Then
+                    UpdateDb(tConnection, oOptions, Me.GetType.Assembly)
+                    bDataChange = True
+                    bPopulateCaseRetry = True
+                    Try
+                        bReturn = PopulateCaseData()
+                    Finally
+                        bPopulateCaseRetry = False
+                    End Try
+                Else
+                    bDataChange = True
+                    bReturn = False
+                End If
             End If
         End Using
         Return bReturn
