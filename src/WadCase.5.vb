@@ -128,7 +128,7 @@ Partial Public Class WadCase
                 Select Case tConnection.nDatabaseTypeIndex
                     Case DB_Connection.eDatabaseType.DB_SQL_SERVER
                         tbCaseNorvivex.AddValue("dateconsultation", Date2ISODate(dtpConsultation.Value) & "T00:00:00", True, True)
-                    Case DB_Connection.eDatabaseType.DB_ODBC
+                    Case DB_Connection.eDatabaseType.DB_MS_ACCESS_95, DB_Connection.eDatabaseType.DB_MS_ACCESS_97, DB_Connection.eDatabaseType.DB_ODBC
                         tbCaseNorvivex.AddValue("dateconsultation", "#" & Date2ISODate(dtpConsultation.Value) & "#", False, True)
                     Case Else
                         tbCaseNorvivex.AddValue("dateconsultation", Date2ISODate(dtpConsultation.Value), True, True)
