@@ -542,7 +542,7 @@ Partial Public Class WadCase
             If Convert.ToInt32(tblBlock.Item(0, iR).Value) < 900 Then
                 sDateString = DateAndTime.String2ISODate(tblBlock.Item(3, iR).Value.ToString())
 
-                If iR > 0 Then sSql &= " OR "
+                If bSearch Then sSql &= " OR "
 
                 Select Case tConnection.nDatabaseTypeIndex
                     Case DB_Connection.eDatabaseType.DB_SQL_SERVER
@@ -561,7 +561,7 @@ Partial Public Class WadCase
 
         sSql &= " ORDER BY tblSubstance.substancename, tblBlock.blocknr, tblBlocksubst.[position] "
 
-        Using oDb As New Database(tConnection, "tblBlock")
+        Dim oDb As New Database(tConnection, "tblBlock")
 
             ' 15.04.2014 S11 und S24, wir müssen sicher gehen, dass wir ein Suchstirng haben
             ' Bei ersten mal hat diese Abfrage gefehlt, hat kein Fehler gemacht, aber beim 2 ten Mal, wenn man schön durch die Pat gehst,
@@ -595,7 +595,6 @@ Partial Public Class WadCase
             End If
 
             GetBlockSubstance = oDb
-        End Using
     End Function
 
     Private Function DoubleTesting() As Boolean
@@ -611,6 +610,7 @@ Partial Public Class WadCase
         Else
             DoubleTesting = False
         End If
+        oDb.Dispose()
 
     End Function
 
@@ -627,6 +627,7 @@ Partial Public Class WadCase
                 MessageBoxButtons.OK, _
                 MessageBoxIcon.Information)
         End If
+        oDb.Dispose()
 
     End Sub
 
@@ -651,15 +652,15 @@ Partial Public Class WadCase
         dParent = Date.Now().AddYears(-100)
 
         Dim dLastBlocks As Date = dParent
-        Try
-            For i As Integer = 0 To tblBlock.RowCount - 1
+        For i As Integer = 0 To tblBlock.RowCount - 1
+            Try
                 If dLastBlocks < CDate(tblBlock.Item(3, i).Value.ToString()) Then
                     dLastBlocks = CDate(tblBlock.Item(3, i).Value.ToString())
                 End If
-            Next
-        Catch
-            'do nothing
-        End Try
+            Catch
+                'do nothing
+            End Try
+        Next
 
         If dLastBlocks = dParent Then
             dLastBlocks = DateTime.Now
