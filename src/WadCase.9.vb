@@ -369,10 +369,11 @@ Partial Public Class WadCase
                         For i As Integer = 6 To 7 + tblTime.DataRowCount - 1
                             Try
                                 If tblBlock.GetDataSet.Tables(0).Columns(i).ColumnName = dicPosition.Item(sArr(0)) Then
-                                    ' Reaction position is 1-based and is used as the row index,
-                                    ' so position 3 lands in row 2. This relies on rows being
-                                    ' ordered by position and numbered from 1 without gaps.
-                                    tblBlock.SetDataRowItem(CType(sArr(1), Integer) - 1, i, sArr(2))
+                                    ' Without a position filter, the 1-based reaction position is
+                                    ' used as the row index, so position 3 lands in row 2. This
+                                    ' relies on rows being ordered by position and numbered from 1
+                                    ' without gaps. With a filter the single row is row 0.
+                                    tblBlock.SetDataRowItem(If(nPosition <> -99, 0, CType(sArr(1), Integer) - 1), i, sArr(2))
                                     ' Only an "n.t." at the first reading (column 6) takes the
                                     ' substance out of nCountAll, matched case-insensitively. An
                                     ' "n.t." at a later reading leaves the count as it is.
