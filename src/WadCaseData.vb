@@ -615,6 +615,7 @@ Partial Public Class WadCaseData
                 ' Non-Norvivex cases, and Norvivex cases in a database that has a tblcasealdatra
                 ' table, get the tblCaseALDATRA update.
                 If Not Me.bNorvivex OrElse bALDATRA Then
+                    If Me.bNorvivex Then oDatabase.ExecuteSql(sSql)
                     sSql = "UPDATE tblCaseALDATRA SET status = 'N' WHERE fallid = " & sCase & " "
                     If Me.oOptions.ContainsKey("HFG") AndAlso CBool(Me.oOptions("HFG")) Then
                         Dim sStat As String = ""
