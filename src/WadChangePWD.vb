@@ -96,6 +96,7 @@ Public Class WadChangePWD
 
         If bNoDb Then
             Me.Close()
+            Return
         End If
 
         'check list or text combobox
