@@ -350,12 +350,12 @@ Partial Public Class WadDbTest
     Me.Refresh()
     Application.DoEvents()
     ' This default only changes the sServerName field. The worker gets its server from the sServer
-    ' argument, which is passed on unchanged.
+    ' argument, with the same local default when that argument is empty.
     If String.IsNullOrWhiteSpace(sServerName) Then
       sServerName = "localhost"
     End If
     Dim tParams As SQL_SERVER_PARAMS = New SQL_SERVER_PARAMS
-    tParams.sServer = sServer
+    tParams.sServer = If(String.IsNullOrWhiteSpace(sServer), "localhost", sServer)
     tParams.sUser = sUser
     tParams.sPass = sPass
     ' RunWorkerAsync throws InvalidOperationException if the worker is still busy from an earlier
