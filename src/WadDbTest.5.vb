@@ -172,13 +172,13 @@ Partial Public Class WadDbTest
         Application.DoEvents()
         ' Existence is checked on the .mdb next to a .db3 path, e.g. "C:\wad\data.db3" gives
         ' "C:\wad\data.mdb". A path already ending in .mdb is checked as it stands.
-        If Not String.IsNullOrWhiteSpace(sDbPath) AndAlso Files.ExistFile(sDbPath.Replace(".db3", ".mdb")) Then
+        If Not String.IsNullOrWhiteSpace(sDbPath) AndAlso Files.ExistFile(Strings.Replace(sDbPath, ".db3", ".mdb", 1, -1, CompareMethod.Text)) Then
             ' tConnectionExtern still holds the fields set by the first test, including
             ' sErrorLogPath, which this block does not set.
             sType = Files.GetFileExtension(sDbPath.ToLower)
             If sType = ".db3" Then
                 sType = ".mdb"
-                tConnectionExtern.sDataSource = sDbPath.Replace(".db3", ".mdb")
+                tConnectionExtern.sDataSource = Strings.Replace(sDbPath, ".db3", ".mdb", 1, -1, CompareMethod.Text)
             Else
                 tConnectionExtern.sDataSource = sDbPath
             End If
@@ -229,7 +229,7 @@ Partial Public Class WadDbTest
                 sAdoPath &= Environment.NewLine
 
                 oDatabase.GetProviderVersion()
-                dfAdoPath.Text = sDbPath.Replace(".db3", ".mdb")
+                dfAdoPath.Text = Strings.Replace(sDbPath, ".db3", ".mdb", 1, -1, CompareMethod.Text)
                 sReturn = oDatabase.SqlDataSet("SELECT ipatid FROM tblPatient")
                 If String.IsNullOrWhiteSpace(sReturn) Then
                     dfAdoPathTest.Text = "Ok"
