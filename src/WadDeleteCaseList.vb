@@ -616,15 +616,19 @@ Public Class WadDeleteCaseList
                 Else
                     oDatabase.SqlDataSet("SELECT ipatid FROM tblCaseALDATRA WHERE fallid = " + iCaseID.ToString + " ")
                 End If
-                ' sPatientID stays empty when the ipatid value is blank.
-                oDatabase.GetDataRow(sRow, 0)
-                If Not String.IsNullOrWhiteSpace(sRow.ElementAt(0)) Then
-                    sPatientID = sRow.ElementAt(0).Trim
+                ' sPatientID stays empty when the ipatid value is blank or no case row exists.
+                If oDatabase.DataRowCount > 0 Then
+                    oDatabase.GetDataRow(sRow, 0)
+                    If Not String.IsNullOrWhiteSpace(sRow.ElementAt(0)) Then
+                        sPatientID = sRow.ElementAt(0).Trim
+                    End If
                 End If
             End Using
 
             'Fall löschen
-            If Me.PatientHasMoreCases(sPatientID) Then
+            If String.IsNullOrWhiteSpace(sPatientID) Then
+                lErrors.Add(iCaseID)
+            ElseIf Me.PatientHasMoreCases(sPatientID) Then
                 If Not Me.DeleteCase(iCaseID.ToString) Then
                     lErrors.Add(iCaseID)
                 End If
@@ -750,8 +754,8 @@ Public Class WadDeleteCaseList
     End Sub
 
     ''' <summary>
-    ''' Reading e.Result rethrows the worker's exception when DoWork failed. The empty Catch then
-    ''' drops the message, but the buttons have already been re-enabled above. After a cancellation
+    ''' When DoWork failed, the worker's exception is shown in a message box after the buttons have
+    ''' been re-enabled. After a cancellation
     ''' the result list is still set, so a message appears as usual.
     ''' </summary>
     Private Sub bgwDelete_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwDelete.RunWorkerCompleted
@@ -759,6 +763,10 @@ Public Class WadDeleteCaseList
             Me.pbDelete.Enabled = True
             Me.pbHold.Enabled = True
             Me.prbStat.Visible = False
+            If e.Error IsNot Nothing Then
+                MessageBox.Show("Unerwarteter Fehler! " + e.Error.Message)
+                Return
+            End If
             'Fehler?
             Dim lFehler As List(Of Integer) = e.Result
             If lFehler.Count > 0 Then
