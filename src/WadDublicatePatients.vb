@@ -95,7 +95,7 @@ Public Class WadDublicatePatients
 				sMessage = sMessage & sDeletePatient(ix)
 			Next
 
-			If sDeletePatient.Length > 0 Then
+			If sDeletePatient.Length > 1 Then
 				sMessage = oLanguage.CT("Wollen Sie die Patientennummern") & " " & sMessage & " " & oLanguage.CT("nach Patientennummer") & " " & sMainPatient & " " & oLanguage.CT("überführen?")
 			Else
 				sMessage = oLanguage.CT("Wollen Sie die Patientennummer") & " " & sMessage & " " & oLanguage.CT("nach Patientennummer") & " " & sMainPatient & " " & oLanguage.CT("überführen?")
@@ -330,8 +330,8 @@ Public Class WadDublicatePatients
 
 					Try
 						For i As Integer = 2 To tblData.ColumnCount - 1
-							tblDublicate.Columns(i).ReadOnly = True
-							tblDublicate.Columns(i).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+							tblData.Columns(i).ReadOnly = True
+							tblData.Columns(i).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
 						Next
 					Catch
 					End Try
@@ -492,22 +492,22 @@ Public Class WadDublicatePatients
 			oPrintDocument.tDocument.oData = tblDublicate
 			' Spaltenbreiten
 			Dim sWidth As String = ""
-			For x As Integer = 0 To tblData.ColumnCount - 1
+			For x As Integer = 0 To tblDublicate.ColumnCount - 1
 				If Not String.IsNullOrWhiteSpace(sWidth) Then
 					sWidth = sWidth & ","
-					sWidth = sWidth & tblDublicate.Columns(x).Width.ToString
 				End If
+				sWidth = sWidth & tblDublicate.Columns(x).Width.ToString
 			Next
 			oPrintDocument.tDocument.sColumnWidths = sWidth
 			oPrintDocument.tDocument.dicColumnHeaderNames = New Dictionary(Of Integer, String)
 			' Spaltenüberschriften
-			For x As Integer = 0 To tblData.ColumnCount - 1
-				oPrintDocument.tDocument.dicColumnHeaderNames.Add(x, tblData.Columns(x).Name)
+			For x As Integer = 0 To tblDublicate.ColumnCount - 1
+				oPrintDocument.tDocument.dicColumnHeaderNames.Add(x, tblDublicate.Columns(x).HeaderText)
 			Next
 			oPrintDocument.tDocument.bHeader = True ' Spaltenüberschriften drucken ?
-			If tblData.ColumnCount > 10 Then
+			If tblDublicate.ColumnCount > 10 Then
 				oPrintDocument.tDocument.oFont = New Font(Me.Font.FontFamily, 5, FontStyle.Regular)
-			ElseIf tblData.ColumnCount > 10 Then
+			ElseIf tblDublicate.ColumnCount > 10 Then
 				oPrintDocument.tDocument.oFont = New Font(Me.Font.FontFamily, 6.25, FontStyle.Regular)
 			Else
 				oPrintDocument.tDocument.oFont = New Font(Me.Font.FontFamily, 8.25, FontStyle.Regular)
