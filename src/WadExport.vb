@@ -773,6 +773,7 @@ Public Class WadExport
             Dim sSQL As String
             sSQL = "SELECT TblLogBookSys.ldate , ltyp "
             sSQL &= "FROM tblLogBookSys WHERE ltyp LIKE 'D' OR ltyp LIKE 'R' "
+            sSQL &= "ORDER BY tblLogBookSys.ldate "
             oDatabase.SqlDataSet(sSQL)
 
             ' Only rows of type 'D' or 'R' are read. The date of a 'D' row is returned. An empty
