@@ -210,11 +210,10 @@ Public Class WadGenerate
                 tDatabase.SqlDataSet("SELECT MAX(dateconsultation) FROM tblCaseALDATRA")
             End If
             tDatabase.GetDataRow(tUpdate, 0)
-            ' dbDays is the current time minus the newest consultation, with fractions kept. If
-            ' the newest case is 10.5 days old, the prompt shows CInt(10.5) = 10 (rounded to
-            ' even), but AddDays moves every date by the full 10.5 days, so time-of-day parts
-            ' shift too.
-            Dim dbDays As Double = (GetDateTime() - StringToDateTime(tUpdate(0))).TotalDays
+            ' dbDays is the current time minus the newest consultation in whole days, the fraction
+            ' cut off: 10.6 days gives 10, so the prompt shows the days every date moves and the
+            ' newest consultation lands on today.
+            Dim dbDays As Double = Math.Floor((GetDateTime() - StringToDateTime(tUpdate(0))).TotalDays)
             ' Button2 (Cancel) is the default, so pressing Enter does not shift anything. On
             ' Cancel, oSql stays empty and the empty script is still passed on below.
             If MessageBox.Show("Datumswerte um " & CInt(dbDays).ToString & " Tage verschieben?", "Datumswerte verschieben", MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.OK Then
@@ -353,13 +352,13 @@ Public Class WadGenerate
             Using tDatabase As New Database(tConnection, "tblCaseALDATRA")
                 If bNorvivex Then
                     'Waisen löschen
-                    tDatabase.ExecuteSql("DELETE FROM tblPatient WHERE ipatid NOT IN (SELECT fallid FROM tblCaseNorvivex)")
+                    tDatabase.ExecuteSql("DELETE FROM tblPatient WHERE ipatid NOT IN (SELECT ipatid FROM tblCaseNorvivex)")
                     tDatabase.ExecuteSql("DELETE FROM tblPatientNew WHERE fallid NOT IN (SELECT fallid FROM tblCaseNorvivex)")
                     tDatabase.ExecuteSql("DELETE FROM tblPatientOld WHERE fallid NOT IN (SELECT fallid FROM tblCaseNorvivex)")
                     tDatabase.ExecuteSql("DELETE FROM tblPatientTmp WHERE fallid NOT IN (SELECT fallid FROM tblCaseNorvivex)")
                 Else
                     'Waisen löschen
-                    tDatabase.ExecuteSql("DELETE FROM tblPatient WHERE ipatid NOT IN (SELECT fallid FROM tblCaseALDATRA)")
+                    tDatabase.ExecuteSql("DELETE FROM tblPatient WHERE ipatid NOT IN (SELECT ipatid FROM tblCaseALDATRA)")
                     tDatabase.ExecuteSql("DELETE FROM tblPatientNew WHERE fallid NOT IN (SELECT fallid FROM tblCaseALDATRA)")
                     tDatabase.ExecuteSql("DELETE FROM tblPatientOld WHERE fallid NOT IN (SELECT fallid FROM tblCaseALDATRA)")
                     tDatabase.ExecuteSql("DELETE FROM tblPatientTmp WHERE fallid NOT IN (SELECT fallid FROM tblCaseALDATRA)")
