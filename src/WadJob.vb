@@ -91,7 +91,8 @@ Public Class WadJob
                " ORDER BY catvalue "
         End If
 
-        If String.IsNullOrWhiteSpace(dbData.SqlDataSet(sSql)) Then
+        Dim sError As String = dbData.SqlDataSet(sSql)
+        If String.IsNullOrWhiteSpace(sError) Then
             tblJob1.DataSource = dbData.GetDataSet.Tables("tblSelectionCat")
             Try
                 tblJob1.AlternatingRowsDefaultCellStyle.BackColor = oAlternatingRowsColor
@@ -120,6 +121,7 @@ Public Class WadJob
             End Try
             Return True
         Else
+            MessageBox.Show(sError, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End If
     End Function
@@ -141,7 +143,8 @@ Public Class WadJob
             "WHERE catid = 17 AND LangID = " & sLanguageId & " AND catgroupid <> 9999 AND cattext like '%" & sSearch & "%') "
         sSql &= "ORDER BY catvalue "
 
-        If String.IsNullOrWhiteSpace(dbData.SqlDataSet(sSql)) Then
+        Dim sError As String = dbData.SqlDataSet(sSql)
+        If String.IsNullOrWhiteSpace(sError) Then
             tblJob2.DataSource = dbData.GetDataSet.Tables("tblSelectionCat")
             Try
                 tblJob2.AlternatingRowsDefaultCellStyle.BackColor = oAlternatingRowsColor
@@ -166,6 +169,7 @@ Public Class WadJob
             End Try
             Return True
         Else
+            MessageBox.Show(sError, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End If
     End Function
