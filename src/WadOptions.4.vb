@@ -17,6 +17,7 @@ Partial Public Class WadOptions
     Private oOptions As New Dictionary(Of String, Object)
     Private dicFtpList As New Dictionary(Of String, String)
     Private nStyle As Integer = 0
+    Private bZoomAvailable As Boolean = True
 
     Private bNorvivex As Boolean = False
     Private sRtOld As String = "s"
@@ -144,6 +145,7 @@ Partial Public Class WadOptions
                 Me.cbZoom.Checked = False
             End If
         Else
+            bZoomAvailable = False
             Me.lbZoom.Visible = False
             Me.lbZoom.Enabled = False
             Me.nudZoom.Visible = False
@@ -301,7 +303,7 @@ Partial Public Class WadOptions
 
         ' Zoom is written back only when Language.db3 existed at start. The controls stay visible
         ' while that file is in use, so the unchanged value is still saved then.
-        If Me.nudZoom.Visible Then
+        If bZoomAvailable Then
             oLanguage.SetZoom(Convert.ToInt32(Me.nudZoom.Value))
             ' The percent becomes a factor again, for example 125 gives 1.25.
             oLanguage.ZoomFactor = Convert.ToSingle(Me.nudZoom.Value / 100)
@@ -386,7 +388,9 @@ Partial Public Class WadOptions
     Private Sub pbAlternatingRowColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbAlternatingRowColor.Click
         ' The dialog opens with the current colour preset.
         Me.codAlternatingRowsColor.Color = Me.oAlternatingRowsColor
-        Me.codAlternatingRowsColor.ShowDialog()
+        If Me.codAlternatingRowsColor.ShowDialog() <> DialogResult.OK Then
+            Exit Sub
+        End If
         Me.oAlternatingRowsColor = Me.codAlternatingRowsColor.Color
         ' This draws into the existing image, so picAlternatingRowsColor must already hold one.
         Using g As Graphics = Graphics.FromImage(Me.picAlternatingRowsColor.Image)
@@ -626,7 +630,7 @@ Partial Public Class WadOptions
         SetOption("PasswordFromServer", Flag(cbPasswordFromServer.Checked))
         SetOption("PreviewPages", Flag(cbPrintPreview.Checked))
         SetOption("DefaultKltxLetterID", dfLetterTo.Text)
-        If nudZoom.Visible Then
+        If bZoomAvailable Then
             SetOption("Zoom", Convert.ToInt32(nudZoom.Value).ToString)
             SetOption("FontCorrection", Flag(cbZoom.Checked))
         End If
