@@ -109,7 +109,12 @@ Public Class WadPatientBlock
                 Try
                     If CBool(oOptions.Item("Home")) Then
                         'Daten speichern
-                        frmWadTestblockMain.SaveData()
+                        Try
+                            If Not frmWadTestblockMain.SaveData() Then Return True
+                        Catch exSave As Exception
+                            MessageBox.Show(exSave.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            Return True
+                        End Try
                         Me.Close()
                     Else
                         ' ist ausgeschaltet
