@@ -152,7 +152,9 @@ Public Class WadQmCase
             Dim oResMng As New System.Resources.ResourceManager([Assembly].GetExecutingAssembly().FullName.Split(New [Char]() {","c})(0).Replace(" "c, "_"c) + ".Bitmaps", Me.[GetType]().Assembly)
             ' The icon side is the cell height minus 6, centred horizontally and 3 pixels from the
             ' top. Example: a 40×24 cell at X 100 gives an 18×18 icon at X 111.
-            e.Graphics.DrawImage(DirectCast(oResMng.GetObject("Search35x35"), Image), New Rectangle(CInt(e.CellBounds.X + e.CellBounds.Width / 2.0 - ((e.CellBounds.Height - 6) / 2.0)), e.CellBounds.Y + 3, e.CellBounds.Height - 6, e.CellBounds.Height - 6))
+            Using oImage As Image = DirectCast(oResMng.GetObject("Search35x35"), Image)
+                e.Graphics.DrawImage(oImage, New Rectangle(CInt(e.CellBounds.X + e.CellBounds.Width / 2.0 - ((e.CellBounds.Height - 6) / 2.0)), e.CellBounds.Y + 3, e.CellBounds.Height - 6, e.CellBounds.Height - 6))
+            End Using
         End If
     End Sub
 
@@ -163,7 +165,9 @@ Public Class WadQmCase
 
             e.Paint(e.CellBounds, DataGridViewPaintParts.All)
             Dim oResMng As New System.Resources.ResourceManager([Assembly].GetExecutingAssembly().FullName.Split(New [Char]() {","c})(0).Replace(" "c, "_"c) + ".Bitmaps", Me.[GetType]().Assembly)
-            e.Graphics.DrawImage(DirectCast(oResMng.GetObject("Search35x35"), Image), New Rectangle(CInt(e.CellBounds.X + e.CellBounds.Width / 2.0 - ((e.CellBounds.Height - 6) / 2.0)), e.CellBounds.Y + 3, e.CellBounds.Height - 6, e.CellBounds.Height - 6))
+            Using oImage As Image = DirectCast(oResMng.GetObject("Search35x35"), Image)
+                e.Graphics.DrawImage(oImage, New Rectangle(CInt(e.CellBounds.X + e.CellBounds.Width / 2.0 - ((e.CellBounds.Height - 6) / 2.0)), e.CellBounds.Y + 3, e.CellBounds.Height - 6, e.CellBounds.Height - 6))
+            End Using
         End If
     End Sub
 
@@ -232,6 +236,7 @@ Public Class WadQmCase
                         pbAge.Picture = PushButton.ePicture.Warnicon
 
                     Else
+                        dfAgeMessage.Text = ""
                         pbAge.Picture = PushButton.ePicture.OK
 
                     End If
