@@ -58,8 +58,9 @@ Public Class WadReactionComment
 
     Private Sub pbSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbSave.Click
 
-        SaveData()
-        Me.Close()
+        If SaveData() Then
+            Me.Close()
+        End If
 
     End Sub
 
@@ -112,8 +113,9 @@ Public Class WadReactionComment
 
                     If CBool(oOptions.Item("Home")) Then
 
-                        SaveData()
-                        Me.Close()
+                        If SaveData() Then
+                            Me.Close()
+                        End If
                     Else
                         Return MyBase.ProcessCmdKey(msg, keyData)
                     End If
@@ -280,7 +282,7 @@ Public Class WadReactionComment
                         db.SqlDataSet("SELECT * FROM tblReadingNote WHERE ReadingNoteID = " & tblData.Item(3, i).Value.ToString & " ")
                         db.GetDataRow(sTmp, 0)
 
-                        Call oLogging.WriteLog(db.Update(db.GetColumnString, db.GetValueString, "1", "", True))
+                        Call oLogging.WriteLog(db.Update(db.GetColumnString, db.GetValueString, "1", "", True), sTmp)
                     End If
 
                     sError &= db.Update(db.GetColumnString, db.GetValueString, "1", "", False)
@@ -363,7 +365,7 @@ Public Class WadReactionComment
         If String.IsNullOrWhiteSpace(sError) Then
             Return True
         Else
-            MessageBox.Show(oLanguage.CT("Ein Fehler ist beim Speichern der Daten aufgetreten!"), oLanguage.CT("Datenbankfehler") & Environment.NewLine & sError, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Stop)
+            MessageBox.Show(oLanguage.CT("Ein Fehler ist beim Speichern der Daten aufgetreten!") & Environment.NewLine & sError, oLanguage.CT("Datenbankfehler"), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Stop)
             Return False
         End If
     End Function
