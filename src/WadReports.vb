@@ -127,6 +127,7 @@ Public Class WadReports
             dtpTo.Value = oMinMaxDate(1)
             dtpTo.MaxDate = oMinMaxDate(1)
             dtpFrom.MinDate = oMinMaxDate(0)
+            dtpFrom.MaxDate = oMinMaxDate(1)
 
 
             ' The start defaults to one year before the newest data date. If the data spans less
@@ -306,11 +307,11 @@ Public Class WadReports
             Me.Invoke(New del_ReportTime(AddressOf oReports_ReportTime), New Object() {sender, e})
         Else
             dfRefreshTime.Text = e.sText
+            dfRefresh.Text = Date2String(DateTime.Now)
             Application.DoEvents()
             Me.Refresh()
             Application.DoEvents()
         End If
-        dfRefresh.Text = Date2String(DateTime.Now)
     End Sub
 
     ''' <summary>
@@ -567,6 +568,10 @@ Public Class WadReports
     Private Sub bgwRefresh_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwRefresh.RunWorkerCompleted
         pbRefresh.Enabled = True
         prbStat.Visible = False
+        If e.Error IsNot Nothing Then
+            lbStatus.Text = e.Error.Message
+            MessageBox.Show(e.Error.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
 
         pbLists.Enabled = True
 
