@@ -41,6 +41,27 @@ Public Class PrintMonoTests
         End Using
     End Sub
 
+    ' A centred column cuts a text that is too long for it and keeps its width, so the next column
+    ' starts at the same place in every row.
+    <Fact>
+    Public Sub TextExportKeepsTheColumnAfterACutCentredText()
+        Using oPrint As New DocumentPrinting
+            oPrint.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.Array
+            oPrint.tDocument.sColumnAlignments = "c,l"
+            oPrint.tDocument.sColumnWidths = "10,30"
+            oPrint.tDocument.sColumnVisibles = "v,v"
+            oPrint.tDocument.oData = New String() {"Nickel", "5 %"}
+            oPrint.AddDocument(oPrint.tDocument)
+            oPrint.tDocument.oData = New String() {"Nickelsulfat-Hexahydrat in Vaseline", "2,5 %"}
+            oPrint.AddDocument(oPrint.tDocument)
+
+            Dim asLines() As String = oPrint.PrintToText().ToString().Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            Dim sShort As String = asLines.Single(Function(s) s.Contains("5 %") AndAlso Not s.Contains("2,5 %"))
+            Dim sLong As String = asLines.Single(Function(s) s.Contains("2,5 %"))
+            Assert.Equal(sShort.IndexOf("5 %"), sLong.IndexOf("2,5 %"))
+        End Using
+    End Sub
+
     ' Every image name that the code reads from a resource set by name.
     <Fact>
     Public Sub ImagesReadByNameExistInTheirResourceSets()
