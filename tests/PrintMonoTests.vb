@@ -113,6 +113,35 @@ Public Class PrintMonoTests
         Assert.IsType(Of StandardPrintController)(lstControllers.Last)
     End Sub
 
+    ' With two pages shown side by side, confirming the page settings counts the pages again and
+    ' the page list still holds every page.
+    <Fact>
+    Public Sub PageListAfterPageSettingsInTwoPageViewHoldsEveryPage()
+        Using oDocument As New PrintDocument, frmPreview As New PreviewPrint(oDocument)
+            Dim nPage As Integer = 0
+            AddHandler oDocument.BeginPrint, Sub(s, e) nPage = 0
+            AddHandler oDocument.PrintPage, Sub(s, e)
+                                                nPage += 1
+                                                e.Graphics.DrawString(nPage.ToString, SystemFonts.DefaultFont, Brushes.Black, 100, 100)
+                                                e.HasMorePages = nPage < 3
+                                            End Sub
+            frmPreview.Show()
+            For nLoop As Integer = 1 To 20
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Next
+            frmPreview.pbTwoPages.PerformClick()
+            Using oDialogs As New DialogTimer With {.DialogAction = Sub(f) f.AcceptButton.PerformClick()}
+                frmPreview.pbPageSettings.PerformClick()
+            End Using
+            For nLoop As Integer = 1 To 20
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Next
+            Assert.Equal({"1", "2", "3"}, frmPreview.coPage.Items.Cast(Of String).ToArray)
+        End Using
+    End Sub
+
     ' A right click on a value of the preview grid opens the menu with the column statistics.
     <Fact>
     Public Sub RightClickInTheExportGridOpensTheStatisticsMenu()
