@@ -239,4 +239,27 @@ Public Class DataRulesTests
         End Using
     End Sub
 
+    ' Testplan: deleting a read series of a case asks, and takes the ratings of that series' substances
+    ' only; the other series' ratings stay.
+    <Fact>
+    Public Sub DeletingASeriesKeepsTheOtherSeriesRatings()
+        Dim sCase As String = NewCase()
+        Dim sToday As String = Date.Today.ToString("yyyy-MM-dd")
+        Run(tConnection, "INSERT INTO tblSubstance (substanceid, substancename) VALUES (1, 'Nickelsulfat'), (2, 'Kobaltchlorid')",
+            "INSERT INTO tblTestSubst (testsubstid, substanceid) VALUES (1, 1), (2, 2)",
+            "INSERT INTO tblBlock (blockid, blocknr, blockname, testartid, block_from) VALUES (1, 1, 'Reihe A', 'A', '2000-01-01'), (2, 2, 'Reihe B', 'A', '2000-01-01')",
+            "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1, 1, 1), (2, 1, 2)",
+            "INSERT INTO tblPatchTest (fallid, blockid, datepatchtest) VALUES (" & sCase & ", 1, '" & sToday & "'), (" & sCase & ", 2, '" & sToday & "')",
+            "INSERT INTO tblReaction (fallid, blockid, position, timeid, reactid) VALUES (" & sCase & ", 1, 1, 'm', 3), (" & sCase & ", 2, 1, 'm', 4)",
+            "INSERT INTO tblBewert (fallid, substanceid, testartid, relevanceid) VALUES (" & sCase & ", 1, 'A', 1), (" & sCase & ", 2, 'A', 1)")
+        Using frmBlock As New WadBlock(tConnection, sCase, oOptions, Date.Now)
+            frmBlock.Show()
+            frmBlock.tblBlockPatient.ClearSelection()
+            frmBlock.tblBlockPatient.Rows(0).Selected = True
+            WithDialogs(Nothing, DialogResult.OK, Sub() frmBlock.pbDeleteBlock.PerformClick())
+        End Using
+        Assert.Equal({"2"}, Rows(tConnection, "SELECT blockid FROM tblReaction WHERE fallid = " & sCase))
+        Assert.Equal({"2"}, Rows(tConnection, "SELECT substanceid FROM tblBewert WHERE fallid = " & sCase))
+    End Sub
+
 End Class
