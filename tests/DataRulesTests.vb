@@ -262,4 +262,21 @@ Public Class DataRulesTests
         Assert.Equal({"2"}, Rows(tConnection, "SELECT substanceid FROM tblBewert WHERE fallid = " & sCase))
     End Sub
 
+    ' Anamnese 2: a weight saved without a height, confirmed as asked, is stored as typed.
+    <Fact>
+    Public Sub WeightWithoutHeightIsStored()
+        Dim sCase As String = NewCase()
+        Using frmHost As New Form, tcMain As New TabControl, tpAnamnese2 As New TabPage With {.Name = "tpAnamnese2"},
+              oAnamnese2 As New WadAnamnese2(1.0F, tConnection, sCase, "1", oOptions, 4, Date.Now)
+            tpAnamnese2.Controls.Add(oAnamnese2)
+            tcMain.TabPages.Add(tpAnamnese2)
+            frmHost.Controls.Add(tcMain)
+            frmHost.Show()
+            oAnamnese2.LoadWadAnamnese2()
+            oAnamnese2.dfK2.Text = "70"
+            WithDialogs(Nothing, DialogResult.Yes, Sub() Assert.True(oAnamnese2.SaveAnamnese2()))
+        End Using
+        Assert.Equal({"|70"}, Rows(tConnection, "SELECT height_k1, weight_k2 FROM tblAnamExtended WHERE fallid = " & sCase))
+    End Sub
+
 End Class
