@@ -168,6 +168,21 @@ Public Class DataRulesTests
         End Using
     End Sub
 
+    ' Zusatzfragenverwaltung: of a question that has answers, deleting an unused answer that is not
+    ' the last removes that answer, and the answers after it move up.
+    <Fact>
+    Public Sub AnsweredQuestionLosesTheDeletedAnswer()
+        Run(tConnection, "INSERT INTO tblAna_text (addonfieldid, addonfieldtext, valid_from) VALUES (100000, 'Haustiere?', '2020-01-01')",
+            "INSERT INTO tblAna_auspr (addonfieldid, auspr_codeid, auspr_text) VALUES (100000, 0, 'Hund'), (100000, 1, 'Katze'), (100000, 2, 'Maus')",
+            "INSERT INTO tblAna_data (fallid, addonfieldid, auspr_codeid) VALUES (1, 100000, 0)")
+        Using frmEdit As New WadAdditionalQuestionsEdit(tConnection, oOptions, 0)
+            frmEdit.Show()
+            frmEdit.tblData.CurrentCell = frmEdit.tblData.Item(2, 1)
+            frmEdit.pbDeleteRow2.PerformClick()
+        End Using
+        Assert.Equal({"0|Hund", "1|Maus"}, Rows(tConnection, "SELECT auspr_codeid, auspr_text FROM tblAna_auspr ORDER BY auspr_codeid"))
+    End Sub
+
     ' Datenübertragung: a case with an Epikutantest block written by the patient block form counts,
     ' and its export is written.
     <Fact>
