@@ -115,4 +115,22 @@ Public Class RoutineTests
         End Using
     End Sub
 
+    ' The case panel loads its case again after that case's row was deleted elsewhere.
+    <Fact>
+    Public Sub CaseReloadedAfterItsRowWasDeleted()
+        Using frmPatient As New WadPatient(tConnection, oOptions, False, "DE", False)
+            frmPatient.dfName.Text = "Muster"
+            frmPatient.dfFirstName.Text = "Anna"
+            frmPatient.coSex.SelectedIndex = 1
+            Assert.Equal("", frmPatient.SavePatient())
+        End Using
+        Using oCase As WadCase = CasePanel()
+            oCase.coPatient.SelectedIndex = 0
+            Assert.True(oCase.NewCase())
+            Run(tConnection, "DELETE FROM tblCaseALDATRA")
+            oCase.RefreshActualPatient()
+            Assert.Equal(0, oCase.tblBlock.RowCount)
+        End Using
+    End Sub
+
 End Class
