@@ -100,4 +100,26 @@ Public Class GenerateCsvTests
         End Using
     End Sub
 
+    ' Patienten-ID umnummerieren keeps the patients of the cases, whose ids are not the case ids.
+    ' Both message boxes are answered with OK.
+    <Fact>
+    Public Sub PatientRenumberingKeepsThePatientsOfTheCases()
+        Dim tConnection As DB_Connection = TestDatabase.Create(Path.Combine(sFolder, "renumber.db3"))
+        Run(tConnection, "INSERT INTO tblPatient (ipatid, patname) VALUES (5, 'Muster'), (8, 'Meier')",
+                         "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, typ) VALUES (1, 5, '2024-01-10', 4), (2, 8, '2024-01-11', 4)")
+        oDialogs.Dispose()
+        Using oTimer As New System.Windows.Forms.Timer With {.Interval = 100},
+              frmGenerate As New WadGenerate(tConnection, New Dictionary(Of String, Object), False)
+            AddHandler oTimer.Tick, Sub()
+                                        For Each frmBox As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
+                                            frmBox.DialogResult = DialogResult.OK
+                                        Next
+                                    End Sub
+            oTimer.Start()
+            frmGenerate.Show()
+            frmGenerate.pbChangePatid.PerformClick()
+        End Using
+        Assert.Equal({"Muster|1", "Meier|2"}, Rows(tConnection, "SELECT p.patname, c.fallid FROM tblPatient p JOIN tblCaseALDATRA c ON c.ipatid = p.ipatid ORDER BY c.fallid"))
+    End Sub
+
 End Class
