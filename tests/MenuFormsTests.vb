@@ -196,4 +196,34 @@ Public Class MenuFormsTests
         End Using
     End Sub
 
+    ' Fälle in der Liste löschen: an id with no case (9, listed first) counts as an error and the
+    ' list goes on, so case 1 and its patient, who has no other case, are deleted. The message
+    ' boxes are answered with OK.
+    <Fact>
+    Public Sub DeleteCaseListGoesOnAfterAnIdWithoutCase()
+        Dim tConnection As DB_Connection = CasesDatabase()
+        Dim oOldContext As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        Using oTimer As New System.Windows.Forms.Timer With {.Interval = 100},
+              frm As New WadDeleteCaseList(tConnection, New Dictionary(Of String, Object))
+            AddHandler oTimer.Tick, Sub()
+                                        For Each frmBox As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
+                                            frmBox.DialogResult = DialogResult.OK
+                                        Next
+                                    End Sub
+            oTimer.Start()
+            frm.Show()
+            frm.dfDeleteList.Text = "9" & vbLf & "1"
+            frm.pbDelete.PerformClick()
+            For i As Integer = 1 To 500
+                Application.DoEvents()
+                If frm.pbDelete.Enabled Then Exit For
+                Threading.Thread.Sleep(20)
+            Next
+        End Using
+        Threading.SynchronizationContext.SetSynchronizationContext(oOldContext)
+        Assert.Equal("2", Scalar(tConnection, "SELECT group_concat(fallid) FROM tblCaseALDATRA"))
+        Assert.Equal("2", Scalar(tConnection, "SELECT group_concat(ipatid) FROM tblPatient"))
+    End Sub
+
 End Class
