@@ -200,7 +200,7 @@ Partial Public Class WinAlldat
 
                                 sErrorInfo = tConnection.sDataSource & System.Environment.NewLine
 
-                                For i As Int32 = 0 To oDBS.DataRowCount
+                                For i As Int32 = 0 To oDBS.DataRowCount - 1
 
                                     oDBS.GetDataRow(sTables, i)
                                     sErrorInfo &= sTables(0) & " " & sTables(1) & System.Environment.NewLine
