@@ -33,7 +33,7 @@ Partial Friend Class Functions
         ' "pdf"; "C:\dossier.v2\lisezmoi" gives "", which falls through to the generic type. A
         ' Nothing, empty or malformed path makes the FileInfo constructor throw, so the generic
         ' fallback is never reached in that case.
-        extension = New FileInfo(sFileName).Extension.ToLower().Replace(".", "")
+        extension = New FileInfo(sFileName).Extension.ToLowerInvariant().Replace(".", "")
 
         ' All Case labels are lowercase with no leading dot, because that is the form the
         ' extension has just been reduced to. A new label written as ".PDF" or "PDF" would never
@@ -132,7 +132,7 @@ Partial Friend Class Functions
             Case "c"
                 Return "text/plain"
             Case "cat"
-                Return "application/nd.ms-pkiseccat"
+                Return "application/vnd.ms-pkiseccat"
             Case "cdf"
                 Return "application/x-cdf"
             ' "cer", "crt" and "der" all return the same certificate type, so any of these
@@ -201,7 +201,7 @@ Partial Friend Class Functions
             Case "dv"
                 Return "video/x-dv"
             Case "dwf"
-                Return "drawing/x-dwf (old)"
+                Return "drawing/x-dwf"
             Case "dwg"
                 Return "application/acad"
             Case "dxf"
