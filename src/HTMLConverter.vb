@@ -643,23 +643,23 @@ Public Class HTMLConverter
         'comments etc - anything that's enclosed inside < >
         sText = Regex.Replace(sText, "<[^>]*>", String.Empty, RegexOptions.IgnoreCase)
 
-        ' Any "&" still left at this point is removed together with the next two to six
-        ' characters, six when available, whether or not they form an entity.
-        sText = Regex.Replace(sText, "&(.{2,6})", String.Empty, RegexOptions.IgnoreCase)
+        ' Drops leftover entities such as "&nbsp;"; a plain "&" in the text, as in "Tom &
+        ' Jerry", stays.
+        sText = Regex.Replace(sText, "&(#?[a-z0-9]{2,6});", String.Empty, RegexOptions.IgnoreCase)
         'making paragraphs?
         sText = sText.Replace("\n", "\r")
 
         'replace spaces between single line breaks.
-        sText = Regex.Replace(sText, "(\r)( )+(\r)", "\r\r", RegexOptions.IgnoreCase)
+        sText = Regex.Replace(sText, "(\\r)( )+(\\r)", "\r\r", RegexOptions.IgnoreCase)
 
         'replace spaces between single tab sign.
-        sText = Regex.Replace(sText, "(\t)( )+(\t)", "\t\t", RegexOptions.IgnoreCase)
-        sText = Regex.Replace(sText, "(\t)( )+(\r)", "\t\r", RegexOptions.IgnoreCase)
-        sText = Regex.Replace(sText, "(\r)( )+(\t)", "\r\t", RegexOptions.IgnoreCase)
+        sText = Regex.Replace(sText, "(\\t)( )+(\\t)", "\t\t", RegexOptions.IgnoreCase)
+        sText = Regex.Replace(sText, "(\\t)( )+(\\r)", "\t\r", RegexOptions.IgnoreCase)
+        sText = Regex.Replace(sText, "(\\r)( )+(\\t)", "\r\t", RegexOptions.IgnoreCase)
 
         'remove all spaces (and tab signs) between single line breaks.
-        sText = Regex.Replace(sText, "(\r)(\t)+(\r)", "\r\r", RegexOptions.IgnoreCase)
-        sText = Regex.Replace(sText, "(\r)(\t)+", "\r\t", RegexOptions.IgnoreCase)
+        sText = Regex.Replace(sText, "(\\r)(\\t)+(\\r)", "\r\r", RegexOptions.IgnoreCase)
+        sText = Regex.Replace(sText, "(\\r)(\\t)+", "\r\t", RegexOptions.IgnoreCase)
 
 
         'replace more than three single breaks with just two.
