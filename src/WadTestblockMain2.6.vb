@@ -743,7 +743,9 @@ Partial Public Class WadTestblockMain2
                 Dim r As System.Resources.ResourceManager
                 r = New System.Resources.ResourceManager(System.Reflection.Assembly.GetExecutingAssembly().FullName.Split(","c)(0).Replace(" "c, "_"c) & ".Bitmaps", Me.GetType().Assembly)
 
-                e.Graphics.DrawImage(CType(r.GetObject("Up32x32"), System.Drawing.Image), New System.Drawing.Rectangle(CInt(e.CellBounds.X + e.CellBounds.Width / 2 - (e.CellBounds.Height - 6) / 2), e.CellBounds.Y + 3, e.CellBounds.Height - 6, e.CellBounds.Height - 6))
+                Using oImage As System.Drawing.Image = CType(r.GetObject("Up32x32"), System.Drawing.Image)
+                    e.Graphics.DrawImage(oImage, New System.Drawing.Rectangle(CInt(e.CellBounds.X + e.CellBounds.Width / 2 - (e.CellBounds.Height - 6) / 2), e.CellBounds.Y + 3, e.CellBounds.Height - 6, e.CellBounds.Height - 6))
+                End Using
 
             End If
 
@@ -756,7 +758,9 @@ Partial Public Class WadTestblockMain2
             Dim r As System.Resources.ResourceManager
             r = New System.Resources.ResourceManager(System.Reflection.Assembly.GetExecutingAssembly().FullName.Split(","c)(0).Replace(" "c, "_"c) & ".Bitmaps", Me.GetType().Assembly)
 
-            e.Graphics.DrawImage(CType(r.GetObject("Down32x32"), System.Drawing.Image), New System.Drawing.Rectangle(CInt(e.CellBounds.X + e.CellBounds.Width / 2 - (e.CellBounds.Height - 6) / 2), e.CellBounds.Y + 3, e.CellBounds.Height - 6, e.CellBounds.Height - 6))
+            Using oImage As System.Drawing.Image = CType(r.GetObject("Down32x32"), System.Drawing.Image)
+                e.Graphics.DrawImage(oImage, New System.Drawing.Rectangle(CInt(e.CellBounds.X + e.CellBounds.Width / 2 - (e.CellBounds.Height - 6) / 2), e.CellBounds.Y + 3, e.CellBounds.Height - 6, e.CellBounds.Height - 6))
+            End Using
 
         End If
 
