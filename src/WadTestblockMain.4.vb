@@ -710,6 +710,7 @@ Partial Public Class WadTestblockMain
             e.Handled = True
             e.Paint(e.CellBounds, DataGridViewPaintParts.All)
             e.Graphics.DrawImage(oImage, New System.Drawing.Rectangle(CInt(e.CellBounds.X + e.CellBounds.Width / 2 - (e.CellBounds.Height - 6) / 2), e.CellBounds.Y + 3, e.CellBounds.Height - 6, e.CellBounds.Height - 6))
+            oImage.Dispose()
         End If
     End Sub
 
