@@ -229,7 +229,7 @@ Public Class WadTestblockDeactivate
                 PopulateBlock()
                 Return True
             Else
-                MessageBox.Show(oLanguage.CT("Ein Fehler ist beim Speichern der Daten aufgetreten!"), oLanguage.CT("Datenbankfehler") & Environment.NewLine & sError, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(oLanguage.CT("Ein Fehler ist beim Speichern der Daten aufgetreten!") & Environment.NewLine & sError, oLanguage.CT("Datenbankfehler"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End Using
 
