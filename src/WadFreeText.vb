@@ -131,8 +131,9 @@ Public Class WadFreeText
 
 
     Private Sub pbSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbSave.Click
-        SaveData()
-        Me.Close()
+        If Not SaveData() Then
+            Me.Close()
+        End If
     End Sub
 
     Private Sub pbCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbCancel.Click
@@ -243,8 +244,9 @@ Public Class WadFreeText
                     ' A missing option or one that can't be read as Boolean throws and falls back
                     ' to normal key handling.
                     If CBool(oOptions("Home")) Then
-                        SaveData()
-                        Me.Close()
+                        If Not SaveData() Then
+                            Me.Close()
+                        End If
                     Else
                         Return MyBase.ProcessCmdKey(msg, keyData)
                     End If
@@ -312,9 +314,7 @@ Public Class WadFreeText
     End Sub
 
     Private Sub LöschenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDelete.Click
-        ' A selection of only blanks counts as none, so the character after the caret is removed
-        ' instead.
-        If Not String.IsNullOrWhiteSpace(dfEditor.SelectedText) Then
+        If Not String.IsNullOrEmpty(dfEditor.SelectedText) Then
             dfEditor.SelectedText = ""
         Else
             Try
