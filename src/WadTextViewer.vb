@@ -282,8 +282,9 @@ Public Class WadTextViewer
     Private Sub Print()
         'Druckvorgang starten
         If bRtf Then
-            Dim oPviewPrint As New PreviewPrint(Me.oPrintDocument)
-            oPviewPrint.ShowDialog()
+            Using oPviewPrint As New PreviewPrint(Me.oPrintDocument)
+                oPviewPrint.ShowDialog()
+            End Using
         Else
             Using oDocumentPrinting As New DocumentPrinting(nStyle)
 
