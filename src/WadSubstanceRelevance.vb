@@ -169,7 +169,7 @@ Public Class WadSubstanceRelevance
                         Dim psWert = ""
                         db_save.SqlDataSet("SELECT * FROM tblTestartCat WHERE testartid = '" & sTestartId & "' ")
                         db_save.GetDataRow(psWert, 0)
-                        oLogging.WriteLog(sSql)
+                        oLogging.WriteLog(sSql, psWert)
                     End If
                     db_save.ExecuteSql(sSql)
                 End If
