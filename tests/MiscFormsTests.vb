@@ -65,4 +65,22 @@ Public Class MiscFormsTests
         Assert.Equal("2", asRow(1))
     End Sub
 
+    ' Login2 gives the typed password only through Ok; closed any other way, as by the window's
+    ' close button, it gives "", as Cancel does.
+    <Fact>
+    Public Sub PasswordDialogClosedWithoutOkGivesNoPassword()
+        Using oDialogs As New DialogTimer, frmLogin As New Login2
+            oDialogs.DialogAction = Sub(frm)
+                                        CType(frm, Login2).dfPassword.Text = "Geheim-1"
+                                        frm.Close()
+                                    End Sub
+            Assert.Equal("", frmLogin.ShowDialog())
+            oDialogs.DialogAction = Sub(frm)
+                                        CType(frm, Login2).dfPassword.Text = "Geheim-1"
+                                        CType(frm, Login2).pbOk.PerformClick()
+                                    End Sub
+            Assert.Equal("Geheim-1", frmLogin.ShowDialog())
+        End Using
+    End Sub
+
 End Class
