@@ -123,6 +123,20 @@ Public Class LanguageTests
         File.Delete(sExport)
     End Sub
 
+    ' Sprachen > Spracheinstellung: a new language typed with a trailing space is stored under the
+    ' trimmed name together with the culture picked for it.
+    <Fact>
+    Public Sub NewLanguageNamedWithATrailingSpaceKeepsItsCulture()
+        NewDatabase().Dispose()
+        Using oDialogs As New DialogTimer, frmEdit As New EditLanguage
+            frmEdit.Show()
+            frmEdit.coLanguage.Text = "English "
+            oDialogs.DialogAction = Sub(frm) CType(frm, SearchCulture).pbOk.PerformClick()
+            frmEdit.pbNew.PerformClick()
+        End Using
+        Assert.Equal({"English|127"}, TestDatabase.Rows(Connection(), "SELECT [LANGUAGE], CULTURE_ID FROM LANGUAGE_SETTINGS WHERE [LANGUAGE] LIKE 'English%'"))
+    End Sub
+
     Private Shared Function NewForm() As Form
         Dim oForm As New Form
         oForm.Name = "LanguageTestForm"
