@@ -104,4 +104,40 @@ Public Class ReportTests
         End Using
     End Sub
 
+    ''' <summary>Setting a first password on a report whose fields hold no free text stores the report's crypt hash.</summary>
+    <Fact>
+    Public Sub FirstPasswordOfAReportWithoutFreeTextIsStored()
+        DesignAndSave("Meier", True)
+
+        Using oReport As New Report(New Controls1.Frame)
+            oReport.LoadReport(sFile, "Test", True)
+            Assert.True(oReport.ChangePassword("", "Geheim-1"))
+        End Using
+
+        Dim tConn As New DB_Connection With {.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE, .sDataSource = sFile}
+        Dim asRow() As String = TestDatabase.Rows(tConn, "SELECT CRYPT, CRYPT_HASH FROM REPORT_OPTIONS WHERE REPORT = 'Test'")
+        Assert.Single(asRow)
+        Assert.StartsWith("1|", asRow(0))
+        Assert.NotEqual("1|", asRow(0))
+    End Sub
+
+    ''' <summary>Printing to a file prints the loaded entry, and a new entry with no stored values prints blank fields.</summary>
+    <Fact>
+    Public Sub PrintingALoadedAndANewEntryToAFile()
+        DesignAndSave("Meier", True)
+
+        Using oReport As New Report(New Controls1.Frame)
+            oReport.LoadReport(sFile, "Test", True)
+            oReport.LoadData(0)
+            Dim sLoaded As String = Path.Combine(sFolder, "loaded.txt")
+            Assert.True(oReport.PrintActualData(sLoaded))
+            Assert.Contains("Meier", File.ReadAllText(sLoaded))
+
+            oReport.NewData()
+            Dim sNew As String = Path.Combine(sFolder, "new.txt")
+            Assert.True(oReport.PrintActualData(sNew))
+            Assert.DoesNotContain("Meier", File.ReadAllText(sNew))
+        End Using
+    End Sub
+
 End Class
