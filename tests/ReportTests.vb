@@ -140,4 +140,18 @@ Public Class ReportTests
         End Using
     End Sub
 
+    ''' <summary>An entry of a report with a picture box that takes no pictures is saved.</summary>
+    <Fact>
+    Public Sub EntryWithAFixedPictureBoxIsSaved()
+        Using oReport As Report = TestReport.Create(sFile, New Controls1.ImageBox With {.Name = "ibPicture", .Location = New Point(10, 70)})
+            oReport.NewData()
+            oReport.Root.Controls("dfName").Text = "Meier"
+            Assert.Equal("", oReport.SaveData())
+        End Using
+        Using oReport As New Report(New Controls1.Frame)
+            oReport.LoadReport(sFile, "Test", True)
+            Assert.Equal(1, oReport.NumberOfRows)
+        End Using
+    End Sub
+
 End Class
