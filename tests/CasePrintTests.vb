@@ -165,6 +165,30 @@ Public Class CasePrintTests
         Assert.Matches("Teststadt<br>Allergieambulanz<br></p>", sHtml)
     End Sub
 
+    ' With the KIS plug-in beside the program, the protocol goes to the KIS under the case's patient
+    ' (1), not under the case id (7).
+    <Fact>
+    Public Sub KisExportNamesThePatientOfTheCase()
+        Dim sBase As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim sSource As String = sBase
+        Do Until File.Exists(Path.Combine(sSource, "src", "bin", "Debug", "net48", "winalldatexport.dll"))
+            sSource = Path.GetDirectoryName(sSource.TrimEnd(Path.DirectorySeparatorChar))
+        Loop
+        File.Copy(Path.Combine(sSource, "src", "bin", "Debug", "net48", "winalldatexport.dll"), Path.Combine(sBase, "winalldatexport.dll"), True)
+        Try
+            Using oCase As WadCase = OpenCase(New Dictionary(Of String, Object) From {
+                {"language", "2001"}, {"KisSystem", "1"}, {"KisOutput", sFolder}, {"KisOutputFormat", "0"}, {"KisFormatstring", "%F"}})
+                oCase.PrintProtocol(True)
+            End Using
+            Dim oRecord As New Xml.XmlDocument
+            oRecord.Load(Path.Combine(sBase, "KIS", "Export", "7_Testprotokoll.pdf.xml"))
+            Assert.Equal({"1", "7"}, {oRecord.SelectSingleNode("/KisRecord/ipatid").InnerText, oRecord.SelectSingleNode("/KisRecord/fallid").InnerText})
+        Finally
+            If Directory.Exists(Path.Combine(sBase, "KIS")) Then Directory.Delete(Path.Combine(sBase, "KIS"), True)
+            File.Delete(Path.Combine(sBase, "winalldatexport.dll"))
+        End Try
+    End Sub
+
     Private Shared Function PdfText(ByVal sPdf As String) As String
         Dim oStart As New ProcessStartInfo("pdftotext", "-layout """ & sPdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using oProcess As Process = Process.Start(oStart)
