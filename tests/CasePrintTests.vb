@@ -169,24 +169,16 @@ Public Class CasePrintTests
     ' (1), not under the case id (7).
     <Fact>
     Public Sub KisExportNamesThePatientOfTheCase()
-        Dim sBase As String = AppDomain.CurrentDomain.BaseDirectory
-        Dim sSource As String = sBase
-        Do Until File.Exists(Path.Combine(sSource, "src", "bin", "Debug", "net48", "winalldatexport.dll"))
-            sSource = Path.GetDirectoryName(sSource.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
-        File.Copy(Path.Combine(sSource, "src", "bin", "Debug", "net48", "winalldatexport.dll"), Path.Combine(sBase, "winalldatexport.dll"), True)
-        Try
-            Using oCase As WadCase = OpenCase(New Dictionary(Of String, Object) From {
-                {"language", "2001"}, {"KisSystem", "1"}, {"KisOutput", sFolder}, {"KisOutputFormat", "0"}, {"KisFormatstring", "%F"}})
-                oCase.PrintProtocol(True)
-            End Using
-            Dim oRecord As New Xml.XmlDocument
-            oRecord.Load(Path.Combine(sBase, "KIS", "Export", "7_Testprotokoll.pdf.xml"))
-            Assert.Equal({"1", "7"}, {oRecord.SelectSingleNode("/KisRecord/ipatid").InnerText, oRecord.SelectSingleNode("/KisRecord/fallid").InnerText})
-        Finally
-            If Directory.Exists(Path.Combine(sBase, "KIS")) Then Directory.Delete(Path.Combine(sBase, "KIS"), True)
-            File.Delete(Path.Combine(sBase, "winalldatexport.dll"))
-        End Try
+        TestKis.WithPlugin("winalldatexport.dll", "Export",
+            Sub(sExport)
+                Using oCase As WadCase = OpenCase(New Dictionary(Of String, Object) From {
+                    {"language", "2001"}, {"KisSystem", "1"}, {"KisOutput", sFolder}, {"KisOutputFormat", "0"}, {"KisFormatstring", "%F"}})
+                    oCase.PrintProtocol(True)
+                End Using
+                Dim oRecord As New Xml.XmlDocument
+                oRecord.Load(Path.Combine(sExport, "7_Testprotokoll.pdf.xml"))
+                Assert.Equal({"1", "7"}, {oRecord.SelectSingleNode("/KisRecord/ipatid").InnerText, oRecord.SelectSingleNode("/KisRecord/fallid").InnerText})
+            End Sub)
     End Sub
 
     Private Shared Function PdfText(ByVal sPdf As String) As String

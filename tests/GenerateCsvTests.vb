@@ -107,15 +107,8 @@ Public Class GenerateCsvTests
         Dim tConnection As DB_Connection = TestDatabase.Create(Path.Combine(sFolder, "renumber.db3"))
         Run(tConnection, "INSERT INTO tblPatient (ipatid, patname) VALUES (5, 'Muster'), (8, 'Meier')",
                          "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, typ) VALUES (1, 5, '2024-01-10', 4), (2, 8, '2024-01-11', 4)")
-        oDialogs.Dispose()
-        Using oTimer As New System.Windows.Forms.Timer With {.Interval = 100},
-              frmGenerate As New WadGenerate(tConnection, New Dictionary(Of String, Object), False)
-            AddHandler oTimer.Tick, Sub()
-                                        For Each frmBox As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
-                                            frmBox.DialogResult = DialogResult.OK
-                                        Next
-                                    End Sub
-            oTimer.Start()
+        oDialogs.Answer = DialogResult.OK
+        Using frmGenerate As New WadGenerate(tConnection, New Dictionary(Of String, Object), False)
             frmGenerate.Show()
             frmGenerate.pbChangePatid.PerformClick()
         End Using

@@ -202,16 +202,8 @@ Public Class MenuFormsTests
     <Fact>
     Public Sub DeleteCaseListGoesOnAfterAnIdWithoutCase()
         Dim tConnection As DB_Connection = CasesDatabase()
-        Dim oOldContext As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
-        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-        Using oTimer As New System.Windows.Forms.Timer With {.Interval = 100},
+        Using oDialogs As New DialogTimer With {.Answer = DialogResult.OK},
               frm As New WadDeleteCaseList(tConnection, New Dictionary(Of String, Object))
-            AddHandler oTimer.Tick, Sub()
-                                        For Each frmBox As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
-                                            frmBox.DialogResult = DialogResult.OK
-                                        Next
-                                    End Sub
-            oTimer.Start()
             frm.Show()
             frm.dfDeleteList.Text = "9" & vbLf & "1"
             frm.pbDelete.PerformClick()
@@ -221,7 +213,6 @@ Public Class MenuFormsTests
                 Threading.Thread.Sleep(20)
             Next
         End Using
-        Threading.SynchronizationContext.SetSynchronizationContext(oOldContext)
         Assert.Equal("2", Scalar(tConnection, "SELECT group_concat(fallid) FROM tblCaseALDATRA"))
         Assert.Equal("2", Scalar(tConnection, "SELECT group_concat(ipatid) FROM tblPatient"))
     End Sub

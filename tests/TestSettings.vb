@@ -64,24 +64,28 @@ Public Module TestReport
 
 End Module
 
-' Runs oAction with the KIS plug-in of the program's build beside the tests and the folder KIS\Import
-' that it reads (handed to oAction); both are removed again afterwards.
+' Runs oAction with a KIS plug-in of the program's build beside the tests and its folder KIS\<sFolder>
+' (handed to oAction); both are removed again afterwards.
 Public Module TestKis
 
     Public Sub WithImportFolder(ByVal oAction As Action(Of String))
+        WithPlugin("winalldatimport.dll", "Import", oAction)
+    End Sub
+
+    Public Sub WithPlugin(ByVal sPlugin As String, ByVal sFolder As String, ByVal oAction As Action(Of String))
         Dim sBase As String = AppDomain.CurrentDomain.BaseDirectory
         Dim sSource As String = sBase
-        Do Until File.Exists(Path.Combine(sSource, "src", "bin", "Debug", "net48", "winalldatimport.dll"))
+        Do Until File.Exists(Path.Combine(sSource, "src", "bin", "Debug", "net48", sPlugin))
             sSource = Path.GetDirectoryName(sSource.TrimEnd(Path.DirectorySeparatorChar))
         Loop
-        File.Copy(Path.Combine(sSource, "src", "bin", "Debug", "net48", "winalldatimport.dll"), Path.Combine(sBase, "winalldatimport.dll"), True)
-        Dim sImport As String = Path.Combine(sBase, "KIS", "Import")
-        Directory.CreateDirectory(sImport)
+        File.Copy(Path.Combine(sSource, "src", "bin", "Debug", "net48", sPlugin), Path.Combine(sBase, sPlugin), True)
+        Dim sKisFolder As String = Path.Combine(sBase, "KIS", sFolder)
+        Directory.CreateDirectory(sKisFolder)
         Try
-            oAction(sImport)
+            oAction(sKisFolder)
         Finally
             Directory.Delete(Path.Combine(sBase, "KIS"), True)
-            File.Delete(Path.Combine(sBase, "winalldatimport.dll"))
+            File.Delete(Path.Combine(sBase, sPlugin))
         End Try
     End Sub
 
@@ -94,6 +98,8 @@ Public Class DialogTimer
 
     Public ReadOnly Boxes As New List(Of Form)
     Public DialogAction As Action(Of Form) = Nothing
+    ' The answer a message box gets; None closes it.
+    Public Answer As DialogResult = DialogResult.None
     Private ReadOnly oOldContext As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
     Private ReadOnly oTimer As New System.Windows.Forms.Timer With {.Interval = 200}
 
@@ -103,7 +109,7 @@ Public Class DialogTimer
                                     For Each frmOpen As Form In Application.OpenForms.Cast(Of Form).ToList
                                         If frmOpen.GetType.Name = "MessageBoxForm" Then
                                             If Not Boxes.Contains(frmOpen) Then Boxes.Add(frmOpen)
-                                            frmOpen.Close()
+                                            If Answer = DialogResult.None Then frmOpen.Close() Else frmOpen.DialogResult = Answer
                                         ElseIf DialogAction IsNot Nothing AndAlso frmOpen.Modal Then
                                             Dim oAction As Action(Of Form) = DialogAction
                                             DialogAction = Nothing
