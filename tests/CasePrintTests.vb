@@ -165,6 +165,22 @@ Public Class CasePrintTests
         Assert.Matches("Teststadt<br>Allergieambulanz<br></p>", sHtml)
     End Sub
 
+    ' With the KIS plug-in beside the program, the protocol goes to the KIS under the case's patient
+    ' (1), not under the case id (7).
+    <Fact>
+    Public Sub KisExportNamesThePatientOfTheCase()
+        TestKis.WithPlugin("winalldatexport.dll", "Export",
+            Sub(sExport)
+                Using oCase As WadCase = OpenCase(New Dictionary(Of String, Object) From {
+                    {"language", "2001"}, {"KisSystem", "1"}, {"KisOutput", sFolder}, {"KisOutputFormat", "0"}, {"KisFormatstring", "%F"}})
+                    oCase.PrintProtocol(True)
+                End Using
+                Dim oRecord As New Xml.XmlDocument
+                oRecord.Load(Path.Combine(sExport, "7_Testprotokoll.pdf.xml"))
+                Assert.Equal({"1", "7"}, {oRecord.SelectSingleNode("/KisRecord/ipatid").InnerText, oRecord.SelectSingleNode("/KisRecord/fallid").InnerText})
+            End Sub)
+    End Sub
+
     Private Shared Function PdfText(ByVal sPdf As String) As String
         Dim oStart As New ProcessStartInfo("pdftotext", "-layout """ & sPdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using oProcess As Process = Process.Start(oStart)

@@ -168,6 +168,21 @@ Public Class DataRulesTests
         End Using
     End Sub
 
+    ' Zusatzfragenverwaltung: of a question that has answers, deleting an unused answer that is not
+    ' the last removes that answer, and the answers after it move up.
+    <Fact>
+    Public Sub AnsweredQuestionLosesTheDeletedAnswer()
+        Run(tConnection, "INSERT INTO tblAna_text (addonfieldid, addonfieldtext, valid_from) VALUES (100000, 'Haustiere?', '2020-01-01')",
+            "INSERT INTO tblAna_auspr (addonfieldid, auspr_codeid, auspr_text) VALUES (100000, 0, 'Hund'), (100000, 1, 'Katze'), (100000, 2, 'Maus')",
+            "INSERT INTO tblAna_data (fallid, addonfieldid, auspr_codeid) VALUES (1, 100000, 0)")
+        Using frmEdit As New WadAdditionalQuestionsEdit(tConnection, oOptions, 0)
+            frmEdit.Show()
+            frmEdit.tblData.CurrentCell = frmEdit.tblData.Item(2, 1)
+            frmEdit.pbDeleteRow2.PerformClick()
+        End Using
+        Assert.Equal({"0|Hund", "1|Maus"}, Rows(tConnection, "SELECT auspr_codeid, auspr_text FROM tblAna_auspr ORDER BY auspr_codeid"))
+    End Sub
+
     ' Datenübertragung: a case with an Epikutantest block written by the patient block form counts,
     ' and its export is written.
     <Fact>
@@ -237,6 +252,46 @@ Public Class DataRulesTests
             frmQm.Show()
             Assert.Equal("2", frmQm.tblTimeId.Rows(0).Cells(1).Value.ToString)
         End Using
+    End Sub
+
+    ' Testplan: deleting a read series of a case asks, and takes the ratings of that series' substances
+    ' only; the other series' ratings stay.
+    <Fact>
+    Public Sub DeletingASeriesKeepsTheOtherSeriesRatings()
+        Dim sCase As String = NewCase()
+        Dim sToday As String = Date.Today.ToString("yyyy-MM-dd")
+        Run(tConnection, "INSERT INTO tblSubstance (substanceid, substancename) VALUES (1, 'Nickelsulfat'), (2, 'Kobaltchlorid')",
+            "INSERT INTO tblTestSubst (testsubstid, substanceid) VALUES (1, 1), (2, 2)",
+            "INSERT INTO tblBlock (blockid, blocknr, blockname, testartid, block_from) VALUES (1, 1, 'Reihe A', 'A', '2000-01-01'), (2, 2, 'Reihe B', 'A', '2000-01-01')",
+            "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1, 1, 1), (2, 1, 2)",
+            "INSERT INTO tblPatchTest (fallid, blockid, datepatchtest) VALUES (" & sCase & ", 1, '" & sToday & "'), (" & sCase & ", 2, '" & sToday & "')",
+            "INSERT INTO tblReaction (fallid, blockid, position, timeid, reactid) VALUES (" & sCase & ", 1, 1, 'm', 3), (" & sCase & ", 2, 1, 'm', 4)",
+            "INSERT INTO tblBewert (fallid, substanceid, testartid, relevanceid) VALUES (" & sCase & ", 1, 'A', 1), (" & sCase & ", 2, 'A', 1)")
+        Using frmBlock As New WadBlock(tConnection, sCase, oOptions, Date.Now)
+            frmBlock.Show()
+            frmBlock.tblBlockPatient.ClearSelection()
+            frmBlock.tblBlockPatient.Rows(0).Selected = True
+            WithDialogs(Nothing, DialogResult.OK, Sub() frmBlock.pbDeleteBlock.PerformClick())
+        End Using
+        Assert.Equal({"2"}, Rows(tConnection, "SELECT blockid FROM tblReaction WHERE fallid = " & sCase))
+        Assert.Equal({"2"}, Rows(tConnection, "SELECT substanceid FROM tblBewert WHERE fallid = " & sCase))
+    End Sub
+
+    ' Anamnese 2: a weight saved without a height, confirmed as asked, is stored as typed.
+    <Fact>
+    Public Sub WeightWithoutHeightIsStored()
+        Dim sCase As String = NewCase()
+        Using frmHost As New Form, tcMain As New TabControl, tpAnamnese2 As New TabPage With {.Name = "tpAnamnese2"},
+              oAnamnese2 As New WadAnamnese2(1.0F, tConnection, sCase, "1", oOptions, 4, Date.Now)
+            tpAnamnese2.Controls.Add(oAnamnese2)
+            tcMain.TabPages.Add(tpAnamnese2)
+            frmHost.Controls.Add(tcMain)
+            frmHost.Show()
+            oAnamnese2.LoadWadAnamnese2()
+            oAnamnese2.dfK2.Text = "70"
+            WithDialogs(Nothing, DialogResult.Yes, Sub() Assert.True(oAnamnese2.SaveAnamnese2()))
+        End Using
+        Assert.Equal({"|70"}, Rows(tConnection, "SELECT height_k1, weight_k2 FROM tblAnamExtended WHERE fallid = " & sCase))
     End Sub
 
 End Class

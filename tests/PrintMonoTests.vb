@@ -41,6 +41,27 @@ Public Class PrintMonoTests
         End Using
     End Sub
 
+    ' A centred column cuts a text that is too long for it and keeps its width, so the next column
+    ' starts at the same place in every row.
+    <Fact>
+    Public Sub TextExportKeepsTheColumnAfterACutCentredText()
+        Using oPrint As New DocumentPrinting
+            oPrint.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.Array
+            oPrint.tDocument.sColumnAlignments = "c,l"
+            oPrint.tDocument.sColumnWidths = "10,30"
+            oPrint.tDocument.sColumnVisibles = "v,v"
+            oPrint.tDocument.oData = New String() {"Nickel", "5 %"}
+            oPrint.AddDocument(oPrint.tDocument)
+            oPrint.tDocument.oData = New String() {"Nickelsulfat-Hexahydrat in Vaseline", "2,5 %"}
+            oPrint.AddDocument(oPrint.tDocument)
+
+            Dim asLines() As String = oPrint.PrintToText().ToString().Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            Dim sShort As String = asLines.Single(Function(s) s.Contains("5 %") AndAlso Not s.Contains("2,5 %"))
+            Dim sLong As String = asLines.Single(Function(s) s.Contains("2,5 %"))
+            Assert.Equal(sShort.IndexOf("5 %"), sLong.IndexOf("2,5 %"))
+        End Using
+    End Sub
+
     ' Every image name that the code reads from a resource set by name.
     <Fact>
     Public Sub ImagesReadByNameExistInTheirResourceSets()
@@ -90,6 +111,35 @@ Public Class PrintMonoTests
         End Using
         Assert.True(lstControllers.Count > 1)
         Assert.IsType(Of StandardPrintController)(lstControllers.Last)
+    End Sub
+
+    ' With two pages shown side by side, confirming the page settings counts the pages again and
+    ' the page list still holds every page.
+    <Fact>
+    Public Sub PageListAfterPageSettingsInTwoPageViewHoldsEveryPage()
+        Using oDocument As New PrintDocument, frmPreview As New PreviewPrint(oDocument)
+            Dim nPage As Integer = 0
+            AddHandler oDocument.BeginPrint, Sub(s, e) nPage = 0
+            AddHandler oDocument.PrintPage, Sub(s, e)
+                                                nPage += 1
+                                                e.Graphics.DrawString(nPage.ToString, SystemFonts.DefaultFont, Brushes.Black, 100, 100)
+                                                e.HasMorePages = nPage < 3
+                                            End Sub
+            frmPreview.Show()
+            For nLoop As Integer = 1 To 20
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Next
+            frmPreview.pbTwoPages.PerformClick()
+            Using oDialogs As New DialogTimer With {.DialogAction = Sub(f) f.AcceptButton.PerformClick()}
+                frmPreview.pbPageSettings.PerformClick()
+            End Using
+            For nLoop As Integer = 1 To 20
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Next
+            Assert.Equal({"1", "2", "3"}, frmPreview.coPage.Items.Cast(Of String).ToArray)
+        End Using
     End Sub
 
     ' A right click on a value of the preview grid opens the menu with the column statistics.
