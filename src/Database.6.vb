@@ -324,9 +324,7 @@ Partial Public Class Database
                 sIsoDate = "'" & sIsoDate & " " & sTime & "'"
             Case DB_Connection.eDatabaseType.DB_SQLITE
                 sIsoDate = "'" & sIsoDate & " " & sTime & "'"
-            Case DB_Connection.eDatabaseType.DB_ACCESS
-                sIsoDate = "#" & sIsoDate & " " & sTime & "#"
-            Case DB_Connection.eDatabaseType.DB_ODBC
+            Case DB_Connection.eDatabaseType.DB_ACCESS, DB_Connection.eDatabaseType.DB_ODBC
                 sIsoDate = "#" & sIsoDate & " " & sTime & "#"
             Case DB_Connection.eDatabaseType.DB_ORACLE, DB_Connection.eDatabaseType.DB_ORACLE_OLEDB, DB_Connection.eDatabaseType.DB_ORACLE_NATIVE
                 sIsoDate = "TO_DATE('" & sIsoDate & " " & sTime & "', 'YYYY-MM-DD HH24:MI:SS')"
@@ -376,9 +374,7 @@ Partial Public Class Database
                 sIsoDate = "'" & sIsoDate & " " & sTime & "'"
             Case DB_Connection.eDatabaseType.DB_SQLITE
                 sIsoDate = "'" & sIsoDate & " " & sTime & "'"
-            Case DB_Connection.eDatabaseType.DB_ACCESS
-                sIsoDate = "#" & sIsoDate & " " & sTime & "#"
-            Case DB_Connection.eDatabaseType.DB_ODBC
+            Case DB_Connection.eDatabaseType.DB_ACCESS, DB_Connection.eDatabaseType.DB_ODBC
                 sIsoDate = "#" & sIsoDate & " " & sTime & "#"
             Case DB_Connection.eDatabaseType.DB_ORACLE, DB_Connection.eDatabaseType.DB_ORACLE_OLEDB, DB_Connection.eDatabaseType.DB_ORACLE_NATIVE
                 sIsoDate = "TO_DATE('" & sIsoDate & " " & sTime & "', 'YYYY-MM-DD HH24:MI:SS')"

@@ -91,9 +91,7 @@ Public Class ReportExportDataStatisticsSelection
                             Exit While
                         Else
                             oExport.StopExport()
-                            pbClose.Enabled = True
-                            pbExport.Enabled = True
-                            pbExport2.Enabled = True
+                            EnableButtons()
                             Exit Sub
                         End If
                     End While
@@ -121,18 +119,23 @@ Public Class ReportExportDataStatisticsSelection
                         oExport.ExportSource = Calculate()
                         If Not oExport.StartExport Then
                             oExport.StopExport()
-                            pbClose.Enabled = True
-                            pbExport.Enabled = True
-                            pbExport2.Enabled = True
+                            EnableButtons()
                         End If
                     End If
 
             End Select
         Else
-            pbClose.Enabled = True
-            pbExport.Enabled = True
-            pbExport2.Enabled = True
+            EnableButtons()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Gives the buttons back after a run that ends without its export (cancelled or failed to start).
+    ''' </summary>
+    Private Sub EnableButtons()
+        pbClose.Enabled = True
+        pbExport.Enabled = True
+        pbExport2.Enabled = True
     End Sub
 
     Private Sub pbExport2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles pbExport2.Click
@@ -182,9 +185,7 @@ Public Class ReportExportDataStatisticsSelection
                             Exit While
                         Else
                             oExport.StopExport()
-                            pbClose.Enabled = True
-                            pbExport.Enabled = True
-                            pbExport2.Enabled = True
+                            EnableButtons()
                             Exit Sub
                         End If
                     End While
@@ -211,17 +212,13 @@ Public Class ReportExportDataStatisticsSelection
                         oExport.ExportSource = Calculate()
                         If Not oExport.StartExport Then
                             oExport.StopExport()
-                            pbClose.Enabled = True
-                            pbExport.Enabled = True
-                            pbExport2.Enabled = True
+                            EnableButtons()
                         End If
                     End If
 
             End Select
         Else
-            pbClose.Enabled = True
-            pbExport.Enabled = True
-            pbExport2.Enabled = True
+            EnableButtons()
         End If
     End Sub
 

@@ -98,10 +98,7 @@ Public Class PrintMonoTests
                                                  e.Cancel = True
                                              End Sub
             frmPreview.Show()
-            For nLoop As Integer = 1 To 20
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Next
+            Settle()
             Try
                 oTimer.Start()
                 frmPreview.pbPrint.PerformClick()
@@ -126,18 +123,12 @@ Public Class PrintMonoTests
                                                 e.HasMorePages = nPage < 3
                                             End Sub
             frmPreview.Show()
-            For nLoop As Integer = 1 To 20
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Next
+            Settle()
             frmPreview.pbTwoPages.PerformClick()
             Using oDialogs As New DialogTimer With {.DialogAction = Sub(f) f.AcceptButton.PerformClick()}
                 frmPreview.pbPageSettings.PerformClick()
             End Using
-            For nLoop As Integer = 1 To 20
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Next
+            Settle()
             Assert.Equal({"1", "2", "3"}, frmPreview.coPage.Items.Cast(Of String).ToArray)
         End Using
     End Sub
@@ -174,6 +165,14 @@ Public Class PrintMonoTests
             Catch
             End Try
         End Try
+    End Sub
+
+    ' Lets the shown preview render its pages.
+    Private Shared Sub Settle()
+        For nLoop As Integer = 1 To 20
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Next
     End Sub
 
 End Class

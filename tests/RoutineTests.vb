@@ -19,16 +19,20 @@ Public Class RoutineTests
         Return New WadCase(tConnection, 1.0F, oOptions, New Language, False, 2, "DE", False, False, New xxlTimer, sLog)
     End Function
 
-    <Fact>
-    Public Sub CaseRoutineIsShownAgainAfterReopening()
-        Dim sPatient As String
+    ' Saves the patient Anna Muster through the patient form and returns the form's patient text.
+    Private Function NewPatient() As String
         Using frmPatient As New WadPatient(tConnection, oOptions, False, "DE", False)
             frmPatient.dfName.Text = "Muster"
             frmPatient.dfFirstName.Text = "Anna"
             frmPatient.coSex.SelectedIndex = 1
             Assert.Equal("", frmPatient.SavePatient())
-            sPatient = frmPatient.GetPatient()
+            Return frmPatient.GetPatient()
         End Using
+    End Function
+
+    <Fact>
+    Public Sub CaseRoutineIsShownAgainAfterReopening()
+        Dim sPatient As String = NewPatient()
         Using oCase As WadCase = CasePanel()
             oCase.coPatient.SelectedIndex = 0
             Assert.True(oCase.NewCase())
@@ -118,12 +122,7 @@ Public Class RoutineTests
     ' The case panel loads its case again after that case's row was deleted elsewhere.
     <Fact>
     Public Sub CaseReloadedAfterItsRowWasDeleted()
-        Using frmPatient As New WadPatient(tConnection, oOptions, False, "DE", False)
-            frmPatient.dfName.Text = "Muster"
-            frmPatient.dfFirstName.Text = "Anna"
-            frmPatient.coSex.SelectedIndex = 1
-            Assert.Equal("", frmPatient.SavePatient())
-        End Using
+        NewPatient()
         Using oCase As WadCase = CasePanel()
             oCase.coPatient.SelectedIndex = 0
             Assert.True(oCase.NewCase())
