@@ -175,7 +175,9 @@ Public Class WadSelection : Inherits System.Windows.Forms.Form
     Private Sub pbSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbSave.Click
 
         ' Column 0 holds the key in every mode: vehicle_short, react_symbol or list_alias.
-        Me.sSelected = Me.tblData.Item(0, Me.tblData.SelectedRows(0).Index).Value.ToString
+        If Me.tblData.SelectedRows.Count > 0 Then
+            Me.sSelected = Me.tblData.Item(0, Me.tblData.SelectedRows(0).Index).Value.ToString
+        End If
         Me.Close()
 
     End Sub
@@ -365,6 +367,7 @@ Public Class WadSelection : Inherits System.Windows.Forms.Form
     ''' <param name="e">Pflicht</param>
     Private Sub tblData_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles tblData.CellDoubleClick
         ' Uses the same key rule as the OK button.
+        If Me.tblData.SelectedRows.Count = 0 Then Exit Sub
         Me.sSelected = Me.tblData.Item(0, Me.tblData.SelectedRows(0).Index).Value.ToString
         Me.Close()
     End Sub
