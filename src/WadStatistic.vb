@@ -210,7 +210,7 @@ Public Class WadStatistic
                 bgwStart.ReportProgress(0, result)
                 db.ClearDataSet()
 
-                db.SqlDataSet("SELECT Count(tblCaseNorvivex.ipatid) FROM tblPatient LEFT JOIN tblCaseNorvivex ON (tblPatient.ipatid = tblCaseNorvivex.ipatid) WHERE tblCaseNorvivex.ipatid  IS NULL ")
+                db.SqlDataSet("SELECT Count(tblPatient.ipatid) FROM tblPatient LEFT JOIN tblCaseNorvivex ON (tblPatient.ipatid = tblCaseNorvivex.ipatid) WHERE tblCaseNorvivex.ipatid  IS NULL ")
                 result.sText = "dfPatientWithoutCases"
                 db.GetDataRow(sData, 0)
                 If db.DataRowCount > 0 Then
@@ -300,7 +300,7 @@ Public Class WadStatistic
                 bgwStart.ReportProgress(0, result)
                 db.ClearDataSet()
 
-                db.SqlDataSet("SELECT Count(tblCaseALDATRA.ipatid) FROM tblPatient LEFT JOIN tblCaseALDATRA ON (tblPatient.ipatid = tblCaseALDATRA.ipatid) WHERE tblCaseALDATRA.ipatid IS NULL ")
+                db.SqlDataSet("SELECT Count(tblPatient.ipatid) FROM tblPatient LEFT JOIN tblCaseALDATRA ON (tblPatient.ipatid = tblCaseALDATRA.ipatid) WHERE tblCaseALDATRA.ipatid IS NULL ")
                 result.sText = "dfPatientWithoutCases"
                 db.GetDataRow(sData, 0)
                 If db.DataRowCount > 0 Then
@@ -353,6 +353,11 @@ Public Class WadStatistic
         End Select
     End Sub
     Private Sub bgwStart_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwStart.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            prbStat.Visible = False
+            MessageBox.Show(e.Error.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         ' This is kept as a field because the double-click handler writes its dataset to HTML and
         ' Disposed releases it.
         dbDataTable = New Database(tConnection, "tblCaseALDATRA")
@@ -386,7 +391,7 @@ Public Class WadStatistic
     Private Sub tblTyp1_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles tblTyp1.CellDoubleClick
         Try
             ' The same file in the base directory is overwritten on every double-click.
-            dbDataTable.WriteHTMLData(Path.Combine(Directorys.GetBaseDirectory, "CyneDex.html"), True)
+            If Not dbDataTable.WriteHTMLData(Path.Combine(Directorys.GetBaseDirectory, "CyneDex.html"), True) Then Throw New IOException(dbDataTable.GetLastError)
             Dim iZ As Integer = 0
             ' This pumps the message queue 101 times, since iZ runs from 1 to 101, before the file
             ' is opened.
@@ -408,8 +413,8 @@ Public Class WadStatistic
                     p.Start()
                 End Using
             End If
-        Catch
-            'nothing
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
