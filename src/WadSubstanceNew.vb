@@ -65,8 +65,8 @@ Public Class WadSubstanceNew
 
     ' Executes the insert Statements
     Private Function SaveSubstance() As Boolean
-        ' The id and name are stored before the insert runs, so the caller sees them even when
-        ' this returns False.
+        ' The id and name are stored before the insert runs; SaveData clears them when this
+        ' returns False.
         Dim sNewID As String = GetNextSubstanceNumber()
         Me.sSelectedSubstanceId = sNewID
         Me.sSelectedSubstance = Me.dfSearch.Text.Trim()
@@ -143,7 +143,7 @@ Public Class WadSubstanceNew
             _Database.SqlDataSet("SELECT MAX(substanceid) + 1 FROM tblSubstance")
             _Database.GetDataRow(sRet, 0)
             If sRet Is Nothing OrElse sRet(0).Length = 0 Then
-                sRet(0) = "900000"
+                sRet = New String() {"900000"}
             End If
             ' A result that will not convert to an integer is returned unchanged.
             Try
@@ -169,7 +169,10 @@ Public Class WadSubstanceNew
                 MessageBoxIcon.Information _
                 )
         Else
-            SaveSubstance()
+            If Not SaveSubstance() Then
+                Me.sSelectedSubstanceId = ""
+                Me.sSelectedSubstance = ""
+            End If
         End If
         ' The dialog closes in every case, after a duplicate message as well as after a save.
         Me.Close()
