@@ -208,6 +208,7 @@ Public Class WadSubstanceRelevance
                     ' handling.
                     If CType(oOptions("Home"), Boolean) Then
                         '+++ Daten speichern +++
+                        tblData.EndEdit()
                         SaveData()
 
                         Close()
