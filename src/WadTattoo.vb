@@ -7,7 +7,7 @@ Public Class WadTattoo
     Private tConnection As DB_Connection
     Private oLogging As WadLogging
     Private sCase As String
-    Private sLanguageId As String
+    Private sLanguageId As String = "2001"
     Private oOptions As New Dictionary(Of String, Object)
     Private bLoad As Boolean = False
     Private bStart As Boolean = False
@@ -269,7 +269,7 @@ Public Class WadTattoo
 
     Private Sub WadAnamnese2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Validating
 
-        If rbTattooYes.Checked Then
+        If rbTattooYes.Checked AndAlso HasData() Then
             HasUnsaveData = False
         End If
 
