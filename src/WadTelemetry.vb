@@ -793,7 +793,7 @@ Public Class WadTelemetry
                     oTestCase.nMaxThread = nTask
 
                     For i As Integer = 1 To nTask
-                        oTestCase.nThread = nTask
+                        oTestCase.nThread = i
 
                         Using oWorker As New BackgroundWorker()
                             AddHandler oWorker.DoWork, AddressOf oWorker_DoWork
@@ -1034,6 +1034,9 @@ Public Class WadTelemetry
         ' The completion handlers run one at a time on the UI thread, so this counter needs no
         ' locking. The row is finished only when the last of nTasks workers is done, so the global
         ' timer gives wall-clock time from the first launch to the last completion.
+        If e.Error Is Nothing AndAlso TypeOf e.Result Is Image Then
+            DirectCast(e.Result, Image).Dispose()
+        End If
         Me.nActualTasks += 1
         If Me.nActualTasks = Me.nTasks Then
             Me.oGlobalTimer.Stop()
