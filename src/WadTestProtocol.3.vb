@@ -46,6 +46,7 @@ Partial Public Class WadTestProtocol
                     End If
                     Me.pbDefaultTime.Text &= ")"
                 Catch
+                    If Me.pbDefaultTime.Text.StartsWith("(") Then Me.pbDefaultTime.Text &= ")"
                 End Try
         End Select
         ' "()" means no id produced any text, so the button is hidden.
