@@ -116,7 +116,7 @@ Partial Public Class WadTestProtocol
                 ' False comes back only when opening the key throws. A failing SetValue is
                 ' swallowed per value.
                 Try
-                    Dim RegKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\ALDATRA-Software\WinAllDat\Optionen", True)
+                    Dim RegKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("SOFTWARE\ALDATRA-Software\WinAllDat\Optionen")
                     Try
                         RegKey.SetValue("default_time_1", GetTimeId(coTime1.Text))
                     Catch
@@ -165,6 +165,7 @@ Partial Public Class WadTestProtocol
                         RegKey.SetValue("default_time_12", GetTimeId(coTime12.Text))
                     Catch
                     End Try
+                    RegKey.Close()
                 Catch
                     Return False
                 End Try
