@@ -68,7 +68,8 @@ Public Class WadTestSubstance
                     Me.Text = oLanguage.CT("Liste aller Testsubstanzen in den Testblöcken")
                 End If
             End If
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
