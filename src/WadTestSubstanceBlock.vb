@@ -301,8 +301,12 @@ Partial Public Class WadTestSubstanceBlock
 
     Private Sub SaveData()
         ' Reads the selected grid row: column 3 is the substance, 4 the concentration, 5 the
-        ' concentration id and 6 the vehicle. A row must be selected, since SelectedRows(0) throws
-        ' when none is.
+        ' concentration id and 6 the vehicle. With no row selected the dialog closes with no
+        ' selection, as Cancel does.
+        If frmWadTestSubstanceMain.tblBlock.SelectedRows.Count = 0 Then
+            Me.Close()
+            Exit Sub
+        End If
         sSelectedSubstance = frmWadTestSubstanceMain.tblBlock.Item(3, frmWadTestSubstanceMain.tblBlock.SelectedRows(0).Index).Value.ToString()
         sSelectedConcentration = frmWadTestSubstanceMain.tblBlock.Item(4, frmWadTestSubstanceMain.tblBlock.SelectedRows(0).Index).Value.ToString()
         sSelectedConcentrationId = frmWadTestSubstanceMain.tblBlock.Item(5, frmWadTestSubstanceMain.tblBlock.SelectedRows(0).Index).Value.ToString()
@@ -433,7 +437,7 @@ Partial Public Class WadTestSubstanceBlock
                                 ' On a duplicate label, suffixes are tried from 2 upward until one
                                 ' is free. For example, a second "12 Name (a - b)" becomes "12
                                 ' Name (a - b) 2".
-                                For intLoop2 = 2 To tData.DataRowCount - 1
+                                For intLoop2 = 2 To tData.DataRowCount
                                     If Not dicHistoric.ContainsKey(sValue(0) & " " & sValue(2) & " (" & oLanguage.CT("unbenutzter DKG-Block") & " " & intLoop2.ToString & ")") Then
                                         sValue(0) = sValue(0) & " " & sValue(2) & " (" & oLanguage.CT("unbenutzter DKG-Block") & " " & intLoop2.ToString & ")"
                                         Exit For
@@ -444,7 +448,7 @@ Partial Public Class WadTestSubstanceBlock
                             End If
                         Else
                             If dicHistoric.ContainsKey(sValue(0) & " " & sValue(2) & " (" & sValue(3) & " - " & sValue(4) & ")") Then
-                                For intLoop2 = 2 To tData.DataRowCount - 1
+                                For intLoop2 = 2 To tData.DataRowCount
                                     If Not dicHistoric.ContainsKey(sValue(0) & " " & sValue(2) & " (" & sValue(3) & " - " & sValue(4) & ")" & " " & intLoop2.ToString) Then
                                         sValue(0) = sValue(0) & " " & sValue(2) & " (" & sValue(3) & " - " & sValue(4) & ")" & " " & intLoop2.ToString
                                         Exit For
@@ -457,7 +461,7 @@ Partial Public Class WadTestSubstanceBlock
                     Catch
                         ' If the date test throws, the label falls back to the date-range form.
                         If dicHistoric.ContainsKey(sValue(0) & " " & sValue(2) & " (" & sValue(3) & " - " & sValue(4) & ")") Then
-                            For intLoop2 = 2 To tData.DataRowCount - 1
+                            For intLoop2 = 2 To tData.DataRowCount
                                 If Not dicHistoric.ContainsKey(sValue(0) & " " & sValue(2) & " (" & sValue(3) & " - " & sValue(4) & ")" & " " & intLoop2.ToString) Then
                                     sValue(0) = sValue(0) & " " & sValue(2) & " (" & sValue(3) & " - " & sValue(4) & ")" & " " & intLoop2.ToString
                                     Exit For
