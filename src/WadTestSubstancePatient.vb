@@ -195,7 +195,7 @@ Public Class WadTestSubstancePatient
             Else
                 sLogPath = GetBaseDirectory()
             End If
-            dbBlock.WriteHTMLData(IO.Path.Combine(sLogPath, "CyneDex.html"), True)
+            If Not dbBlock.WriteHTMLData(IO.Path.Combine(sLogPath, "CyneDex.html"), True) Then Throw New IO.IOException(dbBlock.GetLastError())
             Dim i As Int32 = 0
             Do
                 Application.DoEvents()
@@ -212,7 +212,8 @@ Public Class WadTestSubstancePatient
 
                 p.Start()
             End Using
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -291,7 +292,7 @@ Public Class WadTestSubstancePatient
         sSql += "LEFT JOIN tblTestsubst ON (tblBlocksubst.testsubstid =  tblTestsubst.testsubstid)) "
         sSql += "LEFT JOIN tblSubstance ON (tblTestsubst.substanceid = tblSubstance.substanceid)) "
         sSql += "LEFT JOIN tblReaction ON (tblReading.fallid = tblReaction.fallid AND tblReading.blockid =  tblReaction.blockid)) "
-        sSql += "LEFT JOIN tblPatient ON (tblCaseALDATRA.ipatid = tblPatient.ipatid)) "
+        sSql += "LEFT JOIN tblPatient ON (" & If(bNorvivex, "tblCaseNORVIVEX", "tblCaseALDATRA") & ".ipatid = tblPatient.ipatid)) "
         sSql += "WHERE tblSubstance.substancename IS NOT NULL AND (NOT (tblReaction.reactid = 1 OR tblReaction.reactid = 2 OR tblReaction.reactid = 3 OR tblReaction.reactid = 4) OR tblReaction.reactid IS NULL) "
         sSql += "AND tblSubstance.substancename LIKE '%" & tDataStructure.sSearch & "%' "
         If tDataStructure.bActualPatient Then
@@ -302,7 +303,7 @@ Public Class WadTestSubstancePatient
             If bNorvivex Then
                 sSql += "UNION SELECT DISTINCT tblCaseNORVIVEX.fallid, tblPatient.patfirstname, tblPatient.patname, tblPatient.birthdate, " & _
                     "tblPatblock.blocknr, tblPatblocksubst.esubst_name, 'x' AS PeS "
-                sSql += "FROM (((((tblCaseNORVIVEX LEFT JOIN tblReading ON (tblCaseALDATRA.fallid = tblReading.fallid)) "
+                sSql += "FROM (((((tblCaseNORVIVEX LEFT JOIN tblReading ON (tblCaseNORVIVEX.fallid = tblReading.fallid)) "
             Else
                 sSql += "UNION SELECT DISTINCT tblCaseALDATRA.fallid, tblPatient.patfirstname, tblPatient.patname, tblPatient.birthdate, " & _
                     "tblPatblock.blocknr, tblPatblocksubst.esubst_name, 'x' AS PeS "
@@ -312,7 +313,7 @@ Public Class WadTestSubstancePatient
             sSql += "LEFT JOIN tblPatblock ON (tblReading.blockid = tblPatblock.blockid)) "
             sSql += "LEFT JOIN tblPatblocksubst ON (tblReading.blockid = tblPatblocksubst.blockid)) "
             sSql += "LEFT JOIN tblReaction ON (tblReading.fallid = tblReaction.fallid AND tblReading.blockid =  tblReaction.blockid)) "
-            sSql += "LEFT JOIN tblPatient ON (tblCaseALDATRA.ipatid = tblPatient.ipatid)) "
+            sSql += "LEFT JOIN tblPatient ON (" & If(bNorvivex, "tblCaseNORVIVEX", "tblCaseALDATRA") & ".ipatid = tblPatient.ipatid)) "
             sSql += "WHERE tblPatblocksubst.esubst_name IS NOT NULL AND (NOT (tblReaction.reactid = 1 OR tblReaction.reactid = 2 OR tblReaction.reactid = 3 OR tblReaction.reactid = 4) OR tblReaction.reactid IS NULL) "
             sSql += "AND tblPatblocksubst.esubst_name LIKE '%" & tDataStructure.sSearch & "%' "
             If tDataStructure.bActualPatient Then
@@ -327,6 +328,12 @@ Public Class WadTestSubstancePatient
     Private Sub bgwData_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwData.RunWorkerCompleted
 
         prbStat.Visible = False
+
+        If e.Error IsNot Nothing Then
+            oTimer.Stop()
+            MessageBox.Show(e.Error.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         tblBlock.DataSource = e.Result
 
