@@ -42,6 +42,10 @@ Partial Public Class WadTestblockMain
                                     ' it as the search term.
                                     tblBlock.EndEdit()
 
+                                    If frmSubstanceSelect IsNot Nothing Then
+                                        frmSubstanceSelect.Dispose()
+                                    End If
+
                                     frmSubstanceSelect = New WadTestSubstanceSelect(tConnection, oOptions, True)
 
                                     Try
@@ -86,6 +90,10 @@ Partial Public Class WadTestblockMain
                         End If
 
                     ElseIf tblBlock.SelectedCells(0).ColumnIndex = 5 Then
+
+                        If frmSelection IsNot Nothing Then
+                            frmSelection.Dispose()
+                        End If
 
                         frmSelection = New WadSelection(tConnection, oOptions, "")
 
@@ -226,10 +234,9 @@ Partial Public Class WadTestblockMain
 
                         Dim t As Integer
                         For t = 0 To sBlockNr.Length - 1
-                            ' coBlock_SelectedIndexChanged reads the first three characters of
-                            ' this text as the block number. A shorter text throws there, and a
-                            ' number shorter than three characters picks up the space or name and
-                            ' so fails the digit check.
+                            ' coBlock_SelectedIndexChanged reads the text up to the first space
+                            ' as the block number. A text without a space that is shorter than
+                            ' three characters throws there.
                             sBlockName(t) = sBlockNr(t) & " " & sBlockName(t)
                         Next
 
@@ -766,12 +773,12 @@ Partial Public Class WadTestblockMain
         ' date with this block's consultation range.
         PopulateDateOfConsultation()
 
-        ' Substring throws on a text shorter than three characters. This call is not guarded,
-        ' unlike the one below.
-        PopulateBlockMain(coBlock.Text.Substring(0, 3))
+        ' GetBlockNumber throws on a text without a space shorter than three characters. This
+        ' call is not guarded, unlike the one below.
+        PopulateBlockMain(GetBlockNumber(coBlock.Text))
 
         Try
-            PopulateBlockData(coBlock.Text.Substring(0, 3))
+            PopulateBlockData(GetBlockNumber(coBlock.Text))
         Catch
         End Try
 
@@ -783,6 +790,14 @@ Partial Public Class WadTestblockMain
 
     End Sub
 
+    Private Function GetBlockNumber(ByVal sText As String) As String
+        Dim nSpace As Integer = sText.IndexOf(" "c)
+        If nSpace > 0 Then
+            Return sText.Substring(0, nSpace)
+        End If
+        Return sText.Substring(0, 3)
+    End Function
+
     ''' <summary>
     ''' One-shot timer: it stops itself and reloads the grid of the selected block once.
     ''' </summary>
@@ -791,7 +806,7 @@ Partial Public Class WadTestblockMain
         dtUpdate.Stop()
         dtUpdate.Enabled = False
 
-        PopulateBlockData(coBlock.Text.Substring(0, 3))
+        PopulateBlockData(GetBlockNumber(coBlock.Text))
 
     End Sub
 
