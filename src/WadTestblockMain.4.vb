@@ -58,7 +58,7 @@ Partial Public Class WadTestblockMain
                 ' together in one message.
                 If Not String.IsNullOrWhiteSpace(sErrMsg) Then sErrMsg &= Environment.NewLine
                 sErrMsg &= oDB.ExecuteSql(sSql)
-                If String.IsNullOrWhiteSpace(oDB.ExecuteSql(sSql)) = True Then
+                If String.IsNullOrWhiteSpace(sErrMsg) = True Then
                     ' The same Database object is reused for the block header table, so its table
                     ' name is switched first.
                     oDB.DataTableName = "tblPatBlock"
@@ -85,6 +85,8 @@ Partial Public Class WadTestblockMain
                     Else
                         MessageBox.Show(oLanguage.CT("Ein Fehler ist beim Ändern der Daten aufgetreten!") & Environment.NewLine & sErrMsg, oLanguage.CT("Datenbankfehler"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
+                Else
+                    MessageBox.Show(oLanguage.CT("Ein Fehler ist beim Ändern der Daten aufgetreten!") & Environment.NewLine & sErrMsg, oLanguage.CT("Datenbankfehler"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
             End Using
         End If
@@ -100,7 +102,7 @@ Partial Public Class WadTestblockMain
         Using oDB As New Database(tConnection, "tblReaction")
             Dim sSql As String
             If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions("HFG")) = True Then
-                sOldValues = """"
+                sOldValues = ""
                 sSql = "SELECT * FROM tblReaction WHERE blockid = " & sBlockKey & " AND fallid = " & sCaseKey & " AND position =" & sPosKey & " "
                 oDB.SqlDataSet(sSql)
                 Dim sValues As String = ""
@@ -373,7 +375,7 @@ Partial Public Class WadTestblockMain
                 ' Es gibt Ablesungen zur Substanz die gelöscht werden kann, aber diese sind damit auch weg...
                 If MessageBox.Show(oLanguage.CT("Es gibt Ablesungen zu dieser Substanz. Wollen Sie alle Ablesungen zu dieser Substanz löschen? Dieser Vorgang kann nicht rückgängig gemacht werden!"), oLanguage.CT("Ablesedaten vorhanden!"), MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.OK Then
                     ' Lösche die Ablesungen und die anzeige
-                    DeleteReactionPos(sActualBlockId, tblBlock(0, tblBlock.SelectedCells(0).RowIndex).Value.ToString)
+                    If Not DeleteReactionPos(dfBlock.Text.Trim(), tblBlock(0, tblBlock.SelectedCells(0).RowIndex).Value.ToString) Then Exit Sub
                     ' The position is removed from the readings list before the rows are numbered
                     ' again.
                     dicRowsWithReadings.Remove(tblBlock(0, tblBlock.SelectedCells(0).RowIndex).Value.ToString)
