@@ -148,6 +148,7 @@ Partial Public Class WadTestblockMain2
         ' Commits any pending cell edit so that column 1 holds the text just typed.
         tblBlock.EndEdit()
 
+        If frmSubstanceSelect IsNot Nothing Then frmSubstanceSelect.Dispose()
         frmSubstanceSelect = New WadTestSubstanceNew(tConnection, oOptions)
 
 
@@ -186,7 +187,8 @@ Partial Public Class WadTestblockMain2
             End If
 
             tblBlock.RefreshEdit()
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, oLanguage.CT("Testsubstanz suchen"))
         End Try
 
         ' This runs after the Try, so bLoadData is cleared even when one of the cell writes
