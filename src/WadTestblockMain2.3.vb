@@ -148,14 +148,15 @@ Partial Public Class WadTestblockMain2
   Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
     Select Case keyData
       Case Keys.F3
-        ' "And" evaluates both operands, so dfBlock.Text must parse as an integer even when
-        ' cbDkgCopy is unchecked. When the box is checked and the block is below 400, the key is
+        ' "AndAlso" converts dfBlock.Text only when cbDkgCopy is checked, so it must then parse
+        ' as an integer. When the box is checked and the block is below 400, the key is
         ' swallowed without any action.
-        If cbDkgCopy.Checked And Convert.ToInt32(dfBlock.Text) < 400 Then
+        If cbDkgCopy.Checked AndAlso Convert.ToInt32(dfBlock.Text) < 400 Then
         Else
           If tblBlock.SelectedCells.Count = 0 And bAddRow = False Then
             MessageBox.Show(oLanguage.CT("Bitte wählen Sie bitte zuerst eine Zeile aus!"),
                             oLanguage.CT("Testsubstanz suchen"))
+          ElseIf tblBlock.SelectedCells.Count = 0 Then
           ElseIf tblBlock.SelectedCells(0).ColumnIndex = 1 Then
             ' bLoadData stays True while the dialog runs and the row cells are written, and is
             ' reset once the dialog is disposed.
@@ -175,6 +176,7 @@ Partial Public Class WadTestblockMain2
             End Using
             bLoadData = False
           ElseIf tblBlock.SelectedCells(0).ColumnIndex = 6 Then
+            If frmSelection IsNot Nothing Then frmSelection.Dispose()
             frmSelection = New WadSelection(tConnection, oOptions, "")
             frmSelection.ShowDialog()
             If String.IsNullOrWhiteSpace(frmSelection.Selected) Then
@@ -188,35 +190,35 @@ Partial Public Class WadTestblockMain2
         Return True
         '
       Case Keys.F5 ' Insert
-        If cbDkgCopy.Checked And Convert.ToInt32(dfBlock.Text) < 400 Then
+        If cbDkgCopy.Checked AndAlso Convert.ToInt32(dfBlock.Text) < 400 Then
         Else
           InsertRow()
         End If
         Return True
         '
       Case Keys.F6 ' Add row
-        If cbDkgCopy.Checked And Convert.ToInt32(dfBlock.Text) < 400 Then
+        If cbDkgCopy.Checked AndAlso Convert.ToInt32(dfBlock.Text) < 400 Then
         Else
           AddRow()
         End If
         Return True
         '
       Case Keys.F7 'Copy row
-        If cbDkgCopy.Checked And Convert.ToInt32(dfBlock.Text) < 400 Then
+        If cbDkgCopy.Checked AndAlso Convert.ToInt32(dfBlock.Text) < 400 Then
         Else
           CopyRow()
         End If
         Return True
         '
       Case Keys.F8 'Del row
-        If cbDkgCopy.Checked And Convert.ToInt32(dfBlock.Text) < 400 Then
+        If cbDkgCopy.Checked AndAlso Convert.ToInt32(dfBlock.Text) < 400 Then
         Else
           DeleteRow()
         End If
         Return True
         '
       Case Keys.F9 'Search test substance
-        If cbDkgCopy.Checked And Convert.ToInt32(dfBlock.Text) < 400 Then
+        If cbDkgCopy.Checked AndAlso Convert.ToInt32(dfBlock.Text) < 400 Then
         Else
           SearchTestsubstance()
         End If
