@@ -159,6 +159,7 @@ Partial Public Class WadTestblockMain2
 
                      End Try
                   Catch
+                     Try : rcbRow.CreateCells(tblBlock, asTemp(0), "", asTemp(2), asTemp(9), asTemp(4), asTemp(5), "", dicDefManufacture("0"), asTemp(6), asTemp(7), asTemp(8), "", "") : Catch : End Try
                   End Try
 
                Else 'concentration from database IS NULL
@@ -170,6 +171,7 @@ Partial Public Class WadTestblockMain2
                         Catch : rcbRow.CreateCells(tblBlock, asTemp(0), dicDefSubstance(asTemp(7)), asTemp(2), GetConcentration(asTemp(2), ""), asTemp(4), asTemp(5), "", dicDefManufacture("0"), asTemp(6), asTemp(7), asTemp(8), "", "") : End Try
                      End Try
                   Catch
+                     Try : rcbRow.CreateCells(tblBlock, asTemp(0), "", asTemp(2), GetConcentration(asTemp(2), ""), asTemp(4), asTemp(5), "", dicDefManufacture("0"), asTemp(6), asTemp(7), asTemp(8), "", "") : Catch : End Try
                   End Try
 
                End If
@@ -554,7 +556,7 @@ Partial Public Class WadTestblockMain2
          Try
             Using proc As New System.Diagnostics.Process()
                proc.StartInfo.FileName = sEditor
-               proc.StartInfo.Arguments = sFile
+               proc.StartInfo.Arguments = """" & sFile & """"
                proc.StartInfo.WindowStyle = ProcessWindowStyle.Normal
                proc.Start()
             End Using
