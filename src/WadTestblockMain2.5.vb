@@ -158,7 +158,7 @@ Partial Public Class WadTestblockMain2
             tData.GetDataRow(sDataRow, 0)
             If sDataRow(0).Length > 0 Then
                 Try
-                    GetNextTestsubstanceId = (CInt(sDataRow(0)) + 1).ToString()
+                    GetNextTestsubstanceId = CInt(sDataRow(0)).ToString()
                 Catch
                 End Try
             Else
