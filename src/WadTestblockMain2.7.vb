@@ -24,23 +24,22 @@ Partial Public Class WadTestblockMain2
                     If CType(tblBlock.Rows(iRow).Cells(1), DataGridViewComboBoxCell).Selected Then
                         ' The selected row is copied cell by cell into a new row, which replaces
                         ' the old one at the same index, so the row count stays the same.
-                        Using oRow As New DataGridViewRow()
-                            oRow.CreateCells(tblBlock)
-                            For iCell = 0 To oRow.Cells.Count - 1
-                                oRow.Cells(iCell).Value = tblBlock.Rows(iRow).Cells(iCell).Value
-                            Next
-                            CType(oRow.Cells(1), DataGridViewComboBoxCell).Items.Clear()
-                            CType(oRow.Cells(1), DataGridViewComboBoxCell).Items.AddRange(asSubstances)
-                            CType(oRow.Cells(1), DataGridViewComboBoxCell).Value = dicDefSubstance(sSubstanceID)
-                            tblBlock.Rows.RemoveAt(iRow)
-                            tblBlock.Rows.InsertRange(iRow, New DataGridViewRow() {oRow})
-                            ' The replacement row does not carry the selection, so it is set again
-                            ' on the new substance cell.
-                            CType(tblBlock.Rows(iRow).Cells(1), DataGridViewComboBoxCell).Selected = True
-                            ' Skips the refill below, which would overwrite the new substance with
-                            ' the old key from column 9.
-                            Continue For
-                        End Using
+                        Dim oRow As New DataGridViewRow()
+                        oRow.CreateCells(tblBlock)
+                        For iCell = 0 To oRow.Cells.Count - 1
+                            oRow.Cells(iCell).Value = tblBlock.Rows(iRow).Cells(iCell).Value
+                        Next
+                        CType(oRow.Cells(1), DataGridViewComboBoxCell).Items.Clear()
+                        CType(oRow.Cells(1), DataGridViewComboBoxCell).Items.AddRange(asSubstances)
+                        CType(oRow.Cells(1), DataGridViewComboBoxCell).Value = dicDefSubstance(sSubstanceID)
+                        tblBlock.Rows.RemoveAt(iRow)
+                        tblBlock.Rows.InsertRange(iRow, New DataGridViewRow() {oRow})
+                        ' The replacement row does not carry the selection, so it is set again
+                        ' on the new substance cell.
+                        CType(tblBlock.Rows(iRow).Cells(1), DataGridViewComboBoxCell).Selected = True
+                        ' Skips the refill below, which would overwrite the new substance with
+                        ' the old key from column 9.
+                        Continue For
                     End If
                     CType(tblBlock.Rows(iRow).Cells(1), DataGridViewComboBoxCell).Items.Clear()
                     CType(tblBlock.Rows(iRow).Cells(1), DataGridViewComboBoxCell).Items.AddRange(asSubstances)
