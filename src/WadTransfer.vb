@@ -26,7 +26,7 @@ Public Class WadTransfer
 
 
     Public Sub New(ByVal oOptions As Dictionary(Of String, Object))
-        Me.oOptions = oOptions
+        Me.oOptions = If(oOptions, New Dictionary(Of String, Object))
         If Not oOptions Is Nothing AndAlso oOptions.ContainsKey("Style") Then nStyle = Convert.ToInt32(oOptions("Style"))
         SendTo = ""
         SmtpSendFolder = ""
