@@ -47,12 +47,14 @@ Public Class WadTreeSelection
     Private Sub pbSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbSave.Click
         ' Multiselect is off, so the first selected node is the chosen one; its Name carries the
         ' entry key.
+        If tvSelection.SelectedNodes.Count = 0 Then Exit Sub
         Result = tvSelection.SelectedNodes(0).Name
 
         Me.Close()
     End Sub
 
     Private Sub tvSelection_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tvSelection.DoubleClick
+        If tvSelection.SelectedNodes.Count = 0 Then Exit Sub
         Result = tvSelection.SelectedNodes(0).Name
 
         Me.Close()
@@ -92,12 +94,12 @@ Public Class WadTreeSelection
     End Sub
     Private Sub mnuExpand_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExpand.Click
         tvSelection.BeginUpdate()
-        tvSelection.SelectedNode.Expand()
+        If tvSelection.SelectedNode IsNot Nothing Then tvSelection.SelectedNode.Expand()
         tvSelection.EndUpdate()
     End Sub
     Private Sub mnuCollapse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCollapse.Click
         tvSelection.BeginUpdate()
-        tvSelection.SelectedNode.Collapse()
+        If tvSelection.SelectedNode IsNot Nothing Then tvSelection.SelectedNode.Collapse()
         tvSelection.EndUpdate()
     End Sub
 
