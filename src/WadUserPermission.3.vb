@@ -264,6 +264,8 @@ Partial Public Class WadUserPermission
                     ' This repaints the form after the dialog closes.
                     Me.Refresh()
                 End Using
+            Case Else
+                Return MyBase.ProcessCmdKey(msg, keyData)
         End Select
         Return True
     End Function
