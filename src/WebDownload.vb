@@ -63,7 +63,7 @@ Public Class WebDownload
     ''' </summary>
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         '3D Rahmen
-        Dim g As Graphics = Me.CreateGraphics
+        Dim g As Graphics = e.Graphics
         Using Pen As New Pen(SystemColors.ControlLightLight)
             g.DrawLine(Pen, 1, 1, Me.Width, 1)
             g.DrawLine(Pen, 1, 1, 1, Me.Height - 2)
@@ -123,6 +123,7 @@ Public Class WebDownload
 
         nDownloadCount = 0
 
+        Try
         Using fs As New FileStream(sSaveFile, FileMode.Create)
             wr.Timeout = -1
             Me.Refresh()
@@ -185,6 +186,11 @@ Public Class WebDownload
             End While
             Response.GetResponseStream.Close()
         End Using
+        Catch
+            nDownloadStat = 0
+        Finally
+            Response.Close()
+        End Try
 
         Me.Close()
     End Sub
