@@ -211,11 +211,11 @@ Partial Public Class WinAlldat
                                         ' restarted instance does not repair the database again.
                                         If Not tEach.ToLower.Trim = "-repair" Then
                                             If Not String.IsNullOrWhiteSpace(sComand) Then sComand &= " ,"
-                                            sComand &= tEach
+                                            sComand &= If(tEach.Contains(" "), """" & tEach & """", tEach)
                                         End If
                                     Else
                                         If Not String.IsNullOrWhiteSpace(sComand) Then sComand &= " ,"
-                                        sComand &= tEach
+                                        sComand &= If(tEach.Contains(" "), """" & tEach & """", tEach)
                                     End If
                                 End If
 
@@ -279,10 +279,13 @@ Partial Public Class WinAlldat
                 End If
 
             End If
+            Dim imgSource As Image = img
             img = ResizeImage(img, e.MarginBounds.Size)
+            imgSource.Dispose()
             ' The image is drawn from the top-left margin corner and is not centred.
             Dim rect As Rectangle = New Rectangle(point.X, point.Y, img.Width, img.Height)
             g.DrawImage(img, rect)
+            img.Dispose()
         Finally
             If g IsNot Nothing Then g.Dispose()
         End Try
@@ -414,9 +417,7 @@ Partial Public Class WinAlldat
         sDatabasePath = Directorys.GetBaseDirectory()
         If oOptions.ContainsKey("language") Then
             If bNorvivex Then
-                If Not sBaseName.ToLower.Contains("aldatra") Then
-                    sBaseName = sBaseName.ToLower.Replace("aldatra", "")
-                End If
+                sBaseName = sBaseName.ToLower.Replace("aldatra", "")
                 If Not sBaseName.ToLower.Contains("norvivex") Then sBaseName &= "norvivex"
             Else
                 If Not sBaseName.ToLower.Contains("aldatra") Then sBaseName &= "aldatra"
