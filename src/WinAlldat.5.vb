@@ -433,7 +433,7 @@ Partial Public Class WinAlldat
                                     bFirst = False
                                 Else
                                     If sArg.ToLower.Trim <> "-repair" Then
-                                        sParameter = sParameter & " " & sArg
+                                        sParameter = sParameter & " " & If(sArg.Contains(" "), """" & sArg & """", sArg)
                                     End If
                                 End If
                             Next
@@ -528,7 +528,7 @@ Partial Public Class WinAlldat
             ' A script runs only if its file name matches an existing table (ignoring case, spaces
             ' and quotes) or if its extension is ".sql". Otherwise a "table does not exist" result
             ' is returned.
-            If bFound Or GetFileExtension(sFile) = ".sql" Then
+            If bFound Or GetFileExtension(sFile).ToLower = ".sql" Then
                 Using tFile As ReadWrite = New ReadWrite(sFile)
                     tFile.CodePage = Encoding.UTF8
                     If tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQL_SERVER Then
