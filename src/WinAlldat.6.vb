@@ -240,7 +240,7 @@ Partial Public Class WinAlldat
                         Return False
                     End If
                 Next
-                If bForce = True Or aVersion(0) > sLocalVersion(0) Or (aVersion(0) = sLocalVersion(0) And aVersion(1) > sLocalVersion(1)) Or (aVersion(0) = sLocalVersion(0) And aVersion(1) = sLocalVersion(1) And aVersion(2) > sLocalVersion(2)) Or (aVersion(0) = sLocalVersion(0) And aVersion(1) = sLocalVersion(1) And aVersion(2) = sLocalVersion(2) And aVersion(3) > sLocalVersion(3)) Then
+                If bForce = True Or CInt(aVersion(0)) > CInt(sLocalVersion(0)) Or (CInt(aVersion(0)) = CInt(sLocalVersion(0)) And CInt(aVersion(1)) > CInt(sLocalVersion(1))) Or (CInt(aVersion(0)) = CInt(sLocalVersion(0)) And CInt(aVersion(1)) = CInt(sLocalVersion(1)) And CInt(aVersion(2)) > CInt(sLocalVersion(2))) Or (CInt(aVersion(0)) = CInt(sLocalVersion(0)) And CInt(aVersion(1)) = CInt(sLocalVersion(1)) And CInt(aVersion(2)) = CInt(sLocalVersion(2)) And CInt(aVersion(3)) > CInt(sLocalVersion(3))) Then
                     If bSilence = False AndAlso MessageBox.Show(oLanguage.CT("Eine neue Version") & " (" & sServerVersion & ") " & oLanguage.CT("ist vorhanden. Während der Installation wird das Programm neu gestartet, bestehende Eingaben werden dabei automatisch gespeichert!"), oLanguage.CT("CyneDex Update"), MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> Windows.Forms.DialogResult.OK Then
                         Return False
                     End If
@@ -343,7 +343,9 @@ Partial Public Class WinAlldat
                 If bFirst = True Then
                     bFirst = False
                 Else
-                    If sParam.ToLower <> "-update" Then sParameter &= " " & sParam
+                    If sParam.ToLower <> "-update" Then
+                        If sParam.Contains(" ") Then sParameter &= " """ & sParam & """" Else sParameter &= " " & sParam
+                    End If
                 End If
             Next
             sParameter &= " -clog"
