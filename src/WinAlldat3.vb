@@ -19,7 +19,7 @@ Partial Public Class WinAlldat
 #Region " Updates "
 
     Private Sub mnuDKGUpdateAccesstoSQLite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDKGUpdateAccesstoSQLite.Click
-        ' Stops only when no Access driver is available.
+        ' Stops when no Access file is chosen or no Access driver is available.
         If InitDkgConnection() = False Then Exit Sub
 
         ofdSave.Filter = "SQLite (*.db3)|*.db3|" & oLanguage.CT("Alle Dateien") & " (*.*)|*.*"
@@ -87,7 +87,8 @@ Partial Public Class WinAlldat
     ''' <summary>
     ''' Looks for dkgUpdate.mdb, then dkgUpdate.accdb, in the base directory, and asks the user only
     ''' if neither exists. It also sets sDatabasePath to the base directory, which the save dialog
-    ''' and the cleanup workers rely on. Returns False only when no Access provider is found.
+    ''' and the cleanup workers rely on. Returns False when no Access file is chosen or no Access
+    ''' provider is found.
     ''' </summary>
     Private Function InitDkgConnection() As Boolean
         Dim sExtension As String = ""
@@ -149,6 +150,8 @@ Partial Public Class WinAlldat
                     MessageBox.Show(oLanguage.CT("Kein Access Treiber installiert!"), oLanguage.CT("Datenbankfehler"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Return False
                 End If
+            Case Else
+                Return False
         End Select
         Return True
     End Function
@@ -461,7 +464,7 @@ Partial Public Class WinAlldat
 
     Private Sub bgwClean_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles bgwClean.DoWork
         ' Entries may be separated by CRLF, a bare LF or '|'.
-        For Each sFile As String In e.ToString.Replace(Environment.NewLine, "|").Replace(Convert.ToChar(10), CChar("|")).Split(CChar("|"))
+        For Each sFile As String In e.Argument.ToString.Replace(Environment.NewLine, "|").Replace(Convert.ToChar(10), CChar("|")).Split(CChar("|"))
             ' A leading "@" means delete the file from the base directory. Other entries are moved
             ' into the Backup folder under the database path.
             If sFile.Trim.StartsWith("@") Then
