@@ -123,6 +123,7 @@ Partial Public Class EditLanguage
     End Sub
 
     Private Sub pbTextIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbTextIn.Click
+        If bgwTextIn.IsBusy Then Exit Sub
         prbStat.Visible = True
         ' Repaints now so the progress bar is visible before the worker starts.
         Me.Refresh()
@@ -137,8 +138,8 @@ Partial Public Class EditLanguage
         tBackground.sText = dfEditor.Text
         tBackground.sLanguage = coLanguage.Text
 
-        ' RunWorkerAsync throws InvalidOperationException if this worker is still busy, e.g. on a
-        ' second click before it finishes.
+        ' RunWorkerAsync throws InvalidOperationException if this worker is still busy, so a
+        ' second click before it finishes returns at the top of this handler.
         bgwTextIn.RunWorkerAsync(tBackground)
     End Sub
 
@@ -163,6 +164,7 @@ Partial Public Class EditLanguage
     End Sub
 
     Private Sub pbTipIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbTipIn.Click
+        If bgwTipIn.IsBusy Then Exit Sub
         prbStat.Visible = True
         Me.Refresh()
 
@@ -202,6 +204,7 @@ Partial Public Class EditLanguage
     End Sub
 
     Private Sub pbReplaceIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbReplaceIn.Click
+        If bgwReplaceIn.IsBusy Then Exit Sub
         prbStat.Visible = True
         Me.Refresh()
 
@@ -241,6 +244,7 @@ Partial Public Class EditLanguage
     End Sub
 
     Private Sub pbHelpIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbHelpIn.Click
+        If bgwHelpIn.IsBusy Then Exit Sub
         prbStat.Visible = True
         Me.Refresh()
 
@@ -279,6 +283,7 @@ Partial Public Class EditLanguage
     End Sub
 
     Private Sub pbUrlIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbUrlIn.Click
+        If bgwUrlIn.IsBusy Then Exit Sub
         prbStat.Visible = True
         Me.Refresh()
 
