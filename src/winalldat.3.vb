@@ -519,7 +519,7 @@ Partial Public Class WinAlldat
       ' A read-only install keeps the password ini in sGlobalPath; otherwise it lives in
       ' sDatabasePath.
       If bReadOnlyInstall AndAlso Not String.IsNullOrWhiteSpace(sGlobalPath) Then
-         If Not ExistFile(Path.Combine(sDatabasePath, "cynedexpwd.ini")) Then
+         If Not ExistFile(Path.Combine(sGlobalPath, "cynedexpwd.ini")) Then
             If ExistFile(Path.Combine(GetBaseDirectory(), "cynedexpwd.ini")) Then
                ' The install copy is used only as a seed and never overwrites an existing file.
                CopyFile(Path.Combine(GetBaseDirectory(), "cynedexpwd.ini"), Path.Combine(sGlobalPath, "cynedexpwd.ini"), False)
