@@ -526,7 +526,7 @@ Partial Public Class WadTestblockMain2
 
                     Catch
 
-                        sError = sFields(0)
+                        Throw
 
                     End Try
 
@@ -564,7 +564,9 @@ Partial Public Class WadTestblockMain2
 
                 Next
 
-            Catch
+            Catch ex As Exception
+
+                sInsert = sInsert & ex.Message
 
             End Try
 
