@@ -23,6 +23,7 @@ Public Class WadTextViewer
 
         'Sprache 
         oLanguage.Style = nStyle
+        Me.nStyle = nStyle
         ' The style must be set before FormChangeLanguage so the translated form uses it.
         oLanguage.FormChangeLanguage(Me, "")
 
@@ -93,7 +94,7 @@ Public Class WadTextViewer
         oLanguage.FormChangeLanguage(Me, "")
 
         'Ecxtras für <NORVIVEX> laden
-        If oOptions.ContainsKey("NORVIVEX") Then
+        If oOptions IsNot Nothing AndAlso oOptions.ContainsKey("NORVIVEX") Then
             Me.bNorvivex = CBool(oOptions.Item("NORVIVEX"))
         Else
             Me.bNorvivex = False
@@ -107,7 +108,7 @@ Public Class WadTextViewer
         Me.nVersion = nVersion
         ' From here on, the Home, End, TabReturn and print options are read from the caller's
         ' dictionary.
-        Me.oOptions = oOptions
+        If oOptions IsNot Nothing Then Me.oOptions = oOptions
         Me.tConnection = tConnection
 
         ' A size of 0 keeps the font from the designer.
@@ -389,10 +390,10 @@ Public Class WadTextViewer
     End Sub
 
     Private Sub mnuZoomOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuZoomOut.Click
-        ' The floor of -64 lets nZoom reach at most -64, giving 1/64, the smallest ZoomFactor a
-        ' RichTextBox accepts. Stepping down from 1 gives 0, which jumps to -2 (factor 0.5). For
-        ' example, nZoom = -4 gives 0.25.
-        If nZoom > -64 Then
+        ' The floor of -63 lets nZoom reach at most -63, giving 1/63, just above the exclusive
+        ' lower bound of 1/64 a RichTextBox accepts. Stepping down from 1 gives 0, which jumps to
+        ' -2 (factor 0.5). For example, nZoom = -4 gives 0.25.
+        If nZoom > -63 Then
             nZoom -= 1
 
             If nZoom = 0 Or nZoom = -1 Then nZoom = -2
