@@ -444,6 +444,7 @@ Public Class WadBlock
             Case Keys.Home
                 Try
                     If (Me.oOptions("Home")) Then       'Daten Speichern
+                        tblBlockPatient.EndEdit()
                         SaveData()
                         Me.Close()
                     Else
