@@ -113,6 +113,7 @@ Public Class WadReactionComment
 
                     If CBool(oOptions.Item("Home")) Then
 
+                        tblData.EndEdit()
                         If SaveData() Then
                             Me.Close()
                         End If
