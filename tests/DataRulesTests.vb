@@ -136,6 +136,20 @@ Public Class DataRulesTests
         Assert.Equal({"A|0", "F|0", "P|-100"}, Rows(tConnection, "SELECT testartid, relevanceid FROM tblTestArtCat ORDER BY testartid"))
     End Sub
 
+    ' Home (option Home on) saves the relevance still being chosen in the combo cell.
+    <Fact>
+    Public Sub TestTypeRelevanceChosenInTheOpenCellIsSavedByHome()
+        Using frmRelevance As New WadSubstanceRelevance(tConnection, New Dictionary(Of String, Object) From {{"language", "2001"}, {"Home", True}})
+            frmRelevance.Show()
+            Dim oRow As DataGridViewRow = frmRelevance.tblData.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(0).Value.ToString = "Pricktest")
+            frmRelevance.tblData.CurrentCell = oRow.Cells(3)
+            frmRelevance.tblData.BeginEdit(False)
+            DirectCast(frmRelevance.tblData.EditingControl, ComboBox).SelectedItem = "keine Relevanzbeurteilung"
+            frmRelevance.GetType.GetMethod("ProcessCmdKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frmRelevance, {New Message, Keys.Home})
+        End Using
+        Assert.Equal({"A|0", "F|0", "P|-100"}, Rows(tConnection, "SELECT testartid, relevanceid FROM tblTestArtCat ORDER BY testartid"))
+    End Sub
+
     ' Zusatzfragenverwaltung: after renaming one answer, deleting the other and deleting a second
     ' question, the tables hold exactly the question and the answer that the editor shows.
     <Fact>
