@@ -682,7 +682,7 @@ Public Class WadTestSubstanceMain
         End If
         ' The export goes to the error-log folder, or to the base directory if none is set. The
         ' file name is fixed, so each export overwrites the last.
-        dbBlock.WriteHTMLData(IO.Path.Combine(sPath, "CyneDex.html"), True)
+        If Not dbBlock.WriteHTMLData(IO.Path.Combine(sPath, "CyneDex.html"), True) Then Throw New IO.IOException(dbBlock.GetLastError())
         Dim i As Integer
         Dim sFilePath As String
         For i = 0 To 100
@@ -703,7 +703,8 @@ Public Class WadTestSubstanceMain
           tProcess.StartInfo.FileName = sFilePath
           tProcess.Start()
         End Using
-      Catch
+      Catch ex As Exception
+        MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
       End Try
     End If
   End Sub
