@@ -255,7 +255,7 @@ Public Class WadBlockList
         Try
             ' The file holds the rows of the last query, so it follows the current checkbox
             ' filter. It is overwritten on every double-click.
-            dbBlock.WriteHTMLData(Path.Combine(Directorys.GetBaseDirectory(), "CyneDex.html"), True)
+            If Not dbBlock.WriteHTMLData(Path.Combine(Directorys.GetBaseDirectory(), "CyneDex.html"), True) Then Throw New IOException(dbBlock.GetLastError())
 
             ' Startet den Prozess
             Dim nCount As Integer
