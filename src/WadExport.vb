@@ -862,8 +862,7 @@ Public Class WadExport
     Private Sub tblLog_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles tblLog.CellDoubleClick
         Dim sSQL As String
 
-        ' The whole logbook is written to CyneDex.html and opened with the shell. The empty
-        ' Catch drops every error, so a failure shows nothing.
+        ' The whole logbook is written to CyneDex.html and opened with the shell.
         Using oDatabase As New Database(tConnection, "tblLogBookSys")
 
             sSQL = "SELECT TblLogBookSys.ldate, TblLogBookSys.ltyp, tblLogBookSys.ltext "
@@ -871,9 +870,9 @@ Public Class WadExport
             oDatabase.SqlDataSet(sSQL)
             Try
                 If Not String.IsNullOrWhiteSpace(tConnection.sErrorLogPath) Then
-                    oDatabase.WriteHTMLData(Path.Combine(tConnection.sErrorLogPath, "CyneDex.html"), True)
+                    If Not oDatabase.WriteHTMLData(Path.Combine(tConnection.sErrorLogPath, "CyneDex.html"), True) Then Throw New IOException(oDatabase.GetLastError())
                 Else
-                    oDatabase.WriteHTMLData(Path.Combine(Directorys.GetBaseDirectory(), "CyneDex.html"), True)
+                    If Not oDatabase.WriteHTMLData(Path.Combine(Directorys.GetBaseDirectory(), "CyneDex.html"), True) Then Throw New IOException(oDatabase.GetLastError())
                 End If
                 SleepWithEvents(1)
 
@@ -898,7 +897,8 @@ Public Class WadExport
                         oProcess.Start()
                     End Using
                 End If
-            Catch
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
         End Using
