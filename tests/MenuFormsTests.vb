@@ -217,4 +217,21 @@ Public Class MenuFormsTests
         Assert.Equal("2", Scalar(tConnection, "SELECT group_concat(ipatid) FROM tblPatient"))
     End Sub
 
+    ' Statistik: patient 3 has no case and is counted as a patient without cases.
+    <Fact>
+    Public Sub StatisticCountsThePatientWithoutCase()
+        Dim tConnection As DB_Connection = CasesDatabase()
+        Run(tConnection, "INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (3, 'Ohnefall', 'Otto', 'M', '1990-01-01')")
+        Using frm As New WadStatistic(tConnection, New Dictionary(Of String, Object))
+            frm.Show()
+            For i As Integer = 1 To 500
+                Application.DoEvents()
+                If Not frm.bgwStart.IsBusy AndAlso Not frm.prbStat.Visible Then Exit For
+                Threading.Thread.Sleep(20)
+            Next
+            Assert.Equal("3", frm.dfPatient.Text)
+            Assert.Equal("1", frm.dfPatientWithoutCases.Text)
+        End Using
+    End Sub
+
 End Class
