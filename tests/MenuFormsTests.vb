@@ -234,4 +234,25 @@ Public Class MenuFormsTests
         End Using
     End Sub
 
+    ' Testsubstanzen der Patienten with the option NORVIVEX: the substance read on the NORVIVEX
+    ' case of patient 1 is listed.
+    <Fact>
+    Public Sub TestSubstancesOfPatientsListTheNorvivexCase()
+        Dim tConnection As DB_Connection = CasesDatabase()
+        Run(tConnection, "INSERT INTO tblCaseNORVIVEX (fallid, ipatid) VALUES (1, 1)",
+            "INSERT INTO tblSubstance (substanceid, substancename) VALUES (10, 'Nickelsulfat')",
+            "INSERT INTO tblTestSubst (testsubstid, substanceid) VALUES (20, 10)",
+            "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1, 1, 20)")
+        Using frm As New WadTestSubstancePatient(tConnection, New Dictionary(Of String, Object) From {{"NORVIVEX", True}}, "1")
+            frm.Show()
+            frm.Search("Nickel")
+            For i As Integer = 1 To 500
+                Application.DoEvents()
+                If Not frm.bgwData.IsBusy AndAlso Not frm.prbStat.Visible Then Exit For
+                Threading.Thread.Sleep(20)
+            Next
+            Assert.Equal({"1|Erika|Muster|Nickelsulfat"}, frm.tblBlock.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", {0, 1, 2, 5}.Select(Function(c) r.Cells(c).Value.ToString))).ToArray)
+        End Using
+    End Sub
+
 End Class
