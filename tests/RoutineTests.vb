@@ -132,4 +132,60 @@ Public Class RoutineTests
         End Using
     End Sub
 
+    ' A new case of a new patient, made on the case panel, and its block screen in frmHost, with the
+    ' name and test type of a new patient block filled in.
+    Private Function NewCaseBlockScreen(ByVal frmHost As Form) As WadTestblockMain
+        NewPatient()
+        Using oCase As WadCase = CasePanel()
+            oCase.coPatient.SelectedIndex = 0
+            Assert.True(oCase.NewCase())
+        End Using
+        Dim oBlock As New WadTestblockMain(1.0F, False, tConnection, oOptions, "1", "")
+        frmHost.Controls.Add(oBlock)
+        frmHost.Show()
+        oBlock.dfBlockdef.Text = "Eigene Reihe"
+        oBlock.coTestart.Text = "Epikutantest"
+        Return oBlock
+    End Function
+
+    ' Zeile löschen F8 on a row of a block saved in this screen and read since: after confirming,
+    ' the row's readings are deleted with it.
+    <Fact>
+    Public Sub ReadingsOfADeletedBlockRowAreDeleted()
+        Using frmHost As New Form
+            Dim oBlock As WadTestblockMain = NewCaseBlockScreen(frmHost)
+            oBlock.tblBlock.Rows.Add("1", "Nickelsulfat", "5", "", "", "Vas.", "", "")
+            oBlock.tblBlock.Rows.Add("2", "Kobaltchlorid", "1", "", "", "Vas.", "", "")
+            Assert.True(oBlock.SaveData())
+            Using frmReaction As New WadReaction(tConnection, "1", Date.Now, oOptions, "")
+                frmReaction.tblData.Rows(0).Cells("time_m").Value = "++"
+                Assert.Equal("", frmReaction.SaveData())
+            End Using
+            oBlock.tblBlock.CurrentCell = oBlock.tblBlock.Item(1, 0)
+            Using oDialogs As New DialogTimer With {.Answer = DialogResult.OK}
+                oBlock.pbDeleteRow.PerformClick()
+            End Using
+            Assert.Equal(1, oBlock.tblBlock.RowCount)
+        End Using
+        Assert.Empty(Rows(tConnection, "SELECT position FROM tblReaction"))
+    End Sub
+
+    ' A patient block numbered below 100 is offered and loaded when the block screen opens.
+    <Fact>
+    Public Sub BlockNumberOneIsLoaded()
+        Using frmHost As New Form
+            Dim oBlock As WadTestblockMain = NewCaseBlockScreen(frmHost)
+            oBlock.dfBlock.Text = "1"
+            oBlock.tblBlock.Rows.Add("1", "Nickelsulfat", "5", "", "", "Vas.", "", "")
+            Assert.True(oBlock.SaveData())
+        End Using
+        Using frmHost As New Form, oBlock As New WadTestblockMain(1.0F, False, tConnection, oOptions, "1", "")
+            frmHost.Controls.Add(oBlock)
+            frmHost.Show()
+            Assert.Equal({"1 Eigene Reihe"}, oBlock.coBlock.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray)
+            Assert.Equal({"1", "Eigene Reihe"}, {oBlock.dfBlock.Text, oBlock.dfBlockdef.Text})
+            Assert.Equal("Nickelsulfat", oBlock.tblBlock.Item(1, 0).Value)
+        End Using
+    End Sub
+
 End Class
