@@ -405,9 +405,9 @@ Public Class TextViewer
         End If
     End Sub
     Private Sub mnuZoomOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuZoomOut.Click
-        ' Floors nZoom at -64, a factor of 1/64. Stepping down from 1 jumps to -2, so the factor
-        ' goes from 1 to 0.5.
-        If nZoom > -64 Then
+        ' Floors nZoom at -63, a factor of 1/63: the RichTextBox refuses 1/64. Stepping down from 1
+        ' jumps to -2, so the factor goes from 1 to 0.5.
+        If nZoom > -63 Then
             nZoom -= 1
             If nZoom = 0 Or nZoom = -1 Then
                 nZoom = -2
