@@ -785,7 +785,7 @@ Public Class WadDublicatePatients
 		Try
 			Using oEditor As New System.Diagnostics.Process
 				oEditor.StartInfo.FileName = sEditor
-				oEditor.StartInfo.Arguments = sFile
+				oEditor.StartInfo.Arguments = """" & sFile & """"
 				oEditor.StartInfo.WindowStyle = ProcessWindowStyle.Normal
 				oEditor.Start()
 			End Using
