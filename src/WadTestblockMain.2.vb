@@ -163,6 +163,7 @@ Partial Public Class WadTestblockMain
         ' search term.
         tblBlock.EndEdit()
 
+        If frmSubstanceSelect IsNot Nothing Then frmSubstanceSelect.Dispose()
         frmSubstanceSelect = New WadTestSubstanceSelect(tConnection, oOptions, False)
 
         Try
@@ -193,13 +194,15 @@ Partial Public Class WadTestblockMain
                     tblBlock.Item(5, tblBlock.SelectedCells(0).RowIndex).Value = ""
                 Else
                     ' An id missing from dicDefVehicle throws KeyNotFoundException. The Catch then
-                    ' leaves columns 1 to 4 already overwritten and column 5 holding its old text.
+                    ' shows the message; columns 1 to 4 stay overwritten and column 5 keeps its old
+                    ' text.
                     tblBlock.Item(5, tblBlock.SelectedCells(0).RowIndex).Value = dicDefVehicle(frmSubstanceSelect.SelectedVehicleId)
                 End If
             End If
             tblBlock.RefreshEdit()
 
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, oLanguage.CT("Testsubstanz suchen"))
         End Try
         bLoadData = False
 
