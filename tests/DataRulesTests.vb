@@ -122,6 +122,27 @@ Public Class DataRulesTests
         Assert.Equal({"Meine Reihe"}, Rows(tConnection, "SELECT blockname FROM tblPatchTest JOIN tblBlock ON tblPatchTest.blockid = tblBlock.blockid WHERE fallid = " & sCase))
     End Sub
 
+    ' Testreihenverwaltung: a substance new to tblTestsubst gets the next free testsubstid, the one
+    ' after the highest, and the series row points to it.
+    <Fact>
+    Public Sub NewTestSubstanceOfASeriesTakesTheNextId()
+        Run(tConnection, "INSERT INTO tblSubstance (substanceid, substancename) VALUES (900000, 'Nickelsulfat'), (900001, 'Kobaltchlorid')",
+            "INSERT INTO tblTestSubst (testsubstid, substanceid, concentration, manufactureid) VALUES (1, 900000, 999, 0)")
+        Using frmHost As New Form, oSeries As New WadTestblockMain2(1.0F, tConnection, oOptions, False, False, False)
+            frmHost.Controls.Add(oSeries)
+            frmHost.Show()
+            oSeries.dfBlockdef.Text = "Meine Reihe"
+            oSeries.coTestart.Text = "Epikutantest"
+            oSeries.pbAddRow.PerformClick()
+            oSeries.tblBlock.Item(1, 0).Value = "Kobaltchlorid"
+            Using oDialogs As New DialogTimer With {.Answer = DialogResult.OK}
+                oSeries.pbSaveBlock.PerformClick()
+            End Using
+        End Using
+        Assert.Equal({"1|900000", "2|900001"}, Rows(tConnection, "SELECT testsubstid, substanceid FROM tblTestSubst ORDER BY testsubstid"))
+        Assert.Equal({"2"}, Rows(tConnection, "SELECT testsubstid FROM tblBlockSubst"))
+    End Sub
+
     ' Beziehung Testart-Relevanz offers the relevance -100 and stores it for the chosen test type.
     <Fact>
     Public Sub TestTypeRelevanceIsAssigned()
