@@ -200,7 +200,7 @@ Public Class ErrorLog
                 If Not String.IsNullOrWhiteSpace(sCommandline) Then
                     sCommandline &= " "
                 End If
-                sCommandline &= sArg
+                sCommandline &= If(sArg.Contains(" "), """" & sArg & """", sArg)
             Next
 
             psi.Arguments = sCommandline
