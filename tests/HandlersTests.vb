@@ -1,7 +1,8 @@
 Imports System.IO
 Imports System.Reflection
 
-' Tests of rules the joined form handlers rest on (options form: saving and reading back).
+' Tests of rules the joined form handlers rest on (options form: saving and reading back; main
+' window: script import).
 Public Class HandlersTests
     Implements IDisposable
 
@@ -120,5 +121,30 @@ Public Class HandlersTests
             GetType(WadOptions).GetMethod("pbKisImportOptions_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, {frm.pbKisExportOptions, EventArgs.Empty})
         End Using
         Assert.Equal("Dateiexport Feldzuordnung", sTitle)
+    End Sub
+
+    ' The main window with only the fields its handler uses (no login, no case panel).
+    Private Function NewMainWindow(ByVal oFields As Dictionary(Of String, Object)) As WinAlldat
+        Dim oMain As WinAlldat = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WinAlldat)), WinAlldat)
+        GC.SuppressFinalize(oMain)
+        oFields("oLanguage") = New Language
+        oFields("oOptions") = New Dictionary(Of String, Object)
+        For Each oField In oFields
+            GetType(WinAlldat).GetField(oField.Key, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(oMain, oField.Value)
+        Next
+        Return oMain
+    End Function
+
+    ' Dienstprogramme > "Daten importieren" of a script named x.SQL, as the file filter offers it: the
+    ' script is run, not refused as a table that does not exist.
+    <Fact>
+    Public Sub ImportOfAnUpperCaseSqlScript_RunsTheScript()
+        Dim sScript As String = Path.Combine(sFolder, "extra.SQL")
+        File.WriteAllText(sScript, "CREATE TABLE tblExtra (x INTEGER);" & Environment.NewLine & "INSERT INTO tblExtra VALUES (7);")
+        Dim oMain As WinAlldat = NewMainWindow(New Dictionary(Of String, Object) From {{"tConnection", tConnection}})
+        Dim e As New ComponentModel.DoWorkEventArgs(sScript)
+        GetType(WinAlldat).GetMethod("bgwImport_DoWork", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oMain, {Nothing, e})
+        Assert.Equal("extra.SQL|", e.Result)
+        Assert.Equal({"7"}, TestDatabase.Rows(tConnection, "SELECT x FROM tblExtra"))
     End Sub
 End Class
