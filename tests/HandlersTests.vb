@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 
 ' Tests of rules the joined form handlers rest on (options form: saving and reading back; main
-' window: script import).
+' window: script import and update check).
 Public Class HandlersTests
     Implements IDisposable
 
@@ -146,5 +146,18 @@ Public Class HandlersTests
         GetType(WinAlldat).GetMethod("bgwImport_DoWork", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oMain, {Nothing, e})
         Assert.Equal("extra.SQL|", e.Result)
         Assert.Equal({"7"}, TestDatabase.Rows(tConnection, "SELECT x FROM tblExtra"))
+    End Sub
+
+    ' The update from an update folder (-update) whose version.txt has a longer build number than the
+    ' program (1.0.10000.0 after 1.0.9847.1): the new version is offered (and here cancelled).
+    <Fact>
+    Public Sub UpdateWithALongerBuildNumber_IsOffered()
+        File.WriteAllText(Path.Combine(sFolder, "version.txt"), "1.0.10000.0")
+        Dim oMain As WinAlldat = NewMainWindow(New Dictionary(Of String, Object) From {{"sIntranetFolder", sFolder}, {"sVersion", "1.0.9847.1"}})
+        Using oDialogs As New DialogTimer With {.Answer = DialogResult.Cancel}
+            GetType(WinAlldat).GetMethod("Internetupdate", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oMain, {False, False})
+            Assert.Equal(1, oDialogs.Boxes.Count)
+            Assert.StartsWith("Eine neue Version (1.0.10000.0)", CStr(oDialogs.Boxes(0).GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(oDialogs.Boxes(0))))
+        End Using
     End Sub
 End Class
