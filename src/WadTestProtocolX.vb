@@ -173,7 +173,7 @@ Partial Public Class WadTestProtocol
         Try
             Using tProcess As New System.Diagnostics.Process()
                 tProcess.StartInfo.FileName = sTemp
-                tProcess.StartInfo.Arguments = sFile
+                tProcess.StartInfo.Arguments = """" & sFile & """"
                 tProcess.StartInfo.WindowStyle = ProcessWindowStyle.Normal
                 tProcess.Start()
             End Using
