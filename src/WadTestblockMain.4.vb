@@ -82,12 +82,9 @@ Partial Public Class WadTestblockMain
                         ' deleted block stays on screen.
                         PopulateBlockMain("")
                         Return True
-                    Else
-                        MessageBox.Show(oLanguage.CT("Ein Fehler ist beim Ändern der Daten aufgetreten!") & Environment.NewLine & sErrMsg, oLanguage.CT("Datenbankfehler"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
-                Else
-                    MessageBox.Show(oLanguage.CT("Ein Fehler ist beim Ändern der Daten aufgetreten!") & Environment.NewLine & sErrMsg, oLanguage.CT("Datenbankfehler"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
+                MessageBox.Show(oLanguage.CT("Ein Fehler ist beim Ändern der Daten aufgetreten!") & Environment.NewLine & sErrMsg, oLanguage.CT("Datenbankfehler"), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Using
         End If
         Return False

@@ -343,9 +343,7 @@ Partial Public Class WinAlldat
                 If bFirst = True Then
                     bFirst = False
                 Else
-                    If sParam.ToLower <> "-update" Then
-                        If sParam.Contains(" ") Then sParameter &= " """ & sParam & """" Else sParameter &= " " & sParam
-                    End If
+                    If sParam.ToLower <> "-update" Then sParameter &= " " & If(sParam.Contains(" "), """" & sParam & """", sParam)
                 End If
             Next
             sParameter &= " -clog"
