@@ -91,18 +91,26 @@ Public Class DataRulesTests
         End Using
     End Function
 
+    ' Testreihenverwaltung in frmHost: a new series "Meine Reihe" (Epikutantest) whose row added
+    ' with "Zeile anhängen F6" holds Kobaltchlorid.
+    Private Function NewSeries(ByVal frmHost As Form) As WadTestblockMain2
+        Dim oSeries As New WadTestblockMain2(1.0F, tConnection, oOptions, False, False, False)
+        frmHost.Controls.Add(oSeries)
+        frmHost.Show()
+        oSeries.dfBlockdef.Text = "Meine Reihe"
+        oSeries.coTestart.Text = "Epikutantest"
+        oSeries.pbAddRow.PerformClick()
+        oSeries.tblBlock.Item(1, 0).Value = "Kobaltchlorid"
+        Return oSeries
+    End Function
+
     ' Testreihenverwaltung: "Zeile anhängen F6" and "Zeile einfügen F5" give rows of the manufacturer
     ' row 0; the series with two substances is then offered on a case and taken into its test plan.
     <Fact>
     Public Sub SeriesRowsOfManufacturer0AndTheSeriesOnACase()
         Run(tConnection, "INSERT INTO tblSubstance (substanceid, substancename) VALUES (900000, 'Nickelsulfat'), (900001, 'Kobaltchlorid')")
-        Using frmHost As New Form, oSeries As New WadTestblockMain2(1.0F, tConnection, oOptions, False, False, False)
-            frmHost.Controls.Add(oSeries)
-            frmHost.Show()
-            oSeries.dfBlockdef.Text = "Meine Reihe"
-            oSeries.coTestart.Text = "Epikutantest"
-            oSeries.pbAddRow.PerformClick()
-            oSeries.tblBlock.Item(1, 0).Value = "Kobaltchlorid"
+        Using frmHost As New Form
+            Dim oSeries As WadTestblockMain2 = NewSeries(frmHost)
             oSeries.pbInsertRow.PerformClick()
             oSeries.tblBlock.Item(1, 0).Value = "Nickelsulfat"
             Assert.Equal({"Nickelsulfat|0|-", "Kobaltchlorid|0|-"},
@@ -128,16 +136,9 @@ Public Class DataRulesTests
     Public Sub NewTestSubstanceOfASeriesTakesTheNextId()
         Run(tConnection, "INSERT INTO tblSubstance (substanceid, substancename) VALUES (900000, 'Nickelsulfat'), (900001, 'Kobaltchlorid')",
             "INSERT INTO tblTestSubst (testsubstid, substanceid, concentration, manufactureid) VALUES (1, 900000, 999, 0)")
-        Using frmHost As New Form, oSeries As New WadTestblockMain2(1.0F, tConnection, oOptions, False, False, False)
-            frmHost.Controls.Add(oSeries)
-            frmHost.Show()
-            oSeries.dfBlockdef.Text = "Meine Reihe"
-            oSeries.coTestart.Text = "Epikutantest"
-            oSeries.pbAddRow.PerformClick()
-            oSeries.tblBlock.Item(1, 0).Value = "Kobaltchlorid"
-            Using oDialogs As New DialogTimer With {.Answer = DialogResult.OK}
-                oSeries.pbSaveBlock.PerformClick()
-            End Using
+        Using frmHost As New Form
+            Dim oSeries As WadTestblockMain2 = NewSeries(frmHost)
+            WithDialogs(Nothing, DialogResult.OK, Sub() oSeries.pbSaveBlock.PerformClick())
         End Using
         Assert.Equal({"1|900000", "2|900001"}, Rows(tConnection, "SELECT testsubstid, substanceid FROM tblTestSubst ORDER BY testsubstid"))
         Assert.Equal({"2"}, Rows(tConnection, "SELECT testsubstid FROM tblBlockSubst"))
