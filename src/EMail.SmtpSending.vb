@@ -17,7 +17,7 @@ Partial Public Class EMail
 #Region "SMTP Send Part"
     'open Connection to the Mailserver
     Private Function ConnectSMTPServer(ByVal bSSL As Boolean) As Boolean
-        Dim s As String = ""
+        Dim sReply As String = ""
         ' Only port 465 (TLS from the first byte) is handled; any other port skips straight to the
         ' disconnect below and returns False.
         If tMailClient.nSMTPPort = 465 Then
@@ -73,48 +73,48 @@ Partial Public Class EMail
             ' Skips empty reads and stops at the first non-empty line, giving up after 10000
             ' reads.
             For n As Integer = 1 To 10000
-                s = ReadLineFromServer()
-                If Not String.IsNullOrEmpty(s) Then
+                sReply = ReadLineFromServer()
+                If Not String.IsNullOrEmpty(sReply) Then
                     Exit For
                 End If
             Next
 
             'Loop intil the Server replay 250 or end        
-            Do Until s Is Nothing OrElse String.IsNullOrEmpty(s) OrElse s = "."
-                s = ReadLineFromServer()
+            Do Until sReply Is Nothing OrElse String.IsNullOrEmpty(sReply) OrElse sReply = "."
+                sReply = ReadLineFromServer()
             Loop
 
             WriteToServer("AUTH LOGIN" & Convert.ToChar(13) & Convert.ToChar(10))
 
             For n As Integer = 1 To 10000
-                s = ReadLineFromServer()
-                If Not String.IsNullOrEmpty(s) Then
+                sReply = ReadLineFromServer()
+                If Not String.IsNullOrEmpty(sReply) Then
                     Exit For
                 End If
             Next
 
             ' The user name is sent only when the server's reply contains this prompt string; any
             ' other reply ends in the failure path below.
-            If s.IndexOf("VXNlcm5hbWU6") > -1 Then
+            If sReply.IndexOf("VXNlcm5hbWU6") > -1 Then
 
                 WriteToServer(Crypt.Base64Encode(tMailClient.sSMTPLogin) & Convert.ToChar(13) & Convert.ToChar(10))
 
                 For n As Integer = 1 To 10000
-                    s = ReadLineFromServer()
-                    If Not String.IsNullOrEmpty(s) Then
+                    sReply = ReadLineFromServer()
+                    If Not String.IsNullOrEmpty(sReply) Then
                         Exit For
                     End If
                 Next
 
                 ' The password is sent only when the next reply contains this second prompt
                 ' string.
-                If s.IndexOf("UGFzc3dvcmQ6") > -1 Then
+                If sReply.IndexOf("UGFzc3dvcmQ6") > -1 Then
 
                     WriteToServer(Crypt.Base64Encode(tMailClient.sSMTPPassword) & Convert.ToChar(13) & Convert.ToChar(10))
 
                     For n As Integer = 1 To 10000
-                        s = ReadLineFromServer()
-                        If Not String.IsNullOrEmpty(s) Then
+                        sReply = ReadLineFromServer()
+                        If Not String.IsNullOrEmpty(sReply) Then
                             Exit For
                         End If
                     Next
@@ -122,7 +122,7 @@ Partial Public Class EMail
                     'Bad Syntaxerror = 500
                     'Bad login Or password = 535
                     'OK = Login end with 235 
-                    If s.IndexOf("235") > -1 Then
+                    If sReply.IndexOf("235") > -1 Then
                         bConnect = True
                         Return True
                     End If
@@ -146,13 +146,13 @@ Partial Public Class EMail
 
         If ConnectSMTPServer(True) Then
             Dim oIdnMapping As New System.Globalization.IdnMapping
-            Dim s As String = ""
+            Dim sReply As String = ""
 
             If Not String.IsNullOrWhiteSpace(Me.tMailClient.sSMTPMailAdress) Then
                 WriteToServer("MAIL FROM:<" & Me.tMailClient.sSMTPMailAdress & ">" & Convert.ToChar(13) & Convert.ToChar(10))
                 For n As Integer = 1 To 500
-                    s = ReadLineFromServer()
-                    If Not String.IsNullOrEmpty(s) Then
+                    sReply = ReadLineFromServer()
+                    If Not String.IsNullOrEmpty(sReply) Then
                         Exit For
                     End If
                 Next
@@ -164,8 +164,8 @@ Partial Public Class EMail
                 For Each sEmailAdress As String In Me.sEMailTo.Replace(",", ";").Split(";"c)
                     WriteToServer("RCPT TO:<" & sEmailAdress.Trim & ">" & Convert.ToChar(13) & Convert.ToChar(10))
                     For n As Integer = 1 To 500
-                        s = ReadLineFromServer()
-                        If Not String.IsNullOrEmpty(s) Then
+                        sReply = ReadLineFromServer()
+                        If Not String.IsNullOrEmpty(sReply) Then
                             Exit For
                         End If
                     Next
@@ -177,8 +177,8 @@ Partial Public Class EMail
                 For Each sCCAdress As String In Me.sCC.Replace(",", ";").Split(";"c)
                     WriteToServer("RCPT TO:<" & sCCAdress.Trim & ">" & Convert.ToChar(13) & Convert.ToChar(10))
                     For n As Integer = 1 To 500
-                        s = ReadLineFromServer()
-                        If Not String.IsNullOrEmpty(s) Then
+                        sReply = ReadLineFromServer()
+                        If Not String.IsNullOrEmpty(sReply) Then
                             Exit For
                         End If
                     Next
@@ -189,8 +189,8 @@ Partial Public Class EMail
                 For Each sBCCAdress As String In Me.sBCC.Replace(",", ";").Split(";"c)
                     WriteToServer("RCPT TO:<" & sBCCAdress.Trim & ">" & Convert.ToChar(13) & Convert.ToChar(10))
                     For n As Integer = 1 To 500
-                        s = ReadLineFromServer()
-                        If Not String.IsNullOrEmpty(s) Then
+                        sReply = ReadLineFromServer()
+                        If Not String.IsNullOrEmpty(sReply) Then
                             Exit For
                         End If
                     Next
@@ -220,12 +220,12 @@ Partial Public Class EMail
                 WriteToServer("DATA" & Convert.ToChar(13) & Convert.ToChar(10))
 
                 For n As Integer = 1 To 500
-                    s = ReadLineFromServer()
-                    If Not String.IsNullOrEmpty(s) Then
+                    sReply = ReadLineFromServer()
+                    If Not String.IsNullOrEmpty(sReply) Then
                         Exit For
                     End If
                 Next
-                If s.IndexOf("354") > -1 Then
+                If sReply.IndexOf("354") > -1 Then
 
                     ' The write timeout and the logging flag are saved here and restored after the
                     ' final reply.
@@ -260,16 +260,16 @@ Partial Public Class EMail
                     If nTotalSend < nTotalLength Then Exit Try
                     bSendMail = False
                     WriteToServer(Convert.ToChar(13) & Convert.ToChar(10) & "." & Convert.ToChar(13) & Convert.ToChar(10))
-                    s = ""
+                    sReply = ""
                     ' Blocks until a non-empty line arrives; there is no upper limit on the number
                     ' of reads.
-                    Do Until Not String.IsNullOrEmpty(s)
-                        s = Me.ReadLineFromServer()
+                    Do Until Not String.IsNullOrEmpty(sReply)
+                        sReply = Me.ReadLineFromServer()
                     Loop
                     Me.oSslStream.WriteTimeout = oTime
                     Me.bLog = bLog
                     ' The file is deleted only when the final reply contains 250.
-                    If s.IndexOf("250") > -1 Then
+                    If sReply.IndexOf("250") > -1 Then
                         Files.DeleteFile(oFileInfoToSend.FullName)
                         bSendMail = True
                     End If
@@ -297,7 +297,7 @@ Partial Public Class EMail
 
         If ConnectSMTPServer(True) Then
             Dim oIdnMapping As New System.Globalization.IdnMapping
-            Dim s As String = ""
+            Dim sReply As String = ""
             If Not String.IsNullOrWhiteSpace(Me.tMailClient.sSMTPMailAdress) Then
                 ' Unlike SendMail3, the sender and recipient addresses pass through
                 ' IdnMapping.GetAscii, and the stream is flushed after each command.
@@ -306,8 +306,8 @@ Partial Public Class EMail
 
                 'read first the cointiunue 250
                 For n As Integer = 1 To 10000
-                    s = ReadLineFromServer()
-                    If Not String.IsNullOrEmpty(s) Then
+                    sReply = ReadLineFromServer()
+                    If Not String.IsNullOrEmpty(sReply) Then
                         Exit For
                     End If
                 Next
@@ -320,8 +320,8 @@ Partial Public Class EMail
 
                     'read first the cointiunue 250
                     For n As Integer = 1 To 10000
-                        s = ReadLineFromServer()
-                        If Not String.IsNullOrEmpty(s) Then
+                        sReply = ReadLineFromServer()
+                        If Not String.IsNullOrEmpty(sReply) Then
                             Exit For
                         End If
                     Next
@@ -336,8 +336,8 @@ Partial Public Class EMail
 
                     'read first the cointiunue 250
                     For n As Integer = 1 To 10000
-                        s = ReadLineFromServer()
-                        If Not String.IsNullOrEmpty(s) Then
+                        sReply = ReadLineFromServer()
+                        If Not String.IsNullOrEmpty(sReply) Then
                             Exit For
                         End If
                     Next
@@ -351,8 +351,8 @@ Partial Public Class EMail
 
                     'read first the cointiunue 250
                     For n As Integer = 1 To 10000
-                        s = ReadLineFromServer()
-                        If Not String.IsNullOrEmpty(s) Then
+                        sReply = ReadLineFromServer()
+                        If Not String.IsNullOrEmpty(sReply) Then
                             Exit For
                         End If
                     Next
@@ -405,13 +405,13 @@ Partial Public Class EMail
 
                 'read first the cointiunue 250
                 For n As Integer = 1 To 10000
-                    s = ReadLineFromServer()
-                    If Not String.IsNullOrEmpty(s) Then
+                    sReply = ReadLineFromServer()
+                    If Not String.IsNullOrEmpty(sReply) Then
                         Exit For
                     End If
                 Next
 
-                If s.IndexOf("354") > -1 Then
+                If sReply.IndexOf("354") > -1 Then
 
                     ' nWritten starts at nBuffer because the first BeginWrite below already covers
                     ' bytes 0 to 1023.
@@ -451,19 +451,19 @@ Partial Public Class EMail
                         ' Short bodies go out in one write together with the CRLF.CRLF terminator.
                         WriteToServer(oMail.sRawData & Convert.ToChar(13) & Convert.ToChar(10) & "." & Convert.ToChar(13) & Convert.ToChar(10))
                         oSslStream.Flush()
-                        s = ""
+                        sReply = ""
                         'Loop intil the Server replay 250 or end        
-                        Do Until Not String.IsNullOrEmpty(s)
-                            s = Me.ReadLineFromServer()
+                        Do Until Not String.IsNullOrEmpty(sReply)
+                            sReply = Me.ReadLineFromServer()
                         Loop
 
                         Me.oSslStream.WriteTimeout = oCallback.nTime
                         Me.bLog = oCallback.bLog
-                        If s.IndexOf("250") > -1 Then
+                        If sReply.IndexOf("250") > -1 Then
                             Files.DeleteFile(oFileInfoToSend.FullName)
                             bSendMail = True
                         Else
-                            oMail.sError = s
+                            oMail.sError = sReply
                         End If
                     End If
 
@@ -493,7 +493,7 @@ Partial Public Class EMail
 
         If ConnectSMTPServer(True) Then
             Dim oIdnMapping As New System.Globalization.IdnMapping
-            Dim s As String = ""
+            Dim sReply As String = ""
 
             If Not String.IsNullOrWhiteSpace(Me.tMailClient.sSMTPMailAdress) Then
                 WriteToServer("MAIL FROM:<" & oIdnMapping.GetAscii(Me.tMailClient.sSMTPMailAdress) & ">" & Convert.ToChar(13) & Convert.ToChar(10))
@@ -501,8 +501,8 @@ Partial Public Class EMail
 
                 'read first the cointiunue 250
                 For n As Integer = 1 To 10000
-                    s = ReadLineFromServer()
-                    If Not String.IsNullOrEmpty(s) Then
+                    sReply = ReadLineFromServer()
+                    If Not String.IsNullOrEmpty(sReply) Then
                         Exit For
                     End If
                 Next
@@ -515,8 +515,8 @@ Partial Public Class EMail
 
                     'read first the cointiunue 250
                     For n As Integer = 1 To 10000
-                        s = ReadLineFromServer()
-                        If Not String.IsNullOrEmpty(s) Then
+                        sReply = ReadLineFromServer()
+                        If Not String.IsNullOrEmpty(sReply) Then
                             Exit For
                         End If
                     Next
@@ -531,8 +531,8 @@ Partial Public Class EMail
 
                     'read first the cointiunue 250
                     For n As Integer = 1 To 10000
-                        s = ReadLineFromServer()
-                        If Not String.IsNullOrEmpty(s) Then
+                        sReply = ReadLineFromServer()
+                        If Not String.IsNullOrEmpty(sReply) Then
                             Exit For
                         End If
                     Next
@@ -546,8 +546,8 @@ Partial Public Class EMail
 
                     'read first the cointiunue 250
                     For n As Integer = 1 To 10000
-                        s = ReadLineFromServer()
-                        If Not String.IsNullOrEmpty(s) Then
+                        sReply = ReadLineFromServer()
+                        If Not String.IsNullOrEmpty(sReply) Then
                             Exit For
                         End If
                     Next
@@ -576,13 +576,13 @@ Partial Public Class EMail
 
                 'read first the cointiunue 250
                 For n As Integer = 1 To 10000
-                    s = ReadLineFromServer()
-                    If Not String.IsNullOrEmpty(s) Then
+                    sReply = ReadLineFromServer()
+                    If Not String.IsNullOrEmpty(sReply) Then
                         Exit For
                     End If
                 Next
 
-                If s.IndexOf("354") > -1 Then
+                If sReply.IndexOf("354") > -1 Then
 
                     Dim oCallback =
                         New SMTPCallbackData With {.bLog = Me.bLog,
@@ -609,19 +609,19 @@ Partial Public Class EMail
                     Else
                         WriteToServer(oMail.sRawData & Convert.ToChar(13) & Convert.ToChar(10) & "." & Convert.ToChar(13) & Convert.ToChar(10))
                         oSslStream.Flush()
-                        s = ""
+                        sReply = ""
                         'Loop intil the Server replay 250 or end        
-                        Do Until Not String.IsNullOrEmpty(s)
-                            s = Me.ReadLineFromServer()
+                        Do Until Not String.IsNullOrEmpty(sReply)
+                            sReply = Me.ReadLineFromServer()
                         Loop
 
                         Me.oSslStream.WriteTimeout = oCallback.nTime
                         Me.bLog = oCallback.bLog
-                        If s.IndexOf("250") > -1 Then
+                        If sReply.IndexOf("250") > -1 Then
                             Files.DeleteFile(sMailFile)
                             bSendMail = True
                         Else
-                            oMail.sError = s
+                            oMail.sError = sReply
                         End If
                     End If
 
@@ -724,20 +724,20 @@ Partial Public Class EMail
         System.Threading.Thread.Sleep(100)
         Me.oSslStream.Flush()
         System.Threading.Thread.Sleep(100)
-        Dim s As String = ""
+        Dim sReply As String = ""
         'Loop intil the Server replay 250 or end        
-        Do Until Not String.IsNullOrEmpty(s)
-            s = Me.ReadLineFromServer()
+        Do Until Not String.IsNullOrEmpty(sReply)
+            sReply = Me.ReadLineFromServer()
         Loop
 
         Me.oSslStream.WriteTimeout = oCallback.nTime
         Me.bLog = oCallback.bLog
         ' The spooled file is deleted only when the server's final reply contains 250; otherwise
         ' that reply is kept in sSMTPSendError.
-        If s.IndexOf("250") > -1 Then
+        If sReply.IndexOf("250") > -1 Then
             Files.DeleteFile(oCallback.sFile)
         Else
-            Me.sSMTPSendError = s
+            Me.sSMTPSendError = sReply
         End If
         ' Marks the asynchronous transfer as finished.
         Me.bDataTransmit = False
