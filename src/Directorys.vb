@@ -519,7 +519,7 @@ Friend NotInheritable Class Directorys
         ' There is no blank check here. Nothing or blank input reaches CreateDirectory and ends as
         ' an ArgumentNullException or ArgumentException message.
         If Not ExistFolder(sFolder) Then
-            Dim sE As String
+            Dim sMkdirError As String
             Try
                 Directory.CreateDirectory(sFolder)
                 Return True
@@ -542,7 +542,7 @@ Friend NotInheritable Class Directorys
             End Try
 
             'ist windows AppPool version kleiner
-            sE = ""
+            sMkdirError = ""
             Try
                 Dim asPath() As String = SplitDirectoryPath(sFolder)
                 If asPath.Length - 1 > 2 Then
@@ -572,15 +572,15 @@ Friend NotInheritable Class Directorys
                     Return False
                 End If
             Catch ex8 As ObjectDisposedException
-                sE = ex8.ToString()
+                sMkdirError = ex8.ToString()
             Catch ex9 As InvalidOperationException
-                sE = New InvalidOperationException().Message
+                sMkdirError = New InvalidOperationException().Message
             Catch ex10 As System.ComponentModel.Win32Exception
-                sE = New System.ComponentModel.Win32Exception().Message
+                sMkdirError = New System.ComponentModel.Win32Exception().Message
             Catch ex11 As PlatformNotSupportedException
-                sE = New PlatformNotSupportedException().Message
+                sMkdirError = New PlatformNotSupportedException().Message
             End Try
-            sError &= " " & sE
+            sError &= " " & sMkdirError
             Return False
         Else
             Return True
