@@ -1020,8 +1020,8 @@ Friend Partial Class Functions
 	''' or '-' first char.</returns>
 	''' <remarks></remarks>
 	Public Shared Function IsHexNumber(ByVal sHexValue As String) As Boolean
-		Dim aa As Long
-		Return System.Int64.TryParse(sHexValue, aa) OrElse System.Int64.TryParse(sHexValue, System.Globalization.NumberStyles.HexNumber, System.Globalization.CultureInfo.InvariantCulture, aa)
+		Dim nValue As Long
+		Return System.Int64.TryParse(sHexValue, nValue) OrElse System.Int64.TryParse(sHexValue, System.Globalization.NumberStyles.HexNumber, System.Globalization.CultureInfo.InvariantCulture, nValue)
 	End Function
 
 	''' <summary>
