@@ -150,7 +150,7 @@ Friend NotInheritable Class Directorys
                 For Each dtest As DriveInfo In dInfo
                     ' Only the first letter is compared, ignoring case, so "c", "C:" and
                     ' "c:\folder" all select drive C.
-                    If Not String.IsNullOrWhiteSpace(CStr(dtest.RootDirectory.FullName)) AndAlso dtest.RootDirectory.FullName.Substring(0, 1).ToLower = sDrive.Trim().Substring(0, 1).ToLower Then
+                    If Not String.IsNullOrWhiteSpace(dtest.RootDirectory.FullName) AndAlso dtest.RootDirectory.FullName.Substring(0, 1).ToLower = sDrive.Trim().Substring(0, 1).ToLower Then
                         Return dtest.DriveType
                     End If
                 Next
@@ -175,7 +175,7 @@ Friend NotInheritable Class Directorys
             Try
                 Dim dInfo As DriveInfo() = DriveInfo.GetDrives()
                 For Each dtest As DriveInfo In dInfo
-                    If Not String.IsNullOrWhiteSpace(CStr(dtest.RootDirectory.FullName)) AndAlso dtest.RootDirectory.FullName.Substring(0, 1).ToLower = sDrive.Trim().Substring(0, 1).ToLower Then
+                    If Not String.IsNullOrWhiteSpace(dtest.RootDirectory.FullName) AndAlso dtest.RootDirectory.FullName.Substring(0, 1).ToLower = sDrive.Trim().Substring(0, 1).ToLower Then
                         ' DriveFormat throws IOException for a drive that is not ready, such as an
                         ' empty optical drive. That case ends in "".
                         Return dtest.DriveFormat

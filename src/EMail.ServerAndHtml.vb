@@ -113,7 +113,7 @@ Partial Public Class EMail
                             ' A non-number or a value above Int32.MaxValue throws, and the Catch
                             ' keeps the previous size. Later SIZE lines overwrite earlier ones, so
                             ' the last probe that reports SIZE wins.
-                            sMaxMailSize = "E-Mail max " + Math.Round(CDbl(size / 1024 / 1024), 2, MidpointRounding.ToEven).ToString() + " MiB" + Convert.ToChar(13) + Convert.ToChar(10)
+                            sMaxMailSize = "E-Mail max " + Math.Round(size / 1024 / 1024, 2, MidpointRounding.ToEven).ToString() + " MiB" + Convert.ToChar(13) + Convert.ToChar(10)
                         Catch
                         End Try
                     End If
@@ -179,7 +179,7 @@ Partial Public Class EMail
                     If sRead.IndexOf("SIZE ") > -1 Then
                         Try
                             Dim size As Integer = Convert.ToInt32(sRead.Substring((sRead.IndexOf("SIZE ") + 5)).Trim())
-                            sMaxMailSize = "E-Mail max " + Math.Round(CDbl(size / 1024 / 1024), 2, MidpointRounding.ToEven).ToString() + " MiB" + Convert.ToChar(13) + Convert.ToChar(10)
+                            sMaxMailSize = "E-Mail max " + Math.Round(size / 1024 / 1024, 2, MidpointRounding.ToEven).ToString() + " MiB" + Convert.ToChar(13) + Convert.ToChar(10)
                         Catch
                         End Try
                     End If
@@ -229,7 +229,7 @@ Partial Public Class EMail
                     If sRead.IndexOf("SIZE ") > -1 Then
                         Try
                             Dim size As Integer = Convert.ToInt32(sRead.Substring((sRead.IndexOf("SIZE ") + 5)).Trim())
-                            sMaxMailSize = "E-Mail max " + Math.Round(CDbl(size / 1024 / 1024), 2, MidpointRounding.ToEven).ToString() + " MiB" + Convert.ToChar(13) + Convert.ToChar(10)
+                            sMaxMailSize = "E-Mail max " + Math.Round(size / 1024 / 1024, 2, MidpointRounding.ToEven).ToString() + " MiB" + Convert.ToChar(13) + Convert.ToChar(10)
                         Catch
                         End Try
                     End If
@@ -275,7 +275,7 @@ Partial Public Class EMail
                         If sRead.IndexOf("SIZE ") > -1 Then
                             Try
                                 Dim size As Integer = Convert.ToInt32(sRead.Substring((sRead.IndexOf("SIZE ") + 5)).Trim())
-                                sMaxMailSize = "E-Mail max " + Math.Round(CDbl(size / 1024 / 1024), 2, MidpointRounding.ToEven).ToString() + " MiB" + Convert.ToChar(13) + Convert.ToChar(10)
+                                sMaxMailSize = "E-Mail max " + Math.Round(size / 1024 / 1024, 2, MidpointRounding.ToEven).ToString() + " MiB" + Convert.ToChar(13) + Convert.ToChar(10)
                             Catch
                             End Try
                         End If

@@ -27,7 +27,7 @@ Partial Public Class EMail
             oTCPClient.SendTimeout = 2500
             oTCPClient.ReceiveTimeout = 2500
             Try
-                oTCPClient.Connect(tMailClient.sSMTPServer, CInt(465))
+                oTCPClient.Connect(tMailClient.sSMTPServer, 465)
 
                 oSslStream = New SslStream(oTCPClient.GetStream(), False)
                 oSslStream.ReadTimeout = 2500

@@ -687,7 +687,7 @@ Friend Partial Class Functions
 	Public Shared Function Is64BitProgramm() As Boolean
 		' IntPtr.Size is 4 in a 32-bit process and 8 in a 64-bit one, so an AnyCPU build that
 		' prefers 32-bit reports False even on 64-bit Windows.
-		If IntPtr.Size = CType(4, Integer) Then
+		If IntPtr.Size = 4 Then
 			Return False
 		Else
 			Return True
@@ -755,7 +755,7 @@ Friend Partial Class Functions
 			' Existing CR and LF are removed before splitting, so earlier line breaks are lost and
 			' the words on either side of them join.
 			sText = sText.Replace(Convert.ToChar(13), "").Replace(Convert.ToChar(10), "")
-			Dim sPart() As String = sText.Split(CType(" "c, Char))
+			Dim sPart() As String = sText.Split(" "c)
 			Dim sCurrentLine As String = ""
 			sText = ""
 			For Each sAddString As String In sPart
@@ -922,7 +922,7 @@ Friend Partial Class Functions
 			End Select
 		Next
 		'No Decimal String
-		If sDecimal.IndexOf(CType(".", Char)) < CType(0, Integer) Then
+		If sDecimal.IndexOf(CType(".", Char)) < 0 Then
 			' A '.' is required after normalizing, so a plain integer such as "5421" returns
 			' False. IsIntegerOrDecimal accepts both.
 			Return False
