@@ -1270,7 +1270,6 @@ Public Class Crypt
 	Public Shared Function DecompressString(ByVal asByte() As Byte, Optional ByVal bBZ2 As Boolean = False) As String
 		Dim asTempByte(4096) As Byte
 		Dim nLengthReadBytes As Int32
-		Dim sResult As String = ""
 		' The bytes are decoded at the end, so a character is never cut at a buffer boundary.
 		Dim oResult As New MemoryStream
 		Try
@@ -1307,8 +1306,7 @@ Public Class Crypt
 			End Using
 		Catch
 		End Try
-		sResult = Encoding.UTF8.GetString(oResult.ToArray)
-		Return sResult
+		Return Encoding.UTF8.GetString(oResult.ToArray)
 	End Function
 	''' <summary>
 	''' get sha1 hash from a given string

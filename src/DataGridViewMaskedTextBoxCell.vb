@@ -72,9 +72,7 @@ Public Class DataGridViewMaskedTextBoxCell
     Public Overrides Function Clone() As Object
         ' The base copy carries none of this class's fields. On the clone they hold the
         ' constructor values 0, 100 and 0.
-        Dim dataGridViewCell As DataGridViewMaskedTextBoxCell
-        dataGridViewCell = TryCast(MyBase.Clone(), DataGridViewMaskedTextBoxCell)
-        Return dataGridViewCell
+        Return TryCast(MyBase.Clone(), DataGridViewMaskedTextBoxCell)
     End Function
 
     Public Overrides ReadOnly Property EditType() As System.Type
