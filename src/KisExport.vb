@@ -85,63 +85,63 @@ Public Class KisExport
                     oDLLAssembly = System.Reflection.Assembly.LoadFrom(sExportDLLPath)
                 End If
                 ' The type name has no namespace, so the plug-in must declare WadExport at root
-                ' level. If the type is not found, ov is Nothing and the first member access
-                ' throws. Members of ov are resolved only at run time.
-                Dim ov As Object = oDLLAssembly.CreateInstance("WadExport")
+                ' level. If the type is not found, oExport is Nothing and the first member access
+                ' throws. Members of oExport are resolved only at run time.
+                Dim oExport As Object = oDLLAssembly.CreateInstance("WadExport")
                 ' Tries the newer layout first. Any exception here falls back to the older layout,
                 ' including a plug-in without fallid or kiscaseid or a failure inside Send, so
                 ' Send can run twice.
                 Try
-                    Dim test = ov.Data
-                    test.ipatid = lstExportData2.ipatid
-                    test.adminid = lstExportData2.adminid
-                    test.fallid = lstExportData2.fallid
-                    test.kiscaseid = lstExportData2.kiscaseid
-                    test.patname = lstExportData2.patname
-                    test.patfirstname = lstExportData2.patfirstname
-                    test.birthname = lstExportData2.birthname
-                    test.birthdate = lstExportData2.birthdate
-                    test.sex = lstExportData2.sex
-                    test.street = lstExportData2.street
-                    test.zipcode = lstExportData2.zipcode
-                    test.city = lstExportData2.city
-                    test.country = lstExportData2.country
-                    test.phone_work = lstExportData2.phone_work
-                    test.phone_athome = lstExportData2.phone_athome
-                    test.datecurrent = lstExportData2.datecurrent
-                    test.dateconsultation = lstExportData2.dateconsultation
+                    Dim oData = oExport.Data
+                    oData.ipatid = lstExportData2.ipatid
+                    oData.adminid = lstExportData2.adminid
+                    oData.fallid = lstExportData2.fallid
+                    oData.kiscaseid = lstExportData2.kiscaseid
+                    oData.patname = lstExportData2.patname
+                    oData.patfirstname = lstExportData2.patfirstname
+                    oData.birthname = lstExportData2.birthname
+                    oData.birthdate = lstExportData2.birthdate
+                    oData.sex = lstExportData2.sex
+                    oData.street = lstExportData2.street
+                    oData.zipcode = lstExportData2.zipcode
+                    oData.city = lstExportData2.city
+                    oData.country = lstExportData2.country
+                    oData.phone_work = lstExportData2.phone_work
+                    oData.phone_athome = lstExportData2.phone_athome
+                    oData.datecurrent = lstExportData2.datecurrent
+                    oData.dateconsultation = lstExportData2.dateconsultation
                     ' documentname is taken as the full file path, and the name and directory are
                     ' derived from it. The input's documentpath and documentfullpath are never
                     ' read.
-                    test.documentname = Files.GetFileNameWithExtension(lstExportData2.documentname)
-                    test.documentfullpath = lstExportData2.documentname
-                    test.documentpath = Files.GetFileDirectory(lstExportData2.documentname)
-                    test.documentformat = lstExportData2.documentformat
-                    test.documenttype = lstExportData2.documenttype
-                    ov.Send(test)
+                    oData.documentname = Files.GetFileNameWithExtension(lstExportData2.documentname)
+                    oData.documentfullpath = lstExportData2.documentname
+                    oData.documentpath = Files.GetFileDirectory(lstExportData2.documentname)
+                    oData.documentformat = lstExportData2.documentformat
+                    oData.documenttype = lstExportData2.documenttype
+                    oExport.Send(oData)
                 Catch ex As Exception
-                    Dim test = ov.Data
-                    test.ipatid = lstExportData.ipatid
-                    test.adminid = lstExportData.adminid
-                    test.patname = lstExportData.patname
-                    test.patfirstname = lstExportData.patfirstname
-                    test.birthname = lstExportData.birthname
-                    test.birthdate = lstExportData.birthdate
-                    test.sex = lstExportData.sex
-                    test.street = lstExportData.street
-                    test.zipcode = lstExportData.zipcode
-                    test.city = lstExportData.city
-                    test.country = lstExportData.country
-                    test.phone_work = lstExportData.phone_work
-                    test.phone_athome = lstExportData.phone_athome
-                    test.datecurrent = lstExportData.datecurrent
-                    test.dateconsultation = lstExportData.dateconsultation
-                    test.documentname = Files.GetFileNameWithExtension(lstExportData.documentname)
-                    test.documentfullpath = lstExportData.documentname
-                    test.documentpath = Files.GetFileDirectory(lstExportData.documentname)
-                    test.documentformat = lstExportData.documentformat
-                    test.documenttype = lstExportData.documenttype
-                    ov.Send(test)
+                    Dim oData = oExport.Data
+                    oData.ipatid = lstExportData.ipatid
+                    oData.adminid = lstExportData.adminid
+                    oData.patname = lstExportData.patname
+                    oData.patfirstname = lstExportData.patfirstname
+                    oData.birthname = lstExportData.birthname
+                    oData.birthdate = lstExportData.birthdate
+                    oData.sex = lstExportData.sex
+                    oData.street = lstExportData.street
+                    oData.zipcode = lstExportData.zipcode
+                    oData.city = lstExportData.city
+                    oData.country = lstExportData.country
+                    oData.phone_work = lstExportData.phone_work
+                    oData.phone_athome = lstExportData.phone_athome
+                    oData.datecurrent = lstExportData.datecurrent
+                    oData.dateconsultation = lstExportData.dateconsultation
+                    oData.documentname = Files.GetFileNameWithExtension(lstExportData.documentname)
+                    oData.documentfullpath = lstExportData.documentname
+                    oData.documentpath = Files.GetFileDirectory(lstExportData.documentname)
+                    oData.documentformat = lstExportData.documentformat
+                    oData.documenttype = lstExportData.documenttype
+                    oExport.Send(oData)
                 End Try
             End If
         Catch ex As Exception
