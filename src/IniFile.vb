@@ -178,7 +178,7 @@ Public Class IniFile
         Dim sLine As String
         Dim saAufgesplit As String()
         ' 0 means outside the requested group, 1 means inside it.
-        Dim sGroupFound As Integer
+        Dim nGroupFound As Integer
 
         If Not String.IsNullOrWhiteSpace(sGroup) Then
             sGroup = "[" & sGroup & "]"
@@ -187,16 +187,16 @@ Public Class IniFile
         Using freadwrite As New ReadWriteLine()
             If Files.ExistFile(Me.sFileNameStore) = True Then
                 freadwrite.OpenFile(Me.sFileNameStore, ReadWriteLine.eFileType.Read)
-                sGroupFound = 0
+                nGroupFound = 0
                 Do
                     sLine = freadwrite.ReadLine()
                     If Not sLine Is Nothing Then
                         saAufgesplit = sLine.Split(New Char() {"="c})
                         ' Once inside the group, the next header ends the search. A name missing
                         ' from its group therefore gives "" rather than Nothing.
-                        If sGroupFound = 1 AndAlso saAufgesplit(0).Trim.StartsWith("[", StringComparison.Ordinal) Then
+                        If nGroupFound = 1 AndAlso saAufgesplit(0).Trim.StartsWith("[", StringComparison.Ordinal) Then
                             ' Abort second key
-                            sGroupFound = 0
+                            nGroupFound = 0
                             freadwrite.CloseFile()
                             sReturn = ""
                             Return sReturn
@@ -206,15 +206,15 @@ Public Class IniFile
                             ' key exists
                             If saAufgesplit(0).Trim().ToLower = sGroup.ToLower Then
                                 ' found group
-                                sGroupFound = 1
+                                nGroupFound = 1
                             End If
                         Else
                             ' Without a group every line is in scope from the second line on, so
                             ' the first header after line one ends the search.
-                            sGroupFound = 1
+                            nGroupFound = 1
                         End If
                         'Wert gefunden
-                        If saAufgesplit(0).Trim().ToLower = sName.ToLower And sGroupFound = 1 Then
+                        If saAufgesplit(0).Trim().ToLower = sName.ToLower And nGroupFound = 1 Then
                             ' name found
                             If saAufgesplit.Length - 1 = 1 Then
                                 ' value is set, return it
