@@ -174,7 +174,6 @@ Public Class IniFile
     ''' <remarks>If the file or value is not exists, a null value will be returned, an empty string is possible if no value is set.
     ''' Return "" if NOT (value exists with no [un]equals sign AND value exists with equals sign)</remarks>
     Public Function ReadIniFile(ByVal sName As String, Optional ByVal sGroup As String = "") As String
-        Dim sReturn As String
         Dim sLine As String
         Dim saAufgesplit As String()
         ' 0 means outside the requested group, 1 means inside it.
@@ -198,8 +197,7 @@ Public Class IniFile
                             ' Abort second key
                             nGroupFound = 0
                             freadwrite.CloseFile()
-                            sReturn = ""
-                            Return sReturn
+                            Return ""
                         End If
                         ' Group-Behandlung
                         If Not String.IsNullOrWhiteSpace(sGroup) Then
@@ -221,19 +219,16 @@ Public Class IniFile
                                 freadwrite.CloseFile()
                                 ' The value is returned as it stands in the file, without
                                 ' trimming. "key = v" matches the name "key" and returns " v".
-                                sReturn = saAufgesplit(1)
-                                Return sReturn
+                                Return saAufgesplit(1)
                             ElseIf (saAufgesplit.Length - 1 = 2) And saAufgesplit(2).Length = 0 Then
                                 freadwrite.CloseFile()
                                 ' name is only use, return with equals
-                                sReturn = saAufgesplit(1) & "="
-                                Return sReturn
+                                Return saAufgesplit(1) & "="
                             Else
                                 freadwrite.CloseFile()
                                 ' A line with no "=", or with more "=" such as "k=a=b", returns
                                 ' "".
-                                sReturn = ""
-                                Return sReturn
+                                Return ""
                             End If
                         End If
                     End If
