@@ -319,9 +319,9 @@ Partial Public Class Database
 
                     ' An assembly already loaded from the same path is reused, so LoadFrom runs
                     ' only once per path. The path comparison ignores case.
-                    For Each s As Assembly In AppDomain.CurrentDomain.GetAssemblies()
-                        If s.Location.ToLower = sOracle.ToLower Then
-                            assOracle = s
+                    For Each oAssembly As Assembly In AppDomain.CurrentDomain.GetAssemblies()
+                        If oAssembly.Location.ToLower = sOracle.ToLower Then
+                            assOracle = oAssembly
                             Exit For
                         End If
                     Next
@@ -375,9 +375,9 @@ Partial Public Class Database
                     ' loading the provider from the path in sSQLite.
                     Dim assSqLite As Assembly = Nothing
 
-                    For Each s As Assembly In AppDomain.CurrentDomain.GetAssemblies()
-                        If s.Location.ToLower = sSQLite.ToLower Then
-                            assSqLite = s
+                    For Each oAssembly As Assembly In AppDomain.CurrentDomain.GetAssemblies()
+                        If oAssembly.Location.ToLower = sSQLite.ToLower Then
+                            assSqLite = oAssembly
                             Exit For
                         End If
                     Next
@@ -541,9 +541,9 @@ Partial Public Class Database
                     ' loaded from that path.
                     Dim assOracle As Assembly = Nothing
 
-                    For Each s As Assembly In AppDomain.CurrentDomain.GetAssemblies()
-                        If s.Location.ToLower = sOracle.ToLower Then
-                            assOracle = s
+                    For Each oAssembly As Assembly In AppDomain.CurrentDomain.GetAssemblies()
+                        If oAssembly.Location.ToLower = sOracle.ToLower Then
+                            assOracle = oAssembly
                             Exit For
                         End If
                     Next
@@ -588,9 +588,9 @@ Partial Public Class Database
                     ' loaded from that path.
                     Dim assSqLite As Assembly = Nothing
 
-                    For Each s As Assembly In AppDomain.CurrentDomain.GetAssemblies()
-                        If s.Location.ToLower = sSQLite.ToLower Then
-                            assSqLite = s
+                    For Each oAssembly As Assembly In AppDomain.CurrentDomain.GetAssemblies()
+                        If oAssembly.Location.ToLower = sSQLite.ToLower Then
+                            assSqLite = oAssembly
                             Exit For
                         End If
                     Next
