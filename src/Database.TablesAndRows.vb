@@ -90,23 +90,23 @@ Partial Public Class Database
 
                 Case eDatabaseType.DB_SQLITE
 
-                    Dim aassSqLiteLib As System.Reflection.Assembly = Nothing
+                    Dim assSqLite As System.Reflection.Assembly = Nothing
 
-                    For Each ass As System.Reflection.Assembly In _
+                    For Each oAssembly As System.Reflection.Assembly In _
                             System.AppDomain.CurrentDomain.GetAssemblies()
                         ' Reuses the SQLite assembly if it is already loaded from the same path,
                         ' compared case-insensitively, so the file is not loaded a second time.
-                        If ass.Location.ToLower() = sSQLite.ToLower() Then
-                            aassSqLiteLib = ass
+                        If oAssembly.Location.ToLower() = sSQLite.ToLower() Then
+                            assSqLite = oAssembly
                             Exit For
                         End If
                     Next
 
-                    If aassSqLiteLib Is Nothing Then
+                    If assSqLite Is Nothing Then
                         ' Loaded only by path at run time, so the SQLite library is not needed to
                         ' build this class. Every SQLite object below is created and called
                         ' through reflection.
-                        aassSqLiteLib = System.Reflection.Assembly.LoadFrom(sSQLite)
+                        assSqLite = System.Reflection.Assembly.LoadFrom(sSQLite)
                     End If
 
                     Dim MyConnection As Object
@@ -114,21 +114,21 @@ Partial Public Class Database
                     Dim cmdDA As Object
 
                     MyConnection = Activator.CreateInstance( _
-                            aassSqLiteLib.GetType("System.Data.SQLite.SQLiteConnection"), _
+                            assSqLite.GetType("System.Data.SQLite.SQLiteConnection"), _
                         New Object() {ConnectionString()})
 
                     Dim acmdCommand As Type = _
-                            aassSqLiteLib.GetType("System.Data.SQLite.SQLiteCommand")
+                            assSqLite.GetType("System.Data.SQLite.SQLiteCommand")
                     Dim aargsCommand As Object() = _
                         {sSqlCommand, MyConnection}
 
                     MyCommand = Activator.CreateInstance(acmdCommand, aargsCommand)
 
-                    cmdDA = Activator.CreateInstance(aassSqLiteLib.GetType("System.Data.SQLite.SQLiteDataAdapter"), _
+                    cmdDA = Activator.CreateInstance(assSqLite.GetType("System.Data.SQLite.SQLiteDataAdapter"), _
                         New [Object]() {MyCommand})
 
                     Dim cb As Object = _
-                        Activator.CreateInstance(aassSqLiteLib.GetType("System.Data.SQLite.SQLiteCommandBuilder"), _
+                        Activator.CreateInstance(assSqLite.GetType("System.Data.SQLite.SQLiteCommandBuilder"), _
                         New [Object]() {cmdDA})
 
                     MyCommand.GetType().InvokeMember("CommandTimeout", _
