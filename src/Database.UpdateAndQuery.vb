@@ -394,13 +394,13 @@ Partial Public Class Database
                     Dim sqlCommandType As Type = assSqLite.GetType("System.Data.SQLite.SQLiteCommand")
                     Dim connCommandSQL = {sSqlCommand, sqliteConnection}
 
-                    Dim sqlterCommand As Object = Activator.CreateInstance(sqlCommandType, connCommandSQL)
+                    Dim sqliteCommand As Object = Activator.CreateInstance(sqlCommandType, connCommandSQL)
                     Dim sqlDataAdapter As Object =
                         Activator.CreateInstance(assSqLite.GetType("System.Data.SQLite.SQLiteDataAdapter"),
-                                                 sqlterCommand)
+                                                 sqliteCommand)
 
-                    sqlterCommand.GetType().InvokeMember("CommandTimeout", BindingFlags.SetProperty, Nothing,
-                                                         sqlterCommand,
+                    sqliteCommand.GetType().InvokeMember("CommandTimeout", BindingFlags.SetProperty, Nothing,
+                                                         sqliteCommand,
                                                          {nCommandTimeout})
                     Try
                         dbDataSet?.Clear()
@@ -412,7 +412,7 @@ Partial Public Class Database
                         Else
                             sqliteConnection.GetType().InvokeMember("Dispose", BindingFlags.InvokeMethod, Nothing, sqliteConnection, Nothing)
                             sqliteConnection = oConnection
-                            sqlterCommand.GetType().InvokeMember("Connection", BindingFlags.SetProperty, Nothing, sqlterCommand, {sqliteConnection})
+                            sqliteCommand.GetType().InvokeMember("Connection", BindingFlags.SetProperty, Nothing, sqliteCommand, {sqliteConnection})
                         End If
                         nLastRows = CType(sqlDataAdapter.GetType.InvokeMember("Fill", BindingFlags.InvokeMethod, Nothing, sqlDataAdapter, {dbDataSet, sDataTableName }), Integer)
                     Catch ex As Exception
@@ -420,7 +420,7 @@ Partial Public Class Database
                     End Try
 
                     If Not bHoldConnection Then
-                        sqlterCommand.GetType().InvokeMember("Dispose", BindingFlags.InvokeMethod, Nothing, sqlterCommand, Nothing)
+                        sqliteCommand.GetType().InvokeMember("Dispose", BindingFlags.InvokeMethod, Nothing, sqliteCommand, Nothing)
                         sqlDataAdapter.GetType().InvokeMember("Dispose", BindingFlags.InvokeMethod, Nothing, sqlDataAdapter, Nothing)
                         sqliteConnection.GetType().InvokeMember("Dispose", BindingFlags.InvokeMethod, Nothing, sqliteConnection, Nothing)
                     End If
@@ -607,13 +607,13 @@ Partial Public Class Database
                     Dim sqlCommandType As Type = assSqLite.GetType("System.Data.SQLite.SQLiteCommand")
                     Dim connCommandSQL = {sSqlCommand, sqliteConnection}
 
-                    Dim sqlterCommand As Object = Activator.CreateInstance(sqlCommandType, connCommandSQL)
+                    Dim sqliteCommand As Object = Activator.CreateInstance(sqlCommandType, connCommandSQL)
                     Dim sqlDataAdapter As Object =
                         Activator.CreateInstance(assSqLite.GetType("System.Data.SQLite.SQLiteDataAdapter"),
-                                                 sqlterCommand)
+                                                 sqliteCommand)
 
-                    sqlterCommand.GetType().InvokeMember("CommandTimeout", BindingFlags.SetProperty, Nothing,
-                                                         sqlterCommand,
+                    sqliteCommand.GetType().InvokeMember("CommandTimeout", BindingFlags.SetProperty, Nothing,
+                                                         sqliteCommand,
                                                          {nCommandTimeout})
                     Try
                         dbDataSetSchema?.Clear()
@@ -624,7 +624,7 @@ Partial Public Class Database
                         sMessage = ex.Message
                     End Try
 
-                    sqlterCommand.GetType().InvokeMember("Dispose", BindingFlags.InvokeMethod, Nothing, sqlterCommand, Nothing)
+                    sqliteCommand.GetType().InvokeMember("Dispose", BindingFlags.InvokeMethod, Nothing, sqliteCommand, Nothing)
                     sqlDataAdapter.GetType().InvokeMember("Dispose", BindingFlags.InvokeMethod, Nothing, sqlDataAdapter, Nothing)
                     sqliteConnection.GetType().InvokeMember("Dispose", BindingFlags.InvokeMethod, Nothing, sqliteConnection, Nothing)
 
