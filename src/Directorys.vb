@@ -147,11 +147,11 @@ Friend NotInheritable Class Directorys
         If Not String.IsNullOrWhiteSpace(sDrive) Then
             Try
                 Dim dInfo As DriveInfo() = DriveInfo.GetDrives()
-                For Each dtest As DriveInfo In dInfo
+                For Each diDrive As DriveInfo In dInfo
                     ' Only the first letter is compared, ignoring case, so "c", "C:" and
                     ' "c:\folder" all select drive C.
-                    If Not String.IsNullOrWhiteSpace(dtest.RootDirectory.FullName) AndAlso dtest.RootDirectory.FullName.Substring(0, 1).ToLower = sDrive.Trim().Substring(0, 1).ToLower Then
-                        Return dtest.DriveType
+                    If Not String.IsNullOrWhiteSpace(diDrive.RootDirectory.FullName) AndAlso diDrive.RootDirectory.FullName.Substring(0, 1).ToLower = sDrive.Trim().Substring(0, 1).ToLower Then
+                        Return diDrive.DriveType
                     End If
                 Next
             Catch ex As ArgumentNullException
@@ -174,11 +174,11 @@ Friend NotInheritable Class Directorys
         If Not String.IsNullOrWhiteSpace(sDrive) Then
             Try
                 Dim dInfo As DriveInfo() = DriveInfo.GetDrives()
-                For Each dtest As DriveInfo In dInfo
-                    If Not String.IsNullOrWhiteSpace(dtest.RootDirectory.FullName) AndAlso dtest.RootDirectory.FullName.Substring(0, 1).ToLower = sDrive.Trim().Substring(0, 1).ToLower Then
+                For Each diDrive As DriveInfo In dInfo
+                    If Not String.IsNullOrWhiteSpace(diDrive.RootDirectory.FullName) AndAlso diDrive.RootDirectory.FullName.Substring(0, 1).ToLower = sDrive.Trim().Substring(0, 1).ToLower Then
                         ' DriveFormat throws IOException for a drive that is not ready, such as an
                         ' empty optical drive. That case ends in "".
-                        Return dtest.DriveFormat
+                        Return diDrive.DriveFormat
                     End If
                 Next
             Catch ex As ArgumentNullException
