@@ -549,20 +549,20 @@ Partial Public Class EMail
 
         sHtml = HttpUtility.HtmlDecode(sHtml)
 
-        Dim d As New Dictionary(Of [String], [String])()
+        Dim dicEntities As New Dictionary(Of [String], [String])()
         ' The Catch skips matches that are not plain numbers, such as a bare "&", "&#65;" with its
         ' semicolon still attached, or values above a Char; "&#65" becomes "A".
         Dim eRex As New Regex("&(#)?([0-9]*)(;)?")
         For Each m As Match In eRex.Matches(sHtml)
             ' Each distinct match is kept once, so it is replaced once throughout the text.
-            If Not d.ContainsKey(m.Value) Then
+            If Not dicEntities.ContainsKey(m.Value) Then
                 Try
-                    d.Add(m.Value, Convert.ToChar(Convert.ToInt32(m.Value.Replace("#", "").Replace("&", ""))))
+                    dicEntities.Add(m.Value, Convert.ToChar(Convert.ToInt32(m.Value.Replace("#", "").Replace("&", ""))))
                 Catch
                 End Try
             End If
         Next
-        For Each itm As KeyValuePair(Of [String], [String]) In d
+        For Each itm As KeyValuePair(Of [String], [String]) In dicEntities
             sHtml = sHtml.Replace(itm.Key, itm.Value)
         Next
         Return sHtml
