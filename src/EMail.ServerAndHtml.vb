@@ -36,7 +36,7 @@ Partial Public Class EMail
             oTCPClient.ReceiveTimeout = 2500
             oTCPClient.Connect(tMailClient.sSMTPServer, tMailClient.nSMTPPort)
             oNetworkStream = oTCPClient.GetStream()
-            oStreamReader = New IO.StreamReader(oNetworkStream, sPop3ImapEncoding)
+            oStreamReader = New IO.StreamReader(oNetworkStream, oPop3ImapEncoding)
 
             ' EHLO Server -> Ruft die genutzten Befehle ab
             WriteToServer("EHLO " + tMailClient.sSMTPServer + Convert.ToChar(13) + Convert.ToChar(10))
@@ -83,7 +83,7 @@ Partial Public Class EMail
                 oTCPClient.Connect(tMailClient.sSMTPServer, 25)
 
                 oNetworkStream = oTCPClient.GetStream()
-                oStreamReader = New IO.StreamReader(oNetworkStream, sPop3ImapEncoding)
+                oStreamReader = New IO.StreamReader(oNetworkStream, oPop3ImapEncoding)
 
                 ' EHLO Server -> Ruft die genutzten Befehle ab
                 WriteToServer("EHLO " + tMailClient.sSMTPServer + Convert.ToChar(13) + Convert.ToChar(10))
@@ -158,7 +158,7 @@ Partial Public Class EMail
                 RaiseEvent MailSecurity(Me, secure)
 
                 ' Netzwerkstream wird zum SslStream konvertiert, danach Login
-                oStreamReader = New IO.StreamReader(oSslStream, sPop3ImapEncoding)
+                oStreamReader = New IO.StreamReader(oSslStream, oPop3ImapEncoding)
                 ' Set only after the handshake and before the first write, because WriteToServer
                 ' chooses oSslStream over oNetworkStream from this value.
                 oClassStat = STAT.SMTPSSL
@@ -207,7 +207,7 @@ Partial Public Class EMail
                 oTCPClient.ReceiveTimeout = 2500
                 oTCPClient.Connect(tMailClient.sSMTPServer, 587)
                 oNetworkStream = oTCPClient.GetStream()
-                oStreamReader = New IO.StreamReader(oNetworkStream, sPop3ImapEncoding)
+                oStreamReader = New IO.StreamReader(oNetworkStream, oPop3ImapEncoding)
 
                 ' EHLO Server -> Ruft die genutzten Befehle ab
                 WriteToServer("EHLO " + tMailClient.sSMTPServer + Convert.ToChar(13) + Convert.ToChar(10))
@@ -256,7 +256,7 @@ Partial Public Class EMail
                     oTCPClient.ReceiveTimeout = 2500
                     oTCPClient.Connect(tMailClient.sSMTPServer, tMailClient.nSMTPPort)
                     oNetworkStream = oTCPClient.GetStream()
-                    oStreamReader = New IO.StreamReader(oNetworkStream, sPop3ImapEncoding)
+                    oStreamReader = New IO.StreamReader(oNetworkStream, oPop3ImapEncoding)
 
                     ' EHLO Server -> Ruft die genutzten Befehle ab
                     WriteToServer("EHLO " + tMailClient.sSMTPServer + Convert.ToChar(13) + Convert.ToChar(10))
@@ -399,7 +399,7 @@ Partial Public Class EMail
     End Property
     Private Sub WriteToServer(ByVal sData As String)
         ' Encoding.ASCII turns every non-ASCII character into "?", so commands must be plain
-        ' ASCII; replies are read with sPop3ImapEncoding instead.
+        ' ASCII; replies are read with oPop3ImapEncoding instead.
         Dim ByteData As Byte() = Encoding.ASCII.GetBytes(sData.ToCharArray())
         If oClassStat = STAT.POP3SSL OrElse oClassStat = STAT.IMAPSSL OrElse oClassStat = STAT.SMTPSSL Then
             oSslStream.Write(ByteData, 0, ByteData.Length)

@@ -58,7 +58,7 @@ Partial Public Class EMail
             RaiseEvent MailSecurity(Me, oMailSecurityEventArgs)
 
             ' The reader uses the same encoding field as the POP and IMAP code.
-            oStreamReader = New StreamReader(oSslStream, sPop3ImapEncoding)
+            oStreamReader = New StreamReader(oSslStream, oPop3ImapEncoding)
 
 
             oClassStat = STAT.SMTPSSL

@@ -40,7 +40,7 @@ Partial Public Class EMail
     Dim oProcess As Process
     Dim sOutput As String = ""
     Dim sError As String = ""
-    Dim sPop3ImapEncoding As Encoding = Text.Encoding.Default
+    Dim oPop3ImapEncoding As Encoding = Text.Encoding.Default
 
     Dim oClassStat As STAT = STAT.POP3
 
