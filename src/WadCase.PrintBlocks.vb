@@ -253,15 +253,15 @@ Partial Public Class WadCase
                             tblTime.GetDataRow(sArr, i)
 
                             Try
-                                Dim Test As Integer
+                                Dim nDigit As Integer
                                 ' If the reading time name doesn't start with a digit and sArr(2)
                                 ' isn't "0", the column is named from sArr(1) plus the translated
                                 ' "Tage". Otherwise it is named sArr(0). dicPosition maps the time
                                 ' id in sArr(3) to that column name, which is how reactions find
                                 ' their column later. lstComment entries take the form
                                 ' "comment|column name".
-                                Dim sTest As String = sArr(0).Substring(0, 1)
-                                If Not Integer.TryParse(sTest, Test) AndAlso (sArr(2) <> "0") Then
+                                Dim sFirstChar As String = sArr(0).Substring(0, 1)
+                                If Not Integer.TryParse(sFirstChar, nDigit) AndAlso (sArr(2) <> "0") Then
                                     sSQL = sSQL + ",'-' AS [" + sArr(1) + " " + oLanguage.CT("Tage") + "] "
                                     dicPosition.Add(sArr(3), sArr(1) + " " + oLanguage.CT("Tage"))
                                     If sArr(4).Trim.Length > 0 Then
@@ -292,13 +292,13 @@ Partial Public Class WadCase
                     Else
                         sSQL = "Select tblBlocksubst.[position], tblSubstance.substancename, tblTestsubst.orderid AS concentration2, tblTestsubst.concentration,  tblVehicleCat.vehicle_short, tblVehicleCat.vehicle_def "
                         For i As Integer = 0 To tblTime.DataRowCount - 1
-                            Dim sTest As String
-                            Dim Test As Integer
+                            Dim sFirstChar As String
+                            Dim nDigit As Integer
                             tblTime.GetDataRow(sArr, i)
                             ' Same naming rules as the patient branch above.
                             Try
-                                sTest = sArr(0).Substring(0, 1)
-                                If Not Integer.TryParse(sTest, Test) AndAlso (sArr(2) <> "0") Then
+                                sFirstChar = sArr(0).Substring(0, 1)
+                                If Not Integer.TryParse(sFirstChar, nDigit) AndAlso (sArr(2) <> "0") Then
                                     sSQL = sSQL + ",'-' AS [" + sArr(1) + " " + oLanguage.CT("Tage") + "] "
                                     dicPosition.Add(sArr(3), sArr(1) + " " + oLanguage.CT("Tage"))
                                     If sArr(4).Trim.Length > 0 Then
