@@ -12,19 +12,19 @@ Partial Public Class WadAnamnese
         Try
             ' Typed text that matches no item leaves SelectedIndex at -1, so the
             ' SelectedIndexChanged handler is called by hand to keep the linked list in sync.
-            If Not CType(coContact2, ComboBox).SelectedIndex = -1 Then
+            If Not coContact2.SelectedIndex = -1 Then
             Else
                 coContact2_SelectedIndexChanged(coContact2, e)
             End If
         Catch
-            ' If the cast or the index check throws, the list is still synced.
+            ' If the index check throws, the list is still synced.
             coContact2_SelectedIndexChanged(coContact2, e)
         End Try
     End Sub
 
     Private Sub coContact2Text_TextChanged(sender As Object, e As EventArgs) Handles coContact2Text.TextChanged
         Try
-            If Not CType(coContact2Text, ComboBox).SelectedIndex = -1 Then
+            If Not coContact2Text.SelectedIndex = -1 Then
             Else
                 coContact2Text_SelectedIndexChanged(coContact2Text, e)
             End If
@@ -35,7 +35,7 @@ Partial Public Class WadAnamnese
 
     Private Sub coContact3_TextChanged(sender As Object, e As EventArgs) Handles coContact3.TextChanged
         Try
-            If Not CType(coContact3, ComboBox).SelectedIndex = -1 Then
+            If Not coContact3.SelectedIndex = -1 Then
             Else
                 coContact3_SelectedIndexChanged(coContact3, e)
             End If
@@ -46,7 +46,7 @@ Partial Public Class WadAnamnese
 
     Private Sub coContact3Text_TextChanged(sender As Object, e As EventArgs) Handles coContact3Text.TextChanged
         Try
-            If Not CType(coContact3Text, ComboBox).SelectedIndex = -1 Then
+            If Not coContact3Text.SelectedIndex = -1 Then
             Else
                 coContact3Text_SelectedIndexChanged(coContact3Text, e)
             End If
@@ -57,7 +57,7 @@ Partial Public Class WadAnamnese
 
     Private Sub coIndication_TextChanged(sender As Object, e As EventArgs) Handles coIndication.TextChanged
         Try
-            If Not CType(coIndication, ComboBox).SelectedIndex = -1 Then
+            If Not coIndication.SelectedIndex = -1 Then
             Else
                 coIndication_SelectedIndexChanged(coIndication, e)
             End If
@@ -68,7 +68,7 @@ Partial Public Class WadAnamnese
 
     Private Sub coIndicationText_TextChanged(sender As Object, e As EventArgs) Handles coIndicationText.TextChanged
         Try
-            If Not CType(coIndicationText, ComboBox).SelectedIndex = -1 Then
+            If Not coIndicationText.SelectedIndex = -1 Then
             Else
                 ' This passes coIndication as the sender, unlike the other TextChanged handlers.
                 coIndicationText_SelectedIndexChanged(coIndication, e)
