@@ -670,7 +670,7 @@ Partial Public Class WadCase
             dLastBlocks = dtpConsultation.Value
         End If
 
-        Dim nDays As Integer = CInt((dLastBlocks - dtpConsultation.Value).Days)
+        Dim nDays As Integer = (dLastBlocks - dtpConsultation.Value).Days
 
         Return dtpConsultation.Value.AddDays(nDays - 180)
     End Function
