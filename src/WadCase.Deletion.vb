@@ -635,7 +635,7 @@ Partial Public Class WadCase
     ''' Welches Datum dürfen wir min zuweisen damit nur das Interval - oder + 180 Tage ist.
     ''' </summary>
     Private Function GetMinDateOfConsultation() As Date
-        Dim dParent As Date
+        Dim dNoBlockDate As Date
 
         If nAdmin = 0 Then
             Return Date.Now().AddYears(-100)
@@ -649,9 +649,9 @@ Partial Public Class WadCase
             pbConsultation.Visible = False
         End If
 
-        dParent = Date.Now().AddYears(-100)
+        dNoBlockDate = Date.Now().AddYears(-100)
 
-        Dim dLastBlocks As Date = dParent
+        Dim dLastBlocks As Date = dNoBlockDate
         For i As Integer = 0 To tblBlock.RowCount - 1
             Try
                 If dLastBlocks < CDate(tblBlock.Item(3, i).Value.ToString()) Then
@@ -662,7 +662,7 @@ Partial Public Class WadCase
             End Try
         Next
 
-        If dLastBlocks = dParent Then
+        If dLastBlocks = dNoBlockDate Then
             dLastBlocks = DateTime.Now
         End If
 
@@ -690,9 +690,9 @@ Partial Public Class WadCase
             pbConsultation.Visible = False
         End If
 
-        Dim dParent As Date = Date.Now().AddYears(100)
+        Dim dNoBlockDate As Date = Date.Now().AddYears(100)
 
-        Dim dFirstBlock As Date = dParent
+        Dim dFirstBlock As Date = dNoBlockDate
         Try
             For i As Integer = 0 To tblBlock.RowCount - 1
                 If dFirstBlock > CDate(tblBlock.Item(3, i).Value.ToString()) Then
@@ -703,7 +703,7 @@ Partial Public Class WadCase
             'do nothing
         End Try
 
-        If dFirstBlock = dParent Then
+        If dFirstBlock = dNoBlockDate Then
             dFirstBlock = Date.Now()
         End If
 
