@@ -357,14 +357,14 @@ Public Class WadAnamnese2
                 ' BMI is weight in kg divided by the square of height in metres. For example, 180
                 ' cm and 81 kg gives 81 / (1.8 * 1.8) = 25.0. The user is asked to confirm only
                 ' when the result is below 18.5 or above 40.5.
-                Dim db As Decimal = CDec(nValue2 / (nValue1 / 100 * nValue1 / 100))
+                Dim nBmi As Decimal = CDec(nValue2 / (nValue1 / 100 * nValue1 / 100))
                 ' BMI: 18,5 bis 25 		<== Normalgewicht
                 ' BMI: 25 bis 30 		<== Übergewicht
                 ' BMI: > 30 		    <== Adipositas
                 ' BMI: 31,5 bis 35 	    <== Adipositas (Grad 1)
                 ' BMI: 35 bis 39,9 	    <== Adipositas (Grad 2)
                 ' BMI:  > 40 		    <== Adipositas (Grad 3)
-                If CDbl(db) < 18.5 OrElse CDbl(db) > 40.5 Then
+                If CDbl(nBmi) < 18.5 OrElse CDbl(nBmi) > 40.5 Then
                     With CType(Me.Parent.Parent, TabControl)
                         .SelectedTab = .TabPages("tpAnamnese2")
                     End With
