@@ -570,18 +570,18 @@ Partial Public Class WadCase
                 oDb.SqlDataSet(sSql)
             End If
 
-            Dim dc As New List(Of String), sDict As New Dictionary(Of String, String)
+            Dim lstDuplicates As New List(Of String), sDict As New Dictionary(Of String, String)
             For iR As Integer = 0 To oDb.DataRowCount() - 1
                 oDb.GetDataRow(sData, iR)
 
                 If sDict.ContainsKey(sData(8) + sData(4)) Then
-                    dc.Add(sData(8) + sData(4))
+                    lstDuplicates.Add(sData(8) + sData(4))
                 Else
                     sDict.Add(sData(8) + sData(4), sData(8) + sData(4))
                 End If
             Next
-            If dc.Count > 0 Then
-                For Each s As String In dc
+            If lstDuplicates.Count > 0 Then
+                For Each s As String In lstDuplicates
                     sDict.Remove(s)
                 Next
                 For iR As Integer = oDb.DataRowCount() - 1 To 0 Step -1
