@@ -91,7 +91,7 @@ Partial Public Class WadTestblockMain2
   'rem -----------------------------------------------------
   'rem -----------------------------------------------------
   Private Sub pbSaveBlock_Click(sender As Object, e As EventArgs) Handles pbSaveBlock.Click
-    Dim iLenght As Integer
+    Dim iColumn As Integer
     Dim lLockfile As Boolean
     ' If SaveData fails, the method stops before the reload, the row highlight and the export.
     If SaveData() Then
@@ -101,10 +101,10 @@ Partial Public Class WadTestblockMain2
     ' This reloads only the saved block by its number, which refreshes the combo, the test type
     ' and the client.
     PopulateBlockMain(dfBlock.Text)
-    For iLenght = 0 To tblBlock.ColumnCount - 1
+    For iColumn = 0 To tblBlock.ColumnCount - 1
       ' This highlights every cell of the current row with system selection colours.
-      tblBlock(iLenght, tblBlock.CurrentCell.RowIndex).Style.BackColor = SystemColors.Highlight
-      tblBlock(iLenght, tblBlock.CurrentCell.RowIndex).Style.ForeColor = SystemColors.HighlightText
+      tblBlock(iColumn, tblBlock.CurrentCell.RowIndex).Style.BackColor = SystemColors.Highlight
+      tblBlock(iColumn, tblBlock.CurrentCell.RowIndex).Style.ForeColor = SystemColors.HighlightText
     Next
     If oOptions.ContainsKey("KisBase") Then
       ' The option is converted through Int32, so any nonzero value turns the automatic export on
