@@ -92,7 +92,7 @@ Partial Public Class WadTestblockMain2
   'rem -----------------------------------------------------
   Private Sub pbSaveBlock_Click(sender As Object, e As EventArgs) Handles pbSaveBlock.Click
     Dim iColumn As Integer
-    Dim lLockfile As Boolean
+    Dim bKisBaseExport As Boolean
     ' If SaveData fails, the method stops before the reload, the row highlight and the export.
     If SaveData() Then
     Else
@@ -109,8 +109,8 @@ Partial Public Class WadTestblockMain2
     If oOptions.ContainsKey("KisBase") Then
       ' The option is converted through Int32, so any nonzero value turns the automatic export on
       ' after each successful save.
-      lLockfile = Convert.ToInt32(oOptions.Item("KisBase"))
-      If lLockfile Then
+      bKisBaseExport = Convert.ToInt32(oOptions.Item("KisBase"))
+      If bKisBaseExport Then
         Dim cExp As New WadImportExport
         cExp.BaseExport(tConnection, oOptions, WadImportExport.eFileTyp.AUTO, "", bNorvivex)
       End If
