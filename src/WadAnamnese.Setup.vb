@@ -268,50 +268,50 @@ Partial Public Class WadAnamnese
     End Sub
 
     Private Sub LoadAnamnese()
-        Dim vertext() As String
+        Dim asSelection() As String
 
         ' Jobs
-        vertext = PopulateSelection("17", False)
+        asSelection = PopulateSelection("17", False)
 
-        coJob1.Items.AddRange(vertext)
-        coJob2.Items.AddRange(vertext)
+        coJob1.Items.AddRange(asSelection)
+        coJob2.Items.AddRange(asSelection)
 
-        vertext = PopulateSelectionText("17", False)
+        asSelection = PopulateSelectionText("17", False)
 
-        coJob1Text.Items.AddRange(vertext)
-        coJob2Text.Items.AddRange(vertext)
+        coJob1Text.Items.AddRange(asSelection)
+        coJob2Text.Items.AddRange(asSelection)
 
         ' Fill the first selection box with the right entries
-        vertext = PopulateSelectionText("104", True)
+        asSelection = PopulateSelectionText("104", True)
 
-        coAtopDermatitis.Items.AddRange(vertext)
-        coRhinAllergica.Items.AddRange(vertext)
-        coAllerAstma.Items.AddRange(vertext)
-        coChangesSkin1.Items.AddRange(vertext)
-        coChangesSkin2.Items.AddRange(vertext)
+        coAtopDermatitis.Items.AddRange(asSelection)
+        coRhinAllergica.Items.AddRange(asSelection)
+        coAllerAstma.Items.AddRange(asSelection)
+        coChangesSkin1.Items.AddRange(asSelection)
+        coChangesSkin2.Items.AddRange(asSelection)
         ' End
 
         ' 18.02.2011
-        vertext = PopulateSelection("11", True)
+        asSelection = PopulateSelection("11", True)
 
-        coContact1.Items.AddRange(vertext)
-        coContact2.Items.AddRange(vertext)
-        coContact3.Items.AddRange(vertext)
+        coContact1.Items.AddRange(asSelection)
+        coContact2.Items.AddRange(asSelection)
+        coContact3.Items.AddRange(asSelection)
 
-        vertext = PopulateSelectionText("11", True)
+        asSelection = PopulateSelectionText("11", True)
 
-        coContact1Text.Items.AddRange(vertext)
-        coContact2Text.Items.AddRange(vertext)
-        coContact3Text.Items.AddRange(vertext)
+        coContact1Text.Items.AddRange(asSelection)
+        coContact2Text.Items.AddRange(asSelection)
+        coContact3Text.Items.AddRange(asSelection)
         ' Ende 18.02.2011
 
-        vertext = PopulateSelection("14", True)
+        asSelection = PopulateSelection("14", True)
 
-        coIndication.Items.AddRange(vertext)
+        coIndication.Items.AddRange(asSelection)
 
-        vertext = PopulateSelectionText("14", False)
+        asSelection = PopulateSelectionText("14", False)
 
-        coIndicationText.Items.AddRange(vertext)
+        coIndicationText.Items.AddRange(asSelection)
         ' Fill in the antwort. Anamnese 
         If PopulateAnamnese() = False Then
             ' Without a stored anamnesis, every yes/no box gets the text of value 3 from category
