@@ -386,9 +386,9 @@ Public Class WadAnamneseNorvivex
         Using cDb As New Database(tConnection, "tblSelectionCat")
             'selects rows and returns them
             If String.IsNullOrWhiteSpace(cDb.SqlDataSet(sSQL)) AndAlso cDb.DataRowCount() > 0 Then
-                Dim asDummy() As String = Nothing
-                cDb.GetDataRow(asDummy, 0)
-                Return asDummy(0)
+                Dim asResult() As String = Nothing
+                cDb.GetDataRow(asResult, 0)
+                Return asResult(0)
             Else
                 Return ""
             End If
@@ -466,9 +466,9 @@ Public Class WadAnamneseNorvivex
                 Using cDb As New Database(tConnection, "tblSelectionCat")
                     'selects rows and returns them
                     If String.IsNullOrWhiteSpace(cDb.SqlDataSet(sSQL)) AndAlso cDb.DataRowCount() > 0 Then
-                        Dim asDummy() As String = Nothing
-                        cDb.GetDataRow(asDummy, 0)
-                        Return asDummy(0)
+                        Dim asResult() As String = Nothing
+                        cDb.GetDataRow(asResult, 0)
+                        Return asResult(0)
                     Else
                         Return ""
                     End If
@@ -588,7 +588,7 @@ Public Class WadAnamneseNorvivex
     Private Function PopulateSelection(ByVal sCatId As String, Optional ByVal bNotNull As Boolean = False) As String()
         ' Befüllt die Ausgabebox mit den zur Katalogspalte gehörenden Katalogeinträgen
         ' --------------------------------------------------------------------------------
-        Dim asDummy() As String = Nothing
+        Dim asResult() As String = Nothing
         Dim sSQL As String
 
         If bNotNull Then
@@ -627,40 +627,40 @@ Public Class WadAnamneseNorvivex
         Using cDb As New Database(tConnection, "tblSelectionCat")
             'selects rows and returns them
             If String.IsNullOrWhiteSpace(cDb.SqlDataSet(sSQL)) Then
-                cDb.GetDataColumn(asDummy, 0)
-                For nCount As Integer = 0 To asDummy.Length - 1
+                cDb.GetDataColumn(asResult, 0)
+                For nCount As Integer = 0 To asResult.Length - 1
                     ' Trimmed so the items match the stored codes when they are assigned as Text.
-                    asDummy(nCount) = asDummy(nCount).Trim
+                    asResult(nCount) = asResult(nCount).Trim
                 Next nCount
             Else
                 ' On a query error the list gets only a single blank item.
-                ReDim asDummy(0)
-                asDummy(0) = ""
+                ReDim asResult(0)
+                asResult(0) = ""
             End If
         End Using
 
-        Return asDummy
+        Return asResult
     End Function
     ''' <summary>
     ''' Reads the level of one code without the catgroupid filter. Any successful query sets
     ''' bObsolete, even one that returns no rows.
     ''' </summary>
     Private Function GetObsoleteJobCatlevel(ByVal sCatId As String, ByVal sCatvalue As String) As String
-        Dim asDummy() As String = Nothing
+        Dim asResult() As String = Nothing
         Dim sSQL As String = "SELECT catlevel FROM tblSelectionCat WHERE catid = " & sCatId & " AND catvalue = " & sCatvalue & " AND LangID = " & sLanguageId & " "
 
         Using cDb As New Database(tConnection, "tblSelectionCat")
             'selects rows and returns them
             If String.IsNullOrWhiteSpace(cDb.SqlDataSet(sSQL)) Then
-                cDb.GetDataColumn(asDummy, 0)
+                cDb.GetDataColumn(asResult, 0)
                 bObsolete = True
             Else
                 Return ""
             End If
         End Using
 
-        If asDummy.Length > 0 Then
-            Return asDummy(0)
+        If asResult.Length > 0 Then
+            Return asResult(0)
         End If
         Return ""
     End Function
@@ -669,19 +669,19 @@ Public Class WadAnamneseNorvivex
     ''' query and returns the first cattext found, or "".
     ''' </summary>
     Private Function GetObsoleteJob(ByVal sCatId As String, ByVal sCatvalue As String) As String
-        Dim asDummy() As String = Nothing
+        Dim asResult() As String = Nothing
         Dim sSQL As String = "SELECT cattext FROM tblSelectionCat WHERE catid = " & sCatId & " AND catvalue = " & sCatvalue & " AND LangID = " & sLanguageId & " "
 
         Using cDb As New Database(tConnection, "tblSelectionCat")
             'selects rows and returns them
             If String.IsNullOrWhiteSpace(cDb.SqlDataSet(sSQL)) Then
-                cDb.GetDataColumn(asDummy, 0)
+                cDb.GetDataColumn(asResult, 0)
                 bObsolete = True
             End If
         End Using
 
-        If asDummy.Length > 0 Then
-            Return asDummy(0)
+        If asResult.Length > 0 Then
+            Return asResult(0)
         End If
         Return ""
     End Function
@@ -694,7 +694,7 @@ Public Class WadAnamneseNorvivex
     Private Function PopulateSelectionText(ByVal sCatId As String, Optional ByVal bNotNull As Boolean = False) As String()
         ' Befüllt die Ausgabebox mit den Katalogbeschreibungen
         ' --------------------------------------------------------------------------------
-        Dim asDummy() As String = Nothing
+        Dim asResult() As String = Nothing
         Dim sSQL As String
         If bNotNull Then
             If sCatId = "17" Then
@@ -737,34 +737,34 @@ Public Class WadAnamneseNorvivex
                 End Select
 
                 For nCount As Integer = 0 To cDb.DataRowCount - 1
-                    cDb.GetDataRow(asDummy, nCount)
+                    cDb.GetDataRow(asResult, nCount)
                     Select Case sCatId
                         Case "17"
-                            dic17.Add(asDummy(1), asDummy(0))
+                            dic17.Add(asResult(1), asResult(0))
                         Case "17a"
-                            dic17.Add(asDummy(0), asDummy(2))
+                            dic17.Add(asResult(0), asResult(2))
                         Case "104"
-                            dic104.Add(asDummy(1), asDummy(0))
+                            dic104.Add(asResult(1), asResult(0))
                         Case "11"
-                            dic11.Add(asDummy(1), asDummy(0))
+                            dic11.Add(asResult(1), asResult(0))
                         Case "14"
-                            dic14.Add(asDummy(1), asDummy(0))
+                            dic14.Add(asResult(1), asResult(0))
                     End Select
                 Next nCount
 
                 ' Replaces the row buffer with column 0 (cattext), which becomes the returned item
                 ' list.
-                cDb.GetDataColumn(asDummy, 0)
+                cDb.GetDataColumn(asResult, 0)
             End If
         End Using
 
         ' On a query error the list gets only a single blank item.
-        If asDummy Is Nothing Then
-            ReDim asDummy(0)
-            asDummy(0) = ""
+        If asResult Is Nothing Then
+            ReDim asResult(0)
+            asResult(0) = ""
         End If
 
-        Return asDummy
+        Return asResult
     End Function
 
     ''' <summary>
