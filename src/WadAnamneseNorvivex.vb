@@ -309,7 +309,7 @@ Public Class WadAnamneseNorvivex
     ''' result throws, and the exception is swallowed. The field is then left unchanged; if only the
     ''' code is present, only the code field changes.
     ''' </summary>
-    Private Sub pbSearch1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbJob1.Click
+    Private Sub pbJob1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbJob1.Click
         Using nWadJobDialog As New WadJob(tConnection, oOptions, bExtendedGender)
 
             Dim asResults As Generic.List(Of String) = nWadJobDialog.ShowDialog()
@@ -323,7 +323,7 @@ Public Class WadAnamneseNorvivex
         End Using
     End Sub
 
-    Private Sub pbSearch2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbJob2.Click
+    Private Sub pbJob2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbJob2.Click
         Using nWadJobDialog As New WadJob(tConnection, oOptions, bExtendedGender)
 
             Dim asResults As Generic.List(Of String) = nWadJobDialog.ShowDialog()
@@ -337,7 +337,7 @@ Public Class WadAnamneseNorvivex
         End Using
     End Sub
 
-    Private Sub pbSearch3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbJob3.Click
+    Private Sub pbJob3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbJob3.Click
         Using nWadJobDialog As New WadJob(tConnection, oOptions, bExtendedGender)
 
             Dim asResults As Generic.List(Of String) = nWadJobDialog.ShowDialog()
@@ -350,7 +350,7 @@ Public Class WadAnamneseNorvivex
             End Try
         End Using
     End Sub
-    Private Sub pbSearch4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbJob4.Click
+    Private Sub pbJob4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbJob4.Click
         Using nWadJobDialog As New WadJob(tConnection, oOptions, bExtendedGender)
 
             Dim asResults As Generic.List(Of String) = nWadJobDialog.ShowDialog()
