@@ -104,7 +104,7 @@ Partial Public Class WadTestblockMain2
         Next
     End Sub
 
-    Private Sub tblData_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles tblBlock.RowLeave
+    Private Sub tblBlock_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles tblBlock.RowLeave
         For i As Integer = 0 To tblBlock.ColumnCount - 1
             ' Restores the stripe colours. Even rows such as 0 and 2 use the window colour, odd
             ' rows the alternating colour.

@@ -93,7 +93,7 @@ Partial Public Class WadTestblockMain2
 
     End Sub
 
-    Private Sub WadTestblockMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub WadTestblockMain2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Options are read in Load, not in New, and each missing key falls back to the default
         ' below.
         If oOptions.ContainsKey("AlternatingRowsColor") Then
