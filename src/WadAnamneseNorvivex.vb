@@ -310,9 +310,9 @@ Public Class WadAnamneseNorvivex
     ''' code is present, only the code field changes.
     ''' </summary>
     Private Sub pbJob1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbJob1.Click
-        Using nWadJobDialog As New WadJob(tConnection, oOptions, bExtendedGender)
+        Using frmWadJob As New WadJob(tConnection, oOptions, bExtendedGender)
 
-            Dim asResults As Generic.List(Of String) = nWadJobDialog.ShowDialog()
+            Dim asResults As Generic.List(Of String) = frmWadJob.ShowDialog()
 
             Try
                 coJob1.Text = asResults(0).ToString
@@ -324,9 +324,9 @@ Public Class WadAnamneseNorvivex
     End Sub
 
     Private Sub pbJob2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbJob2.Click
-        Using nWadJobDialog As New WadJob(tConnection, oOptions, bExtendedGender)
+        Using frmWadJob As New WadJob(tConnection, oOptions, bExtendedGender)
 
-            Dim asResults As Generic.List(Of String) = nWadJobDialog.ShowDialog()
+            Dim asResults As Generic.List(Of String) = frmWadJob.ShowDialog()
 
             Try
                 coJob2.Text = asResults(0).ToString
@@ -338,9 +338,9 @@ Public Class WadAnamneseNorvivex
     End Sub
 
     Private Sub pbJob3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbJob3.Click
-        Using nWadJobDialog As New WadJob(tConnection, oOptions, bExtendedGender)
+        Using frmWadJob As New WadJob(tConnection, oOptions, bExtendedGender)
 
-            Dim asResults As Generic.List(Of String) = nWadJobDialog.ShowDialog()
+            Dim asResults As Generic.List(Of String) = frmWadJob.ShowDialog()
 
             Try
                 coJob3.Text = asResults(0).ToString
@@ -351,9 +351,9 @@ Public Class WadAnamneseNorvivex
         End Using
     End Sub
     Private Sub pbJob4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbJob4.Click
-        Using nWadJobDialog As New WadJob(tConnection, oOptions, bExtendedGender)
+        Using frmWadJob As New WadJob(tConnection, oOptions, bExtendedGender)
 
-            Dim asResults As Generic.List(Of String) = nWadJobDialog.ShowDialog()
+            Dim asResults As Generic.List(Of String) = frmWadJob.ShowDialog()
 
             Try
                 coJob4.Text = asResults(0).ToString
