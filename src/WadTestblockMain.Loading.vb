@@ -368,16 +368,16 @@ Partial Public Class WadTestblockMain
                 Try
 
                     ' Starting time for the patchtest
-                    Dim n As Integer = 0
+                    Dim nDayOffset As Integer = 0
                     If oOptions.ContainsKey("ErrorDate") Then
                         ' The option counts days before the consultation, hence the negation. A
                         ' non-numeric value throws and leaves MinDate unchanged.
-                        n = Convert.ToInt32(oOptions.Item("ErrorDate")) * -1
+                        nDayOffset = Convert.ToInt32(oOptions.Item("ErrorDate")) * -1
                     End If
 
                     ' MinDate is set before MaxDate, each in its own Try. A bound that conflicts
                     ' with the current other bound is skipped and the previous value stays.
-                    dtpDate.MinDate = dtConsultation.AddDays(n)
+                    dtpDate.MinDate = dtConsultation.AddDays(nDayOffset)
                 Catch
                 End Try
 
@@ -404,12 +404,12 @@ Partial Public Class WadTestblockMain
 
                 Try
                     ' Starting time for the patchtest
-                    Dim n As Integer = 0
+                    Dim nDayOffset As Integer = 0
                     If oOptions.ContainsKey("ErrorDate") Then
-                        n = Convert.ToInt32(oOptions.Item("ErrorDate")) * -1
+                        nDayOffset = Convert.ToInt32(oOptions.Item("ErrorDate")) * -1
                     End If
 
-                    dtpDate.MinDate = dtConsultation.AddDays(n)
+                    dtpDate.MinDate = dtConsultation.AddDays(nDayOffset)
                 Catch
                 End Try
 
