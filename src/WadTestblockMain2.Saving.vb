@@ -691,10 +691,10 @@ Partial Public Class WadTestblockMain2
 
                 Try
 
-                    Dim sDummy As String
-                    sDummy = Me.tblBlock.Item(i, e.RowIndex).Value.ToString
+                    Dim sSwap As String
+                    sSwap = Me.tblBlock.Item(i, e.RowIndex).Value.ToString
                     Me.tblBlock.Item(i, e.RowIndex).Value = Me.tblBlock.Item(i, e.RowIndex - 1).Value
-                    Me.tblBlock.Item(i, e.RowIndex - 1).Value = sDummy
+                    Me.tblBlock.Item(i, e.RowIndex - 1).Value = sSwap
 
                 Catch
 
@@ -713,10 +713,10 @@ Partial Public Class WadTestblockMain2
 
                 Try
 
-                    Dim sDummy As String
-                    sDummy = Me.tblBlock.Item(i, e.RowIndex).Value.ToString
+                    Dim sSwap As String
+                    sSwap = Me.tblBlock.Item(i, e.RowIndex).Value.ToString
                     Me.tblBlock.Item(i, e.RowIndex).Value = Me.tblBlock.Item(i, e.RowIndex + 1).Value
-                    Me.tblBlock.Item(i, e.RowIndex + 1).Value = sDummy
+                    Me.tblBlock.Item(i, e.RowIndex + 1).Value = sSwap
 
                 Catch
 
