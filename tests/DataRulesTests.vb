@@ -1,7 +1,7 @@
 ' Rules of the data that a database created by the program's own schema script must hold: the
 ' manufacturer row 0 of a series row, the relevance -100 of a test type, the keys of the question
 ' editor, the test type of an Epikutantest case in the transfer, the rows of the pseudonymised
-' copy, the order of the integrity repair and the comment of the readings (issue 21).
+' copy, the order of the integrity repair and the comment of the readings.
 Public Class DataRulesTests
     Implements IDisposable
 

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' Grids that are filled again while they have a current cell (issue 22): under Mono the refill must
+' Grids that are filled again while they have a current cell: under Mono the refill must
 ' still give all columns and the current rows.
 Public Class GridRefillTests
     Implements IDisposable

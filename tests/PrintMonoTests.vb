@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Resources
 
 ' Tests of printing from the preview, the block export as text, the art the forms read from the
-' resource sets and the statistics menu of the report data export (issue 16), none of which needs a
+' resource sets and the statistics menu of the report data export, none of which needs a
 ' printer.
 Public Class PrintMonoTests
 

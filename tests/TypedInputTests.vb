@@ -1,4 +1,4 @@
-' Issue 22: a number typed into a number field is the number saved, and a new question's first
+' A number typed into a number field is the number saved, and a new question's first
 ' answer is stored under the new question.
 Public Class TypedInputTests
     Implements IDisposable
