@@ -82,7 +82,7 @@ Public Class WadFreeText
             ' of the hidden check box; the height has to be computed while Top is still the old
             ' value. With Top 27 and Left 7 the frame gains 20 pixels and moves to (7, 7).
             frTextViewer.Height += frTextViewer.Top - frTextViewer.Left
-            frTextViewer.Location = New System.Drawing.Point(CInt(frTextViewer.Left), CInt(frTextViewer.Left))
+            frTextViewer.Location = New System.Drawing.Point(frTextViewer.Left, frTextViewer.Left)
         Else
             dfEditor.ReadOnly = False
             dfEditor.EnableAutoDragDrop = True
@@ -122,7 +122,7 @@ Public Class WadFreeText
             ' Same growing and moving as in the text-only constructor; height before location,
             ' because the height uses the old Top.
             frTextViewer.Height += frTextViewer.Top - frTextViewer.Left
-            frTextViewer.Location = New System.Drawing.Point(CInt(frTextViewer.Left), CInt(frTextViewer.Left))
+            frTextViewer.Location = New System.Drawing.Point(frTextViewer.Left, frTextViewer.Left)
             pbSave.Enabled = False
             pbSave.Visible = False
             pbCancel.Text = pbSave.Text
