@@ -430,7 +430,7 @@ Public Class WadStatistic
                     sFileDialog.Filter = "PNG (*.png)|*.png"
                     ' The file name is the form title without characters invalid in file names,
                     ' then an underscore and the current date without dashes.
-                    sFileDialog.FileName = FilenameRemoveWrongChar(Me.Text, "") & "_" & CStr(Date2ISODate(Date.Now).Replace("-", "")) & ".png"
+                    sFileDialog.FileName = FilenameRemoveWrongChar(Me.Text, "") & "_" & Date2ISODate(Date.Now).Replace("-", "") & ".png"
                     ' The error log folder is preferred as the start folder when it is set.
                     If Not String.IsNullOrWhiteSpace(tConnection.sErrorLogPath) Then
                         sFileDialog.InitialDirectory = tConnection.sErrorLogPath
