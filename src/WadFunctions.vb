@@ -65,8 +65,8 @@ Public Module WadFunctions
 
             'Update in Datenbank schreiben
             Dim sUpdate As String
-            Dim s1 As String = New ResourceManager("cynedex.Text", oAssembly).GetObject("DbUpdate").ToString()
-            sUpdate = Crypt.DecompressString(Crypt.Base64DecodeBinary(s1), False)
+            Dim sUpdateResource As String = New ResourceManager("cynedex.Text", oAssembly).GetObject("DbUpdate").ToString()
+            sUpdate = Crypt.DecompressString(Crypt.Base64DecodeBinary(sUpdateResource), False)
             ' Date literal in the format of the active database, shared by all log rows written in
             ' this run.
             Dim sDate As String = db.SQLDateString(DateTime.Now)
@@ -101,8 +101,8 @@ Public Module WadFunctions
                     If sUpdateName.Length > 60 Then sUpdateName = sUpdateName.Substring(0, 60)
                     db.SqlDataSet("SELECT ltext FROM tblLogBookSys WHERE ltyp LIKE 'U'")
                     db.GetDataRow(tSubRow, db.DataRowCount - 1)
-                    For x1 As Integer = 0 To db.DataRowCount - 1
-                        db.GetDataRow(tSubRow, x1)
+                    For i As Integer = 0 To db.DataRowCount - 1
+                        db.GetDataRow(tSubRow, i)
                         ' Comparison ignores case, so a name logged in different casing still
                         ' counts as done.
                         If tSubRow(0).ToLower() = sUpdateName.ToLower() Then
@@ -113,13 +113,13 @@ Public Module WadFunctions
                     ' Every block runs on each call, whether or not its name is already logged.
                     ' bFound only decides whether a log row is added, so each script must be safe
                     ' to run again.
-                    Dim s2 As String = db.UpdateDatabaseScript(sUpdate, False)
+                    Dim sBlockOutput As String = db.UpdateDatabaseScript(sUpdate, False)
                     ' A separator is added even when a block returns nothing, which can leave
                     ' three line breaks in a row. These are collapsed before the output is
                     ' displayed.
                     If Not String.IsNullOrWhiteSpace(sAusgabe) Then sAusgabe &= Environment.NewLine & Environment.NewLine
-                    If Not String.IsNullOrWhiteSpace(s2) Then sAusgabe &= sUpdateName & Environment.NewLine & Environment.NewLine
-                    sAusgabe &= s2
+                    If Not String.IsNullOrWhiteSpace(sBlockOutput) Then sAusgabe &= sUpdateName & Environment.NewLine & Environment.NewLine
+                    sAusgabe &= sBlockOutput
                     'Logdatei
                     If bFound = False Then
                         If bHfg Then oLogging.WriteLog(sUpdate, "")
