@@ -513,7 +513,7 @@ Partial Public Class WadDbTest
         Dim tListData As String() = Nothing
         Dim sFieldData As String = ""
         Dim sStatus As String = ""
-        Dim b As Boolean = True
+        Dim bOk As Boolean = True
 
         ' Test RWX
         Using oDatabase As Database = New Database(tConnection, "tblDbTest")
@@ -535,7 +535,7 @@ Partial Public Class WadDbTest
                 sFieldData &= "succeeded"
             Else
                 sFieldData &= "failed"
-                b = False
+                bOk = False
             End If
             sFieldData &= Environment.NewLine
             sFieldData &= "Write : "
@@ -545,7 +545,7 @@ Partial Public Class WadDbTest
                 sFieldData &= "succeeded"
             Else
                 sFieldData &= "failed"
-                b = False
+                bOk = False
             End If
             sFieldData &= Environment.NewLine
             sFieldData &= "Read : "
@@ -557,13 +557,13 @@ Partial Public Class WadDbTest
                 sFieldData &= "succeeded"
             Else
                 sFieldData &= "failed"
-                b = False
+                bOk = False
             End If
             ' Appended after whatever the caller already built, once all three steps have run.
             sText &= sFieldData
             oDatabase.ExecuteSql("DROP TABLE tbldBTest")
         End Using
-        Return b
+        Return bOk
     End Function
 
 #End Region ' Test RWX
