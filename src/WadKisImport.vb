@@ -58,16 +58,16 @@ Public Class WadKisImport
                 If oDLLAssembly Is Nothing Then
                     oDLLAssembly = System.Reflection.Assembly.LoadFrom(sExportDLLPath)
                 End If
-                Dim ov As Object = oDLLAssembly.CreateInstance("WadImport")
+                Dim oImporter As Object = oDLLAssembly.CreateInstance("WadImport")
                 ' Import must return an object with a Count property and an Integer-indexed
                 ' default property. All of these members are found by reflection, so renaming them
                 ' on either side fails only at run time.
-                Dim ImportOptions As Object = ov.GetType().InvokeMember("Import", BindingFlags.InvokeMethod, Nothing, ov, Nothing)
+                Dim oImportItems As Object = oImporter.GetType().InvokeMember("Import", BindingFlags.InvokeMethod, Nothing, oImporter, Nothing)
                 ' When Count is 0 the loop does not run.
-                For i As Integer = 0 To CInt(ImportOptions.GetType().InvokeMember("Count", BindingFlags.GetProperty, Nothing, ImportOptions, Nothing)) - 1
+                For i As Integer = 0 To CInt(oImportItems.GetType().InvokeMember("Count", BindingFlags.GetProperty, Nothing, oImportItems, Nothing)) - 1
                     ' An empty member name with GetProperty invokes the type's default member, its
                     ' indexer, with i as the argument.
-                    Dim oDataItem As Object = ImportOptions.GetType().InvokeMember("", BindingFlags.GetProperty, Nothing, ImportOptions, New Object() {i})
+                    Dim oDataItem As Object = oImportItems.GetType().InvokeMember("", BindingFlags.GetProperty, Nothing, oImportItems, New Object() {i})
                     Dim ovData As ImportData
                     ' Each item must expose these as public fields, not properties, because only
                     ' GetField is requested. A Nothing value makes ToString throw, and a
