@@ -219,7 +219,7 @@ Public Class WadReactionComment
         Dim sSql As String = ""
         Dim sError As String = ""
 
-        Dim sTmp As String
+        Dim sOldValues As String
 
         For i As Integer = 0 To tblData.RowCount - 1
 
@@ -236,22 +236,22 @@ Public Class WadReactionComment
 
                             If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions.Item("HFG")) Then
 
-                                sTmp = ""
+                                sOldValues = ""
                                 db.SqlDataSet("SELECT * FROM tblReadingNote WHERE ReadingNoteID = " & tblData.Item(3, i).Value.ToString & " ")
-                                db.GetDataRow(sTmp, 0)
+                                db.GetDataRow(sOldValues, 0)
 
-                                Call oLogging.WriteLog("DELETE FROM tblReadingNote WHERE ReadingNoteID = " & tblData.Item(3, i).Value.ToString & " ", sTmp)
+                                Call oLogging.WriteLog("DELETE FROM tblReadingNote WHERE ReadingNoteID = " & tblData.Item(3, i).Value.ToString & " ", sOldValues)
                             End If
                             'Kommentar Löschen
                             sError &= db.ExecuteSql("DELETE FROM tblReadingNote WHERE ReadingNoteID = " & tblData.Item(3, i).Value.ToString & " ")
 
                             If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions.Item("HFG")) Then
 
-                                sTmp = ""
+                                sOldValues = ""
                                 db.SqlDataSet("SELECT * FROM tblReading WHERE ReadingNoteID = " & tblData.Item(3, i).Value.ToString & " ")
-                                db.GetDataRow(sTmp, 0)
+                                db.GetDataRow(sOldValues, 0)
 
-                                Call oLogging.WriteLog("UPDATE tblReading SET ReadingNoteID = NULL WHERE ReadingNoteID = " & tblData.Item(3, i).Value.ToString & " ", sTmp)
+                                Call oLogging.WriteLog("UPDATE tblReading SET ReadingNoteID = NULL WHERE ReadingNoteID = " & tblData.Item(3, i).Value.ToString & " ", sOldValues)
                             End If
                             'Textbaustein Zuordnung entfernen
                             sError &= db.ExecuteSql("UPDATE tblReading SET ReadingNoteID = NULL WHERE ReadingNoteID = " & tblData.Item(3, i).Value.ToString & " ")
@@ -279,11 +279,11 @@ Public Class WadReactionComment
 
                     If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions.Item("HFG")) Then
 
-                        sTmp = ""
+                        sOldValues = ""
                         db.SqlDataSet("SELECT * FROM tblReadingNote WHERE ReadingNoteID = " & tblData.Item(3, i).Value.ToString & " ")
-                        db.GetDataRow(sTmp, 0)
+                        db.GetDataRow(sOldValues, 0)
 
-                        Call oLogging.WriteLog(db.Update(db.GetColumnString, db.GetValueString, "1", "", True), sTmp)
+                        Call oLogging.WriteLog(db.Update(db.GetColumnString, db.GetValueString, "1", "", True), sOldValues)
                     End If
 
                     sError &= db.Update(db.GetColumnString, db.GetValueString, "1", "", False)
@@ -325,11 +325,11 @@ Public Class WadReactionComment
 
                     If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions.Item("HFG")) Then
 
-                        sTmp = ""
+                        sOldValues = ""
                         db.SqlDataSet("SELECT * FROM tblReadingNote WHERE ReadingNoteID = " & tblData.Item(3, i).Value.ToString & " ")
-                        db.GetDataRow(sTmp, 0)
+                        db.GetDataRow(sOldValues, 0)
 
-                        Call oLogging.WriteLog(db.InsertUpdate(db.GetColumnString, db.GetValueString, "1", "", True), sTmp)
+                        Call oLogging.WriteLog(db.InsertUpdate(db.GetColumnString, db.GetValueString, "1", "", True), sOldValues)
                     End If
 
                     sError &= db.InsertUpdate(db.GetColumnString, db.GetValueString, "1", "", False)
@@ -346,13 +346,13 @@ Public Class WadReactionComment
 
                     If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions.Item("HFG")) Then
 
-                        sTmp = ""
+                        sOldValues = ""
                         db.SqlDataSet("SELECT * FROM tblReading WHERE fallid = " & sCase & " " & _
                                        "AND blockid =  " & sBlockId & " AND " & _
                                        "timeid = " & tblData.Item(1, i).Value.ToString & " ")
-                        db.GetDataRow(sTmp, 0)
+                        db.GetDataRow(sOldValues, 0)
 
-                        Call oLogging.WriteLog(db.InsertUpdate(db.GetColumnString, db.GetValueString, "1,2,3", "", True), sTmp)
+                        Call oLogging.WriteLog(db.InsertUpdate(db.GetColumnString, db.GetValueString, "1,2,3", "", True), sOldValues)
                     End If
 
                     sError &= db.InsertUpdate(db.GetColumnString, db.GetValueString, "1,2,3", "", False)
