@@ -273,9 +273,9 @@ Public Class WadReactionComment
                     Else
                         db.AddValue("comment", tblData.Item(2, i).Value.ToString, True, False)
                     End If
-                    Dim as_sTmp As String = tblData.Item(4, i).Value.ToString
-                    If String.IsNullOrWhiteSpace(as_sTmp) Then as_sTmp = "0"
-                    db.AddValue("days", as_sTmp, False, True)
+                    Dim sDays As String = tblData.Item(4, i).Value.ToString
+                    If String.IsNullOrWhiteSpace(sDays) Then sDays = "0"
+                    db.AddValue("days", sDays, False, True)
 
                     If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions.Item("HFG")) Then
 
