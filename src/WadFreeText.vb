@@ -318,12 +318,12 @@ Public Class WadFreeText
             dfEditor.SelectedText = ""
         Else
             Try
-                Dim nTmp As Integer = dfEditor.SelectionStart
+                Dim nSelectionStart As Integer = dfEditor.SelectionStart
                 ' Removes the character after the caret. At the end of the text Substring throws
                 ' and nothing happens.
-                dfEditor.Text = dfEditor.Text.Substring(0, nTmp) & dfEditor.Text.Substring(nTmp + 1)
+                dfEditor.Text = dfEditor.Text.Substring(0, nSelectionStart) & dfEditor.Text.Substring(nSelectionStart + 1)
                 ' Setting Text moves the caret, so it is put back where it was.
-                dfEditor.Select(nTmp, 0)
+                dfEditor.Select(nSelectionStart, 0)
             Catch
             End Try
         End If
