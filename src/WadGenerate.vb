@@ -224,29 +224,29 @@ Public Class WadGenerate
                 ' is computed from values read before anything is written.
                 For lst As Integer = 0 To tDatabase.DataRowCount - 1
                     tDatabase.GetDataRow(tUpdate, lst)
-                    Dim tmpDate As Date = StringToDateTime(tUpdate(1))
-                    tmpDate = tmpDate.AddDays(dbDays)
-                    oSql.AppendLine("UPDATE tblCaseALDATRA SET dateconsultation = " & tDatabase.SQLDateString(tmpDate) & " WHERE fallid = " & tUpdate(0) & ";")
+                    Dim dtDate As Date = StringToDateTime(tUpdate(1))
+                    dtDate = dtDate.AddDays(dbDays)
+                    oSql.AppendLine("UPDATE tblCaseALDATRA SET dateconsultation = " & tDatabase.SQLDateString(dtDate) & " WHERE fallid = " & tUpdate(0) & ";")
                 Next
                 tDatabase.ClearDataSet()
                 'tblCaseNorvivex holen
                 tDatabase.SqlDataSet("SELECT fallid, dateconsultation FROM tblCaseNorvivex")
                 For lst As Integer = 0 To tDatabase.DataRowCount - 1
                     tDatabase.GetDataRow(tUpdate, lst)
-                    Dim tmpDate As Date = StringToDateTime(tUpdate(1))
-                    tmpDate = tmpDate.AddDays(dbDays)
-                    oSql.AppendLine("UPDATE tblCaseNorvivex SET dateconsultation = " & tDatabase.SQLDateString(tmpDate) & " WHERE fallid = " & tUpdate(0) & ";")
+                    Dim dtDate As Date = StringToDateTime(tUpdate(1))
+                    dtDate = dtDate.AddDays(dbDays)
+                    oSql.AppendLine("UPDATE tblCaseNorvivex SET dateconsultation = " & tDatabase.SQLDateString(dtDate) & " WHERE fallid = " & tUpdate(0) & ";")
                 Next
 
                 tDatabase.ClearDataSet()
                 tDatabase.SqlDataSet("SELECT fallid, blockid, datepatchtest FROM tblPatchTest")
                 For lst As Integer = 0 To tDatabase.DataRowCount - 1
                     tDatabase.GetDataRow(tUpdate, lst)
-                    Dim tmpDate As Date = StringToDateTime(tUpdate(2))
-                    tmpDate = tmpDate.AddDays(dbDays)
+                    Dim dtDate As Date = StringToDateTime(tUpdate(2))
+                    dtDate = dtDate.AddDays(dbDays)
                     ' A patch-test row is addressed by fallid and blockid together, so each block
                     ' of a case gets its own statement.
-                    oSql.AppendLine("UPDATE tblPatchTest SET datepatchtest = " & tDatabase.SQLDateString(tmpDate) & " WHERE fallid = " & tUpdate(0) & " AND blockid = " & tUpdate(1) & ";")
+                    oSql.AppendLine("UPDATE tblPatchTest SET datepatchtest = " & tDatabase.SQLDateString(dtDate) & " WHERE fallid = " & tUpdate(0) & " AND blockid = " & tUpdate(1) & ";")
                 Next
 
                 tDatabase.ClearDataSet()
