@@ -222,8 +222,8 @@ Public Class WadGenerate
                 tDatabase.SqlDataSet("SELECT fallid, dateconsultation FROM tblCaseALDATRA")
                 ' Updates are only collected here and run later as one script, so every new date
                 ' is computed from values read before anything is written.
-                For lst As Integer = 0 To tDatabase.DataRowCount - 1
-                    tDatabase.GetDataRow(tUpdate, lst)
+                For i As Integer = 0 To tDatabase.DataRowCount - 1
+                    tDatabase.GetDataRow(tUpdate, i)
                     Dim dtDate As Date = StringToDateTime(tUpdate(1))
                     dtDate = dtDate.AddDays(dbDays)
                     oSql.AppendLine("UPDATE tblCaseALDATRA SET dateconsultation = " & tDatabase.SQLDateString(dtDate) & " WHERE fallid = " & tUpdate(0) & ";")
@@ -231,8 +231,8 @@ Public Class WadGenerate
                 tDatabase.ClearDataSet()
                 'tblCaseNorvivex holen
                 tDatabase.SqlDataSet("SELECT fallid, dateconsultation FROM tblCaseNorvivex")
-                For lst As Integer = 0 To tDatabase.DataRowCount - 1
-                    tDatabase.GetDataRow(tUpdate, lst)
+                For i As Integer = 0 To tDatabase.DataRowCount - 1
+                    tDatabase.GetDataRow(tUpdate, i)
                     Dim dtDate As Date = StringToDateTime(tUpdate(1))
                     dtDate = dtDate.AddDays(dbDays)
                     oSql.AppendLine("UPDATE tblCaseNorvivex SET dateconsultation = " & tDatabase.SQLDateString(dtDate) & " WHERE fallid = " & tUpdate(0) & ";")
@@ -240,8 +240,8 @@ Public Class WadGenerate
 
                 tDatabase.ClearDataSet()
                 tDatabase.SqlDataSet("SELECT fallid, blockid, datepatchtest FROM tblPatchTest")
-                For lst As Integer = 0 To tDatabase.DataRowCount - 1
-                    tDatabase.GetDataRow(tUpdate, lst)
+                For i As Integer = 0 To tDatabase.DataRowCount - 1
+                    tDatabase.GetDataRow(tUpdate, i)
                     Dim dtDate As Date = StringToDateTime(tUpdate(2))
                     dtDate = dtDate.AddDays(dbDays)
                     ' A patch-test row is addressed by fallid and blockid together, so each block
