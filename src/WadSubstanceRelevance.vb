@@ -151,19 +151,19 @@ Public Class WadSubstanceRelevance
                 ' Only rows whose selection differs from the stored value are written, so
                 ' unchanged rows cause no update or log entry.
                 If tblData.Rows(iRow).Cells(3).Value.ToString <> tblData.Rows(iRow).Cells(1).Value.ToString Then
-                    Dim iRelevanz As String
+                    Dim sRelevanz As String
                     ' The combo offers only an empty entry and the text for relevance -100, so an
                     ' empty selection stores 0 and any other selection stores -100.
                     If String.IsNullOrWhiteSpace(tblData.Rows(iRow).Cells(3).Value.ToString) Then
-                        iRelevanz = "0"
+                        sRelevanz = "0"
                     Else
-                        iRelevanz = "-100"
+                        sRelevanz = "-100"
                     End If
 
                     ' Single quotes are doubled because the id is embedded in a quoted SQL
                     ' literal.
                     Dim sTestartId As String = tblData.Rows(iRow).Cells(2).Value.ToString.Replace("'", "''")
-                    Dim sSql As String = "UPDATE tblTestartCat SET RelevanceID =" & iRelevanz & " WHERE testartid = '" & sTestartId & "' "
+                    Dim sSql As String = "UPDATE tblTestartCat SET RelevanceID =" & sRelevanz & " WHERE testartid = '" & sTestartId & "' "
                     ' When the HFG option is true, the UPDATE statement is logged before it runs.
                     If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions("HFG")) = True Then
                         Dim psWert = ""
