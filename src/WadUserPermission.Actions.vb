@@ -174,7 +174,7 @@ Partial Public Class WadUserPermission
                         ' Fewer than four parts, or a non-numeric part, throws here, and the catch
                         ' then shows no message at all.
                         Try
-                            Dim date2010 As New DateTime(2000, 1, 1)
+                            Dim dFile As New DateTime(2000, 1, 1)
                             ' The version text is read as dot-separated parts in the .NET
                             ' automatic build/revision style. The third part counts days from the
                             ' base date set above, and the fourth counts two-second steps since
@@ -182,11 +182,11 @@ Partial Public Class WadUserPermission
                             ' which is noon. A third part of zero or less leaves the base date
                             ' unchanged.
                             If CDbl(sSTR.Split(New Char() {"."c})(2)) > 0 Then
-                                date2010 = date2010.AddDays(CDbl(sSTR.Split(New Char() {"."c})(2)))
-                                date2010 = date2010.AddSeconds(CDbl(sSTR.Split(New Char() {"."c})(3)) * 2)
+                                dFile = dFile.AddDays(CDbl(sSTR.Split(New Char() {"."c})(2)))
+                                dFile = dFile.AddSeconds(CDbl(sSTR.Split(New Char() {"."c})(3)) * 2)
                             End If
 
-                            MessageBox.Show(sSTR & " (" & date2010.ToString() & ")", oLanguage.CT("Intranetupdate"))
+                            MessageBox.Show(sSTR & " (" & dFile.ToString() & ")", oLanguage.CT("Intranetupdate"))
                         Catch
                         End Try
                     End If
@@ -219,13 +219,13 @@ Partial Public Class WadUserPermission
 
             If Not String.IsNullOrWhiteSpace(sOnlineVersionText) Then
                 Try
-                    Dim date2010 As New DateTime(2000, 1, 1)
+                    Dim dFile As New DateTime(2000, 1, 1)
                     If CDbl(sOnlineVersionText.Split(New Char() {"."c})(2)) > 0 Then
-                        date2010 = date2010.AddDays(CDbl(sOnlineVersionText.Split(New Char() {"."c})(2)))
-                        date2010 = date2010.AddSeconds(CDbl(sOnlineVersionText.Split(New Char() {"."c})(3)) * 2)
+                        dFile = dFile.AddDays(CDbl(sOnlineVersionText.Split(New Char() {"."c})(2)))
+                        dFile = dFile.AddSeconds(CDbl(sOnlineVersionText.Split(New Char() {"."c})(3)) * 2)
                     End If
 
-                    MessageBox.Show(sOnlineVersionText & " (" & date2010.ToString() & ")", oLanguage.CT("Internetupdate"))
+                    MessageBox.Show(sOnlineVersionText & " (" & dFile.ToString() & ")", oLanguage.CT("Internetupdate"))
                 Catch
                 End Try
             End If
