@@ -169,8 +169,8 @@ Partial Public Class WadUserPermission
                 ' The file is read again on each click, so the message reflects the folder's
                 ' current contents rather than the state at check time.
                 Using oRes As New ReadWrite(System.IO.Path.Combine(sIntranetPath, "version.txt"))
-                    Dim sSTR As String = oRes.ReadFileToString()
-                    If Not String.IsNullOrWhiteSpace(sSTR) Then
+                    Dim sUpdateVersion As String = oRes.ReadFileToString()
+                    If Not String.IsNullOrWhiteSpace(sUpdateVersion) Then
                         ' Fewer than four parts, or a non-numeric part, throws here, and the catch
                         ' then shows no message at all.
                         Try
@@ -181,12 +181,12 @@ Partial Public Class WadUserPermission
                             ' midnight. For "1.0.100.21600" that is 100 days plus 43200 seconds,
                             ' which is noon. A third part of zero or less leaves the base date
                             ' unchanged.
-                            If CDbl(sSTR.Split(New Char() {"."c})(2)) > 0 Then
-                                dFile = dFile.AddDays(CDbl(sSTR.Split(New Char() {"."c})(2)))
-                                dFile = dFile.AddSeconds(CDbl(sSTR.Split(New Char() {"."c})(3)) * 2)
+                            If CDbl(sUpdateVersion.Split(New Char() {"."c})(2)) > 0 Then
+                                dFile = dFile.AddDays(CDbl(sUpdateVersion.Split(New Char() {"."c})(2)))
+                                dFile = dFile.AddSeconds(CDbl(sUpdateVersion.Split(New Char() {"."c})(3)) * 2)
                             End If
 
-                            MessageBox.Show(sSTR & " (" & dFile.ToString() & ")", oLanguage.CT("Intranetupdate"))
+                            MessageBox.Show(sUpdateVersion & " (" & dFile.ToString() & ")", oLanguage.CT("Intranetupdate"))
                         Catch
                         End Try
                     End If
