@@ -93,8 +93,7 @@ Partial Public Class WadUserPermission
                     End If
                     ' The file name is appended without a separator, so the URL must already end
                     ' with one.
-                    Dim sVersion As String = oRw1.ReadURLToString(sNetPath & "version.txt", sProxy, nProxyPort, "")
-                    sOnlineVersionText = sVersion
+                    sOnlineVersionText = oRw1.ReadURLToString(sNetPath & "version.txt", sProxy, nProxyPort, "")
                 End Using
 
                 ' Any non-blank response counts as reachable; its content is not checked here.
@@ -213,8 +212,7 @@ Partial Public Class WadUserPermission
                         nProxyPort = 80
                     End Try
                 End If
-                Dim sVersion As String = oRw1.ReadURLToString(sNetPath & "version.txt", sProxy, nProxyPort, "")
-                sOnlineVersionText = sVersion
+                sOnlineVersionText = oRw1.ReadURLToString(sNetPath & "version.txt", sProxy, nProxyPort, "")
             End Using
 
             If Not String.IsNullOrWhiteSpace(sOnlineVersionText) Then
