@@ -1014,17 +1014,17 @@ Public Class WadExport
             End If
             sTest = oDatabase.SqlDataSet(sSQL)
 
-            Dim sDummy() As String = Nothing
+            Dim asColumn() As String = Nothing
             If oDatabase.DataRowCount > 0 Then
-                oDatabase.GetDataColumn(sDummy, 8)
-                For Each sVal As String In sDummy
+                oDatabase.GetDataColumn(asColumn, 8)
+                For Each sVal As String In asColumn
                     If sVal = "1" Then
                         nCases += 1
                     End If
                 Next
-                oDatabase.GetDataColumn(sDummy, 9)
+                oDatabase.GetDataColumn(asColumn, 9)
                 nCases = 0
-                For Each sVal As String In sDummy
+                For Each sVal As String In asColumn
                     If sVal = "1" Then
                         nCases += 1
                     End If
