@@ -5,16 +5,16 @@ Partial Public Class WadBaseLanguage
 
     ''' <summary>
     ''' This needs a WadCase built first, which WadQmCase takes as its last argument. The timer and
-    ''' the empty error string exist only to satisfy WadCase's constructor.
+    ''' the empty timer log exist only to satisfy WadCase's constructor.
     ''' </summary>
     Private Sub PushButton64_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PushButton64.Click
         Dim _case_qm As WadQmCase
         Dim _case_default As WadCase
 
 
-        Dim xtimer As New xxlTimer
-        Dim merror As String = ""
-        _case_default = New WadCase(tConnection, 100, oOptions, New Language, True, 0, "", False, False, xtimer, merror)
+        Dim oStartTimer As New xxlTimer
+        Dim sStartTimerLog As String = ""
+        _case_default = New WadCase(tConnection, 100, oOptions, New Language, True, 0, "", False, False, oStartTimer, sStartTimerLog)
         _case_qm = New WadQmCase(tConnection, oOptions, "", _case_default)
 
         LShow(CType(_case_qm, Form))
