@@ -72,9 +72,9 @@ Public Class GenerateCsvTests
         Dim sReportFile As String = Path.Combine(sFolder, "reports.db3")
         Using oReport As Report = TestReport.Create(sReportFile, New Controls1.DataField With {.Name = "dfValue", .Location = New Point(10, 70)})
             ' Columns as the data export names them, in another order, one the report does not know.
-            Dim s As String = ";"
+            Dim sSeparator As String = ";"
             Dim sCsv As String = Path.Combine(sFolder, "import.csv")
-            File.WriteAllLines(sCsv, {"dfValue" & s & "Extra" & s & "dfName" & s & "cbFlag", "12" & s & "a" & s & "Meier" & s & "1", "30" & s & "b" & s & """Huber" & s & " Anna""" & s & "0", "" & s & "c" & s & "Kunz" & s & "x"})
+            File.WriteAllLines(sCsv, {"dfValue" & sSeparator & "Extra" & sSeparator & "dfName" & sSeparator & "cbFlag", "12" & sSeparator & "a" & sSeparator & "Meier" & sSeparator & "1", "30" & sSeparator & "b" & sSeparator & """Huber" & sSeparator & " Anna""" & sSeparator & "0", "" & sSeparator & "c" & sSeparator & "Kunz" & sSeparator & "x"})
 
             Using frmImport As New ReportCsvImport(oReport, Language.ControlStyle.Standard)
                 frmImport.Show()
