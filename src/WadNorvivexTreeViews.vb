@@ -54,7 +54,7 @@ Public Class WadNorvivexTreeViews
         Dim sMsg As String = ""
         Dim oTable As New Database(tConnection, "tblSelectionCat")
         Dim sRow As String()
-        Dim nRetVal As Boolean
+        Dim bRetVal As Boolean
         Using oTable
 
             Select Case nType
@@ -298,11 +298,11 @@ Public Class WadNorvivexTreeViews
         ' True only when every SqlDataSet call returned an empty message. Exceptions swallowed in
         ' the Catch blocks do not change this.
         If String.IsNullOrWhiteSpace(sMsg) Then
-            nRetVal = True
+            bRetVal = True
         Else
-            nRetVal = False
+            bRetVal = False
         End If
-        Return nRetVal
+        Return bRetVal
     End Function
 
     Private Function SqlLanguageId(sValue As String) As String
