@@ -104,7 +104,7 @@ Public Class WadNorvivexTreeViews
                 Case ValueProvider.TypeNorvivexTree.Contexts
                     Dim oParent As New TreeNode
                     Dim oChild As New TreeNode
-                    Dim nActual As String = ""
+                    Dim sActual As String = ""
 
                     'populate the treeview control
                     'for cb_esscacontext
@@ -132,7 +132,7 @@ Public Class WadNorvivexTreeViews
                                 Dim oNewPar As New TreeNode(sRow(1))
                                 oNewPar.Name = sRow(0)
                                 Tree.Nodes.Add(oNewPar)
-                                nActual = "-1"
+                                sActual = "-1"
                             Else
                                 Select Case True
                                     ' Ids of at least five characters are expected: for 10000 the
@@ -155,16 +155,16 @@ Public Class WadNorvivexTreeViews
                                         End If
                                         oParent = New TreeNode(sRow(1))
                                         oParent.Name = sRow(0)
-                                        nActual = "-1"
+                                        sActual = "-1"
                                     ' The character at index 2 decides the child: 10100 starts a
                                     ' child, 10101 (same 1) becomes its grandchild, and 10200
-                                    ' starts the next child. nActual = "-1" makes the first row
+                                    ' starts the next child. sActual = "-1" makes the first row
                                     ' after a parent always start a child.
-                                    Case nActual <> sRow(0).Substring(2, 1) Or nActual = "-1"
+                                    Case sActual <> sRow(0).Substring(2, 1) Or sActual = "-1"
                                         'if the child node changed, add the completed child
                                         'node to its parent node
                                         'start a new child node
-                                        nActual = sRow(0).Substring(2, 1)
+                                        sActual = sRow(0).Substring(2, 1)
                                         If Not String.IsNullOrWhiteSpace(oChild.Text) Then
                                             oParent.Nodes.Add(oChild)
                                         End If
@@ -196,7 +196,7 @@ Public Class WadNorvivexTreeViews
                 Case ValueProvider.TypeNorvivexTree.UserContexts
                     Dim oParent As New TreeNode
                     Dim oChild As New TreeNode
-                    Dim nActual As String = ""
+                    Dim sActual As String = ""
 
                     'populate the treeview control
                     'for cb_esscacontext
@@ -219,7 +219,7 @@ Public Class WadNorvivexTreeViews
                                 Dim oNewPar As New TreeNode(sRow(1))
                                 oNewPar.Name = sRow(0)
                                 Tree.Nodes.Add(oNewPar)
-                                nActual = "-1"
+                                sActual = "-1"
                             Else
                                 Select Case True
                                     Case sRow(0).Substring(1, 4) = "0000"
@@ -236,12 +236,12 @@ Public Class WadNorvivexTreeViews
                                         End If
                                         oParent = New TreeNode(sRow(1))
                                         oParent.Name = sRow(0)
-                                        nActual = "-1"
-                                    Case nActual <> sRow(0).Substring(2, 1) Or nActual = "-1"
+                                        sActual = "-1"
+                                    Case sActual <> sRow(0).Substring(2, 1) Or sActual = "-1"
                                         'if the child node changed, add the completed child
                                         'node to its parent node
                                         'start a new child node
-                                        nActual = sRow(0).Substring(2, 1)
+                                        sActual = sRow(0).Substring(2, 1)
                                         If Not String.IsNullOrWhiteSpace(oChild.Text) Then
                                             oParent.Nodes.Add(oChild)
                                         End If
