@@ -320,12 +320,12 @@ Public Class WadNorvivexTreeViews
     ''' entries.
     ''' </summary>
     Private Function GetChildren(objTree As TreeView) As List(Of TreeNode)
-        Dim iReturn As New List(Of TreeNode)
+        Dim lstNodes As New List(Of TreeNode)
         For Each oNode As TreeNode In objTree.Nodes
-            iReturn.Add(oNode)
-            Me.GetAllChildren(oNode, iReturn)
+            lstNodes.Add(oNode)
+            Me.GetAllChildren(oNode, lstNodes)
         Next
-        Return iReturn
+        Return lstNodes
     End Function
 
     Private Sub GetAllChildren(parentNode As TreeNode, nodes As List(Of TreeNode))
