@@ -1757,7 +1757,7 @@ Public Class WadReportsBase
         Dim sbAll As StringBuilder
 
         Dim dimCurDate As Date
-        Dim nToYear As Date
+        Dim dtToYear As Date
 
         sbAll = New StringBuilder
 
@@ -1791,10 +1791,10 @@ Public Class WadReportsBase
             End Try
 
 
-            ' nToYear keeps the current time of day while dimCurDate stays at midnight. The day
+            ' dtToYear keeps the current time of day while dimCurDate stays at midnight. The day
             ' exactly one year ahead is therefore still written, and the loop stops on the day
             ' after it.
-            nToYear = Date.Now.AddYears(1)
+            dtToYear = Date.Now.AddYears(1)
 
             Try
 
@@ -1815,7 +1815,7 @@ Public Class WadReportsBase
                 sbAll.AppendLine("DELETE FROM tblReportDate;")
             End If
 
-            Do Until nToYear <= dimCurDate
+            Do Until dtToYear <= dimCurDate
 
                 tDateStruct = DateAndTime.Date2DateStruct(dimCurDate)
 
