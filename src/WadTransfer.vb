@@ -54,7 +54,7 @@ Public Class WadTransfer
                 Using oMail As New EMail
                     Dim oMailAnswer As New EMail.Mail
                     Dim oMailClientSetting As New EMail.MailClient
-                    Dim sSMTPSendToFolder As Boolean = False
+                    Dim bSMTPSendToFolder As Boolean = False
                     Dim sPassword As String = ""
                     Using oLanguage As New Language
                         ' The caption handed to the Login2 prompt comes from the default language.
@@ -70,8 +70,8 @@ Public Class WadTransfer
                     ' Folder-drop mode is on only when SMTPSendToFolder is present and true; a
                     ' missing SMTPFolder then becomes "".
                     If oOptions.ContainsKey("SMTPSendToFolder") Then
-                        sSMTPSendToFolder = oOptions("SMTPSendToFolder")
-                        If sSMTPSendToFolder Then
+                        bSMTPSendToFolder = oOptions("SMTPSendToFolder")
+                        If bSMTPSendToFolder Then
                             If oOptions.ContainsKey("SMTPFolder") Then
                                 oMailClientSetting.sSMTPFolder = oOptions("SMTPFolder").ToString
                             Else
@@ -79,11 +79,11 @@ Public Class WadTransfer
                             End If
                         End If
                     Else
-                        sSMTPSendToFolder = False
+                        bSMTPSendToFolder = False
                     End If
                     ' Only a real SMTP send asks for a password; drop mode clears the password and
                     ' turns SSL off.
-                    If sSMTPSendToFolder = False Then
+                    If bSMTPSendToFolder = False Then
                         Dim oFrmLogin As New Login2(sPassword, nStyle)
                         oMailClientSetting.sSMTPPassword = oFrmLogin.ShowDialog
                         If oOptions.ContainsKey("SMTPSsl") Then
