@@ -56,9 +56,9 @@ Partial Public Class WadUserPermission
             Else
                 ' A service pack suffix is appended only when the number is above zero. For
                 ' example, "4.0.30319.42" with SP 1 becomes "4.0.30319.42 SP1".
-                Dim nSevicePack As String = GetNetServicePackNumber.ToString
-                If Convert.ToInt32(nSevicePack) > 0 Then
-                    sNetVersion &= " SP" & nSevicePack.ToString
+                Dim sSevicePack As String = GetNetServicePackNumber.ToString
+                If Convert.ToInt32(sSevicePack) > 0 Then
+                    sNetVersion &= " SP" & sSevicePack.ToString
                 End If
             End If
         End If
