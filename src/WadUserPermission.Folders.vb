@@ -58,7 +58,7 @@ Partial Public Class WadUserPermission
                 ' example, "4.0.30319.42" with SP 1 becomes "4.0.30319.42 SP1".
                 Dim sSevicePack As String = GetNetServicePackNumber.ToString
                 If Convert.ToInt32(sSevicePack) > 0 Then
-                    sNetVersion &= " SP" & sSevicePack.ToString
+                    sNetVersion &= " SP" & sSevicePack
                 End If
             End If
         End If
