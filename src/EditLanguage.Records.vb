@@ -216,21 +216,21 @@ Partial Public Class EditLanguage
     ''' </summary>
     Private Sub SaveSettings(ByVal sLanguage As String)
         Try
-            Dim sEms As String
-            Dim sEms2 As String
-            Dim sT As String = "CULTURE_ID, CULTURE_GROUP_ID, FONT_DIRECTION"
-            sEms = ""
+            Dim sFontDirection As String
+            Dim sValues As String
+            Dim sColumns As String = "CULTURE_ID, CULTURE_GROUP_ID, FONT_DIRECTION"
+            sFontDirection = ""
             If cbRightToLeft.Checked Then
                 ' This lowercase token is the only value ChangeSettings reads as right-to-left.
                 ' Anything else, including an empty string, means left-to-right.
-                sEms = "righttoleft"
+                sFontDirection = "righttoleft"
             End If
 
             ' If sActualGroup is Nothing, Replace throws and the empty Catch skips the whole
             ' update.
-            sEms2 = "'" & dfCCultureID.Text.Replace("'", "''") & "','" & sActualGroup.Replace("'", "''") & "','" & sEms & "'"
+            sValues = "'" & dfCCultureID.Text.Replace("'", "''") & "','" & sActualGroup.Replace("'", "''") & "','" & sFontDirection & "'"
 
-            dbLanguage.Update(sT, sEms2, "", "WHERE LANGUAGE = '" & sLanguage.Replace("'", "''") & "'", False)
+            dbLanguage.Update(sColumns, sValues, "", "WHERE LANGUAGE = '" & sLanguage.Replace("'", "''") & "'", False)
         Catch
         End Try
     End Sub
@@ -396,10 +396,10 @@ Partial Public Class EditLanguage
                         Dim sT() As String = Nothing
                         dbLanguage1.GetDataRow(sT, i)
 
-                        Dim sEms1 As String = "[TEXT], TOOL_TIP_TEXT"
-                        Dim sEms2 As String = "'" & sT(4).Replace("'", "''") & "','" & sT(5).Replace("'", "''") & "'"
+                        Dim sColumns As String = "[TEXT], TOOL_TIP_TEXT"
+                        Dim sValues As String = "'" & sT(4).Replace("'", "''") & "','" & sT(5).Replace("'", "''") & "'"
 
-                        dbLanguage1.Update(sEms1, sEms2, "", "WHERE ROWID = " & sT(0), False)
+                        dbLanguage1.Update(sColumns, sValues, "", "WHERE ROWID = " & sT(0), False)
 
                     End If
                 Next
@@ -415,12 +415,12 @@ Partial Public Class EditLanguage
                         Dim sT() As String = Nothing
                         dbLanguage2.GetDataRow(sT, i)
 
-                        Dim sEms1 As String = " [LANGUAGE], CONTROL, CONTROL_TEXT, REPLACEMENT"
+                        Dim sColumns As String = " [LANGUAGE], CONTROL, CONTROL_TEXT, REPLACEMENT"
                         ' CONTROL is the MD5 hex of the control text, so editing the text also
                         ' changes the key the row is stored under. Added rows are saved through
                         ' UpdateInsert, not only modified ones.
-                        Dim sEms2 As String = "'" & sActualLanguage.Replace("'", "''") & "','" & GetMD5HashHex(sT(3)) & "','" & sT(3).Replace("'", "''") & "','" & sT(4).Replace("'", "''") & "'"
-                        dbLanguage2.UpdateInsert(sEms1, sEms2, "", "WHERE ROWID = " & sT(0), False)
+                        Dim sValues As String = "'" & sActualLanguage.Replace("'", "''") & "','" & GetMD5HashHex(sT(3)) & "','" & sT(3).Replace("'", "''") & "','" & sT(4).Replace("'", "''") & "'"
+                        dbLanguage2.UpdateInsert(sColumns, sValues, "", "WHERE ROWID = " & sT(0), False)
 
                     End If
                 Next
@@ -440,12 +440,12 @@ Partial Public Class EditLanguage
                         Dim sT() As String = Nothing
                         dbLanguage3.GetDataRow(sT, i)
 
-                        Dim sEms1 As String = "SHOW_HELP, HELP_STRING, HELP_NAMESPACE, HELP_NAVIGATOR, HELP_KEYWORD"
+                        Dim sColumns As String = "SHOW_HELP, HELP_STRING, HELP_NAMESPACE, HELP_NAVIGATOR, HELP_KEYWORD"
                         ' Fields 5 to 9 must line up with SHOW_HELP through HELP_KEYWORD in the
                         ' column order of the data row.
-                        Dim sEms2 As String = "'" & sT(5).Replace("'", "''") & "','" & sT(6).Replace("'", "''") & "','" & sT(7).Replace("'", "''") & "','" & sT(8).Replace("'", "''") & "','" & sT(9).Replace("'", "''") & "'"
+                        Dim sValues As String = "'" & sT(5).Replace("'", "''") & "','" & sT(6).Replace("'", "''") & "','" & sT(7).Replace("'", "''") & "','" & sT(8).Replace("'", "''") & "','" & sT(9).Replace("'", "''") & "'"
 
-                        dbLanguage3.Update(sEms1, sEms2, "", "WHERE ROWID = " & sT(0).ToString, False)
+                        dbLanguage3.Update(sColumns, sValues, "", "WHERE ROWID = " & sT(0).ToString, False)
 
                     End If
 
@@ -461,13 +461,13 @@ Partial Public Class EditLanguage
                         Dim sT() As String = Nothing
                         dbLanguage4.GetDataRow(sT, i)
 
-                        Dim sEms1 As String = "FONT_NAME, FONT_SIZE, FONT_STYLE, TEXT_ALIGN, DRAWING_POINT, DRAWING_SIZE"
+                        Dim sColumns As String = "FONT_NAME, FONT_SIZE, FONT_STYLE, TEXT_ALIGN, DRAWING_POINT, DRAWING_SIZE"
                         ' FONT_SIZE is written unquoted as a number, so a comma separator must
                         ' become a point ("8,25" becomes "8.25"). Otherwise the comma would split
                         ' the size into two SQL values.
-                        Dim sEms2 As String = "'" & sT(5) & "'," & sT(6).Replace(",", ".") & ",'" & sT(7) & "','" & sT(8) & "','" & sT(9) & "','" & sT(10) & "'"
+                        Dim sValues As String = "'" & sT(5) & "'," & sT(6).Replace(",", ".") & ",'" & sT(7) & "','" & sT(8) & "','" & sT(9) & "','" & sT(10) & "'"
 
-                        dbLanguage4.Update(sEms1, sEms2, "", "WHERE ROWID = " & sT(0), False)
+                        dbLanguage4.Update(sColumns, sValues, "", "WHERE ROWID = " & sT(0), False)
 
                     End If
                 Next
@@ -509,19 +509,19 @@ Partial Public Class EditLanguage
             If MessageBox.Show(oLanguage.CT("Ausgewählte Sprache löschen?"), oLanguage.CT("Sprache löschen"), _
                 MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.OK Then
 
-                Dim sEms As String = coLanguage.Text
+                Dim sLanguage As String = coLanguage.Text
 
                 ' Rows for this language are removed from all five language tables through the
                 ' same connection.
-                dbLanguage.ExecuteSql("DELETE FROM LANGUAGES WHERE LANGUAGE = '" & sEms.Replace("'", "''") & "'")
-                dbLanguage.ExecuteSql("DELETE FROM LANGUAGE_REPLACEMENTS WHERE LANGUAGE = '" & sEms.Replace("'", "''") & "'")
-                dbLanguage.ExecuteSql("DELETE FROM LANGUAGE_SETTINGS WHERE LANGUAGE = '" & sEms.Replace("'", "''") & "'")
-                dbLanguage.ExecuteSql("DELETE FROM LANGUAGE_SUBTEXTS WHERE LANGUAGE = '" & sEms.Replace("'", "''") & "'")
-                dbLanguage.ExecuteSql("DELETE FROM LANGUAGE_TABLES WHERE LANGUAGE = '" & sEms.Replace("'", "''") & "'")
+                dbLanguage.ExecuteSql("DELETE FROM LANGUAGES WHERE LANGUAGE = '" & sLanguage.Replace("'", "''") & "'")
+                dbLanguage.ExecuteSql("DELETE FROM LANGUAGE_REPLACEMENTS WHERE LANGUAGE = '" & sLanguage.Replace("'", "''") & "'")
+                dbLanguage.ExecuteSql("DELETE FROM LANGUAGE_SETTINGS WHERE LANGUAGE = '" & sLanguage.Replace("'", "''") & "'")
+                dbLanguage.ExecuteSql("DELETE FROM LANGUAGE_SUBTEXTS WHERE LANGUAGE = '" & sLanguage.Replace("'", "''") & "'")
+                dbLanguage.ExecuteSql("DELETE FROM LANGUAGE_TABLES WHERE LANGUAGE = '" & sLanguage.Replace("'", "''") & "'")
 
                 ' Users of the deleted language are kept, but their LANGUAGE is set to an empty
                 ' string.
-                dbLanguage.ExecuteSql("UPDATE LANGUAGE_USERS SET LANGUAGE = '' WHERE LANGUAGE = '" & sEms.Replace("'", "''") & "'")
+                dbLanguage.ExecuteSql("UPDATE LANGUAGE_USERS SET LANGUAGE = '' WHERE LANGUAGE = '" & sLanguage.Replace("'", "''") & "'")
 
                 coLanguage.Items.Clear()
                 For Each sT As String In oLanguage.GetLanguages
@@ -541,7 +541,7 @@ Partial Public Class EditLanguage
 
                 PopulateLanguage(coLanguage.Text, "", 0)
 
-                MessageBox.Show(oLanguage.CT("Sprache") & " " & sEms & " " & oLanguage.CT("gelöscht!"), _
+                MessageBox.Show(oLanguage.CT("Sprache") & " " & sLanguage & " " & oLanguage.CT("gelöscht!"), _
                     oLanguage.CT("Sprache löschen"), MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         End If
