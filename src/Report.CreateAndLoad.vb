@@ -520,11 +520,11 @@ Partial Public Class Report
                         LoadPrimaryKeys()
                     End If
                     ' *** Berichtsdaten fertig geladen ***
-                    Dim oE_0 As New TextEventArgs
-                    oE_0.sText = Me.Report
+                    Dim oActualReportEventArgs As New TextEventArgs
+                    oActualReportEventArgs.sText = Me.Report
                     ' Raised after data and primary keys are loaded but before Prefetch. Handlers
                     ' therefore see the loaded report before decoding starts.
-                    RaiseEvent ActualReport(Me, oE_0)
+                    RaiseEvent ActualReport(Me, oActualReportEventArgs)
                     ' *** Soll fertig dekoiert werden? ***
                     If Me.PrefetchDecode Then
                         ' *** zuerst decodieren ***
@@ -556,9 +556,9 @@ Partial Public Class Report
                         LoadPrimaryKeys()
                     End If
                     ' *** Berichtsdaten fertig geladen ***
-                    Dim oE_0 As New TextEventArgs
-                    oE_0.sText = Me.Report
-                    RaiseEvent ActualReport(Me, oE_0)
+                    Dim oActualReportEventArgs As New TextEventArgs
+                    oActualReportEventArgs.sText = Me.Report
+                    RaiseEvent ActualReport(Me, oActualReportEventArgs)
                     ' *** Soll fertig dekoiert werden? ***
                     If Me.PrefetchDecode Then
                         ' *** zuerst decodieren ***
@@ -590,9 +590,9 @@ Partial Public Class Report
                         LoadPrimaryKeys()
                     End If
                     ' *** Berichtsdaten fertig geladen ***
-                    Dim oE_0 As New TextEventArgs
-                    oE_0.sText = Me.Report
-                    RaiseEvent ActualReport(Me, oE_0)
+                    Dim oActualReportEventArgs As New TextEventArgs
+                    oActualReportEventArgs.sText = Me.Report
+                    RaiseEvent ActualReport(Me, oActualReportEventArgs)
                     ' *** Soll fertig dekoiert werden? ***
                     If Me.PrefetchDecode Then
                         ' *** zuerst decodieren ***
@@ -660,9 +660,9 @@ Partial Public Class Report
             LoadPrimaryKeys()
         End If
         ' *** Berichtsdaten fertig geladen ***
-        Dim oE_0 As New TextEventArgs
-        oE_0.sText = Me.Report
-        RaiseEvent ActualReport(Me, oE_0)
+        Dim oActualReportEventArgs As New TextEventArgs
+        oActualReportEventArgs.sText = Me.Report
+        RaiseEvent ActualReport(Me, oActualReportEventArgs)
         ' *** Soll fertig dekoiert werden? ***
         If Me.PrefetchDecode Then
             ' *** zuerst decodieren ***
@@ -725,9 +725,9 @@ Partial Public Class Report
         LoadPrimaryKeys()
 
         ' *** Berichtsdaten fertig geladen ***
-        Dim oE_0 As New TextEventArgs
-        oE_0.sText = Me.Report
-        RaiseEvent ActualReport(Me, oE_0)
+        Dim oActualReportEventArgs As New TextEventArgs
+        oActualReportEventArgs.sText = Me.Report
+        RaiseEvent ActualReport(Me, oActualReportEventArgs)
         ' *** Soll fertig dekoiert werden? ***
         If Me.PrefetchDecode Then
             ' *** zuerst decodieren ***
@@ -783,9 +783,9 @@ Partial Public Class Report
                 LoadPrimaryKeys()
             End If
             ' *** Berichtsdaten fertig geladen ***
-            Dim oE_0 As New TextEventArgs
-            oE_0.sText = Me.Report
-            RaiseEvent ActualReport(Me, oE_0)
+            Dim oActualReportEventArgs As New TextEventArgs
+            oActualReportEventArgs.sText = Me.Report
+            RaiseEvent ActualReport(Me, oActualReportEventArgs)
             ' *** Soll fertig dekoiert werden? ***
             If Me.PrefetchDecode Then
                 ' *** zuerst decodieren ***
@@ -847,9 +847,9 @@ Partial Public Class Report
             ' *** Primärschlüsselstruktur laden ***
             LoadPrimaryKeys()
             ' *** Berichtsdaten fertig geladen ***
-            Dim oE_0 As New TextEventArgs
-            oE_0.sText = Me.Report
-            RaiseEvent ActualReport(Me, oE_0)
+            Dim oActualReportEventArgs As New TextEventArgs
+            oActualReportEventArgs.sText = Me.Report
+            RaiseEvent ActualReport(Me, oActualReportEventArgs)
             ' *** Soll fertig dekoiert werden? ***
             If Me.PrefetchDecode Then
                 ' *** zuerst decodieren ***
@@ -913,9 +913,9 @@ Partial Public Class Report
             LoadPrimaryKeys()
 
             ' *** Berichtsdaten fertig geladen ***
-            Dim oE_0 As New TextEventArgs
-            oE_0.sText = Me.Report
-            RaiseEvent ActualReport(Me, oE_0)
+            Dim oActualReportEventArgs As New TextEventArgs
+            oActualReportEventArgs.sText = Me.Report
+            RaiseEvent ActualReport(Me, oActualReportEventArgs)
             ' *** Soll fertig dekoiert werden? ***
             If Me.PrefetchDecode Then
                 ' *** zuerst decodieren ***
@@ -971,9 +971,9 @@ Partial Public Class Report
             LoadPrimaryKeys()
         End If
         ' *** Berichtsdaten fertig geladen ***
-        Dim oE_0 As New TextEventArgs
-        oE_0.sText = Me.Report
-        RaiseEvent ActualReport(Me, oE_0)
+        Dim oActualReportEventArgs As New TextEventArgs
+        oActualReportEventArgs.sText = Me.Report
+        RaiseEvent ActualReport(Me, oActualReportEventArgs)
         ' *** Soll fertig dekoiert werden? ***
         If Me.PrefetchDecode Then
             ' *** zuerst decodieren ***
@@ -1029,9 +1029,9 @@ Partial Public Class Report
             LoadPrimaryKeys()
         End If
         ' *** Berichtsdaten fertig geladen ***
-        Dim oE_0 As New TextEventArgs
-        oE_0.sText = Me.Report
-        RaiseEvent ActualReport(Me, oE_0)
+        Dim oActualReportEventArgs As New TextEventArgs
+        oActualReportEventArgs.sText = Me.Report
+        RaiseEvent ActualReport(Me, oActualReportEventArgs)
         ' *** Soll fertig dekoiert werden? ***
         If Me.PrefetchDecode Then
             ' *** zuerst decodieren ***
@@ -1086,9 +1086,9 @@ Partial Public Class Report
             sActualForeignKeyId = dicForeignKeyIds.Item(sMainReportName)
         End If
         ' *** Berichtsdaten fertig geladen ***
-        Dim oE_0 As New TextEventArgs
-        oE_0.sText = Me.Report
-        RaiseEvent ActualReport(Me, oE_0)
+        Dim oActualReportEventArgs As New TextEventArgs
+        oActualReportEventArgs.sText = Me.Report
+        RaiseEvent ActualReport(Me, oActualReportEventArgs)
 
         ' *** Fehler ***
         Return sInternError
