@@ -235,7 +235,7 @@ Partial Public Class Report
         End Try
 
         Try
-            For Each oControl As Control In oHandler2
+            For Each oControl As Control In oKeyValidatedHandler
                 Select Case oControl.GetType.ToString
                     Case "Controls1.DataField"
                         Dim xControl As DataField = CType(oControl, DataField)
@@ -257,7 +257,7 @@ Partial Public Class Report
         End Try
 
         Try
-            For Each oControl As Control In oHandler3
+            For Each oControl As Control In oControlValidatedHandler
                 Select Case oControl.GetType.ToString
                     Case "Controls1.DataField"
                         Dim xControl As DataField = CType(oControl, DataField)
@@ -300,11 +300,11 @@ Partial Public Class Report
         Catch
         End Try
         Try
-            oHandler2.Clear()
+            oKeyValidatedHandler.Clear()
         Catch
         End Try
         Try
-            oHandler3.Clear()
+            oControlValidatedHandler.Clear()
         Catch
         End Try
     End Sub

@@ -72,14 +72,14 @@ Partial Public Class Report
                 End With
                 ControlLoadInput(oControl, bKey, nIndex)
             Case "Controls1.CheckBox", "Controls1.ToggleSwitch"
-                oHandler3.Add(oControl)
+                oControlValidatedHandler.Add(oControl)
                 AddHandler CType(oControl, Windows.Forms.CheckBox).CheckedChanged, AddressOf Control_Validated
             Case "Controls1.RadioButton"
                 CType(oControl, Controls1.RadioButton).GroupName = tData.sSubControlName
-                oHandler3.Add(oControl)
+                oControlValidatedHandler.Add(oControl)
                 AddHandler CType(oControl, Windows.Forms.RadioButton).CheckedChanged, AddressOf Control_Validated
             Case "Controls1.NumericUpDown"
-                oHandler3.Add(oControl)
+                oControlValidatedHandler.Add(oControl)
                 AddHandler CType(oControl, Windows.Forms.NumericUpDown).ValueChanged, AddressOf Control_Validated
             Case "Controls1.PushButton"
                 oHandler.Add(oControl)
@@ -88,7 +88,7 @@ Partial Public Class Report
     End Sub
 
     Private Sub ControlLoadInput(ByVal oControl As Control, ByVal bKey As Boolean, ByVal nIndex As Integer)
-        oHandler3.Add(oControl)
+        oControlValidatedHandler.Add(oControl)
         If oFirstImputControl Is Nothing Then oFirstImputControl = oControl
         If bKey Then
             bPrimaryKey = True
@@ -96,7 +96,7 @@ Partial Public Class Report
             If nIndex > nMaxKeyIndex Then nMaxKeyIndex = nIndex
             If oFirstKeyControl Is Nothing Then oFirstKeyControl = oControl
             oLastKeyControl = oControl
-            oHandler2.Add(oControl)
+            oKeyValidatedHandler.Add(oControl)
             AddHandler oControl.Validated, AddressOf Key_Validated
         End If
     End Sub

@@ -26,8 +26,8 @@ Partial Public Class Report
 
 
 	Private oHandler As New Generic.List(Of Control)
-	Private oHandler2 As New Generic.List(Of Control)
-	Private oHandler3 As New Generic.List(Of Control)
+	Private oKeyValidatedHandler As New Generic.List(Of Control)
+	Private oControlValidatedHandler As New Generic.List(Of Control)
 
 	Private bExportWithHeader As Boolean = True
 	Private dicControlNames As New Generic.Dictionary(Of String, String)
