@@ -139,14 +139,14 @@ Partial Public Class Report
         End With
 
         ' Root must be a Frame, otherwise CType throws InvalidCastException.
-        Dim f As Frame = CType(Root, Frame)
+        Dim oFrame As Frame = CType(Root, Frame)
 
         ' The parts are cleared so the key is rebuilt only from the current control texts.
         With dicActualPrimaryKeyParts
             .Clear()
         End With
 
-        GetPrimaryDataControls(f.Controls)
+        GetPrimaryDataControls(oFrame.Controls)
 
         GetPrimaryData = sInternError
     End Function
@@ -425,9 +425,9 @@ Partial Public Class Report
         ' below.
         If dbData.DataRowCount > 0 Then
             ' IsNothing only covers a Nothing root; a root that is not a Frame makes CType throw.
-            Dim f As Frame = CType(oRoot, Frame)
-            If IsNothing(f) = False Then
-                ControlsLoadDataControls(f.Controls)
+            Dim oFrame As Frame = CType(oRoot, Frame)
+            If IsNothing(oFrame) = False Then
+                ControlsLoadDataControls(oFrame.Controls)
             End If
         End If
 
