@@ -476,13 +476,13 @@ Public Class ReportExportDataStatistics
         ' This reads the grid, not oStatistics, so it exports the result of the last Calculate.
         ' Every cell in the first three columns must hold a value, because each one is converted
         ' with ToString.
-        For iLen As Integer = 0 To tblPercentageFrequency.Rows.Count - 1
+        For nRow As Integer = 0 To tblPercentageFrequency.Rows.Count - 1
             If bExcel Then
                 ' "{0:0.000}" always yields three decimals: 12.5 becomes "12.500" under an
                 ' invariant culture, or "12,500" then "12.500" here under a comma culture.
-                oTable.Rows.Add(New Object() {tblPercentageFrequency.Rows(iLen).Cells(0).Value.ToString.Trim, tblPercentageFrequency.Rows(iLen).Cells(1).Value.ToString.Trim, String.Format("{0:0.000}", tblPercentageFrequency.Rows(iLen).Cells(2).Value).Trim.Replace(","c, "."c)})
+                oTable.Rows.Add(New Object() {tblPercentageFrequency.Rows(nRow).Cells(0).Value.ToString.Trim, tblPercentageFrequency.Rows(nRow).Cells(1).Value.ToString.Trim, String.Format("{0:0.000}", tblPercentageFrequency.Rows(nRow).Cells(2).Value).Trim.Replace(","c, "."c)})
             Else
-                oTable.Rows.Add(New Object() {tblPercentageFrequency.Rows(iLen).Cells(0).Value.ToString.Trim, tblPercentageFrequency.Rows(iLen).Cells(1).Value.ToString.Trim, String.Format("{0:0.000}", tblPercentageFrequency.Rows(iLen).Cells(2).Value).Trim})
+                oTable.Rows.Add(New Object() {tblPercentageFrequency.Rows(nRow).Cells(0).Value.ToString.Trim, tblPercentageFrequency.Rows(nRow).Cells(1).Value.ToString.Trim, String.Format("{0:0.000}", tblPercentageFrequency.Rows(nRow).Cells(2).Value).Trim})
             End If
         Next
         Return oTable
@@ -493,36 +493,36 @@ Public Class ReportExportDataStatistics
     ''' </summary>
     Private Function PercentageFrequencyText() As String
         Dim oStringBuilder As New Text.StringBuilder
-        Dim iLen1 As Integer = 0
+        Dim nValueWidth As Integer = 0
         ' The first pass finds the longest value text. For example, values "7" and "1234,5" give a
         ' width of 6.
-        For iLen As Integer = 0 To tblPercentageFrequency.Rows.Count - 1
-            Dim iLen2 As Integer = tblPercentageFrequency.Rows(iLen).Cells(0).Value.ToString.Length
-            If iLen1 < iLen2 Then
-                iLen1 = iLen2
+        For nRow As Integer = 0 To tblPercentageFrequency.Rows.Count - 1
+            Dim nLength As Integer = tblPercentageFrequency.Rows(nRow).Cells(0).Value.ToString.Length
+            If nValueWidth < nLength Then
+                nValueWidth = nLength
             End If
         Next
-        Dim iLen1_2 As Integer = 0
+        Dim nCountWidth As Integer = 0
         ' The second pass does the same for the counts. For example, counts "3" and "120" give a
         ' width of 3.
-        For iLen As Integer = 0 To tblPercentageFrequency.Rows.Count - 1
-            Dim iLen2 As Integer = tblPercentageFrequency.Rows(iLen).Cells(1).Value.ToString.Length
-            If iLen1_2 < iLen2 Then
-                iLen1_2 = iLen2
+        For nRow As Integer = 0 To tblPercentageFrequency.Rows.Count - 1
+            Dim nLength As Integer = tblPercentageFrequency.Rows(nRow).Cells(1).Value.ToString.Length
+            If nCountWidth < nLength Then
+                nCountWidth = nLength
             End If
         Next
-        For iLen As Integer = 0 To tblPercentageFrequency.Rows.Count - 1
-            oStringBuilder.Append(Functions.FillWithSpaces(tblPercentageFrequency.Rows(iLen).Cells(0).Value.ToString, iLen1))
+        For nRow As Integer = 0 To tblPercentageFrequency.Rows.Count - 1
+            oStringBuilder.Append(Functions.FillWithSpaces(tblPercentageFrequency.Rows(nRow).Cells(0).Value.ToString, nValueWidth))
             oStringBuilder.Append(" "c)
             oStringBuilder.Append(oLanguage.CT("Anzahl"))
             oStringBuilder.Append(": ")
-            oStringBuilder.Append(Functions.FillWithSpaces(tblPercentageFrequency.Rows(iLen).Cells(1).Value.ToString, iLen1_2))
+            oStringBuilder.Append(Functions.FillWithSpaces(tblPercentageFrequency.Rows(nRow).Cells(1).Value.ToString, nCountWidth))
             oStringBuilder.Append(" "c)
             oStringBuilder.Append(oLanguage.CT("Prozent"))
             oStringBuilder.Append(": ")
             ' The percent column uses a fixed width of 6 instead of a measured one, which fits
             ' "12.500" or "100.000" minus one character.
-            oStringBuilder.AppendLine(Functions.FillWithSpaces(String.Format("{0:0.000}", tblPercentageFrequency.Rows(iLen).Cells(2).Value), 6))
+            oStringBuilder.AppendLine(Functions.FillWithSpaces(String.Format("{0:0.000}", tblPercentageFrequency.Rows(nRow).Cells(2).Value), 6))
         Next
         Return oStringBuilder.ToString
     End Function
