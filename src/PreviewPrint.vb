@@ -573,11 +573,11 @@ Public Class PreviewPrint
 
             ' Dem aufrufer mitteilen, dass eventuell Seiten neu berechnet
             ' werden sollten, da sich das Seitenformat geändert haben könnte.
-            Dim bee As New BoolEventArgs
-            bee.bBoolean = True
+            Dim oEventArgs As New BoolEventArgs
+            oEventArgs.bBoolean = True
             ' The event is raised before the preview is redrawn and recounted, so a handler can
             ' adjust the document first.
-            RaiseEvent NeedPageRecount(Me, bee)
+            RaiseEvent NeedPageRecount(Me, oEventArgs)
 
             ' Neu zeichnen
             ppcPreview.InvalidatePreview()
