@@ -657,12 +657,11 @@ Partial Public Class Report
 
                                     Else
                                         Dim imageObj As Byte() = Crypt.Base64DecodeBinary(sRead(0))
-                                        Dim l As Long = imageObj.Length
                                         Dim bPngAtDatabase As Boolean = False
 
                                         ' Stored data of 10 bytes or fewer is not examined, so it
                                         ' neither blocks nor forces a write.
-                                        If l > 10 Then
+                                        If imageObj.Length > 10 Then
                                             ' If the first eight bytes match the PNG file
                                             ' signature, the stored picture counts as PNG. Any
                                             ' other content counts as not PNG.
