@@ -283,14 +283,14 @@ Partial Public Class EditLanguage
             ' native name.
             If String.IsNullOrWhiteSpace(coLanguage.Text) OrElse Not bExist Then
                 Dim oSelectCulture As New SearchCulture(nStyle)
-                Dim c As SearchCulture.CULTURE = oSelectCulture.ShowDialog()
-                cbRightToLeft.Checked = c.bRightToLeft
-                dfCCultureID.Text = c.sId
+                Dim tCulture As SearchCulture.CULTURE = oSelectCulture.ShowDialog()
+                cbRightToLeft.Checked = tCulture.bRightToLeft
+                dfCCultureID.Text = tCulture.sId
                 If String.IsNullOrWhiteSpace(coLanguage.Text) Then
-                    coLanguage.Text = c.sNativeName
+                    coLanguage.Text = tCulture.sNativeName
                 End If
-                dfCCulture.Text = c.sNativeName
-                sActualGroup = c.sIdGroup
+                dfCCulture.Text = tCulture.sNativeName
+                sActualGroup = tCulture.sIdGroup
                 Refresh()
             End If
         End If
