@@ -336,14 +336,14 @@ Partial Public Class DocumentPrinting
         ' Objects without data are skipped.
         While nActualHFObject > -1
             NewDocumentObject(grafC, PrintType.Header)
-            If nActualHFObject > -1 AndAlso Not CType(tActualHFObject.oData, Object) Is Nothing Then
+            If nActualHFObject > -1 AndAlso Not tActualHFObject.oData Is Nothing Then
                 Print(sbText, PrintType.Header)
                 nCounter += 1
             End If
         End While
         While nActualObject > -1
             NewDocumentObject(grafC, PrintType.Document)
-            If nActualObject > -1 AndAlso Not CType(tActualObject.oData, Object) Is Nothing Then
+            If nActualObject > -1 AndAlso Not tActualObject.oData Is Nothing Then
                 Print(sbText, PrintType.Document)
                 nCounter += 1
             End If
@@ -353,7 +353,7 @@ Partial Public Class DocumentPrinting
         nActualHFObject = 0
         While nActualHFObject > -1
             NewDocumentObject(grafC, PrintType.Footer)
-            If nActualHFObject > -1 AndAlso Not CType(tActualHFObject.oData, Object) Is Nothing Then
+            If nActualHFObject > -1 AndAlso Not tActualHFObject.oData Is Nothing Then
                 Print(sbText, PrintType.Footer)
                 nCounter += 1
             End If
@@ -421,7 +421,7 @@ Partial Public Class DocumentPrinting
             ' that fetch ends the loop.
             If nCounter > 0 Then sbText.AppendLine()
             NewDocumentObject(grafC, PrintType.Header)
-            If nActualHFObject > -1 AndAlso Not CType(tActualHFObject.oData, Object) Is Nothing Then
+            If nActualHFObject > -1 AndAlso Not tActualHFObject.oData Is Nothing Then
                 PrintHtml(sbText, PrintType.Header)
                 nCounter += 1
             End If
@@ -429,7 +429,7 @@ Partial Public Class DocumentPrinting
         While nActualObject > -1
             If nCounter > 0 Then sbText.AppendLine()
             NewDocumentObject(grafC, PrintType.Document)
-            If nActualObject > -1 AndAlso Not CType(tActualObject.oData, Object) Is Nothing Then
+            If nActualObject > -1 AndAlso Not tActualObject.oData Is Nothing Then
                 PrintHtml(sbText, PrintType.Document)
                 nCounter += 1
             End If
@@ -438,7 +438,7 @@ Partial Public Class DocumentPrinting
         While nActualHFObject > -1
             If nCounter > 0 Then sbText.AppendLine()
             NewDocumentObject(grafC, PrintType.Footer)
-            If nActualHFObject > -1 AndAlso Not CType(tActualHFObject.oData, Object) Is Nothing Then
+            If nActualHFObject > -1 AndAlso Not tActualHFObject.oData Is Nothing Then
                 PrintHtml(sbText, PrintType.Footer)
                 nCounter += 1
             End If
@@ -497,7 +497,7 @@ Partial Public Class DocumentPrinting
         While nActualHFObject > -1
             If nCounter > 0 Then sbText.AppendLine()
             NewDocumentObject(grafC, PrintType.Header)
-            If nActualHFObject > -1 AndAlso Not CType(tActualHFObject.oData, Object) Is Nothing Then
+            If nActualHFObject > -1 AndAlso Not tActualHFObject.oData Is Nothing Then
                 PrintXml(sbText, PrintType.Header)
                 nCounter += 1
             End If
@@ -505,7 +505,7 @@ Partial Public Class DocumentPrinting
         While nActualObject > -1
             If nCounter > 0 Then sbText.AppendLine()
             NewDocumentObject(grafC, PrintType.Document)
-            If nActualObject > -1 AndAlso Not CType(tActualObject.oData, Object) Is Nothing Then
+            If nActualObject > -1 AndAlso Not tActualObject.oData Is Nothing Then
                 PrintXml(sbText, PrintType.Document)
                 nCounter += 1
             End If
@@ -514,7 +514,7 @@ Partial Public Class DocumentPrinting
         While nActualHFObject > -1
             If nCounter > 0 Then sbText.AppendLine()
             NewDocumentObject(grafC, PrintType.Footer)
-            If nActualHFObject > -1 AndAlso Not CType(tActualHFObject.oData, Object) Is Nothing Then
+            If nActualHFObject > -1 AndAlso Not tActualHFObject.oData Is Nothing Then
                 PrintXml(sbText, PrintType.Footer)
                 nCounter += 1
             End If
@@ -579,14 +579,14 @@ Partial Public Class DocumentPrinting
         Using oXmlDataSet As DataSet = New DataSet
             While nActualHFObject > -1
                 NewDocumentObject(grafC, PrintType.Header)
-                If nActualHFObject > -1 AndAlso Not CType(tActualHFObject.oData, Object) Is Nothing Then
+                If nActualHFObject > -1 AndAlso Not tActualHFObject.oData Is Nothing Then
                     PrintXsdXml(oXmlDataSet, PrintType.Header)
                     nCounter += 1
                 End If
             End While
             While nActualObject > -1
                 NewDocumentObject(grafC, PrintType.Document)
-                If nActualObject > -1 AndAlso Not CType(tActualObject.oData, Object) Is Nothing Then
+                If nActualObject > -1 AndAlso Not tActualObject.oData Is Nothing Then
                     PrintXsdXml(oXmlDataSet, PrintType.Document)
                     nCounter += 1
                 End If
@@ -594,7 +594,7 @@ Partial Public Class DocumentPrinting
             nActualHFObject = 0
             While nActualHFObject > -1
                 NewDocumentObject(grafC, PrintType.Footer)
-                If nActualHFObject > -1 AndAlso Not CType(tActualHFObject.oData, Object) Is Nothing Then
+                If nActualHFObject > -1 AndAlso Not tActualHFObject.oData Is Nothing Then
                     PrintXsdXml(oXmlDataSet, PrintType.Footer)
                     nCounter += 1
                 End If
@@ -633,14 +633,14 @@ Partial Public Class DocumentPrinting
         Using oXmlDataSet As DataSet = New DataSet
             While nActualHFObject > -1
                 NewDocumentObject(grafC, PrintType.Header)
-                If nActualHFObject > -1 AndAlso Not CType(tActualHFObject.oData, Object) Is Nothing Then
+                If nActualHFObject > -1 AndAlso Not tActualHFObject.oData Is Nothing Then
                     PrintXsdXml(oXmlDataSet, PrintType.Header)
                     nCounter += 1
                 End If
             End While
             While nActualObject > -1
                 NewDocumentObject(grafC, PrintType.Document)
-                If nActualObject > -1 AndAlso Not CType(tActualObject.oData, Object) Is Nothing Then
+                If nActualObject > -1 AndAlso Not tActualObject.oData Is Nothing Then
                     PrintXsdXml(oXmlDataSet, PrintType.Document)
                     nCounter += 1
                 End If
@@ -648,7 +648,7 @@ Partial Public Class DocumentPrinting
             nActualHFObject = 0
             While nActualHFObject > -1
                 NewDocumentObject(grafC, PrintType.Footer)
-                If nActualHFObject > -1 AndAlso Not CType(tActualHFObject.oData, Object) Is Nothing Then
+                If nActualHFObject > -1 AndAlso Not tActualHFObject.oData Is Nothing Then
                     PrintXsdXml(oXmlDataSet, PrintType.Footer)
                     nCounter += 1
                 End If
