@@ -198,7 +198,7 @@ Partial Public Class Report
         End Using
         ' Errors from every query and delete are appended to sInternError, so True means each call
         ' returned an empty string.
-        Return CBool(sInternError = "")
+        Return sInternError = ""
     End Function
 
     Private Function GetNetTabControl(ByVal oChild As Control) As Control
