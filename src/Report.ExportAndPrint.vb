@@ -447,7 +447,7 @@ Partial Public Class Report
             cdmControlData.sDefaultValue = sPraObj(11)
             cdmControlData.sPrimaryKey = sPraObj(12)
             cdmControlData.nPrimaryKeyIndex = sPraObj(13)
-            If CStr(sPraObj(14)).Length = 0 Then
+            If sPraObj(14).Length = 0 Then
                 cdmControlData.nMaxLength = 0
             Else
                 cdmControlData.nMaxLength = CInt(sPraObj(14))
