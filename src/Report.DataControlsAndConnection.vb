@@ -423,7 +423,7 @@ Partial Public Class Report
         End Select
         ' Returns whether the file exists once the connection object has been built, so False
         ' tells the caller the file is not there yet.
-        Return CBool(ExistFile(sFile))
+        Return ExistFile(sFile)
     End Function
 
     Private Function InitConnection(ByVal sFile As String, ByVal bNewFile As Boolean, Optional ByVal sPassword As String = "") As Boolean
