@@ -40,15 +40,15 @@ Public Class ReportDatabaseInfo
 
     Dim oDate As DateTime
 
-    Dim x As String = oReport.GetDataEntryCount(True).ToString
-    If x = "-1" Then
+    Dim sCount As String = oReport.GetDataEntryCount(True).ToString
+    If sCount = "-1" Then
       oResult.Add("dfActualDataEntries", "")
     Else
-      oResult.Add("dfActualDataEntries", x)
+      oResult.Add("dfActualDataEntries", sCount)
     End If
 
     ' A failed count gives "-1", which is not "0", so the date queries still run.
-    If x <> "0" Then
+    If sCount <> "0" Then
       oDate = oReport.GetMinDateAdded(True)
       oResult.Add("dfOldestEntry", oDate.ToShortDateString & " " & oDate.ToShortTimeString)
       oDate = oReport.GetMaxDateAdded(True)
@@ -62,18 +62,18 @@ Public Class ReportDatabaseInfo
       oResult.Add("dfLastModification", "")
     End If
 
-    x = oReport.GetDeletedDataEntryCount(True).ToString
-    If x = "-1" Then
+    sCount = oReport.GetDeletedDataEntryCount(True).ToString
+    If sCount = "-1" Then
       oResult.Add("dfDetetedDataEntries", "")
     Else
-      oResult.Add("dfDetetedDataEntries", x)
+      oResult.Add("dfDetetedDataEntries", sCount)
     End If
 
-    x = oReport.GetPrimaryKeyCount(True).ToString
-    If x = "-1" Then
+    sCount = oReport.GetPrimaryKeyCount(True).ToString
+    If sCount = "-1" Then
       oResult.Add("dfActualPrimaryKeys", "")
     Else
-      oResult.Add("dfActualPrimaryKeys", x)
+      oResult.Add("dfActualPrimaryKeys", sCount)
     End If
 
     oResult.Add("dfElements", oReport.GetNumberOfReportBaseEntries(True).ToString)

@@ -47,55 +47,55 @@ Public Class ReportInfo
     Private Sub bgwStart_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwStart.DoWork
         Dim oLocReport As Report = e.Argument
         Dim oHash As New Dictionary(Of String, String)
-        Dim DÜ As DateTime
+        Dim oDate As DateTime
 
-        Dim ActualDE As String = oLocReport.GetDataEntryCount(False).ToString
+        Dim sCount As String = oLocReport.GetDataEntryCount(False).ToString
         ' A count of -1 is shown as an empty field.
-        If ActualDE = "-1" Then
+        If sCount = "-1" Then
             oHash.Add("dfActualDataEntries", "")
         Else
-            oHash.Add("dfActualDataEntries", ActualDE)
+            oHash.Add("dfActualDataEntries", sCount)
         End If
         ' Only a zero count skips the date queries; a -1 count still runs them.
-        If ActualDE <> "0" Then
-            DÜ = oLocReport.GetMinDateAdded(False)
-            oHash.Add("dfOldestEntry", DÜ.ToShortDateString & " " & DÜ.ToShortTimeString)
-            DÜ = oLocReport.GetMaxDateAdded(False)
-            oHash.Add("dfNewestEnty", DÜ.ToShortDateString & " " & DÜ.ToShortTimeString)
-            DÜ = oLocReport.GetMaxDateUpdated(False)
-            oHash.Add("dfLastModification", DÜ.ToShortDateString & " " & DÜ.ToShortTimeString)
+        If sCount <> "0" Then
+            oDate = oLocReport.GetMinDateAdded(False)
+            oHash.Add("dfOldestEntry", oDate.ToShortDateString & " " & oDate.ToShortTimeString)
+            oDate = oLocReport.GetMaxDateAdded(False)
+            oHash.Add("dfNewestEnty", oDate.ToShortDateString & " " & oDate.ToShortTimeString)
+            oDate = oLocReport.GetMaxDateUpdated(False)
+            oHash.Add("dfLastModification", oDate.ToShortDateString & " " & oDate.ToShortTimeString)
         Else
             oHash.Add("dfOldestEntry", "")
             oHash.Add("dfNewestEnty", "")
             oHash.Add("dfLastModification", "")
         End If
-        ActualDE = oLocReport.GetDeletedDataEntryCount(False).ToString
-        If ActualDE = "-1" Then
+        sCount = oLocReport.GetDeletedDataEntryCount(False).ToString
+        If sCount = "-1" Then
             oHash.Add("dfDetetedDataEntries", "")
         Else
-            oHash.Add("dfDetetedDataEntries", ActualDE)
+            oHash.Add("dfDetetedDataEntries", sCount)
         End If
-        ActualDE = oLocReport.GetPrimaryKeyCount(False).ToString
-        If ActualDE = "-1" Then
+        sCount = oLocReport.GetPrimaryKeyCount(False).ToString
+        If sCount = "-1" Then
             oHash.Add("dfActualPrimaryKeys", "")
         Else
-            oHash.Add("dfActualPrimaryKeys", ActualDE)
+            oHash.Add("dfActualPrimaryKeys", sCount)
         End If
-        ActualDE = oLocReport.GetMissingPrimaryKeyCount().ToString
+        sCount = oLocReport.GetMissingPrimaryKeyCount().ToString
         ' A -1 here becomes "0" rather than empty, which keeps the missing-key field hidden,
         ' because the check after loading only reveals it for values other than "0".
-        If ActualDE = "-1" Then
+        If sCount = "-1" Then
             oHash.Add("dfMissingPrimaryKeys", "0")
         Else
-            oHash.Add("dfMissingPrimaryKeys", ActualDE)
+            oHash.Add("dfMissingPrimaryKeys", sCount)
         End If
         oHash.Add("dfElements", oLocReport.GetNumberOfReportBaseEntries(False).ToString)
         oHash.Add("dfScripts", oLocReport.GetNumberOfReportBaseScripts(False).ToString)
         oHash.Add("dfCataloges", oLocReport.GetNumberOfCatalogeEntries(False).ToString)
         oHash.Add("dfEntries", oLocReport.GetNumberOfReportEntries(False).ToString)
         oHash.Add("dfColumns", oLocReport.GetNumberOfReportColumns().ToString)
-        DÜ = oLocReport.GetReportBaseLastUpdate(False)
-        oHash.Add("dfLastReportUpdate", DÜ.ToShortDateString & " " & DÜ.ToShortTimeString)
+        oDate = oLocReport.GetReportBaseLastUpdate(False)
+        oHash.Add("dfLastReportUpdate", oDate.ToShortDateString & " " & oDate.ToShortTimeString)
         e.Result = oHash
     End Sub
 
