@@ -6,7 +6,7 @@ Partial Public Class ReportSearch
     Dim sGuidStore As String = ""
     Dim nActualPrimaryKeyIndex As Integer
     Dim dicSearch As New Dictionary(Of Integer, String)
-    Dim bClose2 As Boolean = False
+    Dim bClose As Boolean = False
 #End Region
 
     Public Sub New(ByRef oReport As Report, ByVal oStyle As Language.ControlStyle)
@@ -179,7 +179,7 @@ Partial Public Class ReportSearch
 
     Private Sub mnuClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuClose.Click
         ' This marks the close as intended, so FormClosing keeps the found record loaded.
-        bClose2 = True
+        bClose = True
         Me.Close()
     End Sub
 
@@ -205,7 +205,7 @@ Partial Public Class ReportSearch
         ' Unless the form was left through "Beenden", the record shown before the search is
         ' brought back. It comes from the key list if there is one, else from the stored guid. An
         ' empty key list then gets a blank new record.
-        If Not bClose2 Then
+        If Not bClose Then
             If oReport.GetPrimayKeyListControl IsNot Nothing Then
                 TryCast(oReport.GetPrimayKeyListControl, Controls1.ComboBox).SelectedIndex = nActualPrimaryKeyIndex
             Else
