@@ -115,7 +115,7 @@ Public Class TextViewer
         ' Dimensioned as (4096), so the buffer holds 4097 bytes.
         Dim abBuffer(4096) As Byte
         Dim nReadCount As Integer
-        Dim sTMP As String = ""
+        Dim sText As String = ""
         Dim msTemp As MemoryStream = Nothing
         Dim zsInput As BZip2InputStream
         Dim gsInput As GZipInputStream
@@ -133,7 +133,7 @@ Public Class TextViewer
                         If nReadCount < abBuffer.Length Then
                             ReDim Preserve abBuffer(nReadCount - 1)
                         End If
-                        sTMP &= System.Text.Encoding.Default.GetString(abBuffer)
+                        sText &= System.Text.Encoding.Default.GetString(abBuffer)
                         nReadCount = zsInput.Read(abBuffer, 0, abBuffer.Length)
                     Loop
                 Finally
@@ -151,7 +151,7 @@ Public Class TextViewer
                         If nReadCount < abBuffer.Length Then
                             ReDim Preserve abBuffer(nReadCount - 1)
                         End If
-                        sTMP &= System.Text.Encoding.Default.GetString(abBuffer)
+                        sText &= System.Text.Encoding.Default.GetString(abBuffer)
                         nReadCount = gsInput.Read(abBuffer, 0, abBuffer.Length)
                     Loop
                 Finally
@@ -168,7 +168,7 @@ Public Class TextViewer
             End If
         End Try
 
-        Return sTMP
+        Return sText
     End Function
 
     ''' <summary>
@@ -217,15 +217,15 @@ Public Class TextViewer
 
     ''' <summary>
     ''' Continues from nFindPos + 1. If nothing more is found after an earlier hit, it searches once
-    ''' more from 0, which wraps around. When the text has no match at all, nTMP is -1 and the
+    ''' more from 0, which wraps around. When the text has no match at all, nPreviousFindPos is -1 and the
     ''' recursion stops.
     ''' </summary>
     Private Sub SearchNext(ByVal sSearchText As String)
         sLastSearch = sSearchText
         Try
-            Dim nTMP As Integer = nFindPos
+            Dim nPreviousFindPos As Integer = nFindPos
             nFindPos = dfEditor.Find(sSearchText, nFindPos + 1, oRichTextBoxFinds)
-            If nFindPos = -1 AndAlso nTMP > -1 Then
+            If nFindPos = -1 AndAlso nPreviousFindPos > -1 Then
                 SearchNext(sLastSearch)
                 Return
             End If
