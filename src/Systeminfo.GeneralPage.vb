@@ -591,47 +591,45 @@ Partial Public Class Systeminfo
         ' This runs on the UI thread. The cast assumes DoWork finished and set e.Result.
         Dim tg As tGenerally = CType(e.Result, tGenerally)
 
-        ' Each DataField is cast to TextBox, so the control type must derive from TextBox, or the
-        ' cast throws.
-        CType(dfModus, TextBox).Text = tg.sModus
-        CType(dfOperationSystem, TextBox).Text = tg.sOperationSystem
-        CType(dfOperationSystemInstallationDate, TextBox).Text = tg.sOperationSystemInstallationDate
-        CType(dfFramework, TextBox).Text = tg.sFramework
-        CType(dfApplicationPath, TextBox).Text = tg.sApplicationPath
-        CType(dfPCUser, TextBox).Text = tg.sPCUser
-        CType(dfPCName, TextBox).Text = tg.sPCName
-        CType(dfLanguage, TextBox).Text = tg.sLanguage
-        CType(dfApplicationName, TextBox).Text = tg.sApplicationName
-        CType(dfProgramm, TextBox).Text = tg.sProgramm
-        CType(dfProgrammDate, TextBox).Text = tg.sProgrammDate
-        CType(dfAdmin, TextBox).Text = tg.sAdmin
-        CType(dfPdf, TextBox).Text = tg.sPdf
-        CType(dfWord, TextBox).Text = tg.sWord
-        CType(dfWordNew, TextBox).Text = tg.sWordNew
-        CType(dfOO, TextBox).Text = tg.sOO
-        CType(dfBrowser, TextBox).Text = tg.sBrowser
-        CType(dfZip, TextBox).Text = tg.sZip
-        CType(dfEMail, TextBox).Text = tg.sEMail
-        CType(dfInstaller, TextBox).Text = tg.sInstaller
+        dfModus.Text = tg.sModus
+        dfOperationSystem.Text = tg.sOperationSystem
+        dfOperationSystemInstallationDate.Text = tg.sOperationSystemInstallationDate
+        dfFramework.Text = tg.sFramework
+        dfApplicationPath.Text = tg.sApplicationPath
+        dfPCUser.Text = tg.sPCUser
+        dfPCName.Text = tg.sPCName
+        dfLanguage.Text = tg.sLanguage
+        dfApplicationName.Text = tg.sApplicationName
+        dfProgramm.Text = tg.sProgramm
+        dfProgrammDate.Text = tg.sProgrammDate
+        dfAdmin.Text = tg.sAdmin
+        dfPdf.Text = tg.sPdf
+        dfWord.Text = tg.sWord
+        dfWordNew.Text = tg.sWordNew
+        dfOO.Text = tg.sOO
+        dfBrowser.Text = tg.sBrowser
+        dfZip.Text = tg.sZip
+        dfEMail.Text = tg.sEMail
+        dfInstaller.Text = tg.sInstaller
 
         ' DataSource may be Nothing when the runtime lookup failed.
-        CType(coNet, ComboBox).DataSource = tg.lstNet
+        coNet.DataSource = tg.lstNet
 
         Try
 
             ' This preselects the first entry. An empty or missing list makes Items(0) throw,
             ' which is ignored, and the text stays as it was.
-            CType(coNet, ComboBox).Text = CType(coNet, ComboBox).Items(0).ToString
+            coNet.Text = coNet.Items(0).ToString
 
         Catch ex As Exception
 
         End Try
 
-        CType(coJava, ComboBox).DataSource = tg.lstJava
+        coJava.DataSource = tg.lstJava
 
         Try
 
-            CType(coJava, ComboBox).Text = CType(coJava, ComboBox).Items(0).ToString
+            coJava.Text = coJava.Items(0).ToString
 
         Catch ex As Exception
 

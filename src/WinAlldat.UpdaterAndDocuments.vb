@@ -104,7 +104,7 @@ Partial Public Class WinAlldat
             Dim sHelpCompressed As String = hm.GetObject("WinAlldatClean").ToString()
             Dim sHelpBinary() As Byte = Crypt.Base64DecodeBinary(sHelpCompressed)
             ' Both CRLF and bare LF become "|", so the list splits into one entry per line.
-            Dim sCleanNew As String() = CType((Crypt.DecompressString(sHelpBinary, False)).Replace(System.Environment.NewLine, "|").Replace(vbLf, "|"), String).Split("|")
+            Dim sCleanNew As String() = (Crypt.DecompressString(sHelpBinary, False)).Replace(System.Environment.NewLine, "|").Replace(vbLf, "|").Split("|")
             For Each sLine As String In sCleanNew
                 ' Lines starting with "--" are comments. Only entries naming an existing file are
                 ' acted on.
