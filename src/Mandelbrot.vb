@@ -230,12 +230,12 @@ Public Class Mandelbrot
         Dim max As Int32 = tWerte.max
         ' These are the last column and row indices; with Res = 1 and 800 x 600 they are 799 and
         ' 599.
-        Dim tttemp As Int32 = Math.Truncate(CDec(tWerte.maxx - 1) / tWerte.res)
-        Dim temp As Int32 = Math.Truncate(CDec(tWerte.maxy - 1) / tWerte.res)
+        Dim nLastColumn As Int32 = Math.Truncate(CDec(tWerte.maxx - 1) / tWerte.res)
+        Dim nLastRow As Int32 = Math.Truncate(CDec(tWerte.maxy - 1) / tWerte.res)
 
-        For y1 = 0 To temp
+        For y1 = 0 To nLastRow
             y0 = y1 * bmdat.Stride
-            For x1 = 0 To tttemp
+            For x1 = 0 To nLastColumn
                 x0 = 0
                 xs = 0
                 ys = 0
@@ -295,13 +295,13 @@ Public Class Mandelbrot
         Dim li As Decimal = tWerte.li
         Dim ob As Decimal = tWerte.ob
         Dim max As Int32 = tWerte.max
-        Dim tttemp As Int32 = Math.Truncate(CDec(tWerte.maxx - 1) / tWerte.res)
-        Dim temp As Int32 = Math.Truncate(CDec(tWerte.maxy - 1) / tWerte.res)
+        Dim nLastColumn As Int32 = Math.Truncate(CDec(tWerte.maxx - 1) / tWerte.res)
+        Dim nLastRow As Int32 = Math.Truncate(CDec(tWerte.maxy - 1) / tWerte.res)
         Dim bild As New Bitmap(tWerte.maxx, tWerte.maxy)   ' neues Bild erzeugen
 
-        For y1 = 0 To temp
+        For y1 = 0 To nLastRow
 
-            For x1 = 0 To tttemp
+            For x1 = 0 To nLastColumn
                 x0 = 0
                 re = 0
                 im = 0
@@ -352,12 +352,12 @@ Public Class Mandelbrot
         Dim li As Double = tWerte.li
         Dim ob As Double = tWerte.ob
         Dim max As Int32 = tWerte.max
-        Dim tttemp As Int32 = Math.Truncate(CDec(tWerte.maxx - 1) / tWerte.res)
-        Dim temp As Int32 = Math.Truncate(CDec(tWerte.maxy - 1) / tWerte.res)
+        Dim nLastColumn As Int32 = Math.Truncate(CDec(tWerte.maxx - 1) / tWerte.res)
+        Dim nLastRow As Int32 = Math.Truncate(CDec(tWerte.maxy - 1) / tWerte.res)
 
-        For y1 = 0 To temp
+        For y1 = 0 To nLastRow
             y0 = y1 * bmdat.Stride
-            For x1 = 0 To tttemp
+            For x1 = 0 To nLastColumn
                 x0 = 0
                 xs = 0
                 ys = 0
@@ -424,12 +424,12 @@ Public Class Mandelbrot
         Dim li As Single = tWerte.li
         Dim ob As Single = tWerte.ob
         Dim max As Int32 = tWerte.max
-        Dim tttemp As Int32 = Math.Truncate(CDec(tWerte.maxx - 1) / tWerte.res)
-        Dim temp As Int32 = Math.Truncate(CDec(tWerte.maxy - 1) / tWerte.res)
+        Dim nLastColumn As Int32 = Math.Truncate(CDec(tWerte.maxx - 1) / tWerte.res)
+        Dim nLastRow As Int32 = Math.Truncate(CDec(tWerte.maxy - 1) / tWerte.res)
 
-        For y1 = 0 To temp
+        For y1 = 0 To nLastRow
             y0 = y1 * bmdat.Stride
-            For x1 = 0 To tttemp
+            For x1 = 0 To nLastColumn
                 x0 = 0
                 xs = 0
                 ys = 0
