@@ -83,10 +83,10 @@ Partial Public Class Systeminfo
                 Else
 
                     Dim levelSp As Integer = Functions.GetNetServicePackNumber()
-                    Dim frame As String = levelSp.ToString()
+                    Dim sServicePack As String = levelSp.ToString()
 
-                    If Convert.ToInt32(frame) > 0 Then
-                        tg.sFramework &= " SP" & frame.ToString
+                    If Convert.ToInt32(sServicePack) > 0 Then
+                        tg.sFramework &= " SP" & sServicePack.ToString
                     End If
 
                 End If
@@ -101,7 +101,7 @@ Partial Public Class Systeminfo
             tg.sProgramm = System.Windows.Forms.Application.ProductVersion.ToString
 
             ' This is the base date for the build-number date below.
-            Dim tmp As New DateTime(630822816000000000L)
+            Dim dtBuildDate As New DateTime(630822816000000000L)
 
             ' The third and fourth version parts are read as days and two-second steps counted
             ' from the base date in the ticks above. For example, 1.2.100.3600 gives the base date
@@ -109,13 +109,13 @@ Partial Public Class Systeminfo
             ' assembly is used instead. A failure here, such as fewer than four parts, ends the
             ' whole first Try, so later fields in it stay unset.
             If CType(System.Windows.Forms.Application.ProductVersion.Split(CType(".", Char))(2), Double) > 0 Then
-                tmp = tmp.AddDays(CType(System.Windows.Forms.Application.ProductVersion.Split(CType(".", Char))(2), Double))
-                tmp = tmp.AddSeconds(CType(System.Windows.Forms.Application.ProductVersion.Split(CType(".", Char))(3), Double) * 2)
+                dtBuildDate = dtBuildDate.AddDays(CType(System.Windows.Forms.Application.ProductVersion.Split(CType(".", Char))(2), Double))
+                dtBuildDate = dtBuildDate.AddSeconds(CType(System.Windows.Forms.Application.ProductVersion.Split(CType(".", Char))(3), Double) * 2)
             Else
-                tmp = File.GetLastWriteTime(Me.GetType().Assembly.Location)
+                dtBuildDate = File.GetLastWriteTime(Me.GetType().Assembly.Location)
             End If
 
-            tg.sProgrammDate = tmp.ToString
+            tg.sProgrammDate = dtBuildDate.ToString
 
         Catch ex As Exception
 
