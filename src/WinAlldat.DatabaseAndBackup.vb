@@ -35,7 +35,7 @@ Partial Public Class WinAlldat
 
         Using tDB As Database = New Database(tConnection, "tblCaseALDATRA")
             Dim sSql As String
-            Dim nTmp As Integer
+            Dim nLanguage As Integer
 
             If bNorvivex Then
                 'Prüfen ob die Datenbank als NORVIVEX angelegt wurde
@@ -53,9 +53,9 @@ Partial Public Class WinAlldat
                     If Not String.IsNullOrWhiteSpace(sLanguage) Then
                         ' A language value that isn't numeric leaves the current language option
                         ' unchanged.
-                        If Integer.TryParse(sLanguage, nTmp) Then
+                        If Integer.TryParse(sLanguage, nLanguage) Then
                             oOptions.Remove("language")
-                            oOptions.Add("language", nTmp)
+                            oOptions.Add("language", nLanguage)
                         End If
                     End If
 
@@ -103,9 +103,9 @@ Partial Public Class WinAlldat
 
                     'Prüfen ob in welcher Sprache die Datenbank angelegt wurde
                     If bLanguage AndAlso Not String.IsNullOrWhiteSpace(sLanguage) Then
-                        If Integer.TryParse(sLanguage, nTmp) Then
+                        If Integer.TryParse(sLanguage, nLanguage) Then
                             oOptions.Remove("language")
-                            oOptions.Add("language", nTmp)
+                            oOptions.Add("language", nLanguage)
                         End If
                     End If
 
