@@ -100,11 +100,11 @@ Partial Public Class WinAlldat
             prbStat.Maximum = nStatOld
             lbStat2.Text = ""
 
-            Dim hm As New System.Resources.ResourceManager("cynedex.Text", Me.GetType().Assembly)
-            Dim sHelpCompressed As String = hm.GetObject("WinAlldatClean").ToString()
-            Dim sHelpBinary() As Byte = Crypt.Base64DecodeBinary(sHelpCompressed)
+            Dim rm As New System.Resources.ResourceManager("cynedex.Text", Me.GetType().Assembly)
+            Dim sCleanCompressed As String = rm.GetObject("WinAlldatClean").ToString()
+            Dim sCleanBinary() As Byte = Crypt.Base64DecodeBinary(sCleanCompressed)
             ' Both CRLF and bare LF become "|", so the list splits into one entry per line.
-            Dim sCleanNew As String() = (Crypt.DecompressString(sHelpBinary, False)).Replace(System.Environment.NewLine, "|").Replace(vbLf, "|").Split("|")
+            Dim sCleanNew As String() = (Crypt.DecompressString(sCleanBinary, False)).Replace(System.Environment.NewLine, "|").Replace(vbLf, "|").Split("|")
             For Each sLine As String In sCleanNew
                 ' Lines starting with "--" are comments. Only entries naming an existing file are
                 ' acted on.
