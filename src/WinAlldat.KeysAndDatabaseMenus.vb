@@ -187,8 +187,8 @@ Partial Public Class WinAlldat
 
     Private Sub mnuTelemetry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuTelemetry.Click
         ' The third argument is True when the connection lacks permission to create tables.
-        Using Y As New WadTelemetry(tConnection, Me.oOptions, WadFunctions.TestCreateTablePermission(tConnection) = False)
-            Y.ShowDialog()
+        Using frmTelemetry As New WadTelemetry(tConnection, Me.oOptions, WadFunctions.TestCreateTablePermission(tConnection) = False)
+            frmTelemetry.ShowDialog()
         End Using
     End Sub
 
