@@ -23,8 +23,8 @@ Public Class Voxelspace
 
   Private bDisposed As Boolean = False
 
-  Private Picture1 As Bitmap
-  Private Picture2 As Bitmap
+  Private HeightBitmap As Bitmap
+  Private ColorBitmap As Bitmap
   Private oBitmap As Bitmap
 
   Public Property FileNameHeight As String
@@ -45,30 +45,30 @@ Public Class Voxelspace
 
     ' *** Map Files ***
     Dim myResManager As New Resources.ResourceManager("cynedex.Logo", [GetType]().Assembly)
-    Picture2 = DirectCast(myResManager.GetObject("Logo"), Bitmap)
-    Picture1 = New Bitmap(Picture2, New Size(1024, 1024))
+    ColorBitmap = DirectCast(myResManager.GetObject("Logo"), Bitmap)
+    HeightBitmap = New Bitmap(ColorBitmap, New Size(1024, 1024))
     ' Heights come from the greyscale copy. Raycast reads the first byte of each pixel, which
     ' Greyscale made equal to the other two.
-    Picture1 = DirectCast(Greyscale(Picture1), Bitmap)
-    Dim oLogo As Bitmap = Picture2
-    Picture2 = New Bitmap(oLogo, New Size(1024, 1024))
+    HeightBitmap = DirectCast(Greyscale(HeightBitmap), Bitmap)
+    Dim oLogo As Bitmap = ColorBitmap
+    ColorBitmap = New Bitmap(oLogo, New Size(1024, 1024))
     oLogo.Dispose()
 
     '' load the files into a byte array
-    MAPSIZE = Picture1.Width
-    Dim BmpDataM90 As BitmapData = Picture1.LockBits(New Rectangle(0, 0, Picture1.Width, Picture1.Height), ImageLockMode.ReadWrite, PixelFormat.Format24bppRgb) 'Returns the bitmapdata of the height bitmap.
+    MAPSIZE = HeightBitmap.Width
+    Dim BmpDataM90 As BitmapData = HeightBitmap.LockBits(New Rectangle(0, 0, HeightBitmap.Width, HeightBitmap.Height), ImageLockMode.ReadWrite, PixelFormat.Format24bppRgb) 'Returns the bitmapdata of the height bitmap.
     Dim ptrM90 = BmpDataM90.Scan0 ' Returns the pointer of the height bitmap
     Dim brM90 = BmpDataM90.Stride * BmpDataM90.Height 'returns the no of bytes in the height bitmap
     HeightPicture = New Byte(brM90) {} 'create byte array with lenght of bytes using scan0 pointer (ptrM90). brM90 is multiplied by the stride to make sure that all of the bytes fit
     Marshal.Copy(ptrM90, HeightPicture, 0, brM90) 'copy scan0 pointer to array 
-    Picture1.UnlockBits(BmpDataM90) ' unlock the height bitmap in memory
+    HeightBitmap.UnlockBits(BmpDataM90) ' unlock the height bitmap in memory
 
-    Dim BmpDataM902 As BitmapData = Picture2.LockBits(New Rectangle(0, 0, Picture1.Width, Picture1.Height), ImageLockMode.ReadWrite, PixelFormat.Format24bppRgb) 'Returns the bitmapdata of the color bitmap.
+    Dim BmpDataM902 As BitmapData = ColorBitmap.LockBits(New Rectangle(0, 0, HeightBitmap.Width, HeightBitmap.Height), ImageLockMode.ReadWrite, PixelFormat.Format24bppRgb) 'Returns the bitmapdata of the color bitmap.
     Dim ptrM902 = BmpDataM902.Scan0 ' Returns the pointer of the color bitmap
     Dim brM902 = BmpDataM902.Stride * BmpDataM902.Height 'returns the no of bytes in the color bitmap
     ColorPicture = New Byte(brM902) {} 'create byte array with lenght of bytes using scan0 pointer (ptrM902).
     Marshal.Copy(ptrM902, ColorPicture, 0, brM902) 'copy scan0 pointer to array 
-    Picture2.UnlockBits(BmpDataM902) ' unlock the color bitmap in memory
+    ColorBitmap.UnlockBits(BmpDataM902) ' unlock the color bitmap in memory
 
 
     ' Rows are packed at OutputWidth * 3 bytes with no padding, so the output size must be set
@@ -218,16 +218,16 @@ Public Class Voxelspace
   End Structure
 
   Public Sub Close()
-    Picture1?.Dispose()
-    Picture2?.Dispose()
+    HeightBitmap?.Dispose()
+    ColorBitmap?.Dispose()
     oBitmap?.Dispose()
   End Sub
 
   Protected Overridable Overloads Sub Dispose(ByVal bDisposing As Boolean)
     If Not Me.bDisposed Then
       If bDisposing Then
-        Picture1?.Dispose()
-        Picture2?.Dispose()
+        HeightBitmap?.Dispose()
+        ColorBitmap?.Dispose()
         oBitmap?.Dispose()
       End If
     End If
