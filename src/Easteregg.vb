@@ -43,15 +43,15 @@ Public Class Easteregg
       oVoxelspace.Camera.X = CInt(oVoxelspace.Camera.X - 6 * Math.Sin(oVoxelspace.Camera.Angle))
       oVoxelspace.Camera.Y = CInt(oVoxelspace.Camera.Y - 6 * Math.Cos(oVoxelspace.Camera.Angle))
 
-      Dim i As Image = oVoxelspace.Update
+      Dim oFrame As Image = oVoxelspace.Update
       ' picMap gets its own copy because Update disposes the bitmap it returned on the next call.
       Using ms As New IO.MemoryStream
-        i.Save(ms, Imaging.ImageFormat.Bmp)
+        oFrame.Save(ms, Imaging.ImageFormat.Bmp)
         Dim oOld As Image = picMap.Image
         picMap.Image = Image.FromStream(ms)
         If oOld IsNot Nothing Then oOld.Dispose()
       End Using
-      i.Dispose()
+      oFrame.Dispose()
       picMap.Refresh()
       oTimer.Stop()
       ' A 40 ms frame shows 25 fps.
