@@ -135,17 +135,17 @@ Partial Public Class WinAlldat
     End Sub
 
     Private Sub mnuDbTest_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDbTest.Click
-        Dim n As Integer
+        Dim nStat As Integer
         ' The status number follows the active backend with this precedence: NORVIVEX, then SQL
         ' Server, then SQLite, then Access.
         If Me.bNorvivex Then
-            n = nNorvivexStat
+            nStat = nNorvivexStat
         ElseIf bForceSqlServer Then
-            n = nSqlServerStat
+            nStat = nSqlServerStat
         ElseIf bForceSQLite Then
-            n = nSQLiteStat
+            nStat = nSQLiteStat
         Else
-            n = nAccessStat
+            nStat = nAccessStat
         End If
         If Me.bUserLoginIsDbPass Then
             Using L As New Login(Me.nStyle)
@@ -159,11 +159,11 @@ Partial Public Class WinAlldat
                     ' Only NORVIVEX installs pass an AboutNorvivex instance; all others pass
                     ' Nothing.
                     Dim o As New AboutNorvivex("", False, Me.nNorvivexStat)
-                    Using D As New WadDbTest(Me.bNorvivex, tConnection, Me.sDbPath, Me.sServer, s(0), s(1), n, Me.oOptions, o)
+                    Using D As New WadDbTest(Me.bNorvivex, tConnection, Me.sDbPath, Me.sServer, s(0), s(1), nStat, Me.oOptions, o)
                         D.ShowDialog()
                     End Using
                 Else
-                    Using D As New WadDbTest(Me.bNorvivex, tConnection, Me.sDbPath, Me.sServer, s(0), s(1), n, Me.oOptions, Nothing)
+                    Using D As New WadDbTest(Me.bNorvivex, tConnection, Me.sDbPath, Me.sServer, s(0), s(1), nStat, Me.oOptions, Nothing)
                         D.ShowDialog()
                     End Using
                 End If
@@ -174,11 +174,11 @@ Partial Public Class WinAlldat
             Me.InitConnection("", "")
             If Me.bNorvivex Then
                 Dim o As New AboutNorvivex("", False, Me.nNorvivexStat)
-                Using D As New WadDbTest(Me.bNorvivex, tConnection, Me.sDbPath, Me.sServer, Nothing, Nothing, n, Me.oOptions, o)
+                Using D As New WadDbTest(Me.bNorvivex, tConnection, Me.sDbPath, Me.sServer, Nothing, Nothing, nStat, Me.oOptions, o)
                     D.ShowDialog()
                 End Using
             Else
-                Using D As New WadDbTest(Me.bNorvivex, tConnection, Me.sDbPath, Me.sServer, Nothing, Nothing, n, Me.oOptions, Nothing)
+                Using D As New WadDbTest(Me.bNorvivex, tConnection, Me.sDbPath, Me.sServer, Nothing, Nothing, nStat, Me.oOptions, Nothing)
                     D.ShowDialog()
                 End Using
             End If
