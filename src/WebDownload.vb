@@ -91,7 +91,7 @@ Public Class WebDownload
         Dim wr As WebRequest
         Dim nLength As Long
         Dim nBytesWritten As UInt32
-        Dim w As Stopwatch
+        Dim oStopwatch As Stopwatch
         Dim nDownloadCount As Int32
         Dim nPercent As Int32
         Dim buf As Byte()
@@ -119,7 +119,7 @@ Public Class WebDownload
         Catch
         End Try
         lbStat.Refresh()
-        w = New Stopwatch
+        oStopwatch = New Stopwatch
 
         nDownloadCount = 0
 
@@ -128,7 +128,7 @@ Public Class WebDownload
             wr.Timeout = -1
             Me.Refresh()
             While True
-                w.Start()
+                oStopwatch.Start()
                 ReDim buf(4095)
                 bufCount = Response.GetResponseStream.Read(buf, 0, 4096)
                 nBytesWritten += bufCount
@@ -171,17 +171,17 @@ Public Class WebDownload
                     fs.Write(buf, 0, bufCount)
                 End If
 
-                w.Stop()
+                oStopwatch.Stop()
 
 
                 nDownloadCount += 1
 
                 If nDownloadCount Mod 5 = 0 Then
                     Try
-                        Dim DownloadRate = 4096 * 5 / (w.ElapsedMilliseconds / 1000)
+                        Dim DownloadRate = 4096 * 5 / (oStopwatch.ElapsedMilliseconds / 1000)
                     Catch ex As Exception
                     End Try
-                    w.Reset()
+                    oStopwatch.Reset()
                 End If
             End While
             Response.GetResponseStream.Close()
