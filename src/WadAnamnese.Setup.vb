@@ -63,7 +63,7 @@ Partial Public Class WadAnamnese
                 bNorvivex = CBool(oOptions.Item("NORVIVEX"))
             End If
 
-            ' 09.03.2016 Punkt 1754
+            ' 09.03.2016
             If oOptions.ContainsKey("WithNorvivexAnamnese") Then
                 If Not CBool(oOptions.Item("WithNorvivexAnamnese")) Then
                     Me.pbJobNorvivex.Enabled = False

@@ -153,7 +153,7 @@ Partial Public Class WadReportsLists
         End If
     End Sub
 
-    ' #2058 geschlecht 3 nur zulassen, wenn überschneidender Zeitraum
+    ' geschlecht 3 nur zulassen, wenn überschneidender Zeitraum
     ' gemäss Mail 20130813
     Private Sub InitGender()
         Dim tIntTextPair() As String
