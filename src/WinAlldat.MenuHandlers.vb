@@ -561,9 +561,6 @@ Partial Public Class WinAlldat
    Private Sub mnuOptions_Click(sender As Object, e As EventArgs) Handles mnuOptions.Click
       ' The zoom is read before the dialog so a change can be detected afterwards.
       Dim nZoom = oLanguage.GetZoom(Me)
-      Dim c = Me.Name
-      Dim s = lbStat.Text
-      Dim s2 = lbStat2.Text
       Dim nStat As Integer
       If bNorvivex Then
          nStat = nNorvivexStat
