@@ -67,7 +67,7 @@ Public Class KisExport
     ''' Does nothing and logs nothing when winalldatexport.dll is not in the base directory. Every
     ''' path ends in Return False, so the result never shows whether the send happened.
     ''' </summary>
-    Public Shared Function Send(ByVal lstExportData As KisExport.ExportData, ByVal lstExportData2 As KisExport.ExportData2) As Boolean
+    Public Shared Function Send(ByVal tExportData As KisExport.ExportData, ByVal tExportData2 As KisExport.ExportData2) As Boolean
         Try
             Dim sExportDLLPath As String = Path.Combine(Directorys.GetBaseDirectory(), "winalldatexport.dll")
             If Files.ExistFile(sExportDLLPath) = True Then
@@ -93,54 +93,54 @@ Public Class KisExport
                 ' Send can run twice.
                 Try
                     Dim oData = oExport.Data
-                    oData.ipatid = lstExportData2.ipatid
-                    oData.adminid = lstExportData2.adminid
-                    oData.fallid = lstExportData2.fallid
-                    oData.kiscaseid = lstExportData2.kiscaseid
-                    oData.patname = lstExportData2.patname
-                    oData.patfirstname = lstExportData2.patfirstname
-                    oData.birthname = lstExportData2.birthname
-                    oData.birthdate = lstExportData2.birthdate
-                    oData.sex = lstExportData2.sex
-                    oData.street = lstExportData2.street
-                    oData.zipcode = lstExportData2.zipcode
-                    oData.city = lstExportData2.city
-                    oData.country = lstExportData2.country
-                    oData.phone_work = lstExportData2.phone_work
-                    oData.phone_athome = lstExportData2.phone_athome
-                    oData.datecurrent = lstExportData2.datecurrent
-                    oData.dateconsultation = lstExportData2.dateconsultation
+                    oData.ipatid = tExportData2.ipatid
+                    oData.adminid = tExportData2.adminid
+                    oData.fallid = tExportData2.fallid
+                    oData.kiscaseid = tExportData2.kiscaseid
+                    oData.patname = tExportData2.patname
+                    oData.patfirstname = tExportData2.patfirstname
+                    oData.birthname = tExportData2.birthname
+                    oData.birthdate = tExportData2.birthdate
+                    oData.sex = tExportData2.sex
+                    oData.street = tExportData2.street
+                    oData.zipcode = tExportData2.zipcode
+                    oData.city = tExportData2.city
+                    oData.country = tExportData2.country
+                    oData.phone_work = tExportData2.phone_work
+                    oData.phone_athome = tExportData2.phone_athome
+                    oData.datecurrent = tExportData2.datecurrent
+                    oData.dateconsultation = tExportData2.dateconsultation
                     ' documentname is taken as the full file path, and the name and directory are
                     ' derived from it. The input's documentpath and documentfullpath are never
                     ' read.
-                    oData.documentname = Files.GetFileNameWithExtension(lstExportData2.documentname)
-                    oData.documentfullpath = lstExportData2.documentname
-                    oData.documentpath = Files.GetFileDirectory(lstExportData2.documentname)
-                    oData.documentformat = lstExportData2.documentformat
-                    oData.documenttype = lstExportData2.documenttype
+                    oData.documentname = Files.GetFileNameWithExtension(tExportData2.documentname)
+                    oData.documentfullpath = tExportData2.documentname
+                    oData.documentpath = Files.GetFileDirectory(tExportData2.documentname)
+                    oData.documentformat = tExportData2.documentformat
+                    oData.documenttype = tExportData2.documenttype
                     oExport.Send(oData)
                 Catch ex As Exception
                     Dim oData = oExport.Data
-                    oData.ipatid = lstExportData.ipatid
-                    oData.adminid = lstExportData.adminid
-                    oData.patname = lstExportData.patname
-                    oData.patfirstname = lstExportData.patfirstname
-                    oData.birthname = lstExportData.birthname
-                    oData.birthdate = lstExportData.birthdate
-                    oData.sex = lstExportData.sex
-                    oData.street = lstExportData.street
-                    oData.zipcode = lstExportData.zipcode
-                    oData.city = lstExportData.city
-                    oData.country = lstExportData.country
-                    oData.phone_work = lstExportData.phone_work
-                    oData.phone_athome = lstExportData.phone_athome
-                    oData.datecurrent = lstExportData.datecurrent
-                    oData.dateconsultation = lstExportData.dateconsultation
-                    oData.documentname = Files.GetFileNameWithExtension(lstExportData.documentname)
-                    oData.documentfullpath = lstExportData.documentname
-                    oData.documentpath = Files.GetFileDirectory(lstExportData.documentname)
-                    oData.documentformat = lstExportData.documentformat
-                    oData.documenttype = lstExportData.documenttype
+                    oData.ipatid = tExportData.ipatid
+                    oData.adminid = tExportData.adminid
+                    oData.patname = tExportData.patname
+                    oData.patfirstname = tExportData.patfirstname
+                    oData.birthname = tExportData.birthname
+                    oData.birthdate = tExportData.birthdate
+                    oData.sex = tExportData.sex
+                    oData.street = tExportData.street
+                    oData.zipcode = tExportData.zipcode
+                    oData.city = tExportData.city
+                    oData.country = tExportData.country
+                    oData.phone_work = tExportData.phone_work
+                    oData.phone_athome = tExportData.phone_athome
+                    oData.datecurrent = tExportData.datecurrent
+                    oData.dateconsultation = tExportData.dateconsultation
+                    oData.documentname = Files.GetFileNameWithExtension(tExportData.documentname)
+                    oData.documentfullpath = tExportData.documentname
+                    oData.documentpath = Files.GetFileDirectory(tExportData.documentname)
+                    oData.documentformat = tExportData.documentformat
+                    oData.documenttype = tExportData.documenttype
                     oExport.Send(oData)
                 End Try
             End If

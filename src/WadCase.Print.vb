@@ -263,15 +263,15 @@ Partial Public Class WadCase
                     Case "html" : oPrint.PrintToHtml(sFile)
                     Case Else : oPrint.PrintToText(sFile)
                 End Select
-                lstExportData.datecurrent = Date2ISODate(Date.Now).Replace("-", "")
-                lstExportData.documentname = sFile
-                lstExportData.documentformat = sFormat
-                lstExportData.documenttype = oPrint.DocumentName
-                lstExportData2.datecurrent = lstExportData.datecurrent
-                lstExportData2.documentname = sFile
-                lstExportData2.documentformat = sFormat
-                lstExportData2.documenttype = oPrint.DocumentName
-                KisExport.Send(lstExportData, lstExportData2)
+                tExportData.datecurrent = Date2ISODate(Date.Now).Replace("-", "")
+                tExportData.documentname = sFile
+                tExportData.documentformat = sFormat
+                tExportData.documenttype = oPrint.DocumentName
+                tExportData2.datecurrent = tExportData.datecurrent
+                tExportData2.documentname = sFile
+                tExportData2.documentformat = sFormat
+                tExportData2.documenttype = oPrint.DocumentName
+                KisExport.Send(tExportData, tExportData2)
             Next
         Next
     End Sub

@@ -4,7 +4,7 @@ Partial Public Class WadCase
 	''' <summary>
 	''' Builds the case report header. It adds the patient block, occupations and (outside NORVIVEX)
 	''' diagnoses to the document body, and puts the logo, header text, footer and short case line
-	''' into the header and footer sets. It also refills lstExportData and lstExportData2 from the
+	''' into the header and footer sets. It also refills tExportData and tExportData2 from the
 	''' case row.
 	''' </summary>
 	Private Sub GetCaseHeader(ByRef oPrintDocument As DocumentPrinting)
@@ -27,7 +27,7 @@ Partial Public Class WadCase
 
 		ReDim sTexts(3)
 
-		lstExportData = Nothing
+		tExportData = Nothing
 		'Building Strings
 		If bNorvivex Then
 			sSql = "SELECT tblCaseNorvivex.fallid, tblPatient.adminid, tblPatient.patname, tblPatient.street, tblPatient.patfirstname, tblPatient.city, "
@@ -79,37 +79,37 @@ Partial Public Class WadCase
 						sCaseExtract(i) = ""
 					End If
 				Next
-				lstExportData.ipatid = CInt(sCaseExtract(0))
-				lstExportData.adminid = sCaseExtract(1)
-				lstExportData.patname = sCaseExtract(2)
-				lstExportData.patfirstname = sCaseExtract(4)
-				lstExportData.birthname = sCaseExtract(16)
+				tExportData.ipatid = CInt(sCaseExtract(0))
+				tExportData.adminid = sCaseExtract(1)
+				tExportData.patname = sCaseExtract(2)
+				tExportData.patfirstname = sCaseExtract(4)
+				tExportData.birthname = sCaseExtract(16)
 				' Dashes are removed from the ISO form, so a yyyy-MM-dd value becomes yyyyMMdd.
-				lstExportData.birthdate = String2ISODate(sCaseExtract(6)).Replace("-", "")
-				lstExportData.sex = sCaseExtract(15)
-				lstExportData.street = sCaseExtract(3)
-				lstExportData.zipcode = sCaseExtract(14)
-				lstExportData.city = sCaseExtract(5)
-				lstExportData.country = sCaseExtract(17)
-				lstExportData.phone_work = sCaseExtract(8)
-				lstExportData.phone_athome = sCaseExtract(9)
-				lstExportData.dateconsultation = String2ISODate(sCaseExtract(7)).Replace("-", "")
-				lstExportData2.fallid = CInt(sCaseExtract(0))
-				lstExportData2.adminid = sCaseExtract(1)
-				lstExportData2.ipatid = CInt(sCaseExtract(19))
-				lstExportData2.kiscaseid = sCaseExtract(18)
-				lstExportData2.patname = sCaseExtract(2)
-				lstExportData2.patfirstname = sCaseExtract(4)
-				lstExportData2.birthname = sCaseExtract(16)
-				lstExportData2.birthdate = String2ISODate(sCaseExtract(6)).Replace("-", "")
-				lstExportData2.sex = sCaseExtract(15)
-				lstExportData2.street = sCaseExtract(3)
-				lstExportData2.zipcode = sCaseExtract(14)
-				lstExportData2.city = sCaseExtract(5)
-				lstExportData2.country = sCaseExtract(17)
-				lstExportData2.phone_work = sCaseExtract(8)
-				lstExportData2.phone_athome = sCaseExtract(9)
-				lstExportData2.dateconsultation = String2ISODate(sCaseExtract(7)).Replace("-", "")
+				tExportData.birthdate = String2ISODate(sCaseExtract(6)).Replace("-", "")
+				tExportData.sex = sCaseExtract(15)
+				tExportData.street = sCaseExtract(3)
+				tExportData.zipcode = sCaseExtract(14)
+				tExportData.city = sCaseExtract(5)
+				tExportData.country = sCaseExtract(17)
+				tExportData.phone_work = sCaseExtract(8)
+				tExportData.phone_athome = sCaseExtract(9)
+				tExportData.dateconsultation = String2ISODate(sCaseExtract(7)).Replace("-", "")
+				tExportData2.fallid = CInt(sCaseExtract(0))
+				tExportData2.adminid = sCaseExtract(1)
+				tExportData2.ipatid = CInt(sCaseExtract(19))
+				tExportData2.kiscaseid = sCaseExtract(18)
+				tExportData2.patname = sCaseExtract(2)
+				tExportData2.patfirstname = sCaseExtract(4)
+				tExportData2.birthname = sCaseExtract(16)
+				tExportData2.birthdate = String2ISODate(sCaseExtract(6)).Replace("-", "")
+				tExportData2.sex = sCaseExtract(15)
+				tExportData2.street = sCaseExtract(3)
+				tExportData2.zipcode = sCaseExtract(14)
+				tExportData2.city = sCaseExtract(5)
+				tExportData2.country = sCaseExtract(17)
+				tExportData2.phone_work = sCaseExtract(8)
+				tExportData2.phone_athome = sCaseExtract(9)
+				tExportData2.dateconsultation = String2ISODate(sCaseExtract(7)).Replace("-", "")
 
 				sTexts(0) = oLanguage.CT("Fall-Nr.")
 				sTexts(1) = sCaseExtract(0)

@@ -41,8 +41,8 @@ Partial Public Class WadCase
 
 
     Private lstSubdata As New List(Of SUBDATA)
-    Private lstExportData As New KisExport.ExportData
-    Private lstExportData2 As New KisExport.ExportData2
+    Private tExportData As New KisExport.ExportData
+    Private tExportData2 As New KisExport.ExportData2
 
     ''' <summary>
     ''' Each step appends an elapsed-time line to the caller's sStartTimerLog, which is passed
