@@ -441,7 +441,7 @@ Public Class Login
     ''' <summary>
     ''' Releases the Language instance created with the form.
     ''' </summary>
-    Private Sub CopyDatabase_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+    Private Sub Login_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         ' Dispose oLanguage
         oLanguage?.Dispose()
     End Sub
