@@ -86,7 +86,7 @@ Partial Public Class Systeminfo
                     Dim sServicePack As String = levelSp.ToString()
 
                     If Convert.ToInt32(sServicePack) > 0 Then
-                        tg.sFramework &= " SP" & sServicePack.ToString
+                        tg.sFramework &= " SP" & sServicePack
                     End If
 
                 End If
@@ -98,7 +98,7 @@ Partial Public Class Systeminfo
             tg.sPCName = System.Windows.Forms.SystemInformation.ComputerName
             tg.sLanguage = CultureInfo.InstalledUICulture.NativeName
             tg.sApplicationName = System.Windows.Forms.Application.ProductName
-            tg.sProgramm = System.Windows.Forms.Application.ProductVersion.ToString
+            tg.sProgramm = System.Windows.Forms.Application.ProductVersion
 
             ' This is the base date for the build-number date below.
             Dim dtBuildDate As New DateTime(630822816000000000L)

@@ -81,9 +81,9 @@ Partial Public Class Systeminfo
         ' The name is compared trimmed and in lower case. For "systeminformation" the title shows
         ' only the version and date.
         If Not Application.ProductName.Trim.ToLower = "systeminformation" Then
-            Me.Text = Me.Text & " " & Application.ProductName & " " & Application.ProductVersion.ToString & " (" & dtDate.ToShortDateString & ")"
+            Me.Text = Me.Text & " " & Application.ProductName & " " & Application.ProductVersion & " (" & dtDate.ToShortDateString & ")"
         Else
-            Me.Text = Me.Text & " " & Application.ProductVersion.ToString & " (" & dtDate.ToShortDateString & ")"
+            Me.Text = Me.Text & " " & Application.ProductVersion & " (" & dtDate.ToShortDateString & ")"
         End If
 
         sStoreText = frPrinterStat.Text

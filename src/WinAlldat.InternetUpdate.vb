@@ -188,7 +188,7 @@ Partial Public Class WinAlldat
         If String.IsNullOrWhiteSpace(sVersion) = False Then
             sLocalVersion = sVersion.Split(".")
         Else
-            sLocalVersion = Application.ProductVersion.ToString.Split(".")
+            sLocalVersion = Application.ProductVersion.Split(".")
         End If
         Try
             Dim sUpdateURI As String = WadFunctions.GetUpdateUrl(bNorvivex, bFW4Update, False)
@@ -291,7 +291,7 @@ Partial Public Class WinAlldat
                                 dbDb.ExecuteSql(sSql)
                             End Using
 
-                            NewVersion(Directorys.GetBaseDirectory, Application.ProductVersion.ToString)
+                            NewVersion(Directorys.GetBaseDirectory, Application.ProductVersion)
                             If wdDownload IsNot Nothing Then wdDownload.Dispose()
                             Return True
                         Catch
