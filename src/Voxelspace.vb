@@ -114,7 +114,7 @@ Public Class Voxelspace
 
       index = (((CInt(Math.Truncate(Y1)) And imapsize_1) * MAPSIZE) + (CInt(Math.Truncate(X1)) And imapsize_1)) * 3
       ' Camera.Height 800, ground 200, i = 100, D = -1, Tilt 30 gives 600 / 100 * 100 - 30 = 570.
-      yProj = Fix((CInt(Camera.Height - HeightPicture(index)) / (Math.Abs(D) * i) * 100) - Camera.Tilt)
+      yProj = Fix(((Camera.Height - HeightPicture(index)) / (Math.Abs(D) * i) * 100) - Camera.Tilt)
       If yProj < 0 Then yProj = 0
 
       ' Only rows from yProj down to just above Max are painted, since Max and the rows below it
