@@ -125,7 +125,7 @@ Partial Public Class WinAlldat
             If Me.nAdmin = 0 AndAlso tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQL_SERVER Then
                 'Wenn kein Admin angemeldet wurde prüfen ob keine Datenbank vorhanden ist und gegebenenfalls eine erstellen
 
-                Dim sTmp2() As String = Nothing
+                Dim sDatabases() As String = Nothing
                 Dim sStore As String
 
                 ' The target database may not exist yet, so the connection is pointed at Master to
@@ -140,7 +140,7 @@ Partial Public Class WinAlldat
                     Try
                         ' The prompt appears only if listing databases on Master succeeds and
                         ' returns at least one name.
-                        If tDB2.GetDatabases(sTmp2) AndAlso sTmp2.Length > 0 Then
+                        If tDB2.GetDatabases(sDatabases) AndAlso sDatabases.Length > 0 Then
                             Dim sTitle As String
                             If bNorvivex Then
                                 sTitle = "WinAlldatNorvivex"
