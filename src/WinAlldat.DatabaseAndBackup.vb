@@ -323,7 +323,7 @@ Partial Public Class WinAlldat
         End If
 
         If ExistFile(sPath) Then
-            Dim sTmp() As String = Nothing
+            Dim sRow() As String = Nothing
             Using tDB As Database = New Database()
                 tDB.DataTableName = "Option"
                 Using tTable As DataTable = tDB.GetDataSet.Tables.Add("Option")
@@ -334,8 +334,8 @@ Partial Public Class WinAlldat
                         ' of each row is the name and column 1 is the value.
                         oOptions.Clear()
                         For i As Integer = 0 To tDB.DataRowCount - 1
-                            tDB.GetDataRow(sTmp, i)
-                            oOptions.Add(sTmp(0), sTmp(1))
+                            tDB.GetDataRow(sRow, i)
+                            oOptions.Add(sRow(0), sRow(1))
                         Next
                         oOptions.Remove("WithAnamnese2")
                         ' Convert.ToInt32(True) gives 1, and times -1 this is -1, the VB integer
