@@ -150,20 +150,20 @@ Partial Public Class WinAlldat
         If Me.bUserLoginIsDbPass Then
             Using L As New Login(Me.nStyle)
                 If Me.bEnhancedSecurity Then L.EnhancedSecurity()
-                Dim s() As String
+                Dim sLogin() As String
                 ' The first two returned elements are used as credentials both for the connection
                 ' and for the test dialog.
-                s = L.ShowDialog
-                Me.InitConnection(s(0), s(1))
+                sLogin = L.ShowDialog
+                Me.InitConnection(sLogin(0), sLogin(1))
                 If Me.bNorvivex Then
                     ' Only NORVIVEX installs pass an AboutNorvivex instance; all others pass
                     ' Nothing.
                     Dim o As New AboutNorvivex("", False, Me.nNorvivexStat)
-                    Using D As New WadDbTest(Me.bNorvivex, tConnection, Me.sDbPath, Me.sServer, s(0), s(1), nStat, Me.oOptions, o)
+                    Using D As New WadDbTest(Me.bNorvivex, tConnection, Me.sDbPath, Me.sServer, sLogin(0), sLogin(1), nStat, Me.oOptions, o)
                         D.ShowDialog()
                     End Using
                 Else
-                    Using D As New WadDbTest(Me.bNorvivex, tConnection, Me.sDbPath, Me.sServer, s(0), s(1), nStat, Me.oOptions, Nothing)
+                    Using D As New WadDbTest(Me.bNorvivex, tConnection, Me.sDbPath, Me.sServer, sLogin(0), sLogin(1), nStat, Me.oOptions, Nothing)
                         D.ShowDialog()
                     End Using
                 End If
