@@ -78,18 +78,18 @@ Partial Public Class WinAlldat
    End Sub
 
    Private Sub mnuLanguages_Click(sender As Object, e As EventArgs) Handles mnuLanguages.Click
-      Dim c As Color
+      Dim oAlternatingRowsColor As Color
       ' The option stores the colour as an Int32 ARGB value; the fixed colour below is used when
       ' it is missing.
       If oOptions.ContainsKey("AlternatingRowsColor") Then
-         c = Color.FromArgb(CInt(oOptions("AlternatingRowsColor")))
+         oAlternatingRowsColor = Color.FromArgb(CInt(oOptions("AlternatingRowsColor")))
       Else
-         c = Color.FromArgb(254, 254, 216)
+         oAlternatingRowsColor = Color.FromArgb(254, 254, 216)
       End If
       ' With a debugger attached the editor opens modeless and is not disposed here, so it can
       ' stay open next to the program; otherwise it is modal and disposed on close.
       If Debugger.IsAttached Then
-         Dim frm As New EditLanguage(nStyle, c)
+         Dim frm As New EditLanguage(nStyle, oAlternatingRowsColor)
          frm.StartPosition = FormStartPosition.CenterParent
          If nStyle = 0 Then
             ' For style 0 a missing ClassicTabPage option acts like True and gives the tab pages
@@ -110,7 +110,7 @@ Partial Public Class WinAlldat
          End If
          frm.Show()
       Else
-         Using frm As New EditLanguage(nStyle, c)
+         Using frm As New EditLanguage(nStyle, oAlternatingRowsColor)
             frm.StartPosition = FormStartPosition.CenterParent
             If nStyle = 0 Then
                If oOptions.ContainsKey("ClassicTabPage") Then
