@@ -75,13 +75,13 @@ Partial Public Class WinAlldat
     Private Sub mnuTransfer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTransfer.Click
         Using wDat2Access As New Database(tConnection, "")
             Dim bExists As Boolean
-            Dim sAE() As String = Nothing
+            Dim sTables() As String = Nothing
             bExists = False
-            If wDat2Access.GetTables(sAE, False) Then
-                For Each sA As String In sAE
+            If wDat2Access.GetTables(sTables, False) Then
+                For Each sTable As String In sTables
                     ' Names are lower-cased and stripped of quotes because table names may come
                     ' back quoted.
-                    If sA.ToLower().Replace("'", "") = "tblexportdatatmp" Then
+                    If sTable.ToLower().Replace("'", "") = "tblexportdatatmp" Then
                         bExists = True
                     End If
                 Next
