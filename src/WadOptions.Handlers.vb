@@ -255,11 +255,11 @@ Partial Public Class WadOptions
             ' The resource text is Base64 decoded and decompressed, then line feeds become "|" and
             ' tabs are dropped, so each "|" part is one entry. An entry without a ";" throws here.
             ' Without the resource the list stays empty.
-            Dim ftpDict() As String = If(String.IsNullOrEmpty(ftpList), New String() {}, Crypt.DecompressString(Crypt.Base64DecodeBinary(ftpList), False).Replace(CStr(Convert.ToChar(10)), "|").Replace(CStr(Convert.ToChar(9)), "").Split(CChar("|")))
+            Dim asFtpEntries() As String = If(String.IsNullOrEmpty(ftpList), New String() {}, Crypt.DecompressString(Crypt.Base64DecodeBinary(ftpList), False).Replace(CStr(Convert.ToChar(10)), "|").Replace(CStr(Convert.ToChar(9)), "").Split(CChar("|")))
             ' The empty pair lets the combo offer "no subject" and still find a dictionary match.
             Me.dicFtpList.Add("", "")
             Me.coSubject.Items.Add("")
-            For Each ftpValue As String In ftpDict
+            For Each ftpValue As String In asFtpEntries
                 ' The dictionary is keyed by the text after the ";", which is also what coSubject
                 ' shows, so a selection maps back to the part before it. Two entries with the same
                 ' display text make Add throw.
