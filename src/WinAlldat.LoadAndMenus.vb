@@ -465,10 +465,10 @@ Partial Public Class WinAlldat
 
     Private Sub MenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        Dim s As String = dicDocumentationFiles(DirectCast(sender, ToolStripMenuItem).Name).ToString
+        Dim sFile As String = dicDocumentationFiles(DirectCast(sender, ToolStripMenuItem).Name).ToString
 
-        If String.IsNullOrWhiteSpace(CreateOpenString(s, -1)) Then
-            MessageBox.Show(oLanguage.CT("Kein Anzeigeprogramm für") & " " & GetFileExtension(s) & oLanguage.CT("-Dateien installiert!"), Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If String.IsNullOrWhiteSpace(CreateOpenString(sFile, -1)) Then
+            MessageBox.Show(oLanguage.CT("Kein Anzeigeprogramm für") & " " & GetFileExtension(sFile) & oLanguage.CT("-Dateien installiert!"), Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
 
@@ -479,7 +479,7 @@ Partial Public Class WinAlldat
             With pResource
 
                 .StartInfo.UseShellExecute = True
-                .StartInfo.FileName = s
+                .StartInfo.FileName = sFile
                 .Start()
 
             End With
