@@ -343,9 +343,9 @@ Partial Public Class WinAlldat
     Private Sub mnuDbIntegrityTest_Click(sender As Object, e As EventArgs) Handles mnuCheckDatabaseIntegrity.Click
         Dim sResult As String = WadFunctions.CheckDatabaseIntegrity(mnuCheckDatabaseIntegrity.Text, tConnection, bNorvivex)
         ' The viewer is modeless and is not disposed here.
-        Dim sForm As New WadTextViewer(sResult, mnuCheckDatabaseIntegrity.Text, True, oLanguage.Style)
-        sForm.StartPosition = FormStartPosition.CenterParent
-        sForm.Show()
+        Dim frmTextViewer As New WadTextViewer(sResult, mnuCheckDatabaseIntegrity.Text, True, oLanguage.Style)
+        frmTextViewer.StartPosition = FormStartPosition.CenterParent
+        frmTextViewer.Show()
     End Sub
 
     Private Sub mnuDbIntegrityRepair_Click(sender As Object, e As EventArgs) Handles mnuRepairDatabaseIntegrity.Click
