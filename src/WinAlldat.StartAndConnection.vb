@@ -271,11 +271,11 @@ Partial Public Class WinAlldat
             ElseIf Files.ExistFile(Path.Combine(Directorys.GetBaseDirectory, "winalldatback.jpg")) Then
                 img = Image.FromFile(Path.Combine(Directorys.GetBaseDirectory, "winalldatback.jpg"))
             Else
-                Dim frmResourceManager As New System.Resources.ResourceManager("cynedex.WadBitmaps", Me.GetType().Assembly)
+                Dim rm As New System.Resources.ResourceManager("cynedex.WadBitmaps", Me.GetType().Assembly)
                 If bNorvivex Then
-                    img = DirectCast(frmResourceManager.GetObject("winalldatbackessca"), System.Drawing.Image)
+                    img = DirectCast(rm.GetObject("winalldatbackessca"), System.Drawing.Image)
                 Else
-                    img = DirectCast(frmResourceManager.GetObject("winalldatback"), System.Drawing.Image)
+                    img = DirectCast(rm.GetObject("winalldatback"), System.Drawing.Image)
                 End If
 
             End If
