@@ -158,8 +158,8 @@ Partial Public Class WinAlldat
                 If Me.bNorvivex Then
                     ' Only NORVIVEX installs pass an AboutNorvivex instance; all others pass
                     ' Nothing.
-                    Dim o As New AboutNorvivex("", False, Me.nNorvivexStat)
-                    Using D As New WadDbTest(Me.bNorvivex, tConnection, Me.sDbPath, Me.sServer, sLogin(0), sLogin(1), nStat, Me.oOptions, o)
+                    Dim oAboutForm As New AboutNorvivex("", False, Me.nNorvivexStat)
+                    Using D As New WadDbTest(Me.bNorvivex, tConnection, Me.sDbPath, Me.sServer, sLogin(0), sLogin(1), nStat, Me.oOptions, oAboutForm)
                         D.ShowDialog()
                     End Using
                 Else
@@ -173,8 +173,8 @@ Partial Public Class WinAlldat
             ' receives Nothing for both credentials.
             Me.InitConnection("", "")
             If Me.bNorvivex Then
-                Dim o As New AboutNorvivex("", False, Me.nNorvivexStat)
-                Using D As New WadDbTest(Me.bNorvivex, tConnection, Me.sDbPath, Me.sServer, Nothing, Nothing, nStat, Me.oOptions, o)
+                Dim oAboutForm As New AboutNorvivex("", False, Me.nNorvivexStat)
+                Using D As New WadDbTest(Me.bNorvivex, tConnection, Me.sDbPath, Me.sServer, Nothing, Nothing, nStat, Me.oOptions, oAboutForm)
                     D.ShowDialog()
                 End Using
             Else
