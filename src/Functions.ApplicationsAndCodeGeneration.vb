@@ -87,8 +87,8 @@ Partial Class Functions
     ''' saved.
     ''' </summary>
     Public Shared Function ScreenShot(Optional ByVal sFile As String = "", Optional ByVal oFormat As ImageFormat = Nothing) As Bitmap
-        Dim bmp As Rectangle = Screen.PrimaryScreen.Bounds
-        Dim oBitmap As New Bitmap(bmp.Width, bmp.Height)
+        Dim oScreenBounds As Rectangle = Screen.PrimaryScreen.Bounds
+        Dim oBitmap As New Bitmap(oScreenBounds.Width, oScreenBounds.Height)
         Dim oGraphics As Graphics = Graphics.FromImage(oBitmap)
         oGraphics.CopyFromScreen(0, 0, 0, 0, oBitmap.Size)
         oGraphics.Dispose()
