@@ -868,7 +868,7 @@ Public Class HTMLConverter
             sHtml = System.Uri.UnescapeDataString(sHtml)
         Loop
         sHtml = System.Web.HttpUtility.HtmlDecode(sHtml)
-        Dim aRes As New Dictionary(Of String, String)
+        Dim dicEntities As New Dictionary(Of String, String)
 
         ' This catches numeric forms that HtmlDecode leaves alone, such as "&#65" or "&65"
         ' without a semicolon; both become "A". When a ";" is present the number does not
@@ -878,15 +878,15 @@ Public Class HTMLConverter
         For Each m As Match In oRegex.Matches(sHtml)
             ' The dictionary keeps each distinct match once, so each key is replaced in a
             ' single Replace call below.
-            If Not aRes.ContainsKey(m.Value) Then
+            If Not dicEntities.ContainsKey(m.Value) Then
                 Try
-                    aRes.Add(m.Value, Convert.ToChar(Convert.ToInt32(m.Value.Replace("#", "").Replace("&", ""))))
+                    dicEntities.Add(m.Value, Convert.ToChar(Convert.ToInt32(m.Value.Replace("#", "").Replace("&", ""))))
                 Catch
                 End Try
             End If
         Next
 
-        For Each kvp As KeyValuePair(Of String, String) In aRes
+        For Each kvp As KeyValuePair(Of String, String) In dicEntities
             sHtml = sHtml.Replace(kvp.Key, kvp.Value)
         Next
 
