@@ -732,16 +732,16 @@ Public Structure CSV_IMPORT
         'I have modified this from the original post in order to handle possible null obj
         structObj = CType(obj, CSV_IMPORT)
         If obj IsNot Nothing Then
-            Dim bRe As Boolean = True
+            Dim bErrorListsEqual As Boolean = True
             ' oCsvErrors must be non-Nothing on both sides, or Count throws
             ' NullReferenceException. Two error lists are equal only when they hold the same
             ' messages in the same order.
             If structObj.oCsvErrors.Count <> oCsvErrors.Count Then
-                bRe = False
+                bErrorListsEqual = False
             Else
                 For i = 0 To oCsvErrors.Count - 1
                     If oCsvErrors(i) <> structObj.oCsvErrors(i) Then
-                        bRe = False
+                        bErrorListsEqual = False
                         Exit For
                     End If
                 Next
@@ -755,7 +755,7 @@ Public Structure CSV_IMPORT
                  (Me.bHasColumnErrors = structObj.bHasColumnErrors) AndAlso _
                  (Me.nColumnDiff = structObj.nColumnDiff) AndAlso _
                  (Me.bHasErrors = structObj.bHasErrors) AndAlso _
-                 (bRe = True)
+                 (bErrorListsEqual = True)
         Else
             Equals = False
         End If
