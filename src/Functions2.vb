@@ -203,7 +203,7 @@ Public Class Functions2
     End Function
 
     Public Shared Function GetOptionsAll(ByVal tConnection As DB_Connection, ByVal sOptionsParam As String) As List(Of Object)
-        Dim lstOption As New List(Of Object), tOption As New OPTIONS, bS As Boolean = False
+        Dim lstOption As New List(Of Object), tOption As New OPTIONS, bOptionTypeSet As Boolean = False
 
         Dim sql As String
         Dim sRowData() As String = Nothing
@@ -220,7 +220,7 @@ Public Class Functions2
                 Try
                     If Not CBool(sRowData(3)) And Not CBool(sRowData(4)) Then
                         tOption.eOptionType = OptionType.Option_Local
-                        bS = True
+                        bOptionTypeSet = True
                     End If
                 Catch
                 End Try
@@ -229,18 +229,18 @@ Public Class Functions2
                 Try
                     If CBool(sRowData(3)) Then
                         tOption.eOptionType = OptionType.Option_Global
-                        bS = True
+                        bOptionTypeSet = True
                     End If
                 Catch
                 End Try
                 Try
                     If CBool(sRowData(4)) Then
                         tOption.eOptionType = OptionType.Option_User
-                        bS = True
+                        bOptionTypeSet = True
                     End If
                 Catch
                 End Try
-                If bS Then
+                If bOptionTypeSet Then
                     tOption.sOption = sRowData(0)
                     tOption.sValue = sRowData(2)
                     ' OPTIONS is a structure, so Add stores a copy and reusing tOption does not
