@@ -13,13 +13,13 @@ Partial Public Class EMail
         ' ToLowerInvariant ignores the current thread culture, so "GIF" lowers to "gif" even
         ' under a Turkish culture. If the helper returns
         ' Nothing, ToLowerInvariant throws here before any case is tried.
-        Dim sExlt As String = Files.GetFileExtension(sFileName).ToLowerInvariant.Replace(".", "")
+        Dim sExtension As String = Files.GetFileExtension(sFileName).ToLowerInvariant.Replace(".", "")
         ' Select Case compares whole strings and takes the first Case that matches. So "doc"
         ' never catches "docx", and an extension listed twice would only ever reach its
         ' earlier entry. Every label is lower-case with no dot. A label with a capital letter
         ' or a dot could never match the key built above under the default binary string
         ' comparison.
-        Select Case sExlt
+        Select Case sExtension
 
             ' Labels are compared as text even when they look numeric, so "323" matches only
             ' that exact string, and any other run of digits reaches Case Else.
