@@ -114,9 +114,9 @@ Public Class DataGridViewNumericUpDownCell
             ctl.Value = CDec(Me.Value)
         Catch ex As Exception
             ctl.Value = ctl.Minimum
-            Dim d As Decimal
-            If Me.Value IsNot Nothing AndAlso Decimal.TryParse(Convert.ToString(Me.Value), d) Then
-                ctl.Value = Math.Min(Math.Max(d, ctl.Minimum), ctl.Maximum)
+            Dim nValue As Decimal
+            If Me.Value IsNot Nothing AndAlso Decimal.TryParse(Convert.ToString(Me.Value), nValue) Then
+                ctl.Value = Math.Min(Math.Max(nValue, ctl.Minimum), ctl.Maximum)
             End If
         End Try
     End Sub
