@@ -397,11 +397,11 @@ Partial Public Class Database
     Public Function GetDataRowHashHex(ByVal nRowNumber As Integer, ByVal sMisingRows As String) As String
         Dim dicMissingRows As New Dictionary(Of Integer, Integer)
         If Not String.IsNullOrEmpty(sMisingRows) Then
-            Dim asMJR() As String = sMisingRows.Split(","c)
-            For n As Integer = 0 To asMJR.Length - 1
-                Dim nMAJ As Integer
-                If Integer.TryParse(asMJR(n), nMAJ) Then
-                    dicMissingRows.Add(nMAJ - 1, nMAJ - 1)
+            Dim asMissingRows() As String = sMisingRows.Split(","c)
+            For n As Integer = 0 To asMissingRows.Length - 1
+                Dim nMissingRow As Integer
+                If Integer.TryParse(asMissingRows(n), nMissingRow) Then
+                    dicMissingRows.Add(nMissingRow - 1, nMissingRow - 1)
                 End If
             Next
         End If
@@ -439,11 +439,11 @@ Partial Public Class Database
     Public Function GetValueStringHashHex(ByVal sMisingRows As String) As String
         Dim dicMissingRows As New Dictionary(Of Integer, Integer)
         If Not String.IsNullOrEmpty(sMisingRows) Then
-            Dim asMJR() As String = sMisingRows.Split(","c)
-            For n As Integer = 0 To asMJR.Length - 1
-                Dim nMAJ As Integer
-                If Integer.TryParse(asMJR(n), nMAJ) Then
-                    dicMissingRows.Add(nMAJ - 1, nMAJ - 1)
+            Dim asMissingRows() As String = sMisingRows.Split(","c)
+            For n As Integer = 0 To asMissingRows.Length - 1
+                Dim nMissingRow As Integer
+                If Integer.TryParse(asMissingRows(n), nMissingRow) Then
+                    dicMissingRows.Add(nMissingRow - 1, nMissingRow - 1)
                 End If
             Next
         End If
