@@ -947,13 +947,13 @@ Friend NotInheritable Class Directorys
     Public Shared Function DirectoryHasSubs(ByVal sFolder As String, Optional ByVal bFiles As Boolean = True) As Boolean
         Try
             ' Subfolders are checked before files, and the first entry found returns True.
-            Dim sDir() As DirectoryInfo = New DirectoryInfo(sFolder.Trim()).GetDirectories()
-            For Each sD As DirectoryInfo In sDir
+            Dim diSubfolders() As DirectoryInfo = New DirectoryInfo(sFolder.Trim()).GetDirectories()
+            For Each diSubfolder As DirectoryInfo In diSubfolders
                 Return True
             Next
             If bFiles Then
-                Dim sFi() As FileInfo = New DirectoryInfo(sFolder.Trim()).GetFiles()
-                For Each sF As FileInfo In sFi
+                Dim fiFiles() As FileInfo = New DirectoryInfo(sFolder.Trim()).GetFiles()
+                For Each fiFile As FileInfo In fiFiles
                     Return True
                 Next
             End If
@@ -983,17 +983,17 @@ Friend NotInheritable Class Directorys
             ' This overload checks files first. The result is the same as the other overload, only
             ' the order of work differs.
             If bFiles Then
-                Dim sFi() As FileInfo = New DirectoryInfo(sFolder.Trim()).GetFiles()
-                For Each sF As FileInfo In sFi
+                Dim fiFiles() As FileInfo = New DirectoryInfo(sFolder.Trim()).GetFiles()
+                For Each fiFile As FileInfo In fiFiles
                     Return True
                 Next
-                Dim sDir() As DirectoryInfo = New DirectoryInfo(sFolder.Trim()).GetDirectories()
-                For Each sD As DirectoryInfo In sDir
+                Dim diSubfolders() As DirectoryInfo = New DirectoryInfo(sFolder.Trim()).GetDirectories()
+                For Each diSubfolder As DirectoryInfo In diSubfolders
                     Return True
                 Next
             Else
-                Dim sDir() As DirectoryInfo = New DirectoryInfo(sFolder.Trim()).GetDirectories()
-                For Each sD As DirectoryInfo In sDir
+                Dim diSubfolders() As DirectoryInfo = New DirectoryInfo(sFolder.Trim()).GetDirectories()
+                For Each diSubfolder As DirectoryInfo In diSubfolders
                     Return True
                 Next
             End If
