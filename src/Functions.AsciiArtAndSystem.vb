@@ -201,8 +201,7 @@ Public Structure HiLoCalc
                         Dim x As Integer = i_box_x + x_offset
                         Try
                             Dim clr As Color = picBitmap.GetPixel(x, y)
-                            Dim b As Integer = CInt(clr.GetBrightness * 10)
-                            sum += b
+                            sum += CInt(clr.GetBrightness * 10)
                         Catch
                             ' A pixel outside the image counts as full brightness 10, so cells on
                             ' the edge lean toward the blank end of the ramp.
