@@ -175,7 +175,7 @@ Public Class CopyDatabase
         ' CRLF is replaced before the bare LF so that one line break gives one separator. For
         ' example, "UPDATE a SET x=1" CRLF "UPDATE b SET y=2" LF becomes "UPDATE a SET x=1|UPDATE
         ' b SET y=2|".
-        sUpdateScript = sUpdateScript.Replace(Environment.NewLine, "|").Replace(Convert.ToChar(10), "|").Replace(Convert.ToChar(11), "|")
+        sUpdateScript = sUpdateScript.Replace(Environment.NewLine, "|").Replace(ControlChars.Lf, "|").Replace(ControlChars.VerticalTab, "|")
 
         ' Every "|" splits, so no single update statement may contain that character.
         Dim aUpdate() As String = sUpdateScript.Split("|")

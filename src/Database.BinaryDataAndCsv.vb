@@ -638,12 +638,12 @@ Partial Public Class Database
         End If
 
         'Replace 1310 with 10
-        sCsvString = sCsvString.Replace(Convert.ToChar(13) & Convert.ToChar(10), Convert.ToChar(10))
+        sCsvString = sCsvString.Replace(ControlChars.Cr & ControlChars.Lf, ControlChars.Lf)
         'Replace 13 with 10
-        sCsvString = sCsvString.Replace(Convert.ToChar(13), Convert.ToChar(10))
+        sCsvString = sCsvString.Replace(ControlChars.Cr, ControlChars.Lf)
 
         'Get sql commands in array
-        Dim asSqlCommand() As String = sCsvString.Split(Convert.ToChar(10))
+        Dim asSqlCommand() As String = sCsvString.Split(ControlChars.Lf)
 
         Dim sResult As String = ""
         Dim sReturnscript As String = ""
@@ -727,12 +727,12 @@ Partial Public Class Database
         End If
 
         'Replace 1310 with 10
-        sCsvString = sCsvString.Replace(Convert.ToChar(13) & Convert.ToChar(10), Convert.ToChar(10))
+        sCsvString = sCsvString.Replace(ControlChars.Cr & ControlChars.Lf, ControlChars.Lf)
         'Replace 13 with 10
-        sCsvString = sCsvString.Replace(Convert.ToChar(13), Convert.ToChar(10))
+        sCsvString = sCsvString.Replace(ControlChars.Cr, ControlChars.Lf)
 
         'Get sql commands in array
-        Dim asSqlCommand() As String = sCsvString.Split(Convert.ToChar(10))
+        Dim asSqlCommand() As String = sCsvString.Split(ControlChars.Lf)
 
         Dim sResult As String = ""
         Dim sReturnscript As String = ""
@@ -813,12 +813,12 @@ Partial Public Class Database
         End If
 
         'Replace 1310 with 10
-        sCsvString = sCsvString.Replace(Convert.ToChar(13) & Convert.ToChar(10), Convert.ToChar(10))
+        sCsvString = sCsvString.Replace(ControlChars.Cr & ControlChars.Lf, ControlChars.Lf)
         'Replace 13 with 10
-        sCsvString = sCsvString.Replace(Convert.ToChar(13), Convert.ToChar(10))
+        sCsvString = sCsvString.Replace(ControlChars.Cr, ControlChars.Lf)
 
         'Get sql commands in array
-        Dim asSqlCommand() As String = sCsvString.Split(Convert.ToChar(10))
+        Dim asSqlCommand() As String = sCsvString.Split(ControlChars.Lf)
 
         Dim sResult As String = ""
         Dim sReturnscript As String = ""
@@ -894,12 +894,12 @@ Partial Public Class Database
         End If
 
         'Replace 1310 with 10
-        sCsvString = sCsvString.Replace(Convert.ToChar(13) & Convert.ToChar(10), Convert.ToChar(10))
+        sCsvString = sCsvString.Replace(ControlChars.Cr & ControlChars.Lf, ControlChars.Lf)
         'Replace 13 with 10
-        sCsvString = sCsvString.Replace(Convert.ToChar(13), Convert.ToChar(10))
+        sCsvString = sCsvString.Replace(ControlChars.Cr, ControlChars.Lf)
 
         'Get sql commands in array
-        Dim asSqlCommand() As String = sCsvString.Split(Convert.ToChar(10))
+        Dim asSqlCommand() As String = sCsvString.Split(ControlChars.Lf)
 
         Dim sResult As String = ""
         Dim sReturnscript As String = ""

@@ -231,10 +231,10 @@ Partial Public Class Database
             End If
         End If
 
-        sCsvString1 = sCsvString1.Replace(Convert.ToChar(13) & Convert.ToChar(10), Convert.ToChar(10))
-        sCsvString1 = sCsvString1.Replace(Convert.ToChar(13), Convert.ToChar(10))
+        sCsvString1 = sCsvString1.Replace(ControlChars.Cr & ControlChars.Lf, ControlChars.Lf)
+        sCsvString1 = sCsvString1.Replace(ControlChars.Cr, ControlChars.Lf)
 
-        Dim asRows1() As String = sCsvString1.Split(Convert.ToChar(10))
+        Dim asRows1() As String = sCsvString1.Split(ControlChars.Lf)
         Dim sCol1() As String = {""}
         If asRows1.Length > 0 Then
             sCol1 = asRows1(0).ToLower().Split(sDelimiter1)
@@ -243,10 +243,10 @@ Partial Public Class Database
             Next
         End If
 
-        sCsvString2 = sCsvString2.Replace(Convert.ToChar(13) & Convert.ToChar(10), Convert.ToChar(10))
-        sCsvString2 = sCsvString2.Replace(Convert.ToChar(13), Convert.ToChar(10))
+        sCsvString2 = sCsvString2.Replace(ControlChars.Cr & ControlChars.Lf, ControlChars.Lf)
+        sCsvString2 = sCsvString2.Replace(ControlChars.Cr, ControlChars.Lf)
 
-        Dim asRows2() As String = sCsvString2.Split(Convert.ToChar(10))
+        Dim asRows2() As String = sCsvString2.Split(ControlChars.Lf)
         Dim sCol2() As String = {""}
         Dim dicColumnIndex As New Dictionary(Of String, Integer)
         If asRows2.Length > 0 Then

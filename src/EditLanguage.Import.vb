@@ -18,7 +18,7 @@ Partial Public Class EditLanguage
 				Dim sHugo() As String
 				' CR is removed before splitting on LF, so files with CRLF and with LF line ends
 				' give the same lines.
-				sHugo = Me.GetChangeText(Me.fbdProject.SelectedPath, "oLanguage").Replace(Convert.ToChar(13), "").Split(Convert.ToChar(10))
+				sHugo = Me.GetChangeText(Me.fbdProject.SelectedPath, "oLanguage").Replace(ControlChars.Cr, "").Split(ControlChars.Lf)
 				For Each item As String In sHugo
 					' Blank lines are skipped here. The file import below passes every line, blank
 					' ones included, to CT.
@@ -40,7 +40,7 @@ Partial Public Class EditLanguage
 					' GetChangeText.
 					ReadWrite1.CodePage = System.Text.Encoding.UTF8
 
-					Dim sText() As String = ReadWrite1.ReadFileToString.Replace(Convert.ToChar(13), "").Split(Convert.ToChar(10))
+					Dim sText() As String = ReadWrite1.ReadFileToString.Replace(ControlChars.Cr, "").Split(ControlChars.Lf)
 					For Each item As String In sText
 						Call Me.oLanguage.CT(item)
 					Next item
@@ -127,7 +127,7 @@ Partial Public Class EditLanguage
 		Dim Background As Background = CType(e.Argument, Background)
 
 		Dim sLanguage As String() = Nothing
-		Dim sObject As String() = Background.sText.Replace(Convert.ToChar(13), "").Split(Convert.ToChar(10))
+		Dim sObject As String() = Background.sText.Replace(ControlChars.Cr, "").Split(ControlChars.Lf)
 		Dim sSQLScript As New System.Text.StringBuilder()
 
 		Using db1 As New Database(Background.tConnection, "")
@@ -169,7 +169,7 @@ Partial Public Class EditLanguage
 		Dim Background As Background = CType(e.Argument, Background)
 
 		Dim sLanguage As String() = Nothing
-		Dim sObject As String() = Background.sText.Replace(Convert.ToChar(13), "").Split(Convert.ToChar(10))
+		Dim sObject As String() = Background.sText.Replace(ControlChars.Cr, "").Split(ControlChars.Lf)
 		Dim sSQLScript As New System.Text.StringBuilder()
 		Using db1 As New Database(Background.tConnection, "")
 			db1.DataTableName = "LANGUAGES"
@@ -199,7 +199,7 @@ Partial Public Class EditLanguage
 		Dim Background As Background = CType(e.Argument, Background)
 
 		Dim sLanguage As String() = Nothing
-		Dim sObject As String() = Background.sText.Replace(Convert.ToChar(13), "").Split(Convert.ToChar(10))
+		Dim sObject As String() = Background.sText.Replace(ControlChars.Cr, "").Split(ControlChars.Lf)
 		Dim sSQLScript As New System.Text.StringBuilder()
 
 		' Set on the worker thread. It is cleared again in RunWorkerCompleted.
@@ -233,7 +233,7 @@ Partial Public Class EditLanguage
 		Dim Background As Background = CType(e.Argument, Background)
 
 		Dim sLanguage As String() = Nothing
-		Dim sObject As String() = Background.sText.Replace(Convert.ToChar(13), "").Split(Convert.ToChar(10))
+		Dim sObject As String() = Background.sText.Replace(ControlChars.Cr, "").Split(ControlChars.Lf)
 		Dim sSQLScript As New System.Text.StringBuilder()
 
 		Me.bPopulate = True
@@ -272,7 +272,7 @@ Partial Public Class EditLanguage
 		Dim Background As Background = CType(e.Argument, Background)
 
 		Dim sLanguage As String() = Nothing
-		Dim sObject As String() = Background.sText.Replace(Convert.ToChar(13), "").Split(Convert.ToChar(10))
+		Dim sObject As String() = Background.sText.Replace(ControlChars.Cr, "").Split(ControlChars.Lf)
 		Dim sSQLScript As New System.Text.StringBuilder()
 
 		Me.bPopulate = True

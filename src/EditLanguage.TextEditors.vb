@@ -116,7 +116,7 @@ Partial Public Class EditLanguage
                 ' earlier line is scanned again on each row. Repeating them changes nothing,
                 ' because no replacement result contains its own search word, e.g. "Kontakt
                 ' Stoffart" no longer holds "Kontaktstoffart".
-                sBuilder.AppendLine(sData(1).Replace("&", "").Replace(Convert.ToChar(10), "|").Replace(Convert.ToChar(13), "|").Replace("||", "|")).Replace("Kontaktstoffart", "Kontakt Stoffart").Replace("Blockbezeichnung", "Block-Bezeichnung").Replace("Formatierungshilfe", "Formatierungs-Hilfe")
+                sBuilder.AppendLine(sData(1).Replace("&", "").Replace(ControlChars.Lf, "|").Replace(ControlChars.Cr, "|").Replace("||", "|")).Replace("Kontaktstoffart", "Kontakt Stoffart").Replace("Blockbezeichnung", "Block-Bezeichnung").Replace("Formatierungshilfe", "Formatierungs-Hilfe")
             Next i
         End Using
         dfEditor.Text = sBuilder.ToString
@@ -157,7 +157,7 @@ Partial Public Class EditLanguage
                 dbData.GetDataRow(sData, i)
 
                 ' Same query as the text export, but column 2 gives the tooltip text.
-                sBuilder.AppendLine(sData(2).Replace("&", "").Replace(Convert.ToChar(10), "|").Replace(Convert.ToChar(13), "|").Replace("||", "|"))
+                sBuilder.AppendLine(sData(2).Replace("&", "").Replace(ControlChars.Lf, "|").Replace(ControlChars.Cr, "|").Replace("||", "|"))
             Next i
         End Using
         dfEditor.Text = sBuilder.ToString
@@ -196,7 +196,7 @@ Partial Public Class EditLanguage
             For i = 0 To dbData.DataRowCount - 1
                 dbData.GetDataRow(sData, i)
 
-                sBuilder.AppendLine(sData(0).Replace("&", "").Replace(Convert.ToChar(10), "|").Replace(Convert.ToChar(13), "|").Replace("||", "|")).Replace("Kontaktstoffart", "Kontakt Stoffart").Replace("Blockbezeichnung", "Block-Bezeichnung").Replace("Formatierungshilfe", "Formatierungs-Hilfe")
+                sBuilder.AppendLine(sData(0).Replace("&", "").Replace(ControlChars.Lf, "|").Replace(ControlChars.Cr, "|").Replace("||", "|")).Replace("Kontaktstoffart", "Kontakt Stoffart").Replace("Blockbezeichnung", "Block-Bezeichnung").Replace("Formatierungshilfe", "Formatierungs-Hilfe")
             Next i
         End Using
         dfEditor2.Text = sBuilder.ToString
@@ -237,7 +237,7 @@ Partial Public Class EditLanguage
 
                 ' HELP_STRING is index 1. The help link export below writes into the same editor
                 ' and replaces this content.
-                sBuilder.AppendLine(sData(1).Replace("&", "").Replace(Convert.ToChar(10), "|").Replace(Convert.ToChar(13), "|").Replace("||", "|"))
+                sBuilder.AppendLine(sData(1).Replace("&", "").Replace(ControlChars.Lf, "|").Replace(ControlChars.Cr, "|").Replace("||", "|"))
             Next i
         End Using
         dfEditor3.Text = sBuilder.ToString
@@ -276,7 +276,7 @@ Partial Public Class EditLanguage
                 ' HELP_NAMESPACE is index 2. Help strings and help links share dfEditor3, so the
                 ' editor holds whichever list was loaded last, and either import button reads that
                 ' text.
-                sBuilder.AppendLine(sData(2).Replace("&", "").Replace(Convert.ToChar(10), "|").Replace(Convert.ToChar(13), "|").Replace("||", "|"))
+                sBuilder.AppendLine(sData(2).Replace("&", "").Replace(ControlChars.Lf, "|").Replace(ControlChars.Cr, "|").Replace("||", "|"))
             Next i
         End Using
         dfEditor3.Text = sBuilder.ToString

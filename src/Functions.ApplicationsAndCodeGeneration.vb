@@ -140,8 +140,8 @@ Partial Class Functions
                 ' which lands in the Catch.
                 If sFile.StartsWith("""") Then
                     sFile = sFile.Substring(1)
-                    oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(Chr(34)))
-                    oProcess.StartInfo.Arguments = sFile.Substring(sFile.IndexOf(Chr(34)) + 1)
+                    oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(ControlChars.Quote))
+                    oProcess.StartInfo.Arguments = sFile.Substring(sFile.IndexOf(ControlChars.Quote) + 1)
                 Else
                     oProcess.StartInfo.FileName = If(IO.File.Exists(sFile), sFile, sFile.Substring(0, sFile.IndexOf(" ")))
                     oProcess.StartInfo.Arguments = If(IO.File.Exists(sFile), "", sFile.Substring(sFile.IndexOf(" ") + 1))
@@ -155,8 +155,8 @@ Partial Class Functions
                     sFile = CreateOpenString(sOrgFile, 1)
                     If sFile.StartsWith("""") Then
                         sFile = sFile.Substring(1)
-                        oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(Chr(34)))
-                        oProcess.StartInfo.Arguments = sFile.Substring(sFile.IndexOf(Chr(34)) + 1)
+                        oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(ControlChars.Quote))
+                        oProcess.StartInfo.Arguments = sFile.Substring(sFile.IndexOf(ControlChars.Quote) + 1)
                     Else
                         oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(" "))
                         oProcess.StartInfo.Arguments = sFile.Substring(sFile.IndexOf(" ") + 1)
@@ -181,8 +181,8 @@ Partial Class Functions
                 sFile = CreateOpenString(sFile)
                 If sFile.StartsWith("""") Then
                     sFile = sFile.Substring(1)
-                    oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(Chr(34)))
-                    oProcess.StartInfo.Arguments = sFile.Substring(sFile.IndexOf(Chr(34)) + 1)
+                    oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(ControlChars.Quote))
+                    oProcess.StartInfo.Arguments = sFile.Substring(sFile.IndexOf(ControlChars.Quote) + 1)
                 Else
                     oProcess.StartInfo.FileName = If(IO.File.Exists(sFile), sFile, sFile.Substring(0, sFile.IndexOf(" ")))
                     oProcess.StartInfo.Arguments = If(IO.File.Exists(sFile), "", sFile.Substring(sFile.IndexOf(" ") + 1))
@@ -197,8 +197,8 @@ Partial Class Functions
                     sFile = CreateOpenString(sOrgFile)
                     If sFile.StartsWith("""") Then
                         sFile = sFile.Substring(1)
-                        oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(Chr(34)))
-                        oProcess.StartInfo.Arguments = sFile.Substring(sFile.IndexOf(Chr(34)) + 1)
+                        oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(ControlChars.Quote))
+                        oProcess.StartInfo.Arguments = sFile.Substring(sFile.IndexOf(ControlChars.Quote) + 1)
                     Else
                         oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(" "))
                         oProcess.StartInfo.Arguments = sFile.Substring(sFile.IndexOf(" ") + 1)
@@ -224,21 +224,21 @@ Partial Class Functions
         ' A placeholder that is already quoted gets the bare path; an unquoted one gets the path
         ' wrapped in quotes and padding spaces. For example, "c:\app\x.exe" "%1" with C:\A B.pdf
         ' gives "c:\app\x.exe" "C:\A B.pdf".
-        If sOrgCode.Contains(Chr(34) & "%1" & Chr(34)) Then
+        If sOrgCode.Contains(ControlChars.Quote & "%1" & ControlChars.Quote) Then
             sOrgCode = sOrgCode.Replace("%1", sPath)
-        ElseIf sOrgCode.Contains(Chr(34) & "%*" & Chr(34)) Then
+        ElseIf sOrgCode.Contains(ControlChars.Quote & "%*" & ControlChars.Quote) Then
             sOrgCode = sOrgCode.Replace("%*", sPath)
         ElseIf sOrgCode.Contains("%1") Then
-            sOrgCode = sOrgCode.Replace("%1", " " & Chr(34) & sPath & Chr(34) & " ")
+            sOrgCode = sOrgCode.Replace("%1", " " & ControlChars.Quote & sPath & ControlChars.Quote & " ")
         ElseIf sOrgCode.Contains("%*") Then
-            sOrgCode = sOrgCode.Replace("%*", " " & Chr(34) & sPath & Chr(34) & " ")
-        ElseIf sOrgCode.Contains(Chr(34) & "/dde" & Chr(34)) Then
+            sOrgCode = sOrgCode.Replace("%*", " " & ControlChars.Quote & sPath & ControlChars.Quote & " ")
+        ElseIf sOrgCode.Contains(ControlChars.Quote & "/dde" & ControlChars.Quote) Then
             sOrgCode = sOrgCode.Replace("/dde", sPath)
         ElseIf sOrgCode.Contains("/dde") Then
-            sOrgCode = sOrgCode.Replace("/dde", " " & Chr(34) & sPath & Chr(34) & " ")
+            sOrgCode = sOrgCode.Replace("/dde", " " & ControlChars.Quote & sPath & ControlChars.Quote & " ")
         Else
             ' With no placeholder, the quoted path is appended as the only argument.
-            sOrgCode = sOrgCode & " " & Chr(34) & sPath & Chr(34) & " "
+            sOrgCode = sOrgCode & " " & ControlChars.Quote & sPath & ControlChars.Quote & " "
         End If
         ' A %* left over after %1 was substituted is dropped, so "x.exe" "%1" %* ends as "x.exe"
         ' "path".
@@ -260,7 +260,7 @@ Partial Class Functions
             sAppKey = sAppKey.Replace("%1", "")
             sAppKey = sAppKey.Replace("%*", "")
             sAppKey = sAppKey.Replace("/dde", "")
-            sAppKey = sAppKey.Replace(Chr(34), "")
+            sAppKey = sAppKey.Replace(ControlChars.Quote, "")
             If Not String.IsNullOrEmpty(sAppKey) AndAlso Files.ExistFile(sAppKey) AndAlso Not oAppDict.ContainsKey(sAppKey) Then
                 ReDim Preserve asAppList(nFoundApps)
                 ' The full command line for this entry is stored here, not the bare path used for
@@ -285,7 +285,7 @@ Partial Class Functions
             sAppKey = sAppKey.Replace("%1", "")
             sAppKey = sAppKey.Replace("%*", "")
             sAppKey = sAppKey.Replace("/dde", "")
-            sAppKey = sAppKey.Replace(Chr(34), "")
+            sAppKey = sAppKey.Replace(ControlChars.Quote, "")
             If Not String.IsNullOrEmpty(sAppKey) AndAlso Files.ExistFile(sAppKey) AndAlso Not oAppDict.ContainsKey(sAppKey) Then
                 ReDim Preserve asAppList(nFoundApps)
                 ' Here the bare program path is stored instead of a command line.
@@ -423,10 +423,10 @@ Partial Class Functions
 
     ''' <summary>
     ''' The default number 1 is the second entry in ReadApplication's numbering. The command must
-    ''' begin with a quoted program path, which Split(Chr(34))(1) takes out.
+    ''' begin with a quoted program path, which Split(ControlChars.Quote)(1) takes out.
     ''' </summary>
     Public Shared Function GetApplicationIcon(sExtention As String, Optional ByVal nApplicationNumber As Integer = 1) As System.Drawing.Icon
-        Dim sApp As String = ReadApplication(sExtention, nApplicationNumber).Split(Chr(34))(1)
+        Dim sApp As String = ReadApplication(sExtention, nApplicationNumber).Split(ControlChars.Quote)(1)
         Return System.Drawing.Icon.ExtractAssociatedIcon(sApp)
     End Function
     Public Shared Function ReadApplicationExtention(sExtention As String) As String

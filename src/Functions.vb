@@ -754,7 +754,7 @@ Friend Partial Class Functions
 		If sText.Contains(" ") Then
 			' Existing CR and LF are removed before splitting, so earlier line breaks are lost and
 			' the words on either side of them join.
-			sText = sText.Replace(Convert.ToChar(13), "").Replace(Convert.ToChar(10), "")
+			sText = sText.Replace(ControlChars.Cr, "").Replace(ControlChars.Lf, "")
 			Dim sPart() As String = sText.Split(" "c)
 			Dim sCurrentLine As String = ""
 			sText = ""

@@ -36,7 +36,7 @@ Public Class HTMLConverter
         ' would be escaped again; "<" would then end up as "&amp;lt;". Every replacement text
         ' below is plain ASCII, so no later step can match what an earlier one produced.
         sBuilder.Replace("&", "&amp;")
-        sBuilder.Replace(Convert.ToChar(34), "&quot;") 'Anführungszeichen
+        sBuilder.Replace(ControlChars.Quote, "&quot;") 'Anführungszeichen
         sBuilder.Replace(">", "&gt;")
         sBuilder.Replace("<", "&lt;")
 
@@ -323,7 +323,7 @@ Public Class HTMLConverter
 
         sBuilder = New StringBuilder(sData)
 
-        sBuilder.Replace("&quot;", Convert.ToChar(34)) 'Anführungszeichen
+        sBuilder.Replace("&quot;", ControlChars.Quote) 'Anführungszeichen
         sBuilder.Replace("&amp;", "&")
         sBuilder.Replace("&gt;", ">")
         sBuilder.Replace("&lt;", "<")
@@ -599,7 +599,7 @@ Public Class HTMLConverter
         sText = HTMLDecode(sHtml)
 
         'Remove new lines.
-        sText = sText.Replace(Convert.ToChar(13), "").Replace(Convert.ToChar(10), "")
+        sText = sText.Replace(ControlChars.Cr, "").Replace(ControlChars.Lf, "")
         'Fix for possible `/` leak - heading in <script>, <style> or <head> tags.
         sText = Regex.Replace(sText, "(/)+", "/")
         'Part of //fix for possible `/` leak.
@@ -680,7 +680,7 @@ Public Class HTMLConverter
         ' the backslash. They become a real line break and a real tab only here, so every step
         ' above treats them as plain text.
         sText = sText.Replace("\r", System.Environment.NewLine)
-        sText = sText.Replace("\t", Convert.ToChar(9))
+        sText = sText.Replace("\t", ControlChars.Tab)
         Return sText
 
     End Function

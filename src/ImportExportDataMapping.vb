@@ -137,7 +137,7 @@ Public Class ImportExportDataMapping
                 ' Line feeds are replaced with the delimiter, so the chosen lines join into one.
                 ' CR is dropped and char 11 becomes a line feed first, so "a;b" CR LF "c" with ";"
                 ' gives "a;b;c".
-                dfSampleFieldSequence.Text = oTextSelection.SelectedText.Replace(Convert.ToChar(13), "").Replace(Convert.ToChar(11), Convert.ToChar(10)).Replace(Convert.ToChar(10), coMappingCsvDelimiter.Text.Trim)
+                dfSampleFieldSequence.Text = oTextSelection.SelectedText.Replace(ControlChars.Cr, "").Replace(ControlChars.VerticalTab, ControlChars.Lf).Replace(ControlChars.Lf, coMappingCsvDelimiter.Text.Trim)
                 If rbMappingHl7.Checked Then
                     ' HL7 components are split at "|" like fields, because the delimiter is forced
                     ' to "|" for HL7.

@@ -68,8 +68,8 @@ Public Class NameGenerator
         ' Entries inside a section are separated by char 10 or 11; both become "|". Char 13 is
         ' dropped so CR LF line ends leave nothing behind.
         For i As Int32 = 0 To names.Length - 1
-            names(i) = names(i).Replace(Convert.ToChar(10), "|").Replace(Convert.ToChar(11), "|")
-            names(i) = names(i).Replace(Convert.ToChar(13), "")
+            names(i) = names(i).Replace(ControlChars.Lf, "|").Replace(ControlChars.VerticalTab, "|")
+            names(i) = names(i).Replace(ControlChars.Cr, "")
         Next
 
         Dim lname() As String = names(2).Split("|"c) ' lastNames

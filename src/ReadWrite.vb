@@ -425,7 +425,7 @@ Public Class ReadWrite : Implements IDisposable
         Try
             ' Vertical tabs count as line breaks. Split keeps empty pieces: "a", LF, "b", LF
             ' gives three parts, so a trailing line break adds one to the count.
-            asLines = ReadFileToString(sFileName).Replace(Convert.ToChar(11), Convert.ToChar(10)).Split(Convert.ToChar(10))
+            asLines = ReadFileToString(sFileName).Replace(ControlChars.VerticalTab, ControlChars.Lf).Split(ControlChars.Lf)
             Return asLines.Length
         Catch oEx As System.ArgumentNullException
             LastError = oEx.ToString()
@@ -446,7 +446,7 @@ Public Class ReadWrite : Implements IDisposable
         Dim asLines() As String
 
         Try
-            asLines = ReadFileToString().Replace(Convert.ToChar(11), Convert.ToChar(10)).Split(Convert.ToChar(10))
+            asLines = ReadFileToString().Replace(ControlChars.VerticalTab, ControlChars.Lf).Split(ControlChars.Lf)
             Return asLines.Length
         Catch oEx As ArgumentNullException
             LastError = oEx.ToString()
@@ -482,7 +482,7 @@ Public Class ReadWrite : Implements IDisposable
         Try
             ' Carriage returns are removed so CRLF files split on LF alone. Tabs and
             ' backspaces are removed anywhere in a line, not only at its ends.
-            asLines = ReadFileToString(sFileName).Replace(Convert.ToChar(13), "").Replace(Convert.ToChar(9), "").Replace(Convert.ToChar(8), "").Replace(Convert.ToChar(11), Convert.ToChar(10)).Split(Convert.ToChar(10))
+            asLines = ReadFileToString(sFileName).Replace(ControlChars.Cr, "").Replace(ControlChars.Tab, "").Replace(ControlChars.Back, "").Replace(ControlChars.VerticalTab, ControlChars.Lf).Split(ControlChars.Lf)
             For nPos As Integer = 0 To asLines.Length - 1
                 ' Block comments are tracked only when both markers are non-blank. Otherwise
                 ' only the single-line marker applies.
@@ -538,7 +538,7 @@ Public Class ReadWrite : Implements IDisposable
         Try
             ' Same cleanup and split as the overload with a file name, applied to the stored
             ' file.
-            asLines = ReadFileToString().Replace(Convert.ToChar(13), "").Replace(Convert.ToChar(9), "").Replace(Convert.ToChar(8), "").Replace(Convert.ToChar(11), Convert.ToChar(10)).Split(Convert.ToChar(10))
+            asLines = ReadFileToString().Replace(ControlChars.Cr, "").Replace(ControlChars.Tab, "").Replace(ControlChars.Back, "").Replace(ControlChars.VerticalTab, ControlChars.Lf).Split(ControlChars.Lf)
             For nPos As Integer = 0 To asLines.Length - 1
                 If (String.IsNullOrWhiteSpace(sCommentStartChar) = False) AndAlso (String.IsNullOrWhiteSpace(sCommentStopChar) = False) Then
                     If (asLines(nPos).Trim.StartsWith(sCommentStartChar) = True) Then nCommentStartChar += 1

@@ -495,7 +495,7 @@ Partial Public Class WadCase
 
                         sPatient = sLine(0) & ", " & sLine(1) & ", " & sLine(2) & " "
                         sPatient = sPatient & sLine(3) & ", " & sLine(4) & ", " & sLine(5)
-                        sPatientenArray(nIndex) = sPatient.Replace(Convert.ToChar(0), "")
+                        sPatientenArray(nIndex) = sPatient.Replace(ControlChars.NullChar, "")
 
                         Try
                             dicPatient.Add(nIndex, sLine(6))

@@ -53,7 +53,7 @@ Partial Class WadCase
         Dim sNewPatientEntry As String = saPatient(0) & ", " & saPatient(1) & ", " & saPatient(2) & " "
         sNewPatientEntry = sNewPatientEntry & saPatient(3) & ", " & saPatient(4) & ", " & saPatient(5)
         ' NUL characters are removed before the entry is put into the list.
-        sNewPatientEntry = sNewPatientEntry.Replace(Convert.ToChar(0), "")
+        sNewPatientEntry = sNewPatientEntry.Replace(ControlChars.NullChar, "")
         coPatient.Items.Item(iItem) = sNewPatientEntry
         If bThereIsCase = True Then
             coPatient.Text = sNewPatientEntry

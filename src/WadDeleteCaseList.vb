@@ -74,7 +74,7 @@ Public Class WadDeleteCaseList
                     ' TAB gives 123 and 456. A "|" typed in the text also splits a line. Lines
                     ' that are not integers are dropped without notice. Duplicate ids are kept, so
                     ' a case listed twice is processed twice.
-                    For Each sRow As String In Me.dfDeleteList.Text.Replace(Convert.ToChar(10), "|").Replace(Convert.ToChar(9), "").Split("|")
+                    For Each sRow As String In Me.dfDeleteList.Text.Replace(ControlChars.Lf, "|").Replace(ControlChars.Tab, "").Split("|")
                         If Not String.IsNullOrWhiteSpace(sRow) Then
                             sRow = sRow.Trim
                             If Functions.IsInteger(sRow) Then
@@ -142,7 +142,7 @@ Public Class WadDeleteCaseList
                 End Using
                 'Daten auslesen
                 Try
-                    For Each sRow As String In Me.dfDeleteList.Text.Replace(Convert.ToChar(10), "|").Replace(Convert.ToChar(9), "").Split("|")
+                    For Each sRow As String In Me.dfDeleteList.Text.Replace(ControlChars.Lf, "|").Replace(ControlChars.Tab, "").Split("|")
                         If Not String.IsNullOrWhiteSpace(sRow) Then
                             sRow = sRow.Trim
                             If Functions.IsInteger(sRow) Then

@@ -364,9 +364,9 @@ Public Class WadFreeText
             With oTextBox
                 ' Index of the last line feed before the caret, or -1 when the caret is on the
                 ' first line.
-                Dim nCount As Integer = .Text.Substring(0, .SelectionStart).LastIndexOf(Convert.ToChar(10))
+                Dim nCount As Integer = .Text.Substring(0, .SelectionStart).LastIndexOf(ControlChars.Lf)
 
-                If .Text.Substring(0, .SelectionStart).LastIndexOf(Convert.ToChar(10)) > nCount Then nCount = .Text.Substring(0, .SelectionStart).LastIndexOf(Convert.ToChar(9))
+                If .Text.Substring(0, .SelectionStart).LastIndexOf(ControlChars.Lf) > nCount Then nCount = .Text.Substring(0, .SelectionStart).LastIndexOf(ControlChars.Tab)
                 ' On the first line no indent is copied, only a line break is inserted.
                 If nCount >= 0 Then
 
@@ -376,9 +376,9 @@ Public Class WadFreeText
                         ' Copies the leading spaces and tabs of the current line. For "ab" LF "
                         ' cd" with the caret at the end, the line feed is at 2, so the scan starts
                         ' at 3, and a line break plus two spaces is inserted.
-                        While nCount < .Text.Length AndAlso (.Text.Substring(nCount, 1) = " " OrElse .Text.Substring(nCount, 1) = Convert.ToChar(9))
-                            If .Text.Substring(nCount, 1) = Convert.ToChar(9) Then
-                                sbLineSpaces.Append(Convert.ToChar(9))
+                        While nCount < .Text.Length AndAlso (.Text.Substring(nCount, 1) = " " OrElse .Text.Substring(nCount, 1) = ControlChars.Tab)
+                            If .Text.Substring(nCount, 1) = ControlChars.Tab Then
+                                sbLineSpaces.Append(ControlChars.Tab)
                             Else
                                 sbLineSpaces.Append(" "c)
 

@@ -255,7 +255,7 @@ Partial Public Class WadOptions
             ' The resource text is Base64 decoded and decompressed, then line feeds become "|" and
             ' tabs are dropped, so each "|" part is one entry. An entry without a ";" throws here.
             ' Without the resource the list stays empty.
-            Dim asFtpEntries() As String = If(String.IsNullOrEmpty(ftpList), New String() {}, Crypt.DecompressString(Crypt.Base64DecodeBinary(ftpList), False).Replace(CStr(Convert.ToChar(10)), "|").Replace(CStr(Convert.ToChar(9)), "").Split(CChar("|")))
+            Dim asFtpEntries() As String = If(String.IsNullOrEmpty(ftpList), New String() {}, Crypt.DecompressString(Crypt.Base64DecodeBinary(ftpList), False).Replace(CStr(ControlChars.Lf), "|").Replace(CStr(ControlChars.Tab), "").Split(CChar("|")))
             ' The empty pair lets the combo offer "no subject" and still find a dictionary match.
             Me.dicFtpList.Add("", "")
             Me.coSubject.Items.Add("")

@@ -702,13 +702,13 @@ Partial Public Class WadOptions
             ' A vertical tab (char 11) is treated like a carriage return, and the text is split on
             ' CR. For "A" & vbCrLf & "B" this gives "A" and vbLf & "B", and Trim removes the
             ' leftover LF. Tabs are removed. Lines after the third are ignored.
-            Dim asHeaderLines As String() = oOptions.Item("Header").ToString.Replace(System.Convert.ToChar(11), System.Convert.ToChar(13)).Split(System.Convert.ToChar(13))
+            Dim asHeaderLines As String() = oOptions.Item("Header").ToString.Replace(ControlChars.VerticalTab, ControlChars.Cr).Split(ControlChars.Cr)
             ' When there are fewer than three lines, the index error stops the assignments. Header
             ' fields after the last existing line keep their previous text.
             Try
-                Me.dfPrintHeader1.Text = asHeaderLines(0).Replace(System.Convert.ToChar(9), "").Trim
-                Me.dfPrintHeader2.Text = asHeaderLines(1).Replace(System.Convert.ToChar(9), "").Trim
-                Me.dfPrintHeader3.Text = asHeaderLines(2).Replace(System.Convert.ToChar(9), "").Trim
+                Me.dfPrintHeader1.Text = asHeaderLines(0).Replace(ControlChars.Tab, "").Trim
+                Me.dfPrintHeader2.Text = asHeaderLines(1).Replace(ControlChars.Tab, "").Trim
+                Me.dfPrintHeader3.Text = asHeaderLines(2).Replace(ControlChars.Tab, "").Trim
             Catch : End Try
         Else
             oOptions.Add("Header", "")
@@ -719,10 +719,10 @@ Partial Public Class WadOptions
 
         If oOptions.ContainsKey("Footer") Then
             ' Same splitting as the header, but with two footer lines.
-            Dim asFooterLines As String() = oOptions.Item("Footer").ToString.Replace(System.Convert.ToChar(11), System.Convert.ToChar(13)).Split(System.Convert.ToChar(13))
+            Dim asFooterLines As String() = oOptions.Item("Footer").ToString.Replace(ControlChars.VerticalTab, ControlChars.Cr).Split(ControlChars.Cr)
             Try
-                Me.dfPrintFooter1.Text = asFooterLines(0).Replace(System.Convert.ToChar(9), "").Trim
-                Me.dfPrintFooter2.Text = asFooterLines(1).Replace(System.Convert.ToChar(9), "").Trim
+                Me.dfPrintFooter1.Text = asFooterLines(0).Replace(ControlChars.Tab, "").Trim
+                Me.dfPrintFooter2.Text = asFooterLines(1).Replace(ControlChars.Tab, "").Trim
             Catch : End Try
         Else
             oOptions.Add("Footer", "")

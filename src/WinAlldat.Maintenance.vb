@@ -464,7 +464,7 @@ Partial Public Class WinAlldat
 
     Private Sub bgwClean_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles bgwClean.DoWork
         ' Entries may be separated by CRLF, a bare LF or '|'.
-        For Each sFile As String In e.Argument.ToString.Replace(Environment.NewLine, "|").Replace(Convert.ToChar(10), CChar("|")).Split(CChar("|"))
+        For Each sFile As String In e.Argument.ToString.Replace(Environment.NewLine, "|").Replace(ControlChars.Lf, CChar("|")).Split(CChar("|"))
             ' A leading "@" means delete the file from the base directory. Other entries are moved
             ' into the Backup folder under the database path.
             If sFile.Trim.StartsWith("@") Then

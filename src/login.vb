@@ -253,9 +253,9 @@ Public Class Login
                             ' NORVIVEX selects both the file variant passed to CreatePwFile and the
                             ' second user name named in the message.
                             If Me.NORVIVEX Then
-                                MessageBox.Show(oLanguage.CT("Die Kennwortdatei cynedexpwd.ini wurde neu angelegt! Bitte ändern Sie umgehend die Kennwörter der Benutzer") & " " & Chr(34) & "Chef" & Chr(34) & " " & oLanguage.CT("und") & " " & Chr(34) & "Allergy" & Chr(34) & "!", oLanguage.CT("Anmeldung"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                MessageBox.Show(oLanguage.CT("Die Kennwortdatei cynedexpwd.ini wurde neu angelegt! Bitte ändern Sie umgehend die Kennwörter der Benutzer") & " " & ControlChars.Quote & "Chef" & ControlChars.Quote & " " & oLanguage.CT("und") & " " & ControlChars.Quote & "Allergy" & ControlChars.Quote & "!", oLanguage.CT("Anmeldung"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Else
-                                MessageBox.Show(oLanguage.CT("Die Kennwortdatei cynedexpwd.ini wurde neu angelegt! Bitte ändern Sie umgehend die Kennwörter der Benutzer") & " " & Chr(34) & "Chef" & Chr(34) & " " & oLanguage.CT("und") & " " & Chr(34) & "Allergie" & Chr(34) & "!", oLanguage.CT("Anmeldung"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                MessageBox.Show(oLanguage.CT("Die Kennwortdatei cynedexpwd.ini wurde neu angelegt! Bitte ändern Sie umgehend die Kennwörter der Benutzer") & " " & ControlChars.Quote & "Chef" & ControlChars.Quote & " " & oLanguage.CT("und") & " " & ControlChars.Quote & "Allergie" & ControlChars.Quote & "!", oLanguage.CT("Anmeldung"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                             End If
                         End If
                     End If
