@@ -15,11 +15,11 @@ Partial Public Class EditLanguage
 			' Starts the folder dialog one level above the base directory.
 			Me.fbdProject.SelectedPath = Directorys.GetParentDirectory(Directorys.GetBaseDirectory())
 			If Me.fbdProject.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-				Dim sHugo() As String
+				Dim sText() As String
 				' CR is removed before splitting on LF, so files with CRLF and with LF line ends
 				' give the same lines.
-				sHugo = Me.GetChangeText(Me.fbdProject.SelectedPath, "oLanguage").Replace(ControlChars.Cr, "").Split(ControlChars.Lf)
-				For Each item As String In sHugo
+				sText = Me.GetChangeText(Me.fbdProject.SelectedPath, "oLanguage").Replace(ControlChars.Cr, "").Split(ControlChars.Lf)
+				For Each item As String In sText
 					' Blank lines are skipped here. The file import below passes every line, blank
 					' ones included, to CT.
 					If Not String.IsNullOrWhiteSpace(item) Then
@@ -72,7 +72,7 @@ Partial Public Class EditLanguage
 	Private Function GetChangeText(ByVal sFolder As String, ByVal sLanguageObject As String) As String
 		Dim sFiles As String() = Directorys.GetFilesInDirectory(sFolder, ".vb", False, False, Directorys.eFileSort.None)
 		Dim sFind As String = sLanguageObject.Trim & ".CT("""
-		Dim sHugo As String = ""
+		Dim sText As String = ""
 		Dim l_List As New List(Of String)
 
 		Using ReadWrite1 As New ReadWrite()
@@ -97,9 +97,9 @@ Partial Public Class EditLanguage
 		End Using
 		l_List = RemoveDoubleItems(l_List)
 		For Each item As String In l_List
-			sHugo &= item & Environment.NewLine
+			sText &= item & Environment.NewLine
 		Next item
-		Return (sHugo)
+		Return (sText)
 	End Function
 
 	''' <summary>
@@ -424,13 +424,13 @@ Partial Public Class EditLanguage
 							Me.tblLanguage4.Refresh()
 						End If
 					Case 8
-						Dim s_Hugo As String = Me.tblLanguage4.Item(8, e.RowIndex).Value.ToString
+						Dim sAlign As String = Me.tblLanguage4.Item(8, e.RowIndex).Value.ToString
 						' An empty alignment cell opens no dialog. A blank dialog result leaves
 						' the cell unchanged.
-						If Not String.IsNullOrWhiteSpace(s_Hugo) Then
-							s_Hugo = New EditLanguageAlign(s_Hugo, Me.nStyle).ShowDialog()
-							If Not String.IsNullOrWhiteSpace(s_Hugo) Then
-								Me.tblLanguage4.Item(8, e.RowIndex).Value = s_Hugo
+						If Not String.IsNullOrWhiteSpace(sAlign) Then
+							sAlign = New EditLanguageAlign(sAlign, Me.nStyle).ShowDialog()
+							If Not String.IsNullOrWhiteSpace(sAlign) Then
+								Me.tblLanguage4.Item(8, e.RowIndex).Value = sAlign
 							End If
 						End If
 					Case 9
