@@ -744,8 +744,8 @@ Public Class ReportExportData
 
         tblPreview.DataSource = oReport.ExportDataSet.Tables(0)
         ' The context menu is attached per row, so each newly bound row needs it.
-        For Each oCM As DataGridViewRow In tblPreview.Rows
-            oCM.ContextMenuStrip = cmsPreview
+        For Each oRow As DataGridViewRow In tblPreview.Rows
+            oRow.ContextMenuStrip = cmsPreview
         Next
 
         mnuMultiselect.Checked = bMultiselect
@@ -884,8 +884,8 @@ Public Class ReportExportData
             tblPreview.Columns.RemoveAt(nColumn)
         Else
             ' On a left click (sorting), the context menu is attached to every row again.
-            For Each oCM As DataGridViewRow In tblPreview.Rows
-                oCM.ContextMenuStrip = cmsPreview
+            For Each oRow As DataGridViewRow In tblPreview.Rows
+                oRow.ContextMenuStrip = cmsPreview
             Next
         End If
     End Sub
