@@ -266,9 +266,9 @@ Partial Public Class Report
 
         Dim sRelOperator As String = "LIKE"
 
-        Dim t As New xxlTimer
+        Dim oTimer As New xxlTimer
 
-        t.Start()
+        oTimer.Start()
 
         lstSearch.Clear()
 
@@ -554,9 +554,9 @@ Partial Public Class Report
             Next
         End If
 
-        t.Stop()
+        oTimer.Stop()
 
-        LastEventTime = t.TimerResultTime
+        LastEventTime = oTimer.TimerResultTime
 
     End Function
 
