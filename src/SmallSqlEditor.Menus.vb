@@ -342,19 +342,19 @@ Partial Public Class SmallSqlEditor
     End Sub
 
     Private Sub AddConnection()
-        Dim t As New ToolStripMenuItem
+        Dim oMenuItem As New ToolStripMenuItem
 
         For Each sKey As String In dicConnection.Keys
-            t = New ToolStripMenuItem()
-            t.ForeColor = Me.mnuConnection.ForeColor
+            oMenuItem = New ToolStripMenuItem()
+            oMenuItem.ForeColor = Me.mnuConnection.ForeColor
             ' Item text equals the dictionary key so MenuClick can look the connection up by Text.
-            t.Name = "mnu" & sKey
-            t.Text = sKey
-            Me.mnuConnection.DropDownItems.Add(t)
+            oMenuItem.Name = "mnu" & sKey
+            oMenuItem.Text = sKey
+            Me.mnuConnection.DropDownItems.Add(oMenuItem)
 
-            AddHandler t.Click, AddressOf MenuClick
+            AddHandler oMenuItem.Click, AddressOf MenuClick
             ' Kept so the Click handlers can be removed when the form closes.
-            Me.oHandler.Add(t)
+            Me.oHandler.Add(oMenuItem)
         Next
     End Sub
 
