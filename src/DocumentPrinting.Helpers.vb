@@ -349,35 +349,35 @@ Partial Public Class DocumentPrinting
     ''' the marks run along the top edge.
     ''' </summary>
     Private Sub PrintFoldings(ByRef oGraphics As Graphics)
-        Dim t As Single = nPrintableAreaHeight
+        Dim nHeight As Single = nPrintableAreaHeight
 
         If bLandscape Then
             'Querfalzungen
-            oGraphics.DrawLine(oSmallBlackPen, t / 2, nMinX / 4, t / 2, nMinX - nMinX / 8)
-            ' For t = 1100 the marks sit at 550, 314 and 725; the middle mark reaches nMinX -
+            oGraphics.DrawLine(oSmallBlackPen, nHeight / 2, nMinX / 4, nHeight / 2, nMinX - nMinX / 8)
+            ' For nHeight = 1100 the marks sit at 550, 314 and 725; the middle mark reaches nMinX -
             ' nMinX / 8 and is longer than the other two.
-            oGraphics.DrawLine(oSmallBlackPen, Convert.ToInt32(t / 3.5), nMinX / 4, Convert.ToInt32(t / 3.5), nMinX - nMinX / 4)
-            oGraphics.DrawLine(oSmallBlackPen, t - Convert.ToInt32(t / 2.93), nMinX / 4, t - Convert.ToInt32(t / 2.93), nMinX - nMinX / 4)
+            oGraphics.DrawLine(oSmallBlackPen, Convert.ToInt32(nHeight / 3.5), nMinX / 4, Convert.ToInt32(nHeight / 3.5), nMinX - nMinX / 4)
+            oGraphics.DrawLine(oSmallBlackPen, nHeight - Convert.ToInt32(nHeight / 2.93), nMinX / 4, nHeight - Convert.ToInt32(nHeight / 2.93), nMinX - nMinX / 4)
         Else
             'Querfalzungen
-            oGraphics.DrawLine(oSmallBlackPen, nMinX / 4, t / 2, nMinX - nMinX / 8, t / 2)
-            oGraphics.DrawLine(oSmallBlackPen, nMinX / 4, Convert.ToInt32(t / 3.5), nMinX - nMinX / 4, Convert.ToInt32(t / 3.5))
-            oGraphics.DrawLine(oSmallBlackPen, nMinX / 4, t - Convert.ToInt32(t / 2.93), nMinX - nMinX / 4, t - Convert.ToInt32(t / 2.93))
+            oGraphics.DrawLine(oSmallBlackPen, nMinX / 4, nHeight / 2, nMinX - nMinX / 8, nHeight / 2)
+            oGraphics.DrawLine(oSmallBlackPen, nMinX / 4, Convert.ToInt32(nHeight / 3.5), nMinX - nMinX / 4, Convert.ToInt32(nHeight / 3.5))
+            oGraphics.DrawLine(oSmallBlackPen, nMinX / 4, nHeight - Convert.ToInt32(nHeight / 2.93), nMinX - nMinX / 4, nHeight - Convert.ToInt32(nHeight / 2.93))
         End If
         ' The PDF page gets the same coordinates with a 0.25 pen, so both outputs must share one
         ' unit system.
         If bPdf Then
             If bLandscape Then
                 'Querfalzungen
-                oPdfGraphics.DrawLine(New XPen(XColors.Black, 0.25), t / 2, nMinX / 4, t / 2, nMinX - nMinX / 8)
-                oPdfGraphics.DrawLine(New XPen(XColors.Black, 0.25), Convert.ToInt32(t / 3.5), nMinX / 4, Convert.ToInt32(t / 3.5), nMinX - nMinX / 4)
-                oPdfGraphics.DrawLine(New XPen(XColors.Black, 0.25), t - Convert.ToInt32(t / 2.93), nMinX / 4, t - Convert.ToInt32(t / 2.93), nMinX - nMinX / 4)
+                oPdfGraphics.DrawLine(New XPen(XColors.Black, 0.25), nHeight / 2, nMinX / 4, nHeight / 2, nMinX - nMinX / 8)
+                oPdfGraphics.DrawLine(New XPen(XColors.Black, 0.25), Convert.ToInt32(nHeight / 3.5), nMinX / 4, Convert.ToInt32(nHeight / 3.5), nMinX - nMinX / 4)
+                oPdfGraphics.DrawLine(New XPen(XColors.Black, 0.25), nHeight - Convert.ToInt32(nHeight / 2.93), nMinX / 4, nHeight - Convert.ToInt32(nHeight / 2.93), nMinX - nMinX / 4)
 
             Else
                 'Querfalzungen
-                oPdfGraphics.DrawLine(New XPen(XColors.Black, 0.25), nMinX / 4, t / 2, nMinX - nMinX / 8, t / 2)
-                oPdfGraphics.DrawLine(New XPen(XColors.Black, 0.25), nMinX / 4, Convert.ToInt32(t / 3.5), nMinX - nMinX / 4, Convert.ToInt32(t / 3.5))
-                oPdfGraphics.DrawLine(New XPen(XColors.Black, 0.25), nMinX / 4, t - Convert.ToInt32(t / 2.93), nMinX - nMinX / 4, t - Convert.ToInt32(t / 2.93))
+                oPdfGraphics.DrawLine(New XPen(XColors.Black, 0.25), nMinX / 4, nHeight / 2, nMinX - nMinX / 8, nHeight / 2)
+                oPdfGraphics.DrawLine(New XPen(XColors.Black, 0.25), nMinX / 4, Convert.ToInt32(nHeight / 3.5), nMinX - nMinX / 4, Convert.ToInt32(nHeight / 3.5))
+                oPdfGraphics.DrawLine(New XPen(XColors.Black, 0.25), nMinX / 4, nHeight - Convert.ToInt32(nHeight / 2.93), nMinX - nMinX / 4, nHeight - Convert.ToInt32(nHeight / 2.93))
 
             End If
         End If
