@@ -408,9 +408,9 @@ Partial Public Class DocumentPrinting
 
         dfData.Text = sText.Replace(vbCrLf, vbLf).Replace(vbCr, vbLf)
         For Each sLine As String In dfData.Lines
-            Dim t As SizeF
-            t = oGraphics.MeasureString(sLine, dfData.Font)
-            If t.ToSize.Width <= nMaxX Then
+            Dim oSize As SizeF
+            oSize = oGraphics.MeasureString(sLine, dfData.Font)
+            If oSize.ToSize.Width <= nMaxX Then
                 'Kontrolle bezüglich noch-passt oder nicht
                 lstRTFLines.Add(sLine)
             Else
@@ -419,8 +419,8 @@ Partial Public Class DocumentPrinting
                     If Not String.IsNullOrEmpty(sTempLine) Then
                         sWord = " " & sWord
                     End If
-                    t = oGraphics.MeasureString(sTempLine & sWord, dfData.Font)
-                    If t.ToSize.Width <= nMaxX Then
+                    oSize = oGraphics.MeasureString(sTempLine & sWord, dfData.Font)
+                    If oSize.ToSize.Width <= nMaxX Then
                         sTempLine = sTempLine & sWord
                     Else
                         lstRTFLines.Add(sTempLine)
@@ -444,9 +444,9 @@ Partial Public Class DocumentPrinting
 
         dfDataHF.Text = sText.Replace(vbCrLf, vbLf).Replace(vbCr, vbLf)
         For Each sLine As String In dfDataHF.Lines
-            Dim t As SizeF
-            t = oGraphics.MeasureString(sLine, dfDataHF.Font)
-            If t.ToSize.Width <= nMaxX Then
+            Dim oSize As SizeF
+            oSize = oGraphics.MeasureString(sLine, dfDataHF.Font)
+            If oSize.ToSize.Width <= nMaxX Then
                 'Kontrolle bezüglich noch-passt oder nicht
                 lstRTFLinesHF.Add(sLine)
             Else
@@ -455,8 +455,8 @@ Partial Public Class DocumentPrinting
                     If Not String.IsNullOrEmpty(sTempLine) Then
                         sWord = " " & sWord
                     End If
-                    t = oGraphics.MeasureString(sTempLine & sWord, dfDataHF.Font)
-                    If t.ToSize.Width <= nMaxX Then
+                    oSize = oGraphics.MeasureString(sTempLine & sWord, dfDataHF.Font)
+                    If oSize.ToSize.Width <= nMaxX Then
                         sTempLine = sTempLine & sWord
                     Else
                         lstRTFLinesHF.Add(sTempLine)
@@ -484,9 +484,9 @@ Partial Public Class DocumentPrinting
             dfData.Rtf = sText
         End Try
         For Each sLine As String In dfData.Lines
-            Dim t As SizeF
-            t = oGraphics.MeasureString(sLine, dfData.Font)
-            If t.ToSize.Width <= nMaxX Then
+            Dim oSize As SizeF
+            oSize = oGraphics.MeasureString(sLine, dfData.Font)
+            If oSize.ToSize.Width <= nMaxX Then
                 'Kontrolle bezüglich noch-passt oder nicht
                 lstRTFLines.Add(sLine)
             Else
@@ -495,8 +495,8 @@ Partial Public Class DocumentPrinting
                     If Not String.IsNullOrEmpty(sTempLine) Then
                         sWord = " " & sWord
                     End If
-                    t = oGraphics.MeasureString(sTempLine & sWord, dfData.Font)
-                    If t.ToSize.Width <= nMaxX Then
+                    oSize = oGraphics.MeasureString(sTempLine & sWord, dfData.Font)
+                    If oSize.ToSize.Width <= nMaxX Then
                         sTempLine = sTempLine & sWord
                     Else
                         lstRTFLines.Add(sTempLine)
@@ -517,9 +517,9 @@ Partial Public Class DocumentPrinting
 
         dfDataHF.Rtf = sText
         For Each sLine As String In dfDataHF.Lines
-            Dim t As SizeF
-            t = oGraphics.MeasureString(sLine, dfDataHF.Font)
-            If t.ToSize.Width <= nMaxX Then
+            Dim oSize As SizeF
+            oSize = oGraphics.MeasureString(sLine, dfDataHF.Font)
+            If oSize.ToSize.Width <= nMaxX Then
                 'Kontrolle bezüglich noch-passt oder nicht
                 lstRTFLinesHF.Add(sLine)
             Else
@@ -528,8 +528,8 @@ Partial Public Class DocumentPrinting
                     If Not String.IsNullOrEmpty(sTempLine) Then
                         sWord = " " & sWord
                     End If
-                    t = oGraphics.MeasureString(sTempLine & sWord, dfDataHF.Font)
-                    If t.ToSize.Width <= nMaxX Then
+                    oSize = oGraphics.MeasureString(sTempLine & sWord, dfDataHF.Font)
+                    If oSize.ToSize.Width <= nMaxX Then
                         sTempLine = sTempLine & sWord
                     Else
                         lstRTFLinesHF.Add(sTempLine)
