@@ -606,7 +606,7 @@ Partial Public Class Report
 
         dicActualData.Clear()
 
-        NumberOfRows = CInt(dicData.Count)
+        NumberOfRows = dicData.Count
 
         Dim oEvent As New IntegerEventArgs
 
@@ -636,7 +636,7 @@ Partial Public Class Report
         If dicData Is Nothing Then
             NumberOfRows = 0
         Else
-            NumberOfRows = CInt(dicData.Count)
+            NumberOfRows = dicData.Count
         End If
 
         Dim oEvent As New IntegerEventArgs
@@ -667,7 +667,7 @@ Partial Public Class Report
         If dicData Is Nothing Then
             NumberOfRows = 0
         Else
-            NumberOfRows = CInt(dicData.Count)
+            NumberOfRows = dicData.Count
         End If
 
         Dim oEvent As New IntegerEventArgs
