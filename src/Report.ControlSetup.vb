@@ -92,8 +92,8 @@ Partial Public Class Report
                 With DirectCast(oControl, Controls1.DataField)
                     ' A new GUID gives each copied field a name no other control has. This avoids
                     ' the duplicate-name error when copies are inserted.
-                    Dim sNewGuid As Guid = Guid.NewGuid()
-                    Dim sNewControlNamenen As String = sNewGuid.ToString()
+                    Dim oNewGuid As Guid = Guid.NewGuid()
+                    Dim sNewControlNamenen As String = oNewGuid.ToString()
                     ' OldName is set only while it is still empty, so the first name is kept
                     ' across later renames.
                     If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
@@ -101,36 +101,36 @@ Partial Public Class Report
                 End With
             Case "Controls1.RichTextBoxPrintCtrl"
                 With DirectCast(oControl, Controls1.RichTextBoxPrintCtrl)
-                    Dim sNewGuid As Guid = Guid.NewGuid()
-                    Dim sNewControlNamenen As String = sNewGuid.ToString()
+                    Dim oNewGuid As Guid = Guid.NewGuid()
+                    Dim sNewControlNamenen As String = oNewGuid.ToString()
                     If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
             Case "Controls1.MaskedTextBox"
                 With DirectCast(oControl, Controls1.MaskedTextBox)
-                    Dim sNewGuid As Guid = Guid.NewGuid()
-                    Dim sNewControlNamenen As String = sNewGuid.ToString()
+                    Dim oNewGuid As Guid = Guid.NewGuid()
+                    Dim sNewControlNamenen As String = oNewGuid.ToString()
                     If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
             Case "Controls1.ComboBox"
                 With DirectCast(oControl, Controls1.ComboBox)
-                    Dim sNewGuid As Guid = Guid.NewGuid()
-                    Dim sNewControlNamenen As String = sNewGuid.ToString()
+                    Dim oNewGuid As Guid = Guid.NewGuid()
+                    Dim sNewControlNamenen As String = oNewGuid.ToString()
                     If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
             Case "Controls1.CheckBox"
                 With DirectCast(oControl, Controls1.CheckBox)
-                    Dim sNewGuid As Guid = Guid.NewGuid()
-                    Dim sNewControlNamenen As String = sNewGuid.ToString()
+                    Dim oNewGuid As Guid = Guid.NewGuid()
+                    Dim sNewControlNamenen As String = oNewGuid.ToString()
                     If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
             Case "Controls1.ToggleSwitch"
                 With DirectCast(oControl, Controls1.ToggleSwitch)
-                    Dim sNewGuid As Guid = Guid.NewGuid()
-                    Dim sNewControlNamenen As String = sNewGuid.ToString()
+                    Dim oNewGuid As Guid = Guid.NewGuid()
+                    Dim sNewControlNamenen As String = oNewGuid.ToString()
                     If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
@@ -141,23 +141,23 @@ Partial Public Class Report
                     If bResetRadioButtonGroupName Then
                         .GroupName = ""
                     End If
-                    Dim sNewGuid As Guid = Guid.NewGuid()
-                    Dim sNewControlNamenen As String = sNewGuid.ToString()
+                    Dim oNewGuid As Guid = Guid.NewGuid()
+                    Dim sNewControlNamenen As String = oNewGuid.ToString()
                     If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
             Case "Controls1.PushButton"
             Case "Controls1.NumericUpDown"
                 With DirectCast(oControl, Controls1.NumericUpDown)
-                    Dim sNewGuid As Guid = Guid.NewGuid()
-                    Dim sNewControlNamenen As String = sNewGuid.ToString()
+                    Dim oNewGuid As Guid = Guid.NewGuid()
+                    Dim sNewControlNamenen As String = oNewGuid.ToString()
                     If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
             Case "Controls1.DateTimePicker"
                 With DirectCast(oControl, Controls1.DateTimePicker)
-                    Dim sNewGuid As Guid = Guid.NewGuid()
-                    Dim sNewControlNamenen As String = sNewGuid.ToString()
+                    Dim oNewGuid As Guid = Guid.NewGuid()
+                    Dim sNewControlNamenen As String = oNewGuid.ToString()
                     If String.IsNullOrEmpty(.OldName) Then .OldName = .Name
                     .Name = sNewControlNamenen
                 End With
