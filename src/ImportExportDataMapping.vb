@@ -177,12 +177,12 @@ Public Class ImportExportDataMapping
                         End Using
                     End Using
 
-                    Dim sTextFieldIndex As Integer = 1
+                    Dim nTextFieldIndex As Integer = 1
                     ' One array is reused for every row, because Rows.Add copies the values into
                     ' new cells.
                     Dim sTextField(2) As String
                     For Each sTextFieldValue As String In sFields
-                        sTextField(0) = sTextFieldIndex.ToString
+                        sTextField(0) = nTextFieldIndex.ToString
                         ' Strips one leading and one trailing character when both match the
                         ' qualifier, e.g. "Name" in quotes becomes Name. A lone quote gives
                         ' Max(-1, 0) = 0 and so an empty string.
@@ -196,7 +196,7 @@ Public Class ImportExportDataMapping
                             sTextField(2) = ""
                         End If
                         tblData.Rows.Add(sTextField)
-                        sTextFieldIndex += 1
+                        nTextFieldIndex += 1
                     Next
                 Catch ex As Exception
                     MessageBox.Show(ex.ToString, oLanguage.CT("Fehler bei Aufbereitung der Spalten"), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -220,10 +220,10 @@ Public Class ImportExportDataMapping
                         End Using
                     End Using
 
-                    Dim sTextFieldIndex As Integer = 1
+                    Dim nTextFieldIndex As Integer = 1
                     Dim sTextField(2) As String
                     For Each sTextFieldValue As String In sFields
-                        sTextField(0) = sTextFieldIndex.ToString
+                        sTextField(0) = nTextFieldIndex.ToString
                         If Not String.IsNullOrWhiteSpace(dfMappingCsvTextQualifier.Text) AndAlso sTextFieldValue.StartsWith(dfMappingCsvTextQualifier.Text.Trim) AndAlso sTextFieldValue.EndsWith(dfMappingCsvTextQualifier.Text.Trim) Then
                             sTextFieldValue = sTextFieldValue.Substring(1, Math.Max(sTextFieldValue.Length - 2, 0))
                         End If
@@ -234,7 +234,7 @@ Public Class ImportExportDataMapping
                             sTextField(2) = ""
                         End If
                         tblData.Rows.Add(sTextField)
-                        sTextFieldIndex += 1
+                        nTextFieldIndex += 1
                     Next
                 Catch ex As Exception
                     MessageBox.Show(ex.ToString, oLanguage.CT("Fehler bei Aufbereitung der Spaltennamen"), MessageBoxButtons.OK, MessageBoxIcon.Error)
