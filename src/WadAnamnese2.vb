@@ -292,19 +292,19 @@ Public Class WadAnamnese2
             dfK2.Text = "0"
         End If
 
-        Dim nValue1 As Integer
-        If Integer.TryParse(dfK1.Text.Trim, nValue1) Then
+        Dim nHeight As Integer
+        If Integer.TryParse(dfK1.Text.Trim, nHeight) Then
             ' Plausible height is 50 to 220 cm. Button2 (No) is the default, so pressing Enter
             ' rejects the value and puts the focus back on the field.
-            If nValue1 > 220 OrElse nValue1 < 50 Then
-                If nValue1 > 0 Then
+            If nHeight > 220 OrElse nHeight < 50 Then
+                If nHeight > 0 Then
                     ' This assumes the grandparent is a TabControl with a page named tpAnamnese2.
                     ' CType throws for any other parent.
                     With CType(Me.Parent.Parent, TabControl)
                         .SelectedTab = .TabPages("tpAnamnese2")
                     End With
 
-                    If MessageBox.Show(oLanguage.CT("Ist der eingegebene Wert") & " " & nValue1.ToString & " " & oLanguage.CT("korrekt?"), oLanguage.CT("Plausibilitätsprüfung") & " " & lbK1.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.No Then
+                    If MessageBox.Show(oLanguage.CT("Ist der eingegebene Wert") & " " & nHeight.ToString & " " & oLanguage.CT("korrekt?"), oLanguage.CT("Plausibilitätsprüfung") & " " & lbK1.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.No Then
                         dfK1.Select()
                         Return False
                     End If
@@ -312,16 +312,16 @@ Public Class WadAnamnese2
             End If
         End If
 
-        Dim nValue2 As Integer
-        If Integer.TryParse(dfK2.Text.Trim, nValue2) Then
+        Dim nWeight As Integer
+        If Integer.TryParse(dfK2.Text.Trim, nWeight) Then
             ' Plausible weight is 10 to 200 kg.
-            If nValue2 > 200 OrElse nValue2 < 10 Then
-                If nValue2 > 0 Then
+            If nWeight > 200 OrElse nWeight < 10 Then
+                If nWeight > 0 Then
                     With CType(Me.Parent.Parent, TabControl)
                         .SelectedTab = .TabPages("tpAnamnese2")
                     End With
 
-                    If MessageBox.Show(oLanguage.CT("Ist der eingegebene Wert") & " " & nValue2.ToString & " " & oLanguage.CT("korrekt?"), oLanguage.CT("Plausibilitätsprüfung") & " " & lbK2.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.No Then
+                    If MessageBox.Show(oLanguage.CT("Ist der eingegebene Wert") & " " & nWeight.ToString & " " & oLanguage.CT("korrekt?"), oLanguage.CT("Plausibilitätsprüfung") & " " & lbK2.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.No Then
                         dfK2.Select()
                         Return False
                     End If
@@ -330,10 +330,10 @@ Public Class WadAnamnese2
         End If
 
         ' Plausimeldungen
-        If Integer.TryParse(dfK1.Text.Trim, nValue1) AndAlso Integer.TryParse(dfK2.Text.Trim, nValue2) Then
+        If Integer.TryParse(dfK1.Text.Trim, nHeight) AndAlso Integer.TryParse(dfK2.Text.Trim, nWeight) Then
             ' When only one of the two values is given, the user must confirm that the other is
             ' really missing before the BMI check is skipped.
-            If nValue2 > 0 AndAlso nValue1 = 0 Then
+            If nWeight > 0 AndAlso nHeight = 0 Then
                 With CType(Me.Parent.Parent, TabControl)
                     .SelectedTab = .TabPages("tpAnamnese2")
                 End With
@@ -342,8 +342,8 @@ Public Class WadAnamnese2
                     dfK1.Select()
                     Return False
                 End If
-                nValue2 = 0
-            ElseIf nValue1 > 0 AndAlso nValue2 = 0 Then
+                nWeight = 0
+            ElseIf nHeight > 0 AndAlso nWeight = 0 Then
                 With CType(Me.Parent.Parent, TabControl)
                     .SelectedTab = .TabPages("tpAnamnese2")
                 End With
@@ -352,12 +352,12 @@ Public Class WadAnamnese2
                     dfK2.Select()
                     Return False
                 End If
-                nValue1 = 0
-            ElseIf nValue1 > 0 AndAlso nValue2 > 0 Then
+                nHeight = 0
+            ElseIf nHeight > 0 AndAlso nWeight > 0 Then
                 ' BMI is weight in kg divided by the square of height in metres. For example, 180
                 ' cm and 81 kg gives 81 / (1.8 * 1.8) = 25.0. The user is asked to confirm only
                 ' when the result is below 18.5 or above 40.5.
-                Dim nBmi As Decimal = CDec(nValue2 / (nValue1 / 100 * nValue1 / 100))
+                Dim nBmi As Decimal = CDec(nWeight / (nHeight / 100 * nHeight / 100))
                 ' BMI: 18,5 bis 25 		<== Normalgewicht
                 ' BMI: 25 bis 30 		<== Übergewicht
                 ' BMI: > 30 		    <== Adipositas
@@ -369,7 +369,7 @@ Public Class WadAnamnese2
                         .SelectedTab = .TabPages("tpAnamnese2")
                     End With
 
-                    If MessageBox.Show(oLanguage.CT("Sind die eingegebenen Werte für Körpergröße") & " " & nValue1.ToString & " " & oLanguage.CT("und Körpergewicht") & " " & nValue2.ToString & " " & oLanguage.CT("korrekt?"), oLanguage.CT("Plausibilitätsprüfung"), MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.No Then
+                    If MessageBox.Show(oLanguage.CT("Sind die eingegebenen Werte für Körpergröße") & " " & nHeight.ToString & " " & oLanguage.CT("und Körpergewicht") & " " & nWeight.ToString & " " & oLanguage.CT("korrekt?"), oLanguage.CT("Plausibilitätsprüfung"), MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.No Then
                         Return False
                     End If
                 End If
@@ -379,22 +379,22 @@ Public Class WadAnamnese2
         Dim sError As String = ""
         Using oDatabase As New Database(tConnection, "tblAnamExtended")
             oDatabase.AddValue("fallid", sCase, False, False)
-            If Integer.TryParse(dfK1.Text.Trim, nValue1) Then
+            If Integer.TryParse(dfK1.Text.Trim, nHeight) Then
                 ' A value of 0 is stored as an empty field, not as 0.
-                If nValue1 = 0 Then
+                If nHeight = 0 Then
                     oDatabase.AddValue("height_k1", "", False, True)
                 Else
-                    oDatabase.AddValue("height_k1", nValue1.ToString, False, True)
+                    oDatabase.AddValue("height_k1", nHeight.ToString, False, True)
                 End If
             Else
                 oDatabase.AddValue("height_k1", "", False, True)
             End If
 
-            If Integer.TryParse(dfK2.Text.Trim, nValue2) Then
-                If nValue2 = 0 Then
+            If Integer.TryParse(dfK2.Text.Trim, nWeight) Then
+                If nWeight = 0 Then
                     oDatabase.AddValue("weight_k2", "", False, True)
                 Else
-                    oDatabase.AddValue("weight_k2", nValue2.ToString, False, True)
+                    oDatabase.AddValue("weight_k2", nWeight.ToString, False, True)
                 End If
             Else
                 oDatabase.AddValue("weight_k2", "", False, True)
