@@ -83,11 +83,11 @@ Public Class WadTestblock
         Me.Close()
     End Sub
 
-    Private Sub WadCaseData_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub WadTestblock_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ComboBoxBug(Me.Controls)
     End Sub
 
-    Private Sub WadCaseData_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub WadTestblock_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ComboBoxBug(Me.Controls)
     End Sub
 
