@@ -239,7 +239,7 @@ Partial Public Class WadCase
         NewCase(e.sText)
     End Sub
 
-    Private Sub frmPatient_Patient(ByVal sender As Object, ByVal e As TextEventArgs) Handles frmPatient.PatientDouble
+    Private Sub frmPatient_PatientDouble(ByVal sender As Object, ByVal e As TextEventArgs) Handles frmPatient.PatientDouble
 
         NewCase(e.sText)
 
