@@ -138,8 +138,8 @@ Partial Public Class WadCase
         Get
             Options = oOptions
         End Get
-        Set(ByVal sValue As Dictionary(Of String, Object))
-            oOptions = sValue
+        Set(ByVal oValue As Dictionary(Of String, Object))
+            oOptions = oValue
             ' With Nothing all option-derived fields keep their previous values. Only bTableIvdk
             ' is recomputed, from the old bNorvivex.
             If Not oOptions Is Nothing Then
