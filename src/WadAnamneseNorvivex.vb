@@ -838,7 +838,7 @@ Public Class WadAnamneseNorvivex
                     sActualID = oFreeText.GetKltxId
                 End If
 
-                'error correction WEB-439
+                'error correction
                 If asTemp(0) = "0" Then asTemp(0) = ""
                 If asTemp(4) = "0" Then asTemp(4) = ""
                 If asTemp(2) = "0" Then asTemp(2) = ""

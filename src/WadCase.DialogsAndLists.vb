@@ -330,7 +330,6 @@ Partial Public Class WadCase
             sEditor = ""
         End Try
         If ExistFile(sEditor) = False Then
-            'VB-2072
             'Versuchen, ob eine Anwendung, die den Dateityp öffnen kann, vorhanden ist.
             OpenApplication(sFile, ProcessWindowStyle.Normal)
             Exit Sub
@@ -344,7 +343,6 @@ Partial Public Class WadCase
                 pProcess.Start()
             End Using
         Catch
-            'VB-2072
             'Versuchen, ob eine Anwendung, die den Dateityp öffnen kann, vorhanden ist.
             OpenApplication(sFile, ProcessWindowStyle.Normal)
 
@@ -394,7 +392,6 @@ Partial Public Class WadCase
                         End If
                     Next
                 Catch
-                    'VB-2498
                     'Prüft, ob tblCaseALDATRA im SQL Server vorhanden ist.
                     tCase.ClearDataSet()
                     If tCase.SqlDataSet("SELECT fallid FROM tblcasealdatra") = "" AndAlso tCase.DataRowCount > 0 Then
