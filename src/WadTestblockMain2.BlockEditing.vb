@@ -56,12 +56,11 @@ Partial Public Class WadTestblockMain2
       sSql += "FROM (tblBlocksubst LEFT JOIN tblTestsubst ON (tblBlocksubst.testsubstid = tblTestsubst.testsubstid)) "
       sSql += "WHERE tblBlocksubst.blockid = " & lBlock.ToString & " ORDER BY tblBlocksubst.[position] "
 
-      ' Inside this block coBlock is the local Database and hides the coBlock combo box field.
-      Using coBlock As New Database(tConnection, "tblBlock")
+      Using oDatabase As New Database(tConnection, "tblBlock")
 
          ' The grid is rebuilt only when SqlDataSet returns a blank string. Any other result
          ' leaves the grid as it was and the function returns False.
-         If String.IsNullOrWhiteSpace(coBlock.SqlDataSet(sSql)) Then
+         If String.IsNullOrWhiteSpace(oDatabase.SqlDataSet(sSql)) Then
 
             ' Under Mono a grid whose current cell is kept takes no new columns after Clear.
             tblBlock.CurrentCell = Nothing
@@ -138,8 +137,8 @@ Partial Public Class WadTestblockMain2
 
 
             Dim asTemp() As String = Nothing
-            For i As Integer = 0 To coBlock.DataRowCount - 1
-               coBlock.GetDataRow(asTemp, i)
+            For i As Integer = 0 To oDatabase.DataRowCount - 1
+               oDatabase.GetDataRow(asTemp, i)
                Dim rcbRow As New DataGridViewRow
 
                ' Field 9 of the query is tblTestsubst.orderid. When it is non-blank it fills the
