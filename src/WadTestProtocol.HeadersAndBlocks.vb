@@ -9,15 +9,15 @@ Partial Public Class WadTestProtocol
 
 #Region "- Report header "
     Private Sub GetReportHeader(ByRef oPrintDocument As DocumentPrinting)
-        Dim sTemp As String
+        Dim sHeader As String
 
         'Get header first line
         oPrintDocument.tDocument.oFont = New Font(Font.FontFamily, 8.25)
-        sTemp = GetHeader()
-        If Not String.IsNullOrEmpty(sTemp) Then
+        sHeader = GetHeader()
+        If Not String.IsNullOrEmpty(sHeader) Then
             ' Only the first line of the Header option is used. The text is split on LF and
             ' trimmed, so a trailing CR is dropped.
-            sTemp = sTemp.Split(Convert.ToChar(Keys.LineFeed))(0).Trim() & Environment.NewLine
+            sHeader = sHeader.Split(Convert.ToChar(Keys.LineFeed))(0).Trim() & Environment.NewLine
 
             ' 0, 1 and 2 map to left, centre and right. Any other value keeps the alignment
             ' already in tDocument, and a missing key means left.
@@ -32,7 +32,7 @@ Partial Public Class WadTestProtocol
             End If
 
             oPrintDocument.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.Text
-            oPrintDocument.tDocument.oData = sTemp
+            oPrintDocument.tDocument.oData = sHeader
             oPrintDocument.AddHeader(oPrintDocument.tDocument)
             oPrintDocument.AddHeader2(oPrintDocument.tDocument)
         End If
@@ -160,19 +160,19 @@ Partial Public Class WadTestProtocol
     ''' program.
     ''' </summary>
     Public Sub OpenEditor(sFile As String)
-        Dim sTemp As String
+        Dim sEditor As String
         Try
-            sTemp = Options("EditorPath").ToString
+            sEditor = Options("EditorPath").ToString
         Catch
-            sTemp = ""
+            sEditor = ""
         End Try
-        If Not Files.ExistFile(sTemp) Then
+        If Not Files.ExistFile(sEditor) Then
             Functions.OpenApplication(sFile, ProcessWindowStyle.Normal)
             Exit Sub
         End If
         Try
             Using tProcess As New System.Diagnostics.Process()
-                tProcess.StartInfo.FileName = sTemp
+                tProcess.StartInfo.FileName = sEditor
                 tProcess.StartInfo.Arguments = """" & sFile & """"
                 tProcess.StartInfo.WindowStyle = ProcessWindowStyle.Normal
                 tProcess.Start()
@@ -375,22 +375,22 @@ Partial Public Class WadTestProtocol
         ' Populate testblock
         ' ********************************************************************************
         Dim sSql As String
-        Dim sTemp As String
+        Dim sTestart As String
 
         ' rbTyp1 lists Testart 1 and any other choice lists Testart 4. Testart 5 blocks appear in
         ' both lists.
         If rbTyp1.Checked Then
-            sTemp = "1"
+            sTestart = "1"
         Else
-            sTemp = "4"
+            sTestart = "4"
         End If
         ' bActual keeps only open-ended versions. Otherwise every version of a blocknr is listed
         ' by block_from, and the duplicate check on blocknr lets only one of them into the print
         ' list.
         If bActual Then
-            sSql = "SELECT blocknr, blockname, testart_def, block_from from tblBlock LEFT JOIN tblTestartCat ON (tblBlock.testartid = tblTestartCat.testartid AND LangID = " & sLanguageId & " ) WHERE (Testart = 5 OR Testart = " & sTemp & ") AND block_to IS NULL ORDER BY blocknr "
+            sSql = "SELECT blocknr, blockname, testart_def, block_from from tblBlock LEFT JOIN tblTestartCat ON (tblBlock.testartid = tblTestartCat.testartid AND LangID = " & sLanguageId & " ) WHERE (Testart = 5 OR Testart = " & sTestart & ") AND block_to IS NULL ORDER BY blocknr "
         Else
-            sSql = "SELECT blocknr, blockname, testart_def, block_from from tblBlock LEFT JOIN tblTestartCat ON (tblBlock.testartid = tblTestartCat.testartid AND LangID = " & sLanguageId & " ) WHERE (Testart = 5 OR Testart = " & sTemp & ") ORDER BY blocknr, block_from "
+            sSql = "SELECT blocknr, blockname, testart_def, block_from from tblBlock LEFT JOIN tblTestartCat ON (tblBlock.testartid = tblTestartCat.testartid AND LangID = " & sLanguageId & " ) WHERE (Testart = 5 OR Testart = " & sTestart & ") ORDER BY blocknr, block_from "
         End If
         Using tDatabase As New Database(tConnection, "tblBlock")
             tDatabase.SqlDataSet(sSql)
