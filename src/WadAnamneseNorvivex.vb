@@ -801,14 +801,14 @@ Public Class WadAnamneseNorvivex
 
     ''' <summary>
     ''' Returns False when the case has no row or the query fails. The SELECT column order fixes the
-    ''' asTemp indices: 0 to 7 are the four occupations with their durations, 8 to 10 the atopy
+    ''' asRow indices: 0 to 7 are the four occupations with their durations, 8 to 10 the atopy
     ''' codes, 11 kltx_letter_id.
     ''' </summary>
     Private Function PopulateAnamnese() As Boolean
         ' Laden der Anamnese
         ' --------------------------------------------------------------------------------
         bLoad = True
-        Dim asTemp() As String = Nothing
+        Dim asRow() As String = Nothing
 
         Dim sSQL As String = "SELECT occup1, occup1_duration , occup2, occup2_duration, prev_occup1, Prev_occup1_duration, prev_occup2, prev_occup2_duration, "
         sSQL = sSQL & "atop_dermatitis, rhin_allergica , aller_astma, kltx_letter_id "
@@ -818,75 +818,75 @@ Public Class WadAnamneseNorvivex
         Using cDb As New Database(tConnection, "tblPatient")
             'selects rows and returns them
             If String.IsNullOrWhiteSpace(cDb.SqlDataSet(sSQL)) AndAlso cDb.DataRowCount > 0 Then
-                cDb.GetDataRow(asTemp, 0)
+                cDb.GetDataRow(asRow, 0)
 
 
-                coAtopDermatitis.Text = ChangeText(asTemp(8), "104")
-                coRhinAllergica.Text = ChangeText(asTemp(9), "104")
-                coAllerAstma.Text = ChangeText(asTemp(10), "104")
+                coAtopDermatitis.Text = ChangeText(asRow(8), "104")
+                coRhinAllergica.Text = ChangeText(asRow(9), "104")
+                coAllerAstma.Text = ChangeText(asRow(10), "104")
 
                 ' With no letter id (empty or "0"), the option value is shown as editor text and
                 ' sActualID is not set.
-                If oOptions.ContainsKey("DefaultKltxLetterID") AndAlso (asTemp(11).Length = 0 Or asTemp(11) = "0") Then
+                If oOptions.ContainsKey("DefaultKltxLetterID") AndAlso (asRow(11).Length = 0 Or asRow(11) = "0") Then
                     dfEditor.Text = oOptions("DefaultKltxLetterID").ToString
                 Else
                     Dim oFreeText As WadFreeTextS = New WadFreeTextS(tConnection, oOptions)
 
-                    oFreeText.LoadText(asTemp(11))
+                    oFreeText.LoadText(asRow(11))
                     dfEditor.Text = oFreeText.GetText
 
                     sActualID = oFreeText.GetKltxId
                 End If
 
                 'error correction
-                If asTemp(0) = "0" Then asTemp(0) = ""
-                If asTemp(4) = "0" Then asTemp(4) = ""
-                If asTemp(2) = "0" Then asTemp(2) = ""
-                If asTemp(6) = "0" Then asTemp(6) = ""
+                If asRow(0) = "0" Then asRow(0) = ""
+                If asRow(4) = "0" Then asRow(4) = ""
+                If asRow(2) = "0" Then asRow(2) = ""
+                If asRow(6) = "0" Then asRow(6) = ""
 
                 ' coJob3 and coJob4 hold the two previous occupations (prev_occup1 and
                 ' prev_occup2), not the third and fourth columns.
-                coJob1.Text = asTemp(0)
-                coJob3.Text = asTemp(4)
-                coJob2.Text = asTemp(2)
-                coJob4.Text = asTemp(6)
+                coJob1.Text = asRow(0)
+                coJob3.Text = asRow(4)
+                coJob2.Text = asRow(2)
+                coJob4.Text = asRow(6)
 
                 ' Durations are stored as total months and split into years and months, for
                 ' example 30 becomes 2 years and 6 months. Each field has its own Try, so an empty
                 ' or out-of-range value leaves only that control unchanged.
                 Try
-                    nuM1.Value = Convert.ToInt32(asTemp(1)) Mod 12
+                    nuM1.Value = Convert.ToInt32(asRow(1)) Mod 12
                 Catch
                 End Try
                 Try
-                    nuM2.Value = Convert.ToInt32(asTemp(3)) Mod 12
+                    nuM2.Value = Convert.ToInt32(asRow(3)) Mod 12
                 Catch
                 End Try
                 Try
-                    nuM3.Value = Convert.ToInt32(asTemp(5)) Mod 12
-                Catch
-
-                End Try
-                Try
-                    nuM4.Value = Convert.ToInt32(asTemp(7)) Mod 12
+                    nuM3.Value = Convert.ToInt32(asRow(5)) Mod 12
                 Catch
 
                 End Try
+                Try
+                    nuM4.Value = Convert.ToInt32(asRow(7)) Mod 12
+                Catch
+
+                End Try
 
                 Try
-                    nuY1.Value = Convert.ToInt32(asTemp(1)) \ 12
+                    nuY1.Value = Convert.ToInt32(asRow(1)) \ 12
                 Catch
                 End Try
                 Try
-                    nuY2.Value = Convert.ToInt32(asTemp(3)) \ 12
+                    nuY2.Value = Convert.ToInt32(asRow(3)) \ 12
                 Catch
                 End Try
                 Try
-                    nuY3.Value = Convert.ToInt32(asTemp(5)) \ 12
+                    nuY3.Value = Convert.ToInt32(asRow(5)) \ 12
                 Catch
                 End Try
                 Try
-                    nuY4.Value = Convert.ToInt32(asTemp(7)) \ 12
+                    nuY4.Value = Convert.ToInt32(asRow(7)) \ 12
                 Catch
                 End Try
 

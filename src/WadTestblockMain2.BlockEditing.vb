@@ -136,41 +136,41 @@ Partial Public Class WadTestblockMain2
             End Using
 
 
-            Dim asTemp() As String = Nothing
+            Dim asRow() As String = Nothing
             For i As Integer = 0 To oDatabase.DataRowCount - 1
-               oDatabase.GetDataRow(asTemp, i)
+               oDatabase.GetDataRow(asRow, i)
                Dim rcbRow As New DataGridViewRow
 
                ' Field 9 of the query is tblTestsubst.orderid. When it is non-blank it fills the
                ' concentration2 cell directly, otherwise that cell is derived from field 2 by
                ' GetConcentration.
-               If Not String.IsNullOrWhiteSpace(asTemp(9)) Then 'concentration from database NOT NULL
+               If Not String.IsNullOrWhiteSpace(asRow(9)) Then 'concentration from database NOT NULL
 
                   Try
                      ' If the vehicle id has no entry, the second attempt leaves the vehicle name
                      ' blank. If the manufacturer id has none either, the third attempt uses the
                      ' entry for "0". A substance id missing from dicDefSubstance makes all three
                      ' attempts fail.
-                     Try : rcbRow.CreateCells(tblBlock, asTemp(0), dicDefSubstance(asTemp(7)), asTemp(2), asTemp(9), asTemp(4), asTemp(5), dicDefVehicle(asTemp(4)), dicDefManufacture(asTemp(5)), asTemp(6), asTemp(7), asTemp(8), "", "")
+                     Try : rcbRow.CreateCells(tblBlock, asRow(0), dicDefSubstance(asRow(7)), asRow(2), asRow(9), asRow(4), asRow(5), dicDefVehicle(asRow(4)), dicDefManufacture(asRow(5)), asRow(6), asRow(7), asRow(8), "", "")
                      Catch
-                        Try : rcbRow.CreateCells(tblBlock, asTemp(0), dicDefSubstance(asTemp(7)), asTemp(2), asTemp(9), asTemp(4), asTemp(5), "", dicDefManufacture(asTemp(5)), asTemp(6), asTemp(7), asTemp(8), "", "")
-                        Catch : rcbRow.CreateCells(tblBlock, asTemp(0), dicDefSubstance(asTemp(7)), asTemp(2), asTemp(9), asTemp(4), asTemp(5), "", dicDefManufacture("0"), asTemp(6), asTemp(7), asTemp(8), "", "") : End Try
+                        Try : rcbRow.CreateCells(tblBlock, asRow(0), dicDefSubstance(asRow(7)), asRow(2), asRow(9), asRow(4), asRow(5), "", dicDefManufacture(asRow(5)), asRow(6), asRow(7), asRow(8), "", "")
+                        Catch : rcbRow.CreateCells(tblBlock, asRow(0), dicDefSubstance(asRow(7)), asRow(2), asRow(9), asRow(4), asRow(5), "", dicDefManufacture("0"), asRow(6), asRow(7), asRow(8), "", "") : End Try
 
                      End Try
                   Catch
-                     Try : rcbRow.CreateCells(tblBlock, asTemp(0), "", asTemp(2), asTemp(9), asTemp(4), asTemp(5), "", dicDefManufacture("0"), asTemp(6), asTemp(7), asTemp(8), "", "") : Catch : End Try
+                     Try : rcbRow.CreateCells(tblBlock, asRow(0), "", asRow(2), asRow(9), asRow(4), asRow(5), "", dicDefManufacture("0"), asRow(6), asRow(7), asRow(8), "", "") : Catch : End Try
                   End Try
 
                Else 'concentration from database IS NULL
 
                   Try
-                     Try : rcbRow.CreateCells(tblBlock, asTemp(0), dicDefSubstance(asTemp(7)), asTemp(2), GetConcentration(asTemp(2), ""), asTemp(4), asTemp(5), dicDefVehicle(asTemp(4)), dicDefManufacture(asTemp(5)), asTemp(6), asTemp(7), asTemp(8), "", "")
+                     Try : rcbRow.CreateCells(tblBlock, asRow(0), dicDefSubstance(asRow(7)), asRow(2), GetConcentration(asRow(2), ""), asRow(4), asRow(5), dicDefVehicle(asRow(4)), dicDefManufacture(asRow(5)), asRow(6), asRow(7), asRow(8), "", "")
                      Catch
-                        Try : rcbRow.CreateCells(tblBlock, asTemp(0), dicDefSubstance(asTemp(7)), asTemp(2), GetConcentration(asTemp(2), ""), asTemp(4), asTemp(5), "", dicDefManufacture(asTemp(5)), asTemp(6), asTemp(7), asTemp(8), "", "")
-                        Catch : rcbRow.CreateCells(tblBlock, asTemp(0), dicDefSubstance(asTemp(7)), asTemp(2), GetConcentration(asTemp(2), ""), asTemp(4), asTemp(5), "", dicDefManufacture("0"), asTemp(6), asTemp(7), asTemp(8), "", "") : End Try
+                        Try : rcbRow.CreateCells(tblBlock, asRow(0), dicDefSubstance(asRow(7)), asRow(2), GetConcentration(asRow(2), ""), asRow(4), asRow(5), "", dicDefManufacture(asRow(5)), asRow(6), asRow(7), asRow(8), "", "")
+                        Catch : rcbRow.CreateCells(tblBlock, asRow(0), dicDefSubstance(asRow(7)), asRow(2), GetConcentration(asRow(2), ""), asRow(4), asRow(5), "", dicDefManufacture("0"), asRow(6), asRow(7), asRow(8), "", "") : End Try
                      End Try
                   Catch
-                     Try : rcbRow.CreateCells(tblBlock, asTemp(0), "", asTemp(2), GetConcentration(asTemp(2), ""), asTemp(4), asTemp(5), "", dicDefManufacture("0"), asTemp(6), asTemp(7), asTemp(8), "", "") : Catch : End Try
+                     Try : rcbRow.CreateCells(tblBlock, asRow(0), "", asRow(2), GetConcentration(asRow(2), ""), asRow(4), asRow(5), "", dicDefManufacture("0"), asRow(6), asRow(7), asRow(8), "", "") : Catch : End Try
                   End Try
 
                End If
