@@ -699,10 +699,10 @@ Partial Public Class WadTestblockMain
     ''' </summary>
     Private Sub tblBlock_CellPainting(ByVal sender As Object, ByVal e As DataGridViewCellPaintingEventArgs) Handles tblBlock.CellPainting
         If e.RowIndex > -1 AndAlso (e.ColumnIndex = 6 OrElse e.ColumnIndex = 7) AndAlso Functions.IsMono = False Then
-            Dim r As New System.Resources.ResourceManager(System.Reflection.Assembly.GetExecutingAssembly().FullName.Split(","c)(0).Replace(" "c, "_"c) & ".Bitmaps", Me.GetType().Assembly)
+            Dim oResourceManager As New System.Resources.ResourceManager(System.Reflection.Assembly.GetExecutingAssembly().FullName.Split(","c)(0).Replace(" "c, "_"c) & ".Bitmaps", Me.GetType().Assembly)
             Dim oImage As System.Drawing.Image = Nothing
             Try
-                oImage = CType(r.GetObject(If(e.ColumnIndex = 6, "Up32x32", "Down32x32")), System.Drawing.Image)
+                oImage = CType(oResourceManager.GetObject(If(e.ColumnIndex = 6, "Up32x32", "Down32x32")), System.Drawing.Image)
             Catch
             End Try
             If oImage Is Nothing Then Exit Sub

@@ -742,10 +742,10 @@ Partial Public Class WadTestblockMain2
 
                 e.Paint(e.CellBounds, DataGridViewPaintParts.All)
 
-                Dim r As System.Resources.ResourceManager
-                r = New System.Resources.ResourceManager(System.Reflection.Assembly.GetExecutingAssembly().FullName.Split(","c)(0).Replace(" "c, "_"c) & ".Bitmaps", Me.GetType().Assembly)
+                Dim oResourceManager As System.Resources.ResourceManager
+                oResourceManager = New System.Resources.ResourceManager(System.Reflection.Assembly.GetExecutingAssembly().FullName.Split(","c)(0).Replace(" "c, "_"c) & ".Bitmaps", Me.GetType().Assembly)
 
-                Using oImage As System.Drawing.Image = CType(r.GetObject("Up32x32"), System.Drawing.Image)
+                Using oImage As System.Drawing.Image = CType(oResourceManager.GetObject("Up32x32"), System.Drawing.Image)
                     e.Graphics.DrawImage(oImage, New System.Drawing.Rectangle(CInt(e.CellBounds.X + e.CellBounds.Width / 2 - (e.CellBounds.Height - 6) / 2), e.CellBounds.Y + 3, e.CellBounds.Height - 6, e.CellBounds.Height - 6))
                 End Using
 
@@ -757,10 +757,10 @@ Partial Public Class WadTestblockMain2
 
             e.Paint(e.CellBounds, DataGridViewPaintParts.All)
 
-            Dim r As System.Resources.ResourceManager
-            r = New System.Resources.ResourceManager(System.Reflection.Assembly.GetExecutingAssembly().FullName.Split(","c)(0).Replace(" "c, "_"c) & ".Bitmaps", Me.GetType().Assembly)
+            Dim oResourceManager As System.Resources.ResourceManager
+            oResourceManager = New System.Resources.ResourceManager(System.Reflection.Assembly.GetExecutingAssembly().FullName.Split(","c)(0).Replace(" "c, "_"c) & ".Bitmaps", Me.GetType().Assembly)
 
-            Using oImage As System.Drawing.Image = CType(r.GetObject("Down32x32"), System.Drawing.Image)
+            Using oImage As System.Drawing.Image = CType(oResourceManager.GetObject("Down32x32"), System.Drawing.Image)
                 e.Graphics.DrawImage(oImage, New System.Drawing.Rectangle(CInt(e.CellBounds.X + e.CellBounds.Width / 2 - (e.CellBounds.Height - 6) / 2), e.CellBounds.Y + 3, e.CellBounds.Height - 6, e.CellBounds.Height - 6))
             End Using
 
