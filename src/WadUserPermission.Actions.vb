@@ -278,120 +278,120 @@ Partial Public Class WadUserPermission
         ofdSave.FileName = Me.Text & "_" & System.Windows.Forms.SystemInformation.ComputerName & "_" & Date2ISODate(Date.Now()).Replace("-", "") & "_" & Time2String(Date.Now()).Replace(":", "") & ".txt"
         If ofdSave.ShowDialog = DialogResult.OK Then
             Using oRw As New ReadWrite(ofdSave.FileName)
-                Dim s As String = ""
+                Dim sProtocol As String = ""
 
-                s = Me.Text
-                s &= Environment.NewLine
-                s &= Environment.NewLine
-                s &= lbPcName.Text & ": " & dfPCName.Text
-                s &= Environment.NewLine
-                s &= lbPCUser.Text & ": " & dfPCUser.Text
-                s &= Environment.NewLine
-                s &= lbAdmin.Text & ": " & dfAdmin.Text
-                s &= Environment.NewLine
-                s &= lbFramework.Text & ": " & dfFramework.Text
-                s &= Environment.NewLine
-                s &= lbProgramm.Text & ": " & dfProgramm.Text & " " & lbProgrammDate.Text & " " & dfProgrammDate.Text
+                sProtocol = Me.Text
+                sProtocol &= Environment.NewLine
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbPcName.Text & ": " & dfPCName.Text
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbPCUser.Text & ": " & dfPCUser.Text
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbAdmin.Text & ": " & dfAdmin.Text
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbFramework.Text & ": " & dfFramework.Text
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbProgramm.Text & ": " & dfProgramm.Text & " " & lbProgrammDate.Text & " " & dfProgrammDate.Text
 
-                s &= Environment.NewLine
-                s &= Environment.NewLine
-                s &= frFolderPermission.Text & ":"
-                s &= Environment.NewLine
-                s &= lbApplicationPath.Text & ": " & dfApplicationPath.Text
+                sProtocol &= Environment.NewLine
+                sProtocol &= Environment.NewLine
+                sProtocol &= frFolderPermission.Text & ":"
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbApplicationPath.Text & ": " & dfApplicationPath.Text
                 ' Only PictureOK is reported as RWX. A read-only (PictureRead) path is listed as
                 ' not available, the same as a failed check.
                 If pbApplicationPath.Picture = Controls1.PushButton.ePicture.PictureOK Then
-                    s &= " RWX"
+                    sProtocol &= " RWX"
                 Else
-                    s &= " " & oLanguage.CT("Nicht verfügbar")
+                    sProtocol &= " " & oLanguage.CT("Nicht verfügbar")
                 End If
-                s &= Environment.NewLine
-                s &= lbGlobalPath.Text & ": " & dfGlobalPath.Text
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbGlobalPath.Text & ": " & dfGlobalPath.Text
                 If pbGlobalPath.Picture = Controls1.PushButton.ePicture.PictureOK Then
-                    s &= " RWX"
+                    sProtocol &= " RWX"
                 Else
-                    s &= " " & oLanguage.CT("Nicht verfügbar")
+                    sProtocol &= " " & oLanguage.CT("Nicht verfügbar")
                 End If
-                s &= Environment.NewLine
-                s &= lbTransferFolder.Text & ": " & dfTransferFolder.Text
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbTransferFolder.Text & ": " & dfTransferFolder.Text
                 If pbTransferFolder.Picture = Controls1.PushButton.ePicture.PictureOK Then
-                    s &= " RWX"
+                    sProtocol &= " RWX"
                 Else
-                    s &= " " & oLanguage.CT("Nicht verfügbar")
+                    sProtocol &= " " & oLanguage.CT("Nicht verfügbar")
                 End If
-                s &= Environment.NewLine
-                s &= lbTextFilePath.Text & ": " & dfTextFilePath.Text
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbTextFilePath.Text & ": " & dfTextFilePath.Text
                 If pbTextFilePath.Picture = Controls1.PushButton.ePicture.PictureOK Then
-                    s &= " RWX"
+                    sProtocol &= " RWX"
                 Else
-                    s &= " " & oLanguage.CT("Nicht verfügbar")
+                    sProtocol &= " " & oLanguage.CT("Nicht verfügbar")
                 End If
 
-                s &= Environment.NewLine
-                s &= lbKisPath.Text & ": " & dfKisPath.Text
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbKisPath.Text & ": " & dfKisPath.Text
                 If pbKisPath.Picture = Controls1.PushButton.ePicture.PictureOK Then
-                    s &= " RWX"
+                    sProtocol &= " RWX"
                 Else
-                    s &= " " & oLanguage.CT("Nicht verfügbar")
+                    sProtocol &= " " & oLanguage.CT("Nicht verfügbar")
                 End If
 
 
-                s &= Environment.NewLine
-                s &= lbIntranetPath.Text & ": " & dfIntranetPath.Text
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbIntranetPath.Text & ": " & dfIntranetPath.Text
                 If pbIntranetPath.Picture = Controls1.PushButton.ePicture.PictureOK Then
-                    s &= " (version.txt, cynedex.zip)"
+                    sProtocol &= " (version.txt, cynedex.zip)"
                 Else
-                    s &= " " & oLanguage.CT("Nicht verfügbar")
+                    sProtocol &= " " & oLanguage.CT("Nicht verfügbar")
                 End If
 
-                s &= Environment.NewLine
-                s &= Environment.NewLine
-                s &= frMisc.Text & ":"
-                s &= Environment.NewLine
-                s &= lbChangeLanguage.Text & ": "
+                sProtocol &= Environment.NewLine
+                sProtocol &= Environment.NewLine
+                sProtocol &= frMisc.Text & ":"
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbChangeLanguage.Text & ": "
                 If pbChangeLanguage.Picture = Controls1.PushButton.ePicture.PictureOK Then
-                    s &= oLanguage.CT("Verfügbar")
+                    sProtocol &= oLanguage.CT("Verfügbar")
                 Else
-                    s &= oLanguage.CT("Nicht verfügbar")
+                    sProtocol &= oLanguage.CT("Nicht verfügbar")
                 End If
-                s &= Environment.NewLine
-                s &= lbDbPermission.Text & ": "
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbDbPermission.Text & ": "
                 If pbDbPermission.Picture = Controls1.PushButton.ePicture.PictureOK Then
-                    s &= oLanguage.CT("Verfügbar")
+                    sProtocol &= oLanguage.CT("Verfügbar")
                 Else
-                    s &= oLanguage.CT("Nicht verfügbar")
+                    sProtocol &= oLanguage.CT("Nicht verfügbar")
                 End If
-                s &= Environment.NewLine
-                s &= lbLocalOptions.Text & ": "
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbLocalOptions.Text & ": "
                 If pbLocalOptions.Picture = Controls1.PushButton.ePicture.PictureOK Then
-                    s &= oLanguage.CT("Verfügbar")
+                    sProtocol &= oLanguage.CT("Verfügbar")
                 Else
-                    s &= oLanguage.CT("Nicht verfügbar")
+                    sProtocol &= oLanguage.CT("Nicht verfügbar")
                 End If
-                s &= Environment.NewLine
-                s &= lbInternetUpdate.Text & ": "
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbInternetUpdate.Text & ": "
                 If pbInternetUpdate.Picture = Controls1.PushButton.ePicture.PictureOK Then
-                    s &= oLanguage.CT("Verfügbar")
+                    sProtocol &= oLanguage.CT("Verfügbar")
                 Else
-                    s &= oLanguage.CT("Nicht verfügbar")
+                    sProtocol &= oLanguage.CT("Nicht verfügbar")
                 End If
-                s &= Environment.NewLine
-                s &= lbIntranetUpdate.Text & ": "
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbIntranetUpdate.Text & ": "
                 If pbIntranetUpdate.Picture = Controls1.PushButton.ePicture.PictureOK Then
-                    s &= oLanguage.CT("Verfügbar")
+                    sProtocol &= oLanguage.CT("Verfügbar")
                 Else
-                    s &= oLanguage.CT("Nicht verfügbar")
+                    sProtocol &= oLanguage.CT("Nicht verfügbar")
                 End If
-                s &= Environment.NewLine
-                s &= lbReadOnly.Text & ": "
+                sProtocol &= Environment.NewLine
+                sProtocol &= lbReadOnly.Text & ": "
                 If cbReadOnly.Checked Then
-                    s &= oLanguage.CT("Aktiv")
+                    sProtocol &= oLanguage.CT("Aktiv")
                 Else
-                    s &= oLanguage.CT("Nicht gesetzt")
+                    sProtocol &= oLanguage.CT("Nicht gesetzt")
                 End If
 
 
-                oRw.WriteStringToFile(s)
+                oRw.WriteStringToFile(sProtocol)
                 MessageBox.Show(oLanguage.CT("Datei gespeichert!"), "", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' Explorer opens on the folder of the saved report.
                 Process.Start("explorer", GetFileDirectory(ofdSave.FileName))
