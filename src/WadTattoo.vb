@@ -267,7 +267,7 @@ Public Class WadTattoo
 
     End Function
 
-    Private Sub WadAnamnese2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Validating
+    Private Sub WadTattoo_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Validating
 
         If rbTattooYes.Checked AndAlso HasData() Then
             HasUnsaveData = False
