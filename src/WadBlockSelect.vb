@@ -46,7 +46,7 @@ Public Class WadBlockSelect
 #End Region
 
 #Region "Events"
-    Private Sub WadBlockList_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub WadBlockSelect_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         If oOptions.ContainsKey("AlternatingRowsColor") Then
