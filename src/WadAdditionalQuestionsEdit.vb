@@ -90,7 +90,7 @@ Public Class WadAdditionalQuestionsEdit
     ' #########################################################################################################################
     ' Lade-Methode
     ' #########################################################################################################################
-    Private Sub WadAdditionalQuestionsMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub WadAdditionalQuestionsEdit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Init
         If oOptions.ContainsKey("AlternatingRowsColor") Then
