@@ -107,7 +107,7 @@ Public Class WadKisCaseId
     ''' <summary>
     ''' The Language object is owned by this form and is released with it.
     ''' </summary>
-    Private Sub WadExternCaseId_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+    Private Sub WadKisCaseId_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         If Not oLanguage Is Nothing Then
             oLanguage.Dispose()
         End If
