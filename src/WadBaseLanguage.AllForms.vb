@@ -436,7 +436,7 @@ Partial Public Class WadBaseLanguage
     ''' The all-forms run asks first only when bMessage is set. Button2 (Cancel) is the default, so
     ''' pressing Enter does not start the run, and only OK calls AllForms.
     ''' </summary>
-    Private Sub PushButton58_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbAll.Click
+    Private Sub pbAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbAll.Click
         Using _language As New Language
             If bMessage Then
                 If MessageBox.Show(_language.CT("Zoom oder Windows Zoom <> 100% führt zu fehlerhafter Positionierung der Steuerelemente!"), _language.CT("Warnung!"), MessageBoxButtons.OKCancel, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.OK Then

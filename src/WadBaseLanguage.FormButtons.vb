@@ -206,7 +206,7 @@ Partial Public Class WadBaseLanguage
         LShow(tForm)
     End Sub
 
-    Private Sub PushButton58_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PushButton58.Click
+    Private Sub PushButton58_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PushButton58.Click
         Dim tForm As New WadKisCaseId("", tConnection, oOptions)
         LShow(tForm)
     End Sub
