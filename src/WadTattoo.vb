@@ -113,7 +113,7 @@ Public Class WadTattoo
 
     End Sub
 
-    Private Sub rbSmokerYes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbTattooYes.CheckedChanged
+    Private Sub rbTattooYes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbTattooYes.CheckedChanged
 
         If bLoad Then
             ChangeState()
