@@ -41,7 +41,7 @@ Partial Public Class WadReportsLists
         tblData.AlternatingRowsDefaultCellStyle.BackColor = oAlternatingRowsColor
 
         dicNoSearch = New Dictionary(Of String, String)
-        dicT = New Dictionary(Of Integer, String)
+        dicListNames = New Dictionary(Of Integer, String)
         dicGender = New Dictionary(Of Integer, String)
         oHandler = New List(Of Object)
         oTimer = New xxlTimer

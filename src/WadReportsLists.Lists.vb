@@ -26,7 +26,7 @@ Partial Public Class WadReportsLists
 
         ' The worker's result replaces the dictionaries and column on every run.
         sHeaderText = ""
-        dicT = tData.dicT
+        dicListNames = tData.dicListNames
         dicNoSearch = tData.dicNoSearch
         sColumn = tData.sColumn
 
@@ -129,18 +129,18 @@ Partial Public Class WadReportsLists
 
             coLists.ToolTipText = coLists.Text
 
-            ' Each dicT lookup needs its key present; keys are tried in the written order until
+            ' Each dicListNames lookup needs its key present; keys are tried in the written order until
             ' one matches. Key 8 is not among them.
-            If dicT.ContainsValue(coLists.Text) AndAlso
-               (coLists.Text = dicT(0) OrElse
-                coLists.Text = dicT(1) OrElse
-                coLists.Text = dicT(2) OrElse
-                coLists.Text = dicT(3) OrElse
-                coLists.Text = dicT(4) OrElse
-                coLists.Text = dicT(7) OrElse
-                coLists.Text = dicT(5) OrElse
-                coLists.Text = dicT(6) OrElse
-                coLists.Text = dicT(9)) Then
+            If dicListNames.ContainsValue(coLists.Text) AndAlso
+               (coLists.Text = dicListNames(0) OrElse
+                coLists.Text = dicListNames(1) OrElse
+                coLists.Text = dicListNames(2) OrElse
+                coLists.Text = dicListNames(3) OrElse
+                coLists.Text = dicListNames(4) OrElse
+                coLists.Text = dicListNames(7) OrElse
+                coLists.Text = dicListNames(5) OrElse
+                coLists.Text = dicListNames(6) OrElse
+                coLists.Text = dicListNames(9)) Then
 
                 pbDetail.Visible = True
             ElseIf bDetail AndAlso nDetailList = 1 Then
@@ -228,7 +228,7 @@ Partial Public Class WadReportsLists
         Public tConnection As DB_Connection
         Public dbData As Database 'tblReportCase
         Public sLanguageId As String
-        Public dicT As Dictionary(Of Integer, String)
+        Public dicListNames As Dictionary(Of Integer, String)
         Public dicNoSearch As Dictionary(Of String, String)
         Public bNorvivex As Boolean
         Public oHeaderList As List(Of String)
@@ -262,7 +262,7 @@ Partial Public Class WadReportsLists
 #Region "Listen"
 
     ''' <summary>
-    ''' Columns and source of each list (index = dicT key) in the reports database; the period is
+    ''' Columns and source of each list (index = dicListNames key) in the reports database; the period is
     ''' always applied to c.dateconsultation_id. List 9 keeps the administration id in column 15
     ''' (hidden in the grid).
     ''' </summary>
@@ -302,11 +302,11 @@ Partial Public Class WadReportsLists
 
     Private Sub WadReportsLists_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         bgwData.WorkerReportsProgress = True
-        dicT.Clear()
+        dicListNames.Clear()
         coLists.Items.Clear()
         For i As Integer = 0 To asListNames.Length - 1
-            dicT.Add(i, oLanguage.CT(asListNames(i)))
-            coLists.Items.Add(dicT(i))
+            dicListNames.Add(i, oLanguage.CT(asListNames(i)))
+            coLists.Items.Add(dicListNames(i))
         Next
         bIndexChange = True
         coLists.SelectedIndex = 0
@@ -346,7 +346,7 @@ Partial Public Class WadReportsLists
         tData.tConnection = tConnection
         tData.sLanguageId = sLanguageId
         tData.bNorvivex = bNorvivex
-        tData.dicT = dicT
+        tData.dicListNames = dicListNames
         tData.dicNoSearch = New Dictionary(Of String, String)
         tData.oHeaderList = ListHeaders(nList)
         tData.sLists = nList.ToString
@@ -373,7 +373,7 @@ Partial Public Class WadReportsLists
         Dim nList As Integer = CInt(tData.sLists)
         Dim asSql() As String = ListSql(nList)
         Dim asPeriod() As String = tData.sColumn.Trim("("c, ")"c).Split(","c)
-        bgwData.ReportProgress(1, dicT(nList))
+        bgwData.ReportProgress(1, dicListNames(nList))
         Dim sSql As String = "SELECT " & asSql(0) & " FROM " & asSql(1) & " WHERE (c.dateconsultation_id BETWEEN " & asPeriod(0) & " AND " & asPeriod(1) & ") "
         If asSql(2) <> "" Then sSql &= "AND " & asSql(2) & " "
         If Not String.IsNullOrEmpty(tData.sWhereFilter) Then sSql &= "AND " & tData.sWhereFilter & " "

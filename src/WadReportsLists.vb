@@ -62,7 +62,7 @@ Partial Public Class WadReportsLists
     Private oTimer As xxlTimer
 
     Private dicNoSearch As Dictionary(Of String, String)
-    Private dicT As Dictionary(Of Integer, String)
+    Private dicListNames As Dictionary(Of Integer, String)
     Private dicGender As Dictionary(Of Integer, String)
     Private oHandler As List(Of Object)
     Private bIndexChange As Boolean
