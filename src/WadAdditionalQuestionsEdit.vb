@@ -1564,16 +1564,16 @@ Public Class WadAdditionalQuestionsEdit
             ' Logging
             If oOptions.ContainsKey("HFG") AndAlso oOptions("HFG") Then
                 ' Define Data
-                Dim aDataHistory As String = ""
+                Dim sDataHistory As String = ""
 
                 ' Get History Data
                 oDatabase.SqlDataSet("SELECT * FROM tblAna_text WHERE addonfieldid = " & SqlNumber(sAddonFieldId) & " ")
                 ' The current row is read before the write below, so the history entry records the
                 ' state before the change.
-                oDatabase.GetDataRow(aDataHistory, 0)
+                oDatabase.GetDataRow(sDataHistory, 0)
 
                 ' Log Change
-                Call oLogging.WriteLog(oDatabase.InsertUpdate(oDatabase.GetColumnString, oDatabase.GetValueString, "1", "", True), aDataHistory)
+                Call oLogging.WriteLog(oDatabase.InsertUpdate(oDatabase.GetColumnString, oDatabase.GetValueString, "1", "", True), sDataHistory)
             End If
 
             ' Save Data
@@ -1621,14 +1621,14 @@ Public Class WadAdditionalQuestionsEdit
                     ' Logging
                     If oOptions.ContainsKey("HFG") AndAlso oOptions("HFG") Then
                         ' Define Data
-                        Dim aDataHistory As String = ""
+                        Dim sDataHistory As String = ""
 
                         ' Get History Data
                         oDatabase.SqlDataSet("SELECT * FROM tblAna_auspr WHERE addonfieldid = " & SqlNumber(sAddonFieldId) & " AND auspr_codeid = " & nCounter.ToString & " ")
-                        oDatabase.GetDataRow(aDataHistory, 0)
+                        oDatabase.GetDataRow(sDataHistory, 0)
 
                         ' Log Change
-                        Call oLogging.WriteLog(oDatabase.InsertUpdate(oDatabase.GetColumnString, oDatabase.GetValueString, "1,2", "", True), aDataHistory)
+                        Call oLogging.WriteLog(oDatabase.InsertUpdate(oDatabase.GetColumnString, oDatabase.GetValueString, "1,2", "", True), sDataHistory)
                     End If
 
                     ' Save Data
@@ -1648,19 +1648,19 @@ Public Class WadAdditionalQuestionsEdit
                 ' Logging
                 If oOptions.ContainsKey("HFG") AndAlso oOptions("HFG") Then
                     ' Define Data
-                    Dim aHistoryRows As String = ""
+                    Dim sHistoryRows As String = ""
 
                     ' Get History Data
                     oDatabase.SqlDataSet("SELECT * FROM tblAna_auspr WHERE addonfieldid = " & SqlNumber(sAddonFieldId) & " AND auspr_codeid > " & (tblData.RowCount - 1).ToString)
-                    Dim aDataHistory As String = ""
+                    Dim sDataHistory As String = ""
                     For nCount As Integer = 0 To oDatabase.DataRowCount - 1
-                        Call oDatabase.GetDataRow(aDataHistory, nCount)
-                        aHistoryRows += aDataHistory + Environment.NewLine
+                        Call oDatabase.GetDataRow(sDataHistory, nCount)
+                        sHistoryRows += sDataHistory + Environment.NewLine
                     Next
                     oDatabase.ClearDataSet()
 
                     ' Log Change
-                    Call oLogging.WriteLog(sSqlDelete, aHistoryRows)
+                    Call oLogging.WriteLog(sSqlDelete, sHistoryRows)
                 End If
 
                 ' Save Data
@@ -1695,14 +1695,14 @@ Public Class WadAdditionalQuestionsEdit
                     ' Logging
                     If oOptions.ContainsKey("HFG") AndAlso oOptions("HFG") Then
                         ' Define Data
-                        Dim aDataHistory As String = ""
+                        Dim sDataHistory As String = ""
 
                         ' Get History Data
                         oDatabase.SqlDataSet("SELECT * FROM tblAna_auspr WHERE addonfieldid = " & SqlNumber(sAddonFieldId) & " AND auspr_codeid = " & nCounter.ToString & " ")
-                        oDatabase.GetDataRow(aDataHistory, 0)
+                        oDatabase.GetDataRow(sDataHistory, 0)
 
                         ' Log Change
-                        Call oLogging.WriteLog(oDatabase.InsertUpdate(oDatabase.GetColumnString, oDatabase.GetValueString, "1,2", "", True), aDataHistory)
+                        Call oLogging.WriteLog(oDatabase.InsertUpdate(oDatabase.GetColumnString, oDatabase.GetValueString, "1,2", "", True), sDataHistory)
                     End If
 
                     ' Save Data
@@ -1719,19 +1719,19 @@ Public Class WadAdditionalQuestionsEdit
                 ' Logging
                 If oOptions.ContainsKey("HFG") AndAlso oOptions("HFG") Then
                     ' Define Data
-                    Dim aHistoryRows As String = ""
+                    Dim sHistoryRows As String = ""
 
                     ' Get History Data
                     oDatabase.SqlDataSet("SELECT * FROM tblAna_auspr WHERE addonfieldid = " & SqlNumber(sAddonFieldId) & " AND auspr_codeid > " & (tblData2.RowCount - 1).ToString)
-                    Dim aDataHistory As String = ""
+                    Dim sDataHistory As String = ""
                     For nCount As Integer = 0 To oDatabase.DataRowCount - 1
-                        Call oDatabase.GetDataRow(aDataHistory, nCount)
-                        aHistoryRows += aDataHistory + Environment.NewLine
+                        Call oDatabase.GetDataRow(sDataHistory, nCount)
+                        sHistoryRows += sDataHistory + Environment.NewLine
                     Next
                     oDatabase.ClearDataSet()
 
                     ' Log Change
-                    Call oLogging.WriteLog(sSqlDelete, aHistoryRows)
+                    Call oLogging.WriteLog(sSqlDelete, sHistoryRows)
                 End If
 
                 ' Save Data
@@ -1786,14 +1786,14 @@ Public Class WadAdditionalQuestionsEdit
                     ' Logging
                     If oOptions.ContainsKey("HFG") AndAlso oOptions("HFG") Then
                         oDatabase.ClearDataSet()
-                        Dim aHistoryRows As String = ""
+                        Dim sHistoryRows As String = ""
                         oDatabase.SqlDataSet(" SELECT * FROM tblAna_auspr WHERE addonfieldid =" & SqlNumber(sAddonFieldId) & " ")
-                        Dim aSingleHistoryRow As String = ""
+                        Dim sSingleHistoryRow As String = ""
                         For nCount As Integer = 0 To oDatabase.DataRowCount - 1
-                            Call oDatabase.GetDataRow(aSingleHistoryRow, nCount)
-                            aHistoryRows += aSingleHistoryRow + Environment.NewLine
+                            Call oDatabase.GetDataRow(sSingleHistoryRow, nCount)
+                            sHistoryRows += sSingleHistoryRow + Environment.NewLine
                         Next
-                        Call oLogging.WriteLog(sSql, aHistoryRows)
+                        Call oLogging.WriteLog(sSql, sHistoryRows)
                     End If
 
                     ' Execute
@@ -1806,14 +1806,14 @@ Public Class WadAdditionalQuestionsEdit
                     ' Logging
                     If oOptions.ContainsKey("HFG") AndAlso oOptions("HFG") Then
                         oDatabase.ClearDataSet()
-                        Dim aHistoryRows As String = ""
+                        Dim sHistoryRows As String = ""
                         oDatabase.SqlDataSet(" SELECT * FROM tblAna_text WHERE addonfieldid =" & SqlNumber(sAddonFieldId) & " ")
-                        Dim aSingleHistoryRow As String = ""
+                        Dim sSingleHistoryRow As String = ""
                         For nCount As Integer = 0 To oDatabase.DataRowCount - 1
-                            Call oDatabase.GetDataRow(aSingleHistoryRow, nCount)
-                            aHistoryRows += aSingleHistoryRow + Environment.NewLine
+                            Call oDatabase.GetDataRow(sSingleHistoryRow, nCount)
+                            sHistoryRows += sSingleHistoryRow + Environment.NewLine
                         Next
-                        Call oLogging.WriteLog(sSql, aHistoryRows)
+                        Call oLogging.WriteLog(sSql, sHistoryRows)
                     End If
 
                     ' Execute
@@ -1881,14 +1881,14 @@ Public Class WadAdditionalQuestionsEdit
                     ' Logging
                     If oOptions.ContainsKey("HFG") AndAlso oOptions("HFG") Then
                         oDatabase.ClearDataSet()
-                        Dim aHistoryRows As String = ""
+                        Dim sHistoryRows As String = ""
                         oDatabase.SqlDataSet(" SELECT * FROM tblAna_auspr WHERE addonfieldid =" & SqlNumber(sAddonFieldId) & " ")
-                        Dim aSingleHistoryRow As String = ""
+                        Dim sSingleHistoryRow As String = ""
                         For nCount As Integer = 0 To oDatabase.DataRowCount - 1
-                            Call oDatabase.GetDataRow(aSingleHistoryRow, nCount)
-                            aHistoryRows += aSingleHistoryRow + Environment.NewLine
+                            Call oDatabase.GetDataRow(sSingleHistoryRow, nCount)
+                            sHistoryRows += sSingleHistoryRow + Environment.NewLine
                         Next
-                        Call oLogging.WriteLog(sSql, aHistoryRows)
+                        Call oLogging.WriteLog(sSql, sHistoryRows)
                     End If
 
                     ' Execute
@@ -1899,14 +1899,14 @@ Public Class WadAdditionalQuestionsEdit
                     ' Logging
                     If oOptions.ContainsKey("HFG") AndAlso oOptions("HFG") Then
                         oDatabase.ClearDataSet()
-                        Dim aHistoryRows As String = ""
+                        Dim sHistoryRows As String = ""
                         oDatabase.SqlDataSet(" SELECT * FROM tblAna_text WHERE addonfieldid =" & SqlNumber(sAddonFieldId) & " ")
-                        Dim aSingleHistoryRow As String = ""
+                        Dim sSingleHistoryRow As String = ""
                         For nCount As Integer = 0 To oDatabase.DataRowCount - 1
-                            Call oDatabase.GetDataRow(aSingleHistoryRow, nCount)
-                            aHistoryRows += aSingleHistoryRow + Environment.NewLine
+                            Call oDatabase.GetDataRow(sSingleHistoryRow, nCount)
+                            sHistoryRows += sSingleHistoryRow + Environment.NewLine
                         Next
-                        Call oLogging.WriteLog(sSql, aHistoryRows)
+                        Call oLogging.WriteLog(sSql, sHistoryRows)
                     End If
 
                     ' Execute
