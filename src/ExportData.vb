@@ -298,7 +298,7 @@ Public Class ExportData
     ''' <summary>
     ''' Backupvorgang
     ''' </summary>
-    Private Sub bgwExport_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwCopy.DoWork
+    Private Sub bgwCopy_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwCopy.DoWork
 
         ' Lokale Varialben
         ' Verbindungen zu Datenbanken
@@ -517,7 +517,7 @@ Public Class ExportData
     ''' <summary>
     ''' Beendet den Backupvorgang
     ''' </summary>
-    Private Sub bgwExport_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwCopy.RunWorkerCompleted
+    Private Sub bgwCopy_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwCopy.RunWorkerCompleted
         ' If DoWork threw, reading e.Result would throw that error again; it is shown as a copy error.
         Dim oCopyResult As COPY_RESULT = If(e.Error Is Nothing, CType(e.Result, COPY_RESULT), New COPY_RESULT With {.sError = e.Error.Message})
 

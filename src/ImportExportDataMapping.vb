@@ -107,7 +107,7 @@ Public Class ImportExportDataMapping
             dfMappingFileFilter.HelpString = oLanguage.CT("%F = Fallid; %K = Klinikeigene Fallnummer; %N = Patientenname; %V = Vorname; %D => Geburtsdatum; %S = Stamm-Nummer; %P = Interne Patienten-ID; %C = Untersuchungsdatum")
         End If
     End Sub
-    Private Sub CoImportTable_SelectedIndexChanged(sender As Object, e As EventArgs) Handles coMappingTable.SelectedIndexChanged
+    Private Sub coMappingTable_SelectedIndexChanged(sender As Object, e As EventArgs) Handles coMappingTable.SelectedIndexChanged
         ' The comparison uses the translated text, so these must be the same CT strings that were
         ' added in New.
         Select Case coMappingTable.Text
@@ -121,10 +121,10 @@ Public Class ImportExportDataMapping
     End Sub
 
 #Region " Forms "
-    Private Sub PbImportFolderSearch_Click(sender As Object, e As EventArgs) Handles pbMappingDataFolderSearch.Click
+    Private Sub pbMappingDataFolderSearch_Click(sender As Object, e As EventArgs) Handles pbMappingDataFolderSearch.Click
     End Sub
 
-    Private Sub PbImportLoadFile_Click(sender As Object, e As EventArgs) Handles pbLoadFileSample.Click
+    Private Sub pbLoadFileSample_Click(sender As Object, e As EventArgs) Handles pbLoadFileSample.Click
         ofdLoad.Filter = oLanguage.CT("CSV-Dateien") & "|" & "*.csv;*.txt" & "|" & oLanguage.CT("Alle Dateien") & "|" & "*.*"
         ofdLoad.Multiselect = False
         ofdLoad.FileName = ""
@@ -342,7 +342,7 @@ Public Class ImportExportDataMapping
 #End Region
 
 #Region "File Settings temporary options"
-    Private Sub CbEmptyRows_CheckedChanged(sender As Object, e As EventArgs) Handles cbShowEmptyRows.CheckedChanged
+    Private Sub cbShowEmptyRows_CheckedChanged(sender As Object, e As EventArgs) Handles cbShowEmptyRows.CheckedChanged
         ChangeTabeleView()
     End Sub
     ''' <summary>

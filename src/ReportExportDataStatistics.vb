@@ -273,7 +273,7 @@ Public Class ReportExportDataStatistics
         Calculate()
     End Sub
 
-    Private Sub cbAllValues_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbNotEvaluableValues.CheckedChanged
+    Private Sub cbNotEvaluableValues_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbNotEvaluableValues.CheckedChanged
         Calculate()
     End Sub
 

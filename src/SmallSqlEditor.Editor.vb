@@ -399,7 +399,7 @@ Partial Public Class SmallSqlEditor
 #End Region
 
 #Region "Tabelle/Spalte"
-    Private Sub coTables2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles coTables.SelectedIndexChanged
+    Private Sub coTables_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles coTables.SelectedIndexChanged
         ' A lookup with the quote-stripped item text, the same form used as the dicView key, marks
         ' views in red.
         If dicView.ContainsKey(coTables.Text) Then

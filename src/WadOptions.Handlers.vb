@@ -364,7 +364,7 @@ Partial Public Class WadOptions
         End If
 
     End Sub
-    Private Sub pbLogo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbPrintLogo.Click
+    Private Sub pbPrintLogo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbPrintLogo.Click
         Me.ofdLoad.Filter = oLanguage.CT("Bilder") & "|*.jpg;*.jpeg;*.png;*.bmp;*.gif;*.tif;*.tiff;*.wmf;*.emf;*.exif;*.ico|" & _
             oLanguage.CT("Alle Dateien") & "|*.*"
         'Nur das Zulassen, was wirklich gebraucht wird

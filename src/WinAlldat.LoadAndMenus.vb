@@ -597,7 +597,7 @@ Partial Public Class WinAlldat
     End Sub
 
 
-    Private Sub mnuStartLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLaunchLog.Click
+    Private Sub mnuLaunchLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLaunchLog.Click
 
         Using frm As WadTextViewer = New WadTextViewer(sStartTimerLog, Me.mnuLaunchLog.Text, True, oLanguage.Style)
             frm.ShowDialog()

@@ -340,7 +340,7 @@ Partial Public Class WinAlldat
 
 #Region " Patches "
 
-    Private Sub mnuDbIntegrityTest_Click(sender As Object, e As EventArgs) Handles mnuCheckDatabaseIntegrity.Click
+    Private Sub mnuCheckDatabaseIntegrity_Click(sender As Object, e As EventArgs) Handles mnuCheckDatabaseIntegrity.Click
         Dim sResult As String = WadFunctions.CheckDatabaseIntegrity(mnuCheckDatabaseIntegrity.Text, tConnection, bNorvivex)
         ' The viewer is modeless and is not disposed here.
         Dim frmTextViewer As New WadTextViewer(sResult, mnuCheckDatabaseIntegrity.Text, True, oLanguage.Style)
@@ -348,7 +348,7 @@ Partial Public Class WinAlldat
         frmTextViewer.Show()
     End Sub
 
-    Private Sub mnuDbIntegrityRepair_Click(sender As Object, e As EventArgs) Handles mnuRepairDatabaseIntegrity.Click
+    Private Sub mnuRepairDatabaseIntegrity_Click(sender As Object, e As EventArgs) Handles mnuRepairDatabaseIntegrity.Click
         DbIntegrityRepair(False)
     End Sub
 

@@ -326,7 +326,7 @@ Partial Public Class WinAlldat
         Return bmp
     End Function
 
-    Private Sub dtTimerStart_Tick(sender As Object, e As EventArgs) Handles timerTimerStart.Tick
+    Private Sub timerTimerStart_Tick(sender As Object, e As EventArgs) Handles timerTimerStart.Tick
         timerTimerStart.Enabled = False
 
         Dim bShow As Boolean = True
