@@ -58,7 +58,7 @@ Public Class ImportExportDataMapping
         InitConnectionOptions()
     End Sub
 
-    Private Sub WadCsvImport_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ImportExportDataMapping_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If oOptions.ContainsKey("AlternatingRowsColor") Then
             ' The option holds an ARGB integer.
             oAlternatingRowsColor = System.Drawing.Color.FromArgb(CInt(oOptions("AlternatingRowsColor")))
@@ -259,7 +259,7 @@ Public Class ImportExportDataMapping
             coMappingCsvDelimiter.Enabled = True
         End If
     End Sub
-    Private Sub WinAlldat_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub ImportExportDataMapping_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         RemoveMenu()
     End Sub
 

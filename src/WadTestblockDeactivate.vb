@@ -28,7 +28,7 @@ Public Class WadTestblockDeactivate
         oLogging = New WadLogging(tConnection)
     End Sub
 
-    Private Sub WadSelection_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub WadTestblockDeactivate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If oOptions.ContainsKey("AlternatingRowsColor") Then
             ' The option holds a packed ARGB integer.
             oAlternatingRowsColor = Color.FromArgb(oOptions("AlternatingRowsColor"))
