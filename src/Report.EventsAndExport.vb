@@ -595,7 +595,7 @@ Partial Public Class Report
             oControlData.sControlText = sDataToPrint(10)
             oControlData.sDefaultValue = sDataToPrint(11)
             oControlData.sPrimaryKey = sDataToPrint(12)
-            oControlData.nPrimaryKeyIndex = sDataToPrint(13)
+            oControlData.sPrimaryKeyIndex = sDataToPrint(13)
             ' Only MAX_LENGTH treats an empty value as 0. An empty value in the other CInt columns
             ' throws.
             If sDataToPrint(14).Length = 0 Then
@@ -603,8 +603,8 @@ Partial Public Class Report
             Else
                 oControlData.nMaxLength = CInt(sDataToPrint(14))
             End If
-            oControlData.nMinValue = sDataToPrint(15)
-            oControlData.nMaxValue = sDataToPrint(16)
+            oControlData.sMinValue = sDataToPrint(15)
+            oControlData.sMaxValue = sDataToPrint(16)
             oControlData.sValueFormat = sDataToPrint(17)
             oControlData.sValueSubFormat = sDataToPrint(18)
             oControlData.sControlSubType2 = sDataToPrint(19)

@@ -446,14 +446,14 @@ Partial Public Class Report
             cdmControlData.sControlText = sPraObj(10)
             cdmControlData.sDefaultValue = sPraObj(11)
             cdmControlData.sPrimaryKey = sPraObj(12)
-            cdmControlData.nPrimaryKeyIndex = sPraObj(13)
+            cdmControlData.sPrimaryKeyIndex = sPraObj(13)
             If sPraObj(14).Length = 0 Then
                 cdmControlData.nMaxLength = 0
             Else
                 cdmControlData.nMaxLength = CInt(sPraObj(14))
             End If
-            cdmControlData.nMinValue = sPraObj(15)
-            cdmControlData.nMaxValue = sPraObj(16)
+            cdmControlData.sMinValue = sPraObj(15)
+            cdmControlData.sMaxValue = sPraObj(16)
             cdmControlData.sValueFormat = sPraObj(17)
             cdmControlData.sValueSubFormat = sPraObj(18)
             cdmControlData.sControlSubType2 = sPraObj(19)

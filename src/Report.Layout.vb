@@ -44,7 +44,7 @@ Partial Public Class Report
 
     Private Sub ControlLoadControlProperties(ByVal oControl As Control, ByVal tData As CONTROL_DATA)
         Dim nIndex As Integer = 0
-        Integer.TryParse(tData.nPrimaryKeyIndex, nIndex)
+        Integer.TryParse(tData.sPrimaryKeyIndex, nIndex)
         Dim bKey As Boolean = (tData.sPrimaryKey = "1" OrElse String.Equals(tData.sPrimaryKey, "True", StringComparison.OrdinalIgnoreCase))
         Select Case oControl.GetType.ToString
             Case "Controls1.DataField"
@@ -127,10 +127,10 @@ Partial Public Class Report
             oItem.sControlText = sRow(10)
             oItem.sDefaultValue = sRow(11)
             oItem.sPrimaryKey = sRow(12)
-            oItem.nPrimaryKeyIndex = sRow(13)
+            oItem.sPrimaryKeyIndex = sRow(13)
             Integer.TryParse(sRow(14), oItem.nMaxLength)
-            oItem.nMinValue = sRow(15)
-            oItem.nMaxValue = sRow(16)
+            oItem.sMinValue = sRow(15)
+            oItem.sMaxValue = sRow(16)
             oItem.sValueFormat = sRow(17)
             oItem.sValueSubFormat = sRow(18)
             oItem.sControlSubType2 = sRow(19)

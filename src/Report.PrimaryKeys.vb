@@ -118,15 +118,15 @@ Partial Public Class Report
                 oItem.sControlText = sRow(10)
                 oItem.sDefaultValue = sRow(11)
                 oItem.sPrimaryKey = sRow(12)
-                oItem.nPrimaryKeyIndex = sRow(13)
+                oItem.sPrimaryKeyIndex = sRow(13)
                 ' An empty MAX_LENGTH is stored as 0 instead of being converted.
                 If sRow(14).Length = 0 Then
                     oItem.nMaxLength = 0
                 Else
                     oItem.nMaxLength = sRow(14)
                 End If
-                oItem.nMinValue = sRow(15)
-                oItem.nMaxValue = sRow(16)
+                oItem.sMinValue = sRow(15)
+                oItem.sMaxValue = sRow(16)
                 oItem.sValueFormat = sRow(17)
                 oItem.sValueSubFormat = sRow(18)
                 oItem.sControlSubType2 = sRow(19)

@@ -351,14 +351,10 @@ Partial Public Class Report
         Public sControlText As String
         Public sDefaultValue As String
         Public sPrimaryKey As String
-        ''' <summary>
-        ''' Declared as String even though the name starts with n; the same goes for nMinValue and
-        ''' nMaxValue.
-        ''' </summary>
-        Public nPrimaryKeyIndex As String
+        Public sPrimaryKeyIndex As String
         Public nMaxLength As Integer
-        Public nMinValue As String
-        Public nMaxValue As String
+        Public sMinValue As String
+        Public sMaxValue As String
         Public sValueFormat As String
         Public sValueSubFormat As String
         Public sControlSubType2 As String
