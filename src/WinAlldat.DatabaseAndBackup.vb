@@ -535,9 +535,9 @@ Partial Public Class WinAlldat
                         sError = tDB.UpdateDatabaseScriptFast2(tFile.ReadFileToString, True)
                     Else
                         ' For database types other than SQL Server, every NUL character in the
-                        ' script is replaced by the literal text ControlChars.NullChar. SQL Server
+                        ' script is replaced by the literal text Convert.ToChar(0). SQL Server
                         ' receives the file unchanged.
-                        sError = tDB.UpdateDatabaseScriptFast2(tFile.ReadFileToString.Replace(ControlChars.NullChar, "ControlChars.NullChar"), True)
+                        sError = tDB.UpdateDatabaseScriptFast2(tFile.ReadFileToString.Replace(ControlChars.NullChar, "Convert.ToChar(0)"), True)
                     End If
                 End Using
                 tConnection.bTransaction = False
