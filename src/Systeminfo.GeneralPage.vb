@@ -178,7 +178,7 @@ Partial Public Class Systeminfo
             ' "C:\x\a.exe" "%1", the parts are "", C:\x\a.exe, " ", %1. With no quote there is no
             ' index 1, so the Catch falls back to splitting on spaces and then to the whole
             ' string.
-            sFileName = Functions.ReadApplication(".pdf", -1).Split(CType(ControlChars.Quote, Char))(1)
+            sFileName = Functions.ReadApplication(".pdf", -1).Split(ControlChars.Quote)(1)
 
             ' A path that still holds a % sign is taken from the text up to the first space
             ' instead.
@@ -228,7 +228,7 @@ Partial Public Class Systeminfo
 
             ' Unlike the .pdf block, a first result is set before the % check, so it stays if the
             ' space split fails.
-            sFileName = Functions.ReadApplication(".doc", -1).Split(CType(ControlChars.Quote, Char))(1)
+            sFileName = Functions.ReadApplication(".doc", -1).Split(ControlChars.Quote)(1)
             tg.sWord = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             If sFileName.IndexOf("%"c) > -1 Then
@@ -271,7 +271,7 @@ Partial Public Class Systeminfo
 
         Try
 
-            sFileName = Functions.ReadApplication(".docx", -1).Split(CType(ControlChars.Quote, Char))(1)
+            sFileName = Functions.ReadApplication(".docx", -1).Split(ControlChars.Quote)(1)
             tg.sWordNew = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             If sFileName.IndexOf("%"c) > -1 Then
@@ -314,7 +314,7 @@ Partial Public Class Systeminfo
 
         Try
 
-            sFileName = Functions.ReadApplication(".odt", -1).Split(CType(ControlChars.Quote, Char))(1)
+            sFileName = Functions.ReadApplication(".odt", -1).Split(ControlChars.Quote)(1)
             tg.sOO = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             If sFileName.IndexOf("%"c) > -1 Then
@@ -357,7 +357,7 @@ Partial Public Class Systeminfo
 
         Try
 
-            sFileName = Functions.ReadApplication(".html", -1).Split(CType(ControlChars.Quote, Char))(1)
+            sFileName = Functions.ReadApplication(".html", -1).Split(ControlChars.Quote)(1)
             tg.sBrowser = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             If sFileName.IndexOf("%"c) > -1 Then
@@ -379,7 +379,7 @@ Partial Public Class Systeminfo
 
             Try
 
-                sFileName = Functions.ReadApplication(".html", -1).Split(CType(ControlChars.Quote, Char))(0)
+                sFileName = Functions.ReadApplication(".html", -1).Split(ControlChars.Quote)(0)
                 tg.sBrowser = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             Catch exx As Exception
@@ -400,7 +400,7 @@ Partial Public Class Systeminfo
 
         Try
 
-            sFileName = Functions.ReadApplication(".zip", -1).Split(CType(ControlChars.Quote, Char))(1)
+            sFileName = Functions.ReadApplication(".zip", -1).Split(ControlChars.Quote)(1)
             tg.sZip = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
             If sFileName.IndexOf("%"c) > -1 Then
@@ -445,7 +445,7 @@ Partial Public Class Systeminfo
 
             ' The mail handler has no % check. The quote split, the space split and the whole
             ' string are tried in that order.
-            sFileName = Functions.GetMailTo().Split(CType(ControlChars.Quote, Char))(1)
+            sFileName = Functions.GetMailTo().Split(ControlChars.Quote)(1)
             tg.sEMail = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
         Catch ex As Exception
@@ -477,7 +477,7 @@ Partial Public Class Systeminfo
 
             Try
 
-                sFileName = Functions.ReadApplication(".eml", -1).Split(CType(ControlChars.Quote, Char))(1)
+                sFileName = Functions.ReadApplication(".eml", -1).Split(ControlChars.Quote)(1)
                 tg.sEMail = Files.GetFileName(sFileName) & " " & Files.GetFileVersion(sFileName)
 
                 If sFileName.IndexOf("%"c) > -1 Then
