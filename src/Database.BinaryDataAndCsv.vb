@@ -638,7 +638,7 @@ Partial Public Class Database
         End If
 
         'Replace 1310 with 10
-        sCsvString = sCsvString.Replace(ControlChars.Cr & ControlChars.Lf, ControlChars.Lf)
+        sCsvString = sCsvString.Replace(ControlChars.CrLf, ControlChars.Lf)
         'Replace 13 with 10
         sCsvString = sCsvString.Replace(ControlChars.Cr, ControlChars.Lf)
 
@@ -727,7 +727,7 @@ Partial Public Class Database
         End If
 
         'Replace 1310 with 10
-        sCsvString = sCsvString.Replace(ControlChars.Cr & ControlChars.Lf, ControlChars.Lf)
+        sCsvString = sCsvString.Replace(ControlChars.CrLf, ControlChars.Lf)
         'Replace 13 with 10
         sCsvString = sCsvString.Replace(ControlChars.Cr, ControlChars.Lf)
 
@@ -813,7 +813,7 @@ Partial Public Class Database
         End If
 
         'Replace 1310 with 10
-        sCsvString = sCsvString.Replace(ControlChars.Cr & ControlChars.Lf, ControlChars.Lf)
+        sCsvString = sCsvString.Replace(ControlChars.CrLf, ControlChars.Lf)
         'Replace 13 with 10
         sCsvString = sCsvString.Replace(ControlChars.Cr, ControlChars.Lf)
 
@@ -894,7 +894,7 @@ Partial Public Class Database
         End If
 
         'Replace 1310 with 10
-        sCsvString = sCsvString.Replace(ControlChars.Cr & ControlChars.Lf, ControlChars.Lf)
+        sCsvString = sCsvString.Replace(ControlChars.CrLf, ControlChars.Lf)
         'Replace 13 with 10
         sCsvString = sCsvString.Replace(ControlChars.Cr, ControlChars.Lf)
 

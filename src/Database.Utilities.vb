@@ -231,7 +231,7 @@ Partial Public Class Database
             End If
         End If
 
-        sCsvString1 = sCsvString1.Replace(ControlChars.Cr & ControlChars.Lf, ControlChars.Lf)
+        sCsvString1 = sCsvString1.Replace(ControlChars.CrLf, ControlChars.Lf)
         sCsvString1 = sCsvString1.Replace(ControlChars.Cr, ControlChars.Lf)
 
         Dim asRows1() As String = sCsvString1.Split(ControlChars.Lf)
@@ -243,7 +243,7 @@ Partial Public Class Database
             Next
         End If
 
-        sCsvString2 = sCsvString2.Replace(ControlChars.Cr & ControlChars.Lf, ControlChars.Lf)
+        sCsvString2 = sCsvString2.Replace(ControlChars.CrLf, ControlChars.Lf)
         sCsvString2 = sCsvString2.Replace(ControlChars.Cr, ControlChars.Lf)
 
         Dim asRows2() As String = sCsvString2.Split(ControlChars.Lf)

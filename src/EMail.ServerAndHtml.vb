@@ -39,7 +39,7 @@ Partial Public Class EMail
             oStreamReader = New IO.StreamReader(oNetworkStream, oPop3ImapEncoding)
 
             ' EHLO Server -> Ruft die genutzten Befehle ab
-            WriteToServer("EHLO " + tMailClient.sSMTPServer + ControlChars.Cr + ControlChars.Lf)
+            WriteToServer("EHLO " + tMailClient.sSMTPServer + ControlChars.CrLf)
             ' ReadLineFromServer returns "" both for an empty line and for a timeout or error, so
             ' this reads until the first non-empty one, stopping once a receive timeout has passed.
             Dim swRead As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
@@ -50,7 +50,7 @@ Partial Public Class EMail
 
             ' Lesen aus dem Stream bis kein Text mehr vorhanden
             While Not String.IsNullOrEmpty(sRead) AndAlso sRead <> "."
-                sMSG += sRead + ControlChars.Cr + ControlChars.Lf
+                sMSG += sRead + ControlChars.CrLf
                 sRead = ReadLineFromServer()
             End While
         Catch ex As Exception
@@ -86,7 +86,7 @@ Partial Public Class EMail
                 oStreamReader = New IO.StreamReader(oNetworkStream, oPop3ImapEncoding)
 
                 ' EHLO Server -> Ruft die genutzten Befehle ab
-                WriteToServer("EHLO " + tMailClient.sSMTPServer + ControlChars.Cr + ControlChars.Lf)
+                WriteToServer("EHLO " + tMailClient.sSMTPServer + ControlChars.CrLf)
                 sRead = ""
                 Dim swRead As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
                 For n As Integer = 1 To 10000
@@ -96,7 +96,7 @@ Partial Public Class EMail
                 If Not (String.IsNullOrEmpty(sRead) OrElse sRead = ".") Then
                     ' A port is listed only if a non-empty line other than "." arrived, so a port
                     ' that accepts the connection but never answers stays out of the result.
-                    sMSG += "TCP (Port 25)" + ControlChars.Cr + ControlChars.Lf
+                    sMSG += "TCP (Port 25)" + ControlChars.CrLf
                 End If
                 ' Lesen aus dem Stream bis kein Text mehr vorhanden
                 While Not String.IsNullOrEmpty(sRead) AndAlso sRead <> "."
@@ -104,7 +104,7 @@ Partial Public Class EMail
                     ' Every line containing STARTTLS adds an entry, so the entry appears once for
                     ' each such line.
                     If sRead.IndexOf("STARTTLS") > -1 Then
-                        sMSG += "SSL/TLS (Port 25)" + ControlChars.Cr + ControlChars.Lf
+                        sMSG += "SSL/TLS (Port 25)" + ControlChars.CrLf
                     End If
                     If sRead.IndexOf("SIZE ") > -1 Then
                         Try
@@ -113,7 +113,7 @@ Partial Public Class EMail
                             ' A non-number or a value above Int32.MaxValue throws, and the Catch
                             ' keeps the previous size. Later SIZE lines overwrite earlier ones, so
                             ' the last probe that reports SIZE wins.
-                            sMaxMailSize = "E-Mail max " + Math.Round(size / 1024 / 1024, 2, MidpointRounding.ToEven).ToString() + " MiB" + ControlChars.Cr + ControlChars.Lf
+                            sMaxMailSize = "E-Mail max " + Math.Round(size / 1024 / 1024, 2, MidpointRounding.ToEven).ToString() + " MiB" + ControlChars.CrLf
                         Catch
                         End Try
                     End If
@@ -163,23 +163,23 @@ Partial Public Class EMail
                 ' chooses oSslStream over oNetworkStream from this value.
                 oClassStat = STAT.SMTPSSL
                 ' EHLO Server -> Ruft die genutzten Befehle ab
-                WriteToServer("EHLO " + tMailClient.sSMTPServer + ControlChars.Cr + ControlChars.Lf)
+                WriteToServer("EHLO " + tMailClient.sSMTPServer + ControlChars.CrLf)
                 ' Unlike the plain probes, a single read is taken here; if it is empty, port 465
                 ' is not reported even though TLS succeeded.
                 sRead = ReadLineFromServer()
                 If Not (String.IsNullOrEmpty(sRead) OrElse sRead = ".") Then
-                    sMSG += "SSL/TLS (Port 465)" + ControlChars.Cr + ControlChars.Lf
+                    sMSG += "SSL/TLS (Port 465)" + ControlChars.CrLf
                 End If
                 ' Lesen aus dem Stream bis kein Text mehr vorhanden
                 While Not String.IsNullOrEmpty(sRead) AndAlso sRead <> "."
 
                     If sRead.IndexOf("STARTTLS") > -1 Then
-                        sMSG += "SSL/TLS (Port 465)" + ControlChars.Cr + ControlChars.Lf
+                        sMSG += "SSL/TLS (Port 465)" + ControlChars.CrLf
                     End If
                     If sRead.IndexOf("SIZE ") > -1 Then
                         Try
                             Dim size As Integer = Convert.ToInt32(sRead.Substring((sRead.IndexOf("SIZE ") + 5)).Trim())
-                            sMaxMailSize = "E-Mail max " + Math.Round(size / 1024 / 1024, 2, MidpointRounding.ToEven).ToString() + " MiB" + ControlChars.Cr + ControlChars.Lf
+                            sMaxMailSize = "E-Mail max " + Math.Round(size / 1024 / 1024, 2, MidpointRounding.ToEven).ToString() + " MiB" + ControlChars.CrLf
                         Catch
                         End Try
                     End If
@@ -210,7 +210,7 @@ Partial Public Class EMail
                 oStreamReader = New IO.StreamReader(oNetworkStream, oPop3ImapEncoding)
 
                 ' EHLO Server -> Ruft die genutzten Befehle ab
-                WriteToServer("EHLO " + tMailClient.sSMTPServer + ControlChars.Cr + ControlChars.Lf)
+                WriteToServer("EHLO " + tMailClient.sSMTPServer + ControlChars.CrLf)
                 sRead = ""
                 Dim swRead As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
                 For n As Integer = 1 To 10000
@@ -218,18 +218,18 @@ Partial Public Class EMail
                     If Not String.IsNullOrEmpty(sRead) OrElse swRead.ElapsedMilliseconds >= oTCPClient.ReceiveTimeout Then Exit For
                 Next
                 If Not (String.IsNullOrEmpty(sRead) OrElse sRead = ".") Then
-                    sMSG += "TCP (Port 587)" + ControlChars.Cr + ControlChars.Lf
+                    sMSG += "TCP (Port 587)" + ControlChars.CrLf
                 End If
                 ' Lesen aus dem Stream bis kein Text mehr vorhanden
                 While Not String.IsNullOrEmpty(sRead) AndAlso sRead <> "."
 
                     If sRead.IndexOf("STARTTLS") > -1 Then
-                        sMSG += "SSL/TLS (Port 587)" + ControlChars.Cr + ControlChars.Lf
+                        sMSG += "SSL/TLS (Port 587)" + ControlChars.CrLf
                     End If
                     If sRead.IndexOf("SIZE ") > -1 Then
                         Try
                             Dim size As Integer = Convert.ToInt32(sRead.Substring((sRead.IndexOf("SIZE ") + 5)).Trim())
-                            sMaxMailSize = "E-Mail max " + Math.Round(size / 1024 / 1024, 2, MidpointRounding.ToEven).ToString() + " MiB" + ControlChars.Cr + ControlChars.Lf
+                            sMaxMailSize = "E-Mail max " + Math.Round(size / 1024 / 1024, 2, MidpointRounding.ToEven).ToString() + " MiB" + ControlChars.CrLf
                         Catch
                         End Try
                     End If
@@ -259,23 +259,23 @@ Partial Public Class EMail
                     oStreamReader = New IO.StreamReader(oNetworkStream, oPop3ImapEncoding)
 
                     ' EHLO Server -> Ruft die genutzten Befehle ab
-                    WriteToServer("EHLO " + tMailClient.sSMTPServer + ControlChars.Cr + ControlChars.Lf)
+                    WriteToServer("EHLO " + tMailClient.sSMTPServer + ControlChars.CrLf)
                     sRead = ReadLineFromServer()
 
                     If Not (String.IsNullOrEmpty(sRead) OrElse sRead = ".") Then
-                        sMSG += "TCP (Port " + tMailClient.nSMTPPort.ToString() + ")" + ControlChars.Cr + ControlChars.Lf
+                        sMSG += "TCP (Port " + tMailClient.nSMTPPort.ToString() + ")" + ControlChars.CrLf
                     End If
                     ' Lesen aus dem Stream bis kein Text mehr vorhanden
                     While Not String.IsNullOrEmpty(sRead) AndAlso sRead <> "."
 
                         If sRead.IndexOf("STARTTLS") > -1 Then
-                            sMSG += "SSL/TLS (Port " + tMailClient.nSMTPPort.ToString() + ")" + ControlChars.Cr + ControlChars.Lf
+                            sMSG += "SSL/TLS (Port " + tMailClient.nSMTPPort.ToString() + ")" + ControlChars.CrLf
                         End If
 
                         If sRead.IndexOf("SIZE ") > -1 Then
                             Try
                                 Dim size As Integer = Convert.ToInt32(sRead.Substring((sRead.IndexOf("SIZE ") + 5)).Trim())
-                                sMaxMailSize = "E-Mail max " + Math.Round(size / 1024 / 1024, 2, MidpointRounding.ToEven).ToString() + " MiB" + ControlChars.Cr + ControlChars.Lf
+                                sMaxMailSize = "E-Mail max " + Math.Round(size / 1024 / 1024, 2, MidpointRounding.ToEven).ToString() + " MiB" + ControlChars.CrLf
                             Catch
                             End Try
                         End If
@@ -368,13 +368,13 @@ Partial Public Class EMail
 
             nIMAPCounter += 1
 
-            WriteToServer("A" + nIMAPCounter.ToString() + " LOGOUT" + ControlChars.Cr + ControlChars.Lf)
+            WriteToServer("A" + nIMAPCounter.ToString() + " LOGOUT" + ControlChars.CrLf)
             ReadLineFromServer()
             ReadLineFromServer()
             nIMAPCounter = 0
         Else
             ' Quit
-            WriteToServer("QUIT" + ControlChars.Cr + ControlChars.Lf)
+            WriteToServer("QUIT" + ControlChars.CrLf)
             ReadLineFromServer()
         End If
         Finally
@@ -531,7 +531,7 @@ Partial Public Class EMail
 
 
         ' Converts the placeholders into CR LF and tab characters.
-        sText = sText.Replace("\r", ControlChars.Cr + ControlChars.Lf)
+        sText = sText.Replace("\r", ControlChars.CrLf)
         sText = sText.Replace("\t", ControlChars.Tab)
 
         Return sText

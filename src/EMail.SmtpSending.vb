@@ -63,7 +63,7 @@ Partial Public Class EMail
 
             oClassStat = STAT.SMTPSSL
 
-            WriteToServer("EHLO " & tMailClient.sSMTPServer & ControlChars.Cr & ControlChars.Lf)
+            WriteToServer("EHLO " & tMailClient.sSMTPServer & ControlChars.CrLf)
             oSslStream.Flush()
             ' Gives the server a second to send its greeting and the EHLO reply before reading
             ' starts.
@@ -84,7 +84,7 @@ Partial Public Class EMail
                 sReply = ReadLineFromServer()
             Loop
 
-            WriteToServer("AUTH LOGIN" & ControlChars.Cr & ControlChars.Lf)
+            WriteToServer("AUTH LOGIN" & ControlChars.CrLf)
 
             For n As Integer = 1 To 10000
                 sReply = ReadLineFromServer()
@@ -97,7 +97,7 @@ Partial Public Class EMail
             ' other reply ends in the failure path below.
             If sReply.IndexOf("VXNlcm5hbWU6") > -1 Then
 
-                WriteToServer(Crypt.Base64Encode(tMailClient.sSMTPLogin) & ControlChars.Cr & ControlChars.Lf)
+                WriteToServer(Crypt.Base64Encode(tMailClient.sSMTPLogin) & ControlChars.CrLf)
 
                 For n As Integer = 1 To 10000
                     sReply = ReadLineFromServer()
@@ -110,7 +110,7 @@ Partial Public Class EMail
                 ' string.
                 If sReply.IndexOf("UGFzc3dvcmQ6") > -1 Then
 
-                    WriteToServer(Crypt.Base64Encode(tMailClient.sSMTPPassword) & ControlChars.Cr & ControlChars.Lf)
+                    WriteToServer(Crypt.Base64Encode(tMailClient.sSMTPPassword) & ControlChars.CrLf)
 
                     For n As Integer = 1 To 10000
                         sReply = ReadLineFromServer()
@@ -149,7 +149,7 @@ Partial Public Class EMail
             Dim sReply As String = ""
 
             If Not String.IsNullOrWhiteSpace(Me.tMailClient.sSMTPMailAdress) Then
-                WriteToServer("MAIL FROM:<" & Me.tMailClient.sSMTPMailAdress & ">" & ControlChars.Cr & ControlChars.Lf)
+                WriteToServer("MAIL FROM:<" & Me.tMailClient.sSMTPMailAdress & ">" & ControlChars.CrLf)
                 For n As Integer = 1 To 500
                     sReply = ReadLineFromServer()
                     If Not String.IsNullOrEmpty(sReply) Then
@@ -162,7 +162,7 @@ Partial Public Class EMail
                 ' Both commas and semicolons separate addresses, and each piece is trimmed before
                 ' it is sent.
                 For Each sEmailAdress As String In Me.sEMailTo.Replace(",", ";").Split(";"c)
-                    WriteToServer("RCPT TO:<" & sEmailAdress.Trim & ">" & ControlChars.Cr & ControlChars.Lf)
+                    WriteToServer("RCPT TO:<" & sEmailAdress.Trim & ">" & ControlChars.CrLf)
                     For n As Integer = 1 To 500
                         sReply = ReadLineFromServer()
                         If Not String.IsNullOrEmpty(sReply) Then
@@ -175,7 +175,7 @@ Partial Public Class EMail
 
             If Not String.IsNullOrWhiteSpace(Me.sCC) Then
                 For Each sCCAdress As String In Me.sCC.Replace(",", ";").Split(";"c)
-                    WriteToServer("RCPT TO:<" & sCCAdress.Trim & ">" & ControlChars.Cr & ControlChars.Lf)
+                    WriteToServer("RCPT TO:<" & sCCAdress.Trim & ">" & ControlChars.CrLf)
                     For n As Integer = 1 To 500
                         sReply = ReadLineFromServer()
                         If Not String.IsNullOrEmpty(sReply) Then
@@ -187,7 +187,7 @@ Partial Public Class EMail
 
             If Not String.IsNullOrWhiteSpace(Me.sBCC) Then
                 For Each sBCCAdress As String In Me.sBCC.Replace(",", ";").Split(";"c)
-                    WriteToServer("RCPT TO:<" & sBCCAdress.Trim & ">" & ControlChars.Cr & ControlChars.Lf)
+                    WriteToServer("RCPT TO:<" & sBCCAdress.Trim & ">" & ControlChars.CrLf)
                     For n As Integer = 1 To 500
                         sReply = ReadLineFromServer()
                         If Not String.IsNullOrEmpty(sReply) Then
@@ -217,7 +217,7 @@ Partial Public Class EMail
                 ' The whole message file is read into memory as one string before DATA is sent.
                 oMail.sRawData = File.ReadAllText(oFileInfoToSend.FullName)
 
-                WriteToServer("DATA" & ControlChars.Cr & ControlChars.Lf)
+                WriteToServer("DATA" & ControlChars.CrLf)
 
                 For n As Integer = 1 To 500
                     sReply = ReadLineFromServer()
@@ -259,7 +259,7 @@ Partial Public Class EMail
                     End While
                     If nTotalSend < nTotalLength Then Exit Try
                     bSendMail = False
-                    WriteToServer(ControlChars.Cr & ControlChars.Lf & "." & ControlChars.Cr & ControlChars.Lf)
+                    WriteToServer(ControlChars.CrLf & "." & ControlChars.CrLf)
                     sReply = ""
                     ' Blocks until a non-empty line arrives; there is no upper limit on the number
                     ' of reads.
@@ -301,7 +301,7 @@ Partial Public Class EMail
             If Not String.IsNullOrWhiteSpace(Me.tMailClient.sSMTPMailAdress) Then
                 ' Unlike SendMail3, the sender and recipient addresses pass through
                 ' IdnMapping.GetAscii, and the stream is flushed after each command.
-                WriteToServer("MAIL FROM:<" & oIdnMapping.GetAscii(Me.tMailClient.sSMTPMailAdress) & ">" & ControlChars.Cr & ControlChars.Lf)
+                WriteToServer("MAIL FROM:<" & oIdnMapping.GetAscii(Me.tMailClient.sSMTPMailAdress) & ">" & ControlChars.CrLf)
                 oSslStream.Flush()
 
                 'read first the cointiunue 250
@@ -315,7 +315,7 @@ Partial Public Class EMail
 
             If Not String.IsNullOrWhiteSpace(Me.sEMailTo) Then
                 For Each sEmailAdress As String In Me.sEMailTo.Replace(",", ";").Split(";"c)
-                    WriteToServer("RCPT TO:<" & oIdnMapping.GetAscii(sEmailAdress.Trim) & ">" & ControlChars.Cr & ControlChars.Lf)
+                    WriteToServer("RCPT TO:<" & oIdnMapping.GetAscii(sEmailAdress.Trim) & ">" & ControlChars.CrLf)
                     oSslStream.Flush()
 
                     'read first the cointiunue 250
@@ -331,7 +331,7 @@ Partial Public Class EMail
 
             If Not String.IsNullOrWhiteSpace(Me.sCC) Then
                 For Each sCCAdress As String In Me.sCC.Replace(",", ";").Split(";"c)
-                    WriteToServer("RCPT TO:<" & oIdnMapping.GetAscii(sCCAdress.Trim) & ">" & ControlChars.Cr & ControlChars.Lf)
+                    WriteToServer("RCPT TO:<" & oIdnMapping.GetAscii(sCCAdress.Trim) & ">" & ControlChars.CrLf)
                     oSslStream.Flush()
 
                     'read first the cointiunue 250
@@ -346,7 +346,7 @@ Partial Public Class EMail
 
             If Not String.IsNullOrWhiteSpace(Me.sBCC) Then
                 For Each sBCCAdress As String In Me.sBCC.Replace(",", ";").Split(";"c)
-                    WriteToServer("RCPT TO:<" & oIdnMapping.GetAscii(sBCCAdress.Trim) & ">" & ControlChars.Cr & ControlChars.Lf)
+                    WriteToServer("RCPT TO:<" & oIdnMapping.GetAscii(sBCCAdress.Trim) & ">" & ControlChars.CrLf)
                     oSslStream.Flush()
 
                     'read first the cointiunue 250
@@ -399,7 +399,7 @@ Partial Public Class EMail
                     oMail.sRawData = File.ReadAllText(Path.Combine(sSMTPSelfCopyPath, cynedex.Files.GetFileNameWithExtension(oFileInfoToSend.FullName)))
                 End Try
 
-                WriteToServer("DATA" & ControlChars.Cr & ControlChars.Lf)
+                WriteToServer("DATA" & ControlChars.CrLf)
 
                 oSslStream.Flush()
 
@@ -449,7 +449,7 @@ Partial Public Class EMail
                         bSendMail = True
                     Else
                         ' Short bodies go out in one write together with the CRLF.CRLF terminator.
-                        WriteToServer(oMail.sRawData & ControlChars.Cr & ControlChars.Lf & "." & ControlChars.Cr & ControlChars.Lf)
+                        WriteToServer(oMail.sRawData & ControlChars.CrLf & "." & ControlChars.CrLf)
                         oSslStream.Flush()
                         sReply = ""
                         'Loop intil the Server replay 250 or end        
@@ -496,7 +496,7 @@ Partial Public Class EMail
             Dim sReply As String = ""
 
             If Not String.IsNullOrWhiteSpace(Me.tMailClient.sSMTPMailAdress) Then
-                WriteToServer("MAIL FROM:<" & oIdnMapping.GetAscii(Me.tMailClient.sSMTPMailAdress) & ">" & ControlChars.Cr & ControlChars.Lf)
+                WriteToServer("MAIL FROM:<" & oIdnMapping.GetAscii(Me.tMailClient.sSMTPMailAdress) & ">" & ControlChars.CrLf)
                 oSslStream.Flush()
 
                 'read first the cointiunue 250
@@ -510,7 +510,7 @@ Partial Public Class EMail
 
             If Not String.IsNullOrWhiteSpace(Me.sEMailTo) Then
                 For Each sEmailAdress As String In Me.sEMailTo.Replace(",", ";").Split(";"c)
-                    WriteToServer("RCPT TO:<" & oIdnMapping.GetAscii(sEmailAdress.Trim) & ">" & ControlChars.Cr & ControlChars.Lf)
+                    WriteToServer("RCPT TO:<" & oIdnMapping.GetAscii(sEmailAdress.Trim) & ">" & ControlChars.CrLf)
                     oSslStream.Flush()
 
                     'read first the cointiunue 250
@@ -526,7 +526,7 @@ Partial Public Class EMail
 
             If Not String.IsNullOrWhiteSpace(Me.sCC) Then
                 For Each sCCAdress As String In Me.sCC.Replace(",", ";").Split(";"c)
-                    WriteToServer("RCPT TO:<" & oIdnMapping.GetAscii(sCCAdress.Trim) & ">" & ControlChars.Cr & ControlChars.Lf)
+                    WriteToServer("RCPT TO:<" & oIdnMapping.GetAscii(sCCAdress.Trim) & ">" & ControlChars.CrLf)
                     oSslStream.Flush()
 
                     'read first the cointiunue 250
@@ -541,7 +541,7 @@ Partial Public Class EMail
 
             If Not String.IsNullOrWhiteSpace(Me.sBCC) Then
                 For Each sBCCAdress As String In Me.sBCC.Replace(",", ";").Split(";"c)
-                    WriteToServer("RCPT TO:<" & oIdnMapping.GetAscii(sBCCAdress.Trim) & ">" & ControlChars.Cr & ControlChars.Lf)
+                    WriteToServer("RCPT TO:<" & oIdnMapping.GetAscii(sBCCAdress.Trim) & ">" & ControlChars.CrLf)
                     oSslStream.Flush()
 
                     'read first the cointiunue 250
@@ -570,7 +570,7 @@ Partial Public Class EMail
                 'Muss wieder durch Dateiinhalt erstetzt werden da der String OOM aufwendet
                 oMail.sRawData = File.ReadAllText(sMailFile)
 
-                WriteToServer("DATA" & ControlChars.Cr & ControlChars.Lf)
+                WriteToServer("DATA" & ControlChars.CrLf)
 
                 oSslStream.Flush()
 
@@ -607,7 +607,7 @@ Partial Public Class EMail
                         Me.oSslStream.BeginWrite(Me.asSendData, 0, oCallback.nBuffer, AddressOf SendCallback, oCallback)
                         bSendMail = True
                     Else
-                        WriteToServer(oMail.sRawData & ControlChars.Cr & ControlChars.Lf & "." & ControlChars.Cr & ControlChars.Lf)
+                        WriteToServer(oMail.sRawData & ControlChars.CrLf & "." & ControlChars.CrLf)
                         oSslStream.Flush()
                         sReply = ""
                         'Loop intil the Server replay 250 or end        
@@ -717,7 +717,7 @@ Partial Public Class EMail
         Try
             ' The leading CRLF puts the terminating dot on its own line even when the body does
             ' not end with a newline.
-            WriteToServer(ControlChars.Cr & ControlChars.Lf & "." & ControlChars.Cr & ControlChars.Lf)
+            WriteToServer(ControlChars.CrLf & "." & ControlChars.CrLf)
         Catch
         End Try
 
