@@ -197,8 +197,8 @@ Partial Public Class Database
                             dbDataSet.Clear()     'clear the data
                         End If
                         If bHoldConnection = False Then
-                            'Open connection each time (default)
-                            oConnSql.Open()               'open connection
+                            'Open connection once for the whole batch (default)
+                            If i = 0 Then oConnSql.Open()               'open connection
 
 
                         ElseIf bHoldConnection = True AndAlso oConnection Is Nothing Then
@@ -218,9 +218,6 @@ Partial Public Class Database
                         oParamSql.DbType = DbType.Binary
                         oCommSql.Parameters.Add(oParamSql)
                         oCommSql.ExecuteNonQuery()    'execute the command
-                        If bHoldConnection = False Then
-                            oConnSql.Dispose()
-                        End If
                     Next
 
                     Try
@@ -228,6 +225,9 @@ Partial Public Class Database
                     Catch ex As Exception
                         sError &= ex.Message
                     End Try
+                    If bHoldConnection = False Then
+                        oConnSql.Dispose()
+                    End If
                 Case eDatabaseType.DB_SQLITE 'DB_SQLITE
                     'Find asembly Or Create new one;
                     'If found then use the same. If Not created it for Each query...
@@ -271,8 +271,8 @@ Partial Public Class Database
                         End If
 
                         If bHoldConnection = False Then
-                            'Open connection each time (default)
-                            oConnSqlite.GetType().InvokeMember("Open", Reflection.BindingFlags.InvokeMethod, _
+                            'Open connection once for the whole batch (default)
+                            If i = 0 Then oConnSqlite.GetType().InvokeMember("Open", Reflection.BindingFlags.InvokeMethod, _
                                                            Nothing, oConnSqlite, Nothing)   'open connection
 
 
@@ -313,11 +313,6 @@ Partial Public Class Database
 
                         oCommSqlite.GetType().InvokeMember("ExecuteNonQuery", Reflection.BindingFlags.InvokeMethod, _
                                                            Nothing, oCommSqlite, Nothing)   'execute the command
-
-                        If bHoldConnection = False Then
-                            oConnSqlite.GetType().InvokeMember("Dispose", Reflection.BindingFlags.InvokeMethod, _
-                                                           Nothing, oConnSqlite, Nothing)   'dispose the connection
-                        End If
                     Next
                     Try
                         oTransSqlite.GetType().InvokeMember("Commit", Reflection.BindingFlags.InvokeMethod, _
@@ -325,6 +320,10 @@ Partial Public Class Database
                     Catch ex As Exception
                         sError &= ex.Message
                     End Try
+                    If bHoldConnection = False Then
+                        oConnSqlite.GetType().InvokeMember("Dispose", Reflection.BindingFlags.InvokeMethod, _
+                                                       Nothing, oConnSqlite, Nothing)   'dispose the connection
+                    End If
 
 
             End Select

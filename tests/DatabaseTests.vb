@@ -171,6 +171,18 @@ Public Class DatabaseTests
         Assert.DoesNotContain("&nbsp;", File.ReadAllText(sHtml))
     End Sub
 
+    <Fact>
+    Public Sub BinaryDataBatchWritesEveryCommand()
+        Using db As New Database(tConnection, "tblBlob")
+            Assert.Equal("", db.ExecuteSql("CREATE TABLE tblBlob (id INTEGER PRIMARY KEY, data BLOB)"))
+            Assert.Equal("", db.ExecuteSqlCommandBinaryData({"INSERT INTO tblBlob VALUES (1, @data)", "INSERT INTO tblBlob VALUES (2, @data)"},
+                                                            "@data", New List(Of Object) From {New Byte() {1}, New Byte() {2, 3}}))
+            Assert.Equal("", db.SqlDataSet("SELECT data FROM tblBlob ORDER BY id"))
+            Assert.Equal(2, db.DataRowCount)
+            Assert.Equal(New Byte() {2, 3}, db.GetDataSet.Tables("tblBlob").Rows(1)(0))
+        End Using
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
             Directory.Delete(sFolder, True)
