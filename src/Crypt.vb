@@ -543,7 +543,7 @@ Public Class Crypt
 	Public Shared Function CompressFileBZ2(ByVal asFileNames As String(), Optional ByVal bDeleteFile As Boolean = True) As Boolean
 		Try
 			For Each sFileItem In asFileNames
-				CompressFileBZ2(sFileItem, sFileItem, bDeleteFile)
+				If Not CompressFileBZ2(sFileItem, sFileItem, bDeleteFile) Then Return False
 			Next
 
 		Catch ex As Exception
@@ -560,7 +560,7 @@ Public Class Crypt
 	Public Shared Function DecompressFileBZ2(ByVal asFileNames As String(), Optional ByVal bDeleteFile As Boolean = False) As Boolean
 		Try
 			For Each sFileItem As String In asFileNames
-				DecompressFileBZ2(sFileItem, sFileItem, bDeleteFile)
+				If Not DecompressFileBZ2(sFileItem, sFileItem, bDeleteFile) Then Return False
 			Next
 		Catch ex As Exception
 			Return False
@@ -577,6 +577,7 @@ Public Class Crypt
 	''' <returns>success</returns>
 	Public Shared Function CompressFileBZ2(ByVal sFile As String, ByVal sZipFile As String, Optional ByVal bDeleteFile As Boolean = True) As Boolean
 		Try
+			If Not Directory.Exists(GetFileDirectory(sZipFile)) Then Directory.CreateDirectory(GetFileDirectory(sZipFile))
 			Using DestinationStream As FileStream = File.Create(sZipFile & ".bz2")
 				Using oBZip2 As Stream = New BZip2OutputStream(DestinationStream)
 					Using SourceStream As FileStream = File.OpenRead(sFile)
@@ -585,8 +586,6 @@ Public Class Crypt
 						Dim anReadData(nBufferSize) As Byte
 
 						Try
-							If Not Directory.Exists(GetFileDirectory(sZipFile)) Then Directory.CreateDirectory(GetFileDirectory(sZipFile))
-
 							Do
 								nReadCount = SourceStream.Read(anReadData, 0, nBufferSize)
 
@@ -603,6 +602,7 @@ Public Class Crypt
 				End Using
 			End Using
 		Catch
+			Return False
 		End Try
 		If bDeleteFile Then DeleteFile(sFile)
 		Return True
@@ -642,6 +642,7 @@ Public Class Crypt
 					End Using
 				End Using
 			Catch
+				Return False
 			End Try
 			If bDeleteFile Then DeleteFile(sZipFile)
 		Catch
@@ -657,7 +658,7 @@ Public Class Crypt
 	Public Shared Function CompressFile(ByVal asFileNames As String(), Optional ByVal bDeleteFile As Boolean = True) As Boolean
 		Try
 			For Each sFileItem In asFileNames
-				CompressFile(sFileItem, sFileItem, bDeleteFile)
+				If Not CompressFile(sFileItem, sFileItem, bDeleteFile) Then Return False
 			Next
 
 		Catch ex As Exception
@@ -674,7 +675,7 @@ Public Class Crypt
 	Public Shared Function DecompressFile(ByVal asFileNames As String(), Optional ByVal bDeleteFile As Boolean = False) As Boolean
 		Try
 			For Each sFileItem As String In asFileNames
-				DecompressFile(sFileItem, sFileItem, bDeleteFile)
+				If Not DecompressFile(sFileItem, sFileItem, bDeleteFile) Then Return False
 			Next
 		Catch ex As Exception
 			Return False
@@ -692,13 +693,12 @@ Public Class Crypt
 		Dim nLength As Int32
 		Dim anReadData(4096) As Byte
 		Try
+			If Not Directory.Exists(GetFileDirectory(sZipFile)) Then Directory.CreateDirectory(GetFileDirectory(sZipFile))
 			Using DestinationStream As FileStream = File.Create(sZipFile & ".gz")
 				Using SourceStream As FileStream = File.OpenRead(sFile)
 					Using oGZip As Stream = New GZipOutputStream(DestinationStream)
 
 						Try
-							If Not Directory.Exists(GetFileDirectory(sZipFile)) Then Directory.CreateDirectory(GetFileDirectory(sZipFile))
-
 							Do
 								nLength = SourceStream.Read(anReadData, 0, 4096)
 

@@ -55,6 +55,27 @@ Public Class HelpersTests
     End Sub
 
     <Fact>
+    Public Sub Bz2FileGoesIntoANewFolderAndFailuresKeepTheFiles()
+        Dim sRoot As String = NewTempFolder()
+        Try
+            Dim sSource As String = Path.Combine(sRoot, "befund.txt")
+            File.WriteAllText(sSource, "Patient Müller")
+            Dim sZip As String = Path.Combine(sRoot, "neu", "befund.txt")
+            Assert.True(Crypt.CompressFileBZ2(sSource, sZip))
+            Assert.True(Crypt.DecompressFileBZ2(sZip & ".bz2", Path.Combine(sRoot, "out", "befund.txt.bz2")))
+            Assert.Equal("Patient Müller", File.ReadAllText(Path.Combine(sRoot, "out", "befund.txt")))
+
+            ' A missing source or an archive that is no BZip2 is reported, and nothing is deleted.
+            Assert.False(Crypt.CompressFileBZ2(Path.Combine(sRoot, "fehlt.txt"), sZip))
+            File.WriteAllText(sSource, "kein BZip2")
+            Assert.False(Crypt.DecompressFileBZ2(New String() {sSource}, True))
+            Assert.True(File.Exists(sSource))
+        Finally
+            Directory.Delete(sRoot, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub BaseDirectoryIsTheProgramFolder()
         ' Under Mono the process module is the mono binary, whose folder holds no program files.
         Assert.True(File.Exists(Path.Combine(Directorys.GetBaseDirectory(), "cynedex.exe")))
