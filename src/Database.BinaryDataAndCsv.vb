@@ -216,6 +216,7 @@ Partial Public Class Database
                         oCommSql.Connection = oConnSql 'set the connection
                         oCommSql.CommandText = asSqlCommand(i) 'set the command
                         oParamSql.DbType = DbType.Binary
+                        oCommSql.Parameters.Clear()   'only the parameter of this command
                         oCommSql.Parameters.Add(oParamSql)
                         oCommSql.ExecuteNonQuery()    'execute the command
                     Next
