@@ -215,21 +215,22 @@ Partial Public Class Database
         ' Id > 5".
         SqlDataSet("SELECT * FROM " & sTableName & " " & sWhere)
 
+        Dim nDestinationType As eDatabaseType = CType(tConnectionStringDestination.nDatabaseTypeIndex, eDatabaseType)
         'Spaltennamen auslesen!
         Using dTable As DataTable = dbDataSet.Tables(sTableName)
 
             For nCol As Integer = 0 To dTable.Columns.Count - 1
 
-                ' Quoting is chosen from the source database type, because nDatabaseType still
-                ' holds the source here. Caption equals ColumnName unless a caption was set.
-                If nDatabaseType = eDatabaseType.DB_SQL_SERVER OrElse nDatabaseType = eDatabaseType.DB_ACCESS OrElse nDatabaseType = eDatabaseType.DB_SQLITE Then
+                ' Quoting is chosen from the destination database type, where the insert runs.
+                ' Caption equals ColumnName unless a caption was set.
+                If nDestinationType = eDatabaseType.DB_SQL_SERVER OrElse nDestinationType = eDatabaseType.DB_ACCESS OrElse nDestinationType = eDatabaseType.DB_SQLITE Then
                     sCommand &= "[" & dTable.Columns(nCol).Caption.ToString & "],"
-                ElseIf nDatabaseType = eDatabaseType.DB_MYSQL Then
+                ElseIf nDestinationType = eDatabaseType.DB_MYSQL Then
                     sCommand &= "`" & dTable.Columns(nCol).Caption.ToString & "`,"
-                ElseIf nDatabaseType = eDatabaseType.DB_ORACLE OrElse _
-                    nDatabaseType = eDatabaseType.DB_ORACLE_NATIVE OrElse _
-                    nDatabaseType = eDatabaseType.DB_ORACLE_OLEDB OrElse _
-                    nDatabaseType = eDatabaseType.DB_DB2 Then
+                ElseIf nDestinationType = eDatabaseType.DB_ORACLE OrElse _
+                    nDestinationType = eDatabaseType.DB_ORACLE_NATIVE OrElse _
+                    nDestinationType = eDatabaseType.DB_ORACLE_OLEDB OrElse _
+                    nDestinationType = eDatabaseType.DB_DB2 Then
                     sCommand &= """" & dTable.Columns(nCol).Caption.ToString & ""","
                 Else
                     sCommand &= "[" & dTable.Columns(nCol).Caption.ToString & "],"
@@ -288,19 +289,20 @@ Partial Public Class Database
 
         SqlDataSet("SELECT * FROM " & sTableNameSource & " " & sWhere)
 
+        Dim nDestinationType As eDatabaseType = CType(tConnectionStringDestination.nDatabaseTypeIndex, eDatabaseType)
         'Spaltennamen auslesen!
         Using dTable As DataTable = dbDataSet.Tables(sTableNameSource)
 
             For nCol As Integer = 0 To dTable.Columns.Count - 1
 
-                If nDatabaseType = eDatabaseType.DB_SQL_SERVER OrElse nDatabaseType = eDatabaseType.DB_ACCESS OrElse nDatabaseType = eDatabaseType.DB_SQLITE Then
+                If nDestinationType = eDatabaseType.DB_SQL_SERVER OrElse nDestinationType = eDatabaseType.DB_ACCESS OrElse nDestinationType = eDatabaseType.DB_SQLITE Then
                     sCommand &= "[" & dTable.Columns(nCol).Caption.ToString & "],"
-                ElseIf nDatabaseType = eDatabaseType.DB_MYSQL Then
+                ElseIf nDestinationType = eDatabaseType.DB_MYSQL Then
                     sCommand &= "`" & dTable.Columns(nCol).Caption.ToString & "`,"
-                ElseIf nDatabaseType = eDatabaseType.DB_ORACLE OrElse _
-                    nDatabaseType = eDatabaseType.DB_ORACLE_NATIVE OrElse _
-                    nDatabaseType = eDatabaseType.DB_ORACLE_OLEDB OrElse _
-                    nDatabaseType = eDatabaseType.DB_DB2 Then
+                ElseIf nDestinationType = eDatabaseType.DB_ORACLE OrElse _
+                    nDestinationType = eDatabaseType.DB_ORACLE_NATIVE OrElse _
+                    nDestinationType = eDatabaseType.DB_ORACLE_OLEDB OrElse _
+                    nDestinationType = eDatabaseType.DB_DB2 Then
                     sCommand &= """" & dTable.Columns(nCol).Caption.ToString & ""","
                 Else
                     sCommand &= "[" & dTable.Columns(nCol).Caption.ToString & "],"
