@@ -515,7 +515,7 @@ Partial Public Class Database
             If bShowStat Then _ShowStat.Show()
 
             For Each sTable As String In asTables
-                Dim sCheckTable As String = sTable.ToUpper.Replace("'", "").Trim
+                Dim sCheckTable As String = sTable.Replace("'", "").Trim
                 DataTableName = sCheckTable
 
                 If bOverwrite Then

@@ -122,6 +122,13 @@ Public Class DatabaseTests
             Assert.True(db.Restore({"tblPatient"}, {"ipatid"}, {""}, asArchives(0)))
 
             Assert.Equal({"O'Brien", "Meier"}, ReadNames(db))
+
+            Assert.True(db.Backup(Path.Combine(sFolder, "full")))
+            Assert.Equal("", db.ExecuteSql("DELETE FROM tblPatient"))
+            Assert.True(db.Restore(Directory.GetFiles(Path.Combine(sFolder, "full"))(0)))
+        End Using
+        Using db As New Database(tConnection, "tblPatient")
+            Assert.Equal({"O'Brien", "Meier"}, ReadNames(db))
         End Using
     End Sub
 
