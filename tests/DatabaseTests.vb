@@ -179,6 +179,20 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub DataSetUpdateWritesChangedAndAddedRows()
+        Using db As New Database(tConnection, "tblPatient")
+            Assert.Equal("", InsertPatient(db, "1", "A"))
+            Assert.Equal("", db.SqlDataSet("SELECT * FROM tblPatient"))
+            db.GetDataSet.Tables("tblPatient").Rows(0)("name") = "B"
+            db.GetDataSet.Tables("tblPatient").Rows.Add(2, "C", DBNull.Value)
+            Assert.Equal("", db.SQLDataSetUpdate("SELECT * FROM tblPatient"))
+        End Using
+        Using db As New Database(tConnection, "tblPatient")
+            Assert.Equal({"B", "C"}, ReadNames(db))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub BinaryDataBatchWritesEveryCommand()
         Using db As New Database(tConnection, "tblBlob")
             Assert.Equal("", db.ExecuteSql("CREATE TABLE tblBlob (id INTEGER PRIMARY KEY, data BLOB)"))
