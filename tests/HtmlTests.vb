@@ -19,4 +19,17 @@ Public Class HtmlTests
         Assert.Contains("Kobalt", sHtml)
     End Sub
 
+    <Fact>
+    Public Sub SanitizerDisarmsEventHandlersAndScriptSchemes()
+        Dim sHtml As String = "<p onclick=""markieren()"">Nickel</p><img src=""a.png"" OnError='ersetzen()'>" &
+            "<a href=""vbscript:Befund"">x</a><a href=""data:text/html,Befund"">y</a>"
+        For Each sClean As String In {Functions.KillBadHTMLScripts(sHtml), Functions.KillBadHTMLScriptsWithoutLinks(sHtml)}
+            Assert.Contains("Nickel</p>", sClean)
+            Assert.DoesNotContain("onclick", sClean, StringComparison.OrdinalIgnoreCase)
+            Assert.DoesNotContain("onerror", sClean, StringComparison.OrdinalIgnoreCase)
+            Assert.DoesNotContain("vbscript:", sClean, StringComparison.OrdinalIgnoreCase)
+            Assert.DoesNotContain("data:", sClean, StringComparison.OrdinalIgnoreCase)
+        Next
+    End Sub
+
 End Class
