@@ -32,4 +32,15 @@ Public Class HtmlTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub SanitizerEndsOnATagStartWithoutClosingBracket()
+        ' Text cut off inside a tag; the unmended loop never ended, so it runs on a task.
+        Dim oTask As Task(Of String()) = Task.Run(Function() New String() {
+            Functions.KillBadHTMLScripts("Befund <link rel=stylesheet"),
+            Functions.KillBadHTMLScriptsWithoutLinks("Befund <embed src=a.swf"),
+            Functions.KillBadHTMLScripts("Befund <style")})
+        Assert.True(oTask.Wait(10000))
+        Assert.Equal({"Befund ", "Befund ", "Befund "}, oTask.Result)
+    End Sub
+
 End Class
