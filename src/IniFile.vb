@@ -140,7 +140,7 @@ Public Class IniFile
                 End If
             Else
 
-                If sFileData.Contains(sName) Then
+                If Not sFileData.Contains(sName) Then
                     ' überprüfen, ob schon wert existiert, Wenn ja einfügen, sonst nur anhängen...
                     ' Kein Key vorhanden
                     If Not String.IsNullOrWhiteSpace(sFileData) Then

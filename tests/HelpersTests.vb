@@ -101,6 +101,23 @@ Public Class HelpersTests
     End Sub
 
     <Fact>
+    Public Sub IniFileWritesValuesWithoutGroup()
+        Dim sRoot As String = NewTempFolder()
+        Try
+            Dim oIni As New IniFile(Path.Combine(sRoot, "test.ini"))
+            oIni.WriteIniFile("Version", "3")
+            oIni.WriteIniFile("Server", "db1", "DATABASE")
+            oIni.WriteIniFile("Sprache", "de")
+
+            Assert.Equal("3", oIni.ReadIniFile("Version"))
+            Assert.Equal("de", oIni.ReadIniFile("Sprache"))
+            Assert.Equal("db1", oIni.ReadIniFile("Server", "DATABASE"))
+        Finally
+            Directory.Delete(sRoot, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DateConversionsFollowIsoAndTheTimeSentinel()
         Dim dtDate As New Date(2024, 2, 29, 13, 45, 10)
         Assert.Equal("2024-02-29", DateAndTime.Date2ISODate(dtDate))
