@@ -124,6 +124,9 @@ Public Class IniFile
                         Dim nStartPos As Integer = sFileData.IndexOf(sGroup)
                         Dim sNewFile As String
                         sNewFile = sFileData.Substring(0, nStartPos + sGroup.Length) & Environment.NewLine & sName & "=" & sText
+                        ' The name may stand in another line or group. The value goes right after
+                        ' the header, before any old line, unless the group was just appended with it.
+                        If sEinzeiler = "" Then freadwrite.WriteStringToFile(Me.sFileNameStore, sNewFile & sFileData.Substring(nStartPos + sGroup.Length))
 
                     End If
                 Else
@@ -154,6 +157,9 @@ Public Class IniFile
                     Dim nStartPos As Integer = sFileData.IndexOf(sName)
                     Dim sNewFile As String
                     sNewFile = sFileData.Substring(0, nStartPos + sName.Length) & Environment.NewLine & sName & "=" & sText
+                    ' The name may stand in another line or group. The value goes first, before any
+                    ' old line, unless it was just put there above.
+                    If sNeuerString = "" Then freadwrite.WriteStringToFile(Me.sFileNameStore, sName & "=" & sText & Environment.NewLine & sFileData)
                 End If
 
 

@@ -118,6 +118,25 @@ Public Class HelpersTests
     End Sub
 
     <Fact>
+    Public Sub IniFileRewritesANameAlreadyInTheFile()
+        Dim sRoot As String = NewTempFolder()
+        Try
+            Dim oIni As New IniFile(Path.Combine(sRoot, "test.ini"))
+            oIni.WriteIniFile("FORMATSTRING_CHECKED", "1", "EXPORT")
+            oIni.WriteIniFile("FORMATSTRING", "%N_%D", "EXPORT")
+            oIni.WriteIniFile("FORMATSTRING", "%N", "EXPORT")
+            oIni.WriteIniFile("Version", "3")
+            oIni.WriteIniFile("Version", "4")
+
+            Assert.Equal("%N", oIni.ReadIniFile("FORMATSTRING", "EXPORT"))
+            Assert.Equal("1", oIni.ReadIniFile("FORMATSTRING_CHECKED", "EXPORT"))
+            Assert.Equal("4", oIni.ReadIniFile("Version"))
+        Finally
+            Directory.Delete(sRoot, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DateConversionsFollowIsoAndTheTimeSentinel()
         Dim dtDate As New Date(2024, 2, 29, 13, 45, 10)
         Assert.Equal("2024-02-29", DateAndTime.Date2ISODate(dtDate))
