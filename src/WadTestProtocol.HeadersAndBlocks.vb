@@ -457,11 +457,11 @@ Partial Public Class WadTestProtocol
 #End Region
 
     Private Sub pbBlockAdd_Click(ByVal tSender As System.Object, ByVal e As System.EventArgs) Handles pbBlockAdd.Click
-        RemoveBlock()
+        AddBlock()
     End Sub
 
     Private Sub pbBlockRemove_Click(ByVal tSender As System.Object, ByVal e As System.EventArgs) Handles pbBlockRemove.Click
-        AddBlock()
+        RemoveBlock()
     End Sub
 
     Private Sub pbPrintBlockDelete_Click(ByVal tSender As System.Object, ByVal e As System.EventArgs) Handles pbPrintBlockDelete.Click

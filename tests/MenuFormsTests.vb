@@ -255,4 +255,21 @@ Public Class MenuFormsTests
         End Using
     End Sub
 
+    ' Testprotokoll Formular: the add button puts the selected test series into the print list, the
+    ' remove button takes the selected one out again.
+    <Fact>
+    Public Sub TestProtocolAddAndRemoveButtonsMoveTheSelectedSeries()
+        Dim tConnection As DB_Connection = CasesDatabase()
+        Run(tConnection, "UPDATE tblBlock SET block_from = '2020-01-01'")
+        Using frm As New WadTestProtocol(tConnection, New Dictionary(Of String, Object), False)
+            frm.Show()
+            frm.tblBlock.Rows(0).Selected = True
+            frm.pbBlockAdd.PerformClick()
+            Assert.Equal({"Standardreihe"}, frm.tblPrintBlock.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString).ToArray)
+            frm.tblPrintBlock.Rows(0).Selected = True
+            frm.pbBlockRemove.PerformClick()
+            Assert.Equal(0, frm.tblPrintBlock.RowCount)
+        End Using
+    End Sub
+
 End Class
