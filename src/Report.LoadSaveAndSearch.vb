@@ -301,7 +301,7 @@ Partial Public Class Report
 
             If sSearchString.Contains(" ") Then
 
-                Dim sSplit() As String = sSqlSearchString.Split(CChar(" "))
+                Dim sSplit() As String = sSqlSearchString.Trim.Split(CChar(" "))
 
                 Dim bSkip As Boolean = True
 

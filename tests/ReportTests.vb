@@ -77,6 +77,9 @@ Public Class ReportTests
             oReport.LoadReport(sFile, "Test", True)
             Dim dicFound As Dictionary(Of Integer, String) = oReport.Search("Meier", False, False, False, "")
             Assert.Equal({sMeierId}, dicFound.Values.ToArray)
+            ' A leading space is no part of the text sought, and only spaces find every entry.
+            Assert.Equal({sMeierId}, oReport.Search(" Meier", False, False, False, "").Values.ToArray)
+            Assert.Equal(2, oReport.Search("   ", False, False, False, "").Count)
         End Using
     End Sub
 
