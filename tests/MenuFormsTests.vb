@@ -272,4 +272,23 @@ Public Class MenuFormsTests
         End Using
     End Sub
 
+    ' Liste der Blocktestsubstanzen: a row picked and taken with the Home key (option Home) gives
+    ' the substance id of the row.
+    <Fact>
+    Public Sub BlockSubstancePickedWithHomeGivesItsIds()
+        Dim tConnection As DB_Connection = CasesDatabase()
+        Run(tConnection, "INSERT INTO tblSubstance (substanceid, substancename) VALUES (10, 'Nickelsulfat')",
+            "INSERT INTO tblTestSubst (testsubstid, substanceid, concentration, vehicleid) VALUES (20, 10, 5, 1)",
+            "INSERT INTO tblBlockSubst (blockid, position, testsubstid) VALUES (1, 1, 20)")
+        Using frm As New WadTestSubstanceBlock(tConnection, New Dictionary(Of String, Object) From {{"Home", True}})
+            frm.Show()
+            Application.DoEvents()
+            Dim tblBlock As DataGridView = CType(frm.Controls.Find("WadTestSubstanceMain", True)(0), WadTestSubstanceMain).tblBlock
+            tblBlock.Rows(0).Selected = True
+            GetType(WadTestSubstanceBlock).GetMethod("ProcessCmdKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm, {New Message, Keys.Home})
+            Assert.Equal("Nickelsulfat", frm.SelectedSubstance)
+            Assert.Equal("10", frm.SelectedSubstanceId)
+        End Using
+    End Sub
+
 End Class
