@@ -108,7 +108,7 @@ Partial Public Class WinAlldat
             For Each sLine As String In sCleanNew
                 ' Lines starting with "--" are comments. Only entries naming an existing file are
                 ' acted on.
-                If Not sLine.Trim().StartsWith("--") And Files.ExistFile(io.Path.Combine(Directorys.GetBaseDirectory(), sLine.Trim())) Then
+                If Not sLine.Trim().StartsWith("--") And Files.ExistFile(io.Path.Combine(Directorys.GetBaseDirectory(), sLine.Trim().TrimStart("@"c).Trim())) Then
                     ' A leading "@" means delete outright instead of backing up.
                     If sLine.Trim.StartsWith("@") Then
                         Dim sNewLine As String = sLine.Replace("@", "").Trim()

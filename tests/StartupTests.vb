@@ -1,8 +1,9 @@
 Imports System.ComponentModel
+Imports System.Reflection
 Imports System.Resources
 
-' Tests of what the start needs: the form resource sets the designers read, and the installation
-' password file the first login reads.
+' Tests of what the start needs: the form resource sets the designers read, the installation
+' password file the first login reads, and the cleanup after an update.
 Public Class StartupTests
 
     <Fact>
@@ -27,6 +28,28 @@ Public Class StartupTests
         Assert.Equal(1, WadCrypt.Login(sFile, "ALLERGIE", "Allergie-Start1", sError))
         Assert.Equal(-3, WadCrypt.Login(sFile, "aldatra", "aldatra-start1", sError))
         Assert.Equal(-2, WadCrypt.Login(sFile, "nobody", "Chef-Start1", sError))
+    End Sub
+
+    ' The update's cleanup list deletes the file it marks with "@" (dkgUpdate.mdb) from the program
+    ' folder.
+    <Fact>
+    Public Sub UpdateCleanupDeletesTheMarkedFile()
+        Dim sBase As String = Directorys.GetBaseDirectory()
+        Dim sFile As String = Path.Combine(sBase, "dkgUpdate.mdb")
+        Directory.CreateDirectory(Path.Combine(sBase, "Update"))
+        File.WriteAllText(sFile, "")
+        Try
+            Dim oMain As WinAlldat = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WinAlldat)), WinAlldat)
+            GC.SuppressFinalize(oMain)
+            GetType(WinAlldat).GetField("oLanguage", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(oMain, New Language)
+            oMain.prbStat = New ToolStripProgressBar
+            oMain.lbStat2 = New ToolStripStatusLabel
+            GetType(WinAlldat).GetMethod("UpdateUpdate", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oMain, Nothing)
+            Assert.False(File.Exists(sFile))
+        Finally
+            File.Delete(sFile)
+            Directory.Delete(Path.Combine(sBase, "Update"))
+        End Try
     End Sub
 
 End Class
