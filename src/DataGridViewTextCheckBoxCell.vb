@@ -100,9 +100,9 @@ Public Class DataGridViewTextCheckBoxCell
         ' ContentBounds is relative to the cell, hence the cellBounds offset. A cell at X 100 with
         ' a box ending at 30 puts the caption at X 132.
         pt.X = cellBounds.X + ContentBounds.Right + 2
-        ' The caption drawn is ToolTipText.
+        ' The caption drawn is Text.
         Using brush As New SolidBrush(textColor)
-            graphics.DrawString(ToolTipText, Font, brush, pt)
+            graphics.DrawString(Text, Font, brush, pt)
         End Using
     End Sub
 End Class

@@ -1,5 +1,5 @@
 ' Tests of the Controls1 control library: DataField ranges, the read-only ComboBox and
-' RichTextBoxPrintCtrl.Print over more than one page.
+' RichTextBoxPrintCtrl.Print over more than one page; and of the text check box grid cell.
 Imports System.ComponentModel
 Imports System.Drawing.Printing
 
@@ -104,6 +104,25 @@ Public Class ControlsTests
                 Assert.Equal(vbLf, rt.Text.Substring(nNext - 1, 1))
                 Assert.NotEqual(Color.White.ToArgb, FirstInkPixel(oPage))
                 Assert.Equal(nEnd, rt.Print(nNext, nEnd, e))
+            End Using
+        End Using
+    End Sub
+
+    ' A text check box cell paints its Text, in its colour, beside the box.
+    <Fact>
+    Public Sub TextCheckBoxCellPaintsItsText()
+        Using oForm As New Form, tbl As New DataGridView With {.Size = New Size(300, 60), .AllowUserToAddRows = False}
+            tbl.Columns.Add(New DataGridViewCheckBoxColumn With {.CellTemplate = New DataGridViewTextCheckBoxCell, .Width = 200})
+            tbl.Rows.Add()
+            With CType(tbl.Rows(0).Cells(0), DataGridViewTextCheckBoxCell)
+                .Text = "Nickel"
+                .Color = Color.Red
+            End With
+            oForm.Controls.Add(tbl)
+            oForm.Show()
+            Using oGrid As New Bitmap(tbl.Width, tbl.Height)
+                tbl.DrawToBitmap(oGrid, New Rectangle(Point.Empty, tbl.Size))
+                Assert.Contains(Color.Red.ToArgb, From x In Enumerable.Range(0, oGrid.Width), y In Enumerable.Range(0, oGrid.Height) Select oGrid.GetPixel(x, y).ToArgb)
             End Using
         End Using
     End Sub
