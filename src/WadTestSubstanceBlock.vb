@@ -312,12 +312,12 @@ Partial Public Class WadTestSubstanceBlock
         sSelectedConcentrationId = frmWadTestSubstanceMain.tblBlock.Item(5, frmWadTestSubstanceMain.tblBlock.SelectedRows(0).Index).Value.ToString()
         sSelectedVehicle = frmWadTestSubstanceMain.tblBlock.Item(6, frmWadTestSubstanceMain.tblBlock.SelectedRows(0).Index).Value.ToString()
 
-        ' The vehicle id sits in column 7 for patient blocks and in column 10 otherwise; the
+        ' The vehicle id sits in column 7 for patient blocks and in column 8 otherwise; the
         ' substance id, which patient blocks lack, in column 9.
         If bPatientBlock Then
             sSelectedVehicleId = frmWadTestSubstanceMain.tblBlock.Item(7, frmWadTestSubstanceMain.tblBlock.SelectedRows(0).Index).Value.ToString()
         Else
-            sSelectedVehicleId = frmWadTestSubstanceMain.tblBlock.Item(10, frmWadTestSubstanceMain.tblBlock.SelectedRows(0).Index).Value.ToString()
+            sSelectedVehicleId = frmWadTestSubstanceMain.tblBlock.Item(8, frmWadTestSubstanceMain.tblBlock.SelectedRows(0).Index).Value.ToString()
             sSelectedSubstanceId = frmWadTestSubstanceMain.tblBlock.Item(9, frmWadTestSubstanceMain.tblBlock.SelectedRows(0).Index).Value.ToString()
         End If
 

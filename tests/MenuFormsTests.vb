@@ -273,7 +273,7 @@ Public Class MenuFormsTests
     End Sub
 
     ' Liste der Blocktestsubstanzen: a row picked and taken with the Home key (option Home) gives
-    ' the substance id of the row.
+    ' the substance id and the vehicle id of the row.
     <Fact>
     Public Sub BlockSubstancePickedWithHomeGivesItsIds()
         Dim tConnection As DB_Connection = CasesDatabase()
@@ -288,6 +288,7 @@ Public Class MenuFormsTests
             GetType(WadTestSubstanceBlock).GetMethod("ProcessCmdKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm, {New Message, Keys.Home})
             Assert.Equal("Nickelsulfat", frm.SelectedSubstance)
             Assert.Equal("10", frm.SelectedSubstanceId)
+            Assert.Equal("1", frm.SelectedVehicleId)
         End Using
     End Sub
 
