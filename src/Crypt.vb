@@ -864,6 +864,7 @@ Public Class Crypt
 							End If
 
 						Catch
+							Return False
 						End Try
 					End Using
 				End Using

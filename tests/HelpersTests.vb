@@ -55,6 +55,22 @@ Public Class HelpersTests
     End Sub
 
     <Fact>
+    Public Sub FolderZipReportsAFileItCannotRead()
+        Dim sRoot As String = NewTempFolder()
+        Try
+            Dim sSource As String = Path.Combine(sRoot, "data")
+            Directory.CreateDirectory(sSource)
+            File.WriteAllText(Path.Combine(sSource, "a.txt"), "Patient Müller")
+            ' Held open by another program.
+            Using fsOpen As New FileStream(Path.Combine(sSource, "a.txt"), FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+                Assert.False(Crypt.CompressFiles(sSource, Path.Combine(sRoot, "backup.zip"), False, True, True, ""))
+            End Using
+        Finally
+            Directory.Delete(sRoot, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Bz2FileGoesIntoANewFolderAndFailuresKeepTheFiles()
         Dim sRoot As String = NewTempFolder()
         Try
