@@ -117,6 +117,8 @@ Public Class DatabaseTests
             Assert.True(db.Backup({"tblPatient"}, {""}, sFolder))
             Dim asArchives() As String = Directory.GetFiles(sFolder, "Export_*")
             Assert.Single(asArchives)
+            Dim sOther As String = Path.Combine(Directorys.GetSystemPath(Directorys.eSystemPath.Temp, True), "other.txt")
+            File.WriteAllText(sOther, "")
 
             Assert.Equal("", db.ExecuteSql("DELETE FROM tblPatient"))
             Assert.True(db.Restore({"tblPatient"}, {"ipatid"}, {""}, asArchives(0)))
@@ -126,6 +128,7 @@ Public Class DatabaseTests
             Assert.True(db.Backup(Path.Combine(sFolder, "full")))
             Assert.Equal("", db.ExecuteSql("DELETE FROM tblPatient"))
             Assert.True(db.Restore(Directory.GetFiles(Path.Combine(sFolder, "full"))(0)))
+            Assert.True(File.Exists(sOther))
         End Using
         Using db As New Database(tConnection, "tblPatient")
             Assert.Equal({"O'Brien", "Meier"}, ReadNames(db))
