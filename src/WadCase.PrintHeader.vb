@@ -79,7 +79,7 @@ Partial Public Class WadCase
 						sCaseExtract(i) = ""
 					End If
 				Next
-				tExportData.ipatid = CInt(sCaseExtract(0))
+				tExportData.ipatid = CInt(sCaseExtract(19))
 				tExportData.adminid = sCaseExtract(1)
 				tExportData.patname = sCaseExtract(2)
 				tExportData.patfirstname = sCaseExtract(4)

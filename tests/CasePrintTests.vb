@@ -181,6 +181,18 @@ Public Class CasePrintTests
             End Sub)
     End Sub
 
+    ' The older field set, which the program sends when the plug-in has no case id fields, also
+    ' names the patient of the case (1), not the case id (7).
+    <Fact>
+    Public Sub KisExportOlderFieldSetNamesThePatientOfTheCase()
+        Using oCase As WadCase = OpenCase(New Dictionary(Of String, Object) From {
+            {"language", "2001"}, {"KisSystem", "1"}, {"KisOutput", sFolder}, {"KisOutputFormat", "0"}, {"KisFormatstring", "%F"}})
+            oCase.PrintProtocol(True)
+            Dim tData As KisExport.ExportData = CType(GetType(WadCase).GetField("tExportData", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oCase), KisExport.ExportData)
+            Assert.Equal(1, tData.ipatid)
+        End Using
+    End Sub
+
     Private Shared Function PdfText(ByVal sPdf As String) As String
         Dim oStart As New ProcessStartInfo("pdftotext", "-layout """ & sPdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using oProcess As Process = Process.Start(oStart)
