@@ -1230,9 +1230,9 @@ Public Class WadReportsBase
 
         ElseIf tConnectionSource.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE Then
 
-            sSelectAll &= "(strftime('%Y',dateconsultation) - strftime('%Y',tblPatient.birthdate)) + (substr(strftime('%Y%m%d',dateconsultation),5) < substr(strftime('%Y%m%d',tblPatient.birthdate),5)) AS age, "
-            sSelectAll &= "((strftime('%Y',dateconsultation) - strftime('%Y',tblPatient.birthdate)) + (substr(strftime('%Y%m%d',dateconsultation),5) < substr(strftime('%Y%m%d',tblPatient.birthdate),5))) - "
-            sSelectAll &= "(((strftime('%Y',dateconsultation) - strftime('%Y',tblPatient.birthdate)) + (substr(strftime('%Y%m%d',dateconsultation),5) < substr(strftime('%Y%m%d',tblPatient.birthdate),5))) % 10) AS ageclass, "
+            sSelectAll &= "(strftime('%Y',dateconsultation) - strftime('%Y',tblPatient.birthdate)) - (substr(strftime('%Y%m%d',dateconsultation),5) < substr(strftime('%Y%m%d',tblPatient.birthdate),5)) AS age, "
+            sSelectAll &= "((strftime('%Y',dateconsultation) - strftime('%Y',tblPatient.birthdate)) - (substr(strftime('%Y%m%d',dateconsultation),5) < substr(strftime('%Y%m%d',tblPatient.birthdate),5))) - "
+            sSelectAll &= "(((strftime('%Y',dateconsultation) - strftime('%Y',tblPatient.birthdate)) - (substr(strftime('%Y%m%d',dateconsultation),5) < substr(strftime('%Y%m%d',tblPatient.birthdate),5))) % 10) AS ageclass, "
             sSelectAll &= "tblPatient.birthdate, strftime('%Y%m%d',tblPatient.birthdate) AS birthdate_id, tblPatient.sex, dateconsultation, strftime('%Y%m%d',dateconsultation) AS dateconsultation_id, strftime('%Y',dateconsultation) AS yearconsultation, "
 
 
@@ -1391,9 +1391,9 @@ Public Class WadReportsBase
 
         ElseIf tConnectionSource.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQLITE Then
 
-            sSelectAll &= "(strftime('%Y',dateconsultation) - strftime('%Y',tblPatient.birthdate)) + (substr(strftime('%Y%m%d',dateconsultation),5) < substr(strftime('%Y%m%d',tblPatient.birthdate),5)) AS age, "
-            sSelectAll &= "((strftime('%Y',dateconsultation) - strftime('%Y',tblPatient.birthdate)) + (substr(strftime('%Y%m%d',dateconsultation),5) < substr(strftime('%Y%m%d',tblPatient.birthdate),5))) - "
-            sSelectAll &= "(((strftime('%Y',dateconsultation) - strftime('%Y',tblPatient.birthdate)) + (substr(strftime('%Y%m%d',dateconsultation),5) < substr(strftime('%Y%m%d',tblPatient.birthdate),5))) % 10) AS ageclass, "
+            sSelectAll &= "(strftime('%Y',dateconsultation) - strftime('%Y',tblPatient.birthdate)) - (substr(strftime('%Y%m%d',dateconsultation),5) < substr(strftime('%Y%m%d',tblPatient.birthdate),5)) AS age, "
+            sSelectAll &= "((strftime('%Y',dateconsultation) - strftime('%Y',tblPatient.birthdate)) - (substr(strftime('%Y%m%d',dateconsultation),5) < substr(strftime('%Y%m%d',tblPatient.birthdate),5))) - "
+            sSelectAll &= "(((strftime('%Y',dateconsultation) - strftime('%Y',tblPatient.birthdate)) - (substr(strftime('%Y%m%d',dateconsultation),5) < substr(strftime('%Y%m%d',tblPatient.birthdate),5))) % 10) AS ageclass, "
             sSelectAll &= "tblPatient.birthdate, strftime('%Y%m%d',tblPatient.birthdate) AS birthdate_id, tblPatient.sex, dateconsultation, strftime('%Y%m%d',dateconsultation) AS dateconsultation_id, strftime('%Y',dateconsultation) AS yearconsultation, "
 
 

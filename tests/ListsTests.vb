@@ -22,8 +22,9 @@ Public Class ListsTests
         Dim tConnection As DB_Connection = TestDatabase.Create(Path.Combine(sDir, "main.db3"), sDir)
         Dim sDay As String = Date.Today.AddDays(-10).ToString("yyyy-MM-dd")
         Dim sDay2 As String = Date.Today.AddDays(-5).ToString("yyyy-MM-dd")
+        Dim sBirth As String = Date.Today.AddDays(-10).AddYears(-40).AddDays(1).ToString("yyyy-MM-dd")
         Run(tConnection,
-            "INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (1, 'Muster', 'Erika', 'W', '1970-05-01'), (2, 'Beispiel', 'Max', 'M', '1980-01-01')",
+            "INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (1, 'Muster', 'Erika', 'W', '" & sBirth & "'), (2, 'Beispiel', 'Max', 'M', '1980-01-01')",
             "INSERT INTO tblOccupatHist (ipatid, occupid) VALUES (1, 51), (2, 52)",
             "INSERT INTO tblStationCat (station, station_def, activeflag, langid) VALUES ('D1', 'Station D1', 1, 2001)",
             "INSERT INTO tblCaseALDATRA (fallid, ipatid, dateconsultation, typ, station) VALUES (1, 1, '" & sDay & "', 4, 'D1'), (2, 2, '" & sDay2 & "', 1, '')",
@@ -48,6 +49,8 @@ Public Class ListsTests
             oTimer.Stop()
             ' Cases without tested substances: no step of the update fails.
             Assert.Equal("Datenaufbereitung abgeschlossen!", sMessage)
+            ' Patient 1 turns 40 the day after case 1: 39 years old, age class 30-39.
+            Assert.Equal({"39|30-39"}, Rows(oBase.GetConnection(), "SELECT age, ageclass FROM tblReportCaseData WHERE fallid = 1"))
 
             Using frmLists As New WadReportsLists(tConnection, New Dictionary(Of String, Object), Date.Today.AddDays(-30), Date.Today, False, True, False)
                 frmLists.Show()
@@ -66,6 +69,25 @@ Public Class ListsTests
             oTimer.Dispose()
             SynchronizationContext.SetSynchronizationContext(oOldContext)
         End Try
+    End Sub
+
+    ' The same age for a NORVIVEX case: a day before the 40th birthday is 39, age class 30-39.
+    <Fact>
+    Public Sub NorvivexReportDatabaseGivesTheAgeBeforeTheBirthday()
+        Dim sDir As String = Path.Combine(Path.GetTempPath(), "lists_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(sDir)
+        Dim tConnection As DB_Connection = TestDatabase.Create(Path.Combine(sDir, "main.db3"), sDir)
+        Dim sDay As String = Date.Today.AddDays(-10).ToString("yyyy-MM-dd")
+        Run(tConnection,
+            "INSERT INTO tblPatient (ipatid, patname, patfirstname, sex, birthdate) VALUES (1, 'Muster', 'Erika', 'W', '" & Date.Today.AddDays(-10).AddYears(-40).AddDays(1).ToString("yyyy-MM-dd") & "')",
+            "INSERT INTO tblCaseNorvivex (fallid, ipatid, dateconsultation) VALUES (1, 1, '" & sDay & "')",
+            "INSERT INTO tblPatchTest (fallid, blockid, datepatchtest) VALUES (1, 100, '" & sDay & "')")
+        Using New DialogTimer
+            Dim oBase As New WadReportsBase(tConnection, "2001", True, True)
+            oBase.CreateReportsDatabase()
+            oBase.CopyData()
+            Assert.Equal({"39|30-39"}, Rows(oBase.GetConnection(), "SELECT age, ageclass FROM tblReportCaseData"))
+        End Using
     End Sub
 
 End Class
