@@ -72,7 +72,7 @@ Public Class WadKisCaseId
                     If oOptions.ContainsKey("HFG") AndAlso CBool(oOptions("HFG")) = True Then
                         'HFG only 
                         Dim tLog As New WadLogging(tConnection)
-                        Dim sSql As String = "UPDATE tblCaseALDATRA " & _
+                        Dim sSql As String = "UPDATE tblCaseNorvivex " & _
                                 "SET fallidkis = '" & dfExternCaseId.Text.Replace("'", "''") & "' " & _
                                 "WHERE fallid = " & sCase & " "
                         ' The old value sStore is passed along so the log keeps both the old and

@@ -102,4 +102,18 @@ Public Class CaseScreensTests
         Assert.Equal({"1000001|2"}, Rows(tConnection, "SELECT blockid, timeid FROM tblReading WHERE fallid = 7"))
     End Sub
 
+    ' With HFG, the transaction log names the table that the external case id was written to.
+    <Fact>
+    Public Sub KisCaseIdOfANorvivexCaseIsLoggedForItsTable()
+        Run(tConnection, "INSERT INTO tblCaseNorvivex (fallid, ipatid, fallidkis) VALUES (7, 1, 'K-1')",
+                         "CREATE TABLE TRANSACTION_LOG ([SQL] TEXT, OLD_VALUES TEXT)")
+        Using frmKisCaseId As New WadKisCaseId("7", tConnection, New Dictionary(Of String, Object) From {{"NORVIVEX", True}, {"HFG", True}})
+            frmKisCaseId.Show()
+            frmKisCaseId.dfExternCaseId.Text = "K-2"
+            frmKisCaseId.pbOk.PerformClick()
+        End Using
+        Assert.Equal({"K-2"}, Rows(tConnection, "SELECT fallidkis FROM tblCaseNorvivex WHERE fallid = 7"))
+        Assert.Equal({"UPDATE tblCaseNorvivex SET fallidkis = 'K-2' WHERE fallid = 7 |K-1"}, Rows(tConnection, "SELECT [SQL], OLD_VALUES FROM TRANSACTION_LOG"))
+    End Sub
+
 End Class
