@@ -1,5 +1,4 @@
 Imports System.ComponentModel
-Imports System.Reflection
 Imports System.Resources
 
 ' Tests of what the start needs: the form resource sets the designers read, the installation
@@ -41,10 +40,10 @@ Public Class StartupTests
         Try
             Dim oMain As WinAlldat = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(WinAlldat)), WinAlldat)
             GC.SuppressFinalize(oMain)
-            GetType(WinAlldat).GetField("oLanguage", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(oMain, New Language)
+            GetType(WinAlldat).GetField("oLanguage", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(oMain, New Language)
             oMain.prbStat = New ToolStripProgressBar
             oMain.lbStat2 = New ToolStripStatusLabel
-            GetType(WinAlldat).GetMethod("UpdateUpdate", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oMain, Nothing)
+            GetType(WinAlldat).GetMethod("UpdateUpdate", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(oMain, Nothing)
             Assert.False(File.Exists(sFile))
         Finally
             File.Delete(sFile)
