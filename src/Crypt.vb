@@ -997,7 +997,8 @@ Public Class Crypt
 							For Each sFileItem As String In asFileNames
 								DeleteFile(sFileItem)
 							Next
-							Directory.Delete(sDirectory)
+							' The folder stays when it holds the zip file itself.
+							If Not IsInsideDirectory(sDirectory, sPathToZip) Then Directory.Delete(sDirectory)
 
 						End If
 						oZipFile.Finish()
@@ -1146,7 +1147,8 @@ Public Class Crypt
 				For Each sFileItem As String In asFileNames
 					DeleteFile(sFileItem)
 				Next
-				Directory.Delete(sDirectory)
+				' The folder stays when it holds the tar file itself.
+				If Not ExistFile(Path.Combine(sDirectory, sTarFile & ".tar")) Then Directory.Delete(sDirectory)
 
 			End If
 		Catch

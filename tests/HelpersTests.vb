@@ -71,6 +71,23 @@ Public Class HelpersTests
     End Sub
 
     <Fact>
+    Public Sub ArchiveInTheFolderOfItsFilesKeepsTheFolder()
+        Dim sRoot As String = NewTempFolder()
+        Try
+            File.WriteAllText(Path.Combine(sRoot, "a.txt"), "Patient Müller")
+            File.WriteAllText(Path.Combine(sRoot, "b.txt"), "Befund")
+            ' A zip name without folder puts the zip beside the files.
+            Assert.True(Crypt.CompressFiles(New String() {Path.Combine(sRoot, "a.txt")}, "export.zip"))
+            Assert.False(File.Exists(Path.Combine(sRoot, "a.txt")))
+            Assert.Equal(New List(Of String) From {"a.txt"}, Crypt.ZipEntries(File.ReadAllBytes(Path.Combine(sRoot, "export.zip")), "export.zip"))
+            Assert.True(Crypt.ArciveFiles(New String() {Path.Combine(sRoot, "b.txt")}, "export.tar"))
+            Assert.False(File.Exists(Path.Combine(sRoot, "b.txt")))
+        Finally
+            Directory.Delete(sRoot, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Bz2FileGoesIntoANewFolderAndFailuresKeepTheFiles()
         Dim sRoot As String = NewTempFolder()
         Try
