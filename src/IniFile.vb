@@ -226,7 +226,7 @@ Public Class IniFile
                                 ' The value is returned as it stands in the file, without
                                 ' trimming. "key = v" matches the name "key" and returns " v".
                                 Return saAufgesplit(1)
-                            ElseIf (saAufgesplit.Length - 1 = 2) And saAufgesplit(2).Length = 0 Then
+                            ElseIf (saAufgesplit.Length - 1 = 2) AndAlso saAufgesplit(2).Length = 0 Then
                                 freadwrite.CloseFile()
                                 ' name is only use, return with equals
                                 Return saAufgesplit(1) & "="

@@ -170,6 +170,17 @@ Public Class HelpersTests
     End Sub
 
     <Fact>
+    Public Sub IniFileReadsANameWithoutEqualsSignAsEmpty()
+        Dim sRoot As String = NewTempFolder()
+        Try
+            File.WriteAllText(Path.Combine(sRoot, "test.ini"), "[EXPORT]" & Environment.NewLine & "FORMATSTRING" & Environment.NewLine)
+            Assert.Equal("", New IniFile(Path.Combine(sRoot, "test.ini")).ReadIniFile("FORMATSTRING", "EXPORT"))
+        Finally
+            Directory.Delete(sRoot, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DateConversionsFollowIsoAndTheTimeSentinel()
         Dim dtDate As New Date(2024, 2, 29, 13, 45, 10)
         Assert.Equal("2024-02-29", DateAndTime.Date2ISODate(dtDate))
