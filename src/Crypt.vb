@@ -29,9 +29,7 @@ Public Class Crypt
 				Using myExtractor As New SevenZipExtractor(myMemoryStream)
 					For Each myFileInfo As ArchiveFileInfo In myExtractor.ArchiveFileData
 						If myFileInfo.Encrypted Then
-							If bSubArchive Then
-								Return True
-							End If
+							Return True
 						End If
 					Next
 				End Using

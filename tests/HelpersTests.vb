@@ -55,6 +55,19 @@ Public Class HelpersTests
     End Sub
 
     <Fact>
+    Public Sub EncryptedArchiveNeedsAPassword()
+        Dim sRoot As String = NewTempFolder()
+        Try
+            File.WriteAllText(Path.Combine(sRoot, "a.txt"), "Patient Müller")
+            Dim sArchive As String = Path.Combine(sRoot, "backup.7z")
+            Assert.True(Crypt.CompressFiles(New String() {Path.Combine(sRoot, "a.txt")}, sArchive, False, True, "geheim"))
+            Assert.True(Crypt.ZipNeedsPassword(File.ReadAllBytes(sArchive), False))
+        Finally
+            Directory.Delete(sRoot, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FolderZipReportsAFileItCannotRead()
         Dim sRoot As String = NewTempFolder()
         Try
