@@ -171,8 +171,8 @@ Partial Class Functions
         Return True
     End Function
     ''' <summary>
-    ''' Splitting works as in the other overload, but both attempts use the default open command,
-    ''' and oWinStyle is applied to the started window.
+    ''' Splitting and the two attempts work as in the other overload, and oWinStyle is applied to
+    ''' the started window.
     ''' </summary>
     Public Shared Function OpenApplication(sFile As String, oWinStyle As ProcessWindowStyle) As Boolean
         Dim sOrgFile As String = sFile
@@ -194,7 +194,7 @@ Partial Class Functions
         Catch
             Try
                 Using oProcess As New Process()
-                    sFile = CreateOpenString(sOrgFile)
+                    sFile = CreateOpenString(sOrgFile, 1)
                     If sFile.StartsWith("""") Then
                         sFile = sFile.Substring(1)
                         oProcess.StartInfo.FileName = sFile.Substring(0, sFile.IndexOf(ControlChars.Quote))

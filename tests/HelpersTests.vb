@@ -1,4 +1,4 @@
-' Tests of the helper classes: Crypt (strings, login hash, archives), IniFile, DateAndTime, Statistics.
+' Tests of the helper classes: Crypt (strings, login hash, archives), IniFile, DateAndTime, Statistics, Functions.
 Public Class HelpersTests
 
     Private Shared Function NewTempFolder() As String
@@ -250,6 +250,25 @@ Public Class HelpersTests
         Assert.Equal(0.0, CDbl(oZeroRow(0)))
         Assert.Equal(5, CInt(oZeroRow(1)))
         Assert.Equal(500.0 / 9.0, CDbl(oZeroRow(2)), 10)
+    End Sub
+
+    <Fact>
+    Public Sub OpenApplicationWithWindowStyleTriesTheNextRegisteredProgram()
+        ' The file type's own command cannot start; the programs in its OpenWithProgids list can.
+        Dim oRoot As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.ClassesRoot
+        Try
+            oRoot.CreateSubKey(".cynedextest").SetValue("", "cynedextest.bad")
+            oRoot.CreateSubKey("cynedextest.bad\shell\Open\command").SetValue("", """/nonexistent/cynedex"" ""%1""")
+            For Each sProgId As String In {"cynedextest.good1", "cynedextest.good2"}
+                oRoot.CreateSubKey(".cynedextest\OpenWithProgids").SetValue(sProgId, "")
+                oRoot.CreateSubKey(sProgId & "\shell\Open\command").SetValue("", """/bin/true"" ""%1""")
+            Next
+            Assert.True(Functions.OpenApplication(Path.Combine(Path.GetTempPath(), "befund.cynedextest"), Diagnostics.ProcessWindowStyle.Normal))
+        Finally
+            For Each sKey As String In {".cynedextest", "cynedextest.bad", "cynedextest.good1", "cynedextest.good2"}
+                oRoot.DeleteSubKeyTree(sKey, False)
+            Next
+        End Try
     End Sub
 
 End Class
