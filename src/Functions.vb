@@ -1001,11 +1001,12 @@ Friend Partial Class Functions
 	''' <returns>Integer, Decimal-ps number count.</returns>
 	''' <remarks></remarks>
 	Public Shared Function GetDecimalPlaces(ByVal sDecimal As String) As Integer
+		' Invalid input, which DecimalString would turn into "0.0", has no decimal places.
+		If Not IsDecimal(sDecimal) Then Return 0
 		sDecimal = DecimalString(sDecimal)
-		' Counts the characters after the first '.': "5421.8009" gives 9 - 4 - 1 = 4. Invalid
-		' input arrives as "0.0", which gives 1 and therefore 0.
+		' Counts the characters after the first '.': "5421.8009" gives 9 - 4 - 1 = 4.
 		Dim nLength As Integer = sDecimal.Length - sDecimal.IndexOf(CType(".", Char)) - 1 'no count 0
-		If nLength > 1 Then 'compatibility <1.5, return full length of wrong '.'.
+		If nLength > 0 Then 'compatibility <1.5, return full length of wrong '.'.
 			Return nLength
 		Else
 			Return 0

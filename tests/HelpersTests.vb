@@ -271,4 +271,10 @@ Public Class HelpersTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DecimalPlacesCountOneDigitAfterThePoint()
+        Assert.Equal(1, Functions.GetDecimalPlaces("0,5"))
+        Assert.Equal(0, Functions.GetDecimalPlaces("5"))
+    End Sub
+
 End Class
