@@ -857,7 +857,8 @@ Public Class Crypt
 								For Each sFileItem As String In asFiles
 									DeleteFile(sFileItem)
 								Next
-								Directory.Delete(sDirectory)
+								' The emptied subfolders go too; the folder stays when it holds the zip file itself.
+								If Not IsInsideDirectory(sDirectory, sZipFile) Then Directory.Delete(sDirectory, True)
 
 							End If
 

@@ -101,6 +101,25 @@ Public Class HelpersTests
     End Sub
 
     <Fact>
+    Public Sub FolderZipWithDeletionRemovesTheSources()
+        Dim sRoot As String = NewTempFolder()
+        Try
+            Dim sData As String = Path.Combine(sRoot, "data")
+            Directory.CreateDirectory(Path.Combine(sData, "sub"))
+            File.WriteAllText(Path.Combine(sData, "sub", "c.txt"), "Labor")
+            Assert.True(Crypt.CompressFiles(sData, Path.Combine(sData, "data.zip")))
+            Assert.False(File.Exists(Path.Combine(sData, "sub", "c.txt")))
+            Assert.True(File.Exists(Path.Combine(sData, "data.zip")))
+
+            File.Move(Path.Combine(sData, "data.zip"), Path.Combine(sData, "sub", "c.zip"))
+            Assert.True(Crypt.CompressFiles(sData, Path.Combine(sRoot, "data.zip")))
+            Assert.False(Directory.Exists(sData))
+        Finally
+            Directory.Delete(sRoot, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Bz2FileGoesIntoANewFolderAndFailuresKeepTheFiles()
         Dim sRoot As String = NewTempFolder()
         Try
