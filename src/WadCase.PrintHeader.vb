@@ -53,11 +53,9 @@ Partial Public Class WadCase
 			sSql = sSql & "tblPatient.birthdate, tblCaseALDATRA.dateconsultation, tblPatient.phone_work, tblPatient.phone_athome, tblSelectionCat.cattext AS diagid_a1, "
 			sSql = sSql & "tblSelectionCat2.cattext AS diagid_a2 , diag_1_other, diag_2_other, zipcode, sex, birthname, country, tblCaseALDATRA.fallidkis, tblPatient.ipatid FROM (((tblCaseALDATRA "
 			sSql = sSql & "LEFT JOIN tblPatient ON (tblCaseALDATRA.ipatid = tblPatient.ipatid)) "
-			sSql = sSql & "LEFT JOIN tblSelectionCat ON (tblSelectionCat.catvalue = tblCaseALDATRA.diagid_a1)) "
-			sSql = sSql & "LEFT JOIN tblSelectionCat AS tblSelectionCat2 ON (tblSelectionCat2.catvalue = tblCaseALDATRA.diagid_a2)) "
-			' These catalog conditions sit in WHERE rather than in the joins, so a case whose
-			' diagnosis has no catalog text in this language returns no row at all.
-			sSql = sSql & "WHERE tblSelectionCat.catid = 12 AND tblSelectionCat.LangID = " & sLanguageId & " AND tblSelectionCat2.catid = 12 AND tblSelectionCat2.LangID = " & sLanguageId & " AND fallid = " & sActualCase & " "
+			sSql = sSql & "LEFT JOIN tblSelectionCat ON (tblSelectionCat.catvalue = tblCaseALDATRA.diagid_a1 AND tblSelectionCat.catid = 12 AND tblSelectionCat.LangID = " & sLanguageId & ")) "
+			sSql = sSql & "LEFT JOIN tblSelectionCat AS tblSelectionCat2 ON (tblSelectionCat2.catvalue = tblCaseALDATRA.diagid_a2 AND tblSelectionCat2.catid = 12 AND tblSelectionCat2.LangID = " & sLanguageId & ")) "
+			sSql = sSql & "WHERE fallid = " & sActualCase & " "
 			sSqlExtract = "SELECT occupid, cattext, active_from, active_to FROM tblOccupatHist LEFT JOIN tblSelectionCat ON (tblOccupatHist.occupid = tblSelectionCat.catvalue)"
 			sSqlExtract = sSqlExtract & "WHERE catid = 17 AND LangID = " & sLanguageId & " AND ipatid= " & sActualPatient & " "
 

@@ -165,6 +165,17 @@ Public Class CasePrintTests
         Assert.Matches("Teststadt<br>Allergieambulanz<br></p>", sHtml)
     End Sub
 
+    ' A case without a secondary diagnosis keeps its patient block in the protocol.
+    <Fact>
+    Public Sub CaseWithoutSecondaryDiagnosisPrintsThePatient()
+        Run(tConnection, "UPDATE tblCaseALDATRA SET diagid_a2 = NULL WHERE fallid = 7")
+        Using oCase As WadCase = OpenCase(New Dictionary(Of String, Object) From {
+            {"language", "2001"}, {"KisSystem", "1"}, {"KisOutput", sFolder}, {"KisOutputFormat", "0"}, {"KisFormatstring", "%F"}})
+            oCase.PrintProtocol(True)
+        End Using
+        Assert.Matches("Vorname\s+Anna", PdfText(Path.Combine(sFolder, "7_Testprotokoll.pdf")))
+    End Sub
+
     ' With the KIS plug-in beside the program, the protocol goes to the KIS under the case's patient
     ' (1), not under the case id (7).
     <Fact>
