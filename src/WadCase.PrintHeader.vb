@@ -424,8 +424,10 @@ Partial Public Class WadCase
 		' "name,firstname", at widths 10+10+80 = 100.
 		ReDim sTexts(2)
 		sTexts(0) = oLanguage.CT("Fall")
-		sTexts(1) = sCaseExtract(0)
-		sTexts(2) = sCaseExtract(2) & "," & sCaseExtract(4)
+		If sCaseExtract IsNot Nothing Then
+			sTexts(1) = sCaseExtract(0)
+			sTexts(2) = sCaseExtract(2) & "," & sCaseExtract(4)
+		End If
 		oPrintDocument.tDocument.nDocumentType = DocumentPrinting.Document.DocumentType.Array
 		oPrintDocument.tDocument.oData = sTexts.Clone
 		oPrintDocument.tDocument.sColumnWidths = "10,10,80"

@@ -176,6 +176,17 @@ Public Class CasePrintTests
         Assert.Matches("Vorname\s+Anna", PdfText(Path.Combine(sFolder, "7_Testprotokoll.pdf")))
     End Sub
 
+    ' A case that another workstation deleted while it is open still gives its protocol.
+    <Fact>
+    Public Sub CaseDeletedMeanwhileStillPrints()
+        Using oCase As WadCase = OpenCase(New Dictionary(Of String, Object) From {
+            {"language", "2001"}, {"KisSystem", "1"}, {"KisOutput", sFolder}, {"KisOutputFormat", "0"}, {"KisFormatstring", "%F"}})
+            Run(tConnection, "DELETE FROM tblCaseALDATRA WHERE fallid = 7")
+            oCase.PrintProtocol(True)
+        End Using
+        Assert.Contains("Nickelsulfat", PdfText(Path.Combine(sFolder, "7_Testprotokoll.pdf")))
+    End Sub
+
     ' With the KIS plug-in beside the program, the protocol goes to the KIS under the case's patient
     ' (1), not under the case id (7).
     <Fact>
