@@ -518,11 +518,6 @@ Partial Public Class Database
                 Dim sCheckTable As String = sTable.Replace("'", "").Trim
                 DataTableName = sCheckTable
 
-                If bOverwrite Then
-                    'Delete Table content
-                    SqlDataSet("DELETE FROM " & sCheckTable)
-                End If
-
                 'Daten einlesen und aktualisieren
                 SqlDataSet("SELECT * FROM " & sCheckTable)
                 Try
@@ -566,7 +561,12 @@ Partial Public Class Database
                             End Using
                         End Using
                     Else
-                        ReadXMLData(Path.Combine(sPath, sCheckTable & ".dat"))
+                        GetDataSet().ReadXml(Path.Combine(sPath, sCheckTable & ".dat"))
+                    End If
+
+                    If bOverwrite Then
+                        'Delete Table content
+                        ExecuteSql("DELETE FROM " & sCheckTable)
                     End If
 
                     SQLDataSetUpdate("SELECT * FROM " & sCheckTable)

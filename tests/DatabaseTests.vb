@@ -136,6 +136,29 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub RestoreWithOverwriteKeepsATableThatTheBackupLacks()
+        Dim sDataHome As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(sFolder, "home"))
+        Try
+            Using db As New Database(tConnection, "tblPatient")
+                Assert.Equal("", InsertPatient(db, "1", "A"))
+                Assert.True(db.Backup(Path.Combine(sFolder, "full")))
+                Assert.Equal("", db.ExecuteSql("CREATE TABLE tblNew (id INTEGER PRIMARY KEY)"))
+                Assert.Equal("", db.ExecuteSql("INSERT INTO tblNew VALUES (7)"))
+
+                Assert.False(db.Restore(Directory.GetFiles(Path.Combine(sFolder, "full"))(0), bOverwrite:=True))
+                Assert.Equal("", db.SqlDataSet("SELECT id FROM tblNew"))
+                Assert.Equal(1, db.DataRowCount)
+            End Using
+            Using db As New Database(tConnection, "tblPatient")
+                Assert.Equal({"A"}, ReadNames(db))
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("XDG_DATA_HOME", sDataHome)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UpdateScriptFast2RunsTheWholeScriptAtOnce()
         Using db As New Database(tConnection, "tblPatient")
             Assert.Equal("", db.UpdateDatabaseScriptFast2("-- rows" & Environment.NewLine &
