@@ -40,7 +40,7 @@ Partial Public Class Database
                     'bHoldConnection
                     'bHoldConnection = True - Store the DB connectios and uses the same
                     For Each oAsm As Reflection.Assembly In AppDomain.CurrentDomain.GetAssemblies
-                        If oAsm.Location.ToLower = sSQLite.ToLower Then
+                        If Not oAsm.IsDynamic AndAlso oAsm.Location.ToLower = sSQLite.ToLower Then
                             Exit For
                         End If
                     Next
@@ -71,7 +71,7 @@ Partial Public Class Database
                     'If found then use the same. If Not created it for Each query...
                     Dim oAsm As Reflection.Assembly = Nothing
                     For Each asm As Reflection.Assembly In AppDomain.CurrentDomain.GetAssemblies
-                        If asm.Location.ToLower = sSQLite.ToLower Then
+                        If Not asm.IsDynamic AndAlso asm.Location.ToLower = sSQLite.ToLower Then
                             oAsm = asm
                             Exit For
                         End If
@@ -234,7 +234,7 @@ Partial Public Class Database
                     'If found then use the same. If Not created it for Each query...
                     Dim oAsm As Reflection.Assembly = Nothing
                     For Each asm As Reflection.Assembly In AppDomain.CurrentDomain.GetAssemblies
-                        If asm.Location.ToLower = sSQLite.ToLower Then
+                        If Not asm.IsDynamic AndAlso asm.Location.ToLower = sSQLite.ToLower Then
                             oAsm = asm
                             Exit For
                         End If

@@ -25,7 +25,7 @@ Partial Public Class Database
                     For Each tAssembly As Reflection.Assembly In AppDomain.CurrentDomain.GetAssemblies()
                         ' An assembly already loaded from the same path, compared
                         ' case-insensitively, is reused rather than loaded a second time.
-                        If tAssembly.Location.ToLower() = sSQLServerCE35.ToLower() Then
+                        If Not tAssembly.IsDynamic AndAlso tAssembly.Location.ToLower() = sSQLServerCE35.ToLower() Then
                             tSqlCeAssembly = tAssembly
                             Exit For
                         End If
@@ -35,7 +35,7 @@ Partial Public Class Database
 
                 ElseIf tConnection.sVersion = "3.0" Then
                     For Each tAssembly As Reflection.Assembly In AppDomain.CurrentDomain.GetAssemblies()
-                        If tAssembly.Location.ToLower() = sSQLServerCE30.ToLower() Then
+                        If Not tAssembly.IsDynamic AndAlso tAssembly.Location.ToLower() = sSQLServerCE30.ToLower() Then
                             tSqlCeAssembly = tAssembly
                             Exit For
                         End If
@@ -45,7 +45,7 @@ Partial Public Class Database
 
                 Else
                     For Each tAssembly As Reflection.Assembly In AppDomain.CurrentDomain.GetAssemblies()
-                        If tAssembly.Location.ToLower() = sSQLServerCE20.ToLower() Then
+                        If Not tAssembly.IsDynamic AndAlso tAssembly.Location.ToLower() = sSQLServerCE20.ToLower() Then
                             tSqlCeAssembly = tAssembly
                             Exit For
                         End If

@@ -96,7 +96,7 @@ Partial Public Class Database
                             System.AppDomain.CurrentDomain.GetAssemblies()
                         ' Reuses the SQLite assembly if it is already loaded from the same path,
                         ' compared case-insensitively, so the file is not loaded a second time.
-                        If oAssembly.Location.ToLower() = sSQLite.ToLower() Then
+                        If Not oAssembly.IsDynamic AndAlso oAssembly.Location.ToLower() = sSQLite.ToLower() Then
                             assSqLite = oAssembly
                             Exit For
                         End If

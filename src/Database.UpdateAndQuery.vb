@@ -320,7 +320,7 @@ Partial Public Class Database
                     ' An assembly already loaded from the same path is reused, so LoadFrom runs
                     ' only once per path. The path comparison ignores case.
                     For Each oAssembly As Assembly In AppDomain.CurrentDomain.GetAssemblies()
-                        If oAssembly.Location.ToLower = sOracle.ToLower Then
+                        If Not oAssembly.IsDynamic AndAlso oAssembly.Location.ToLower = sOracle.ToLower Then
                             assOracle = oAssembly
                             Exit For
                         End If
@@ -376,7 +376,7 @@ Partial Public Class Database
                     Dim assSqLite As Assembly = Nothing
 
                     For Each oAssembly As Assembly In AppDomain.CurrentDomain.GetAssemblies()
-                        If oAssembly.Location.ToLower = sSQLite.ToLower Then
+                        If Not oAssembly.IsDynamic AndAlso oAssembly.Location.ToLower = sSQLite.ToLower Then
                             assSqLite = oAssembly
                             Exit For
                         End If
@@ -542,7 +542,7 @@ Partial Public Class Database
                     Dim assOracle As Assembly = Nothing
 
                     For Each oAssembly As Assembly In AppDomain.CurrentDomain.GetAssemblies()
-                        If oAssembly.Location.ToLower = sOracle.ToLower Then
+                        If Not oAssembly.IsDynamic AndAlso oAssembly.Location.ToLower = sOracle.ToLower Then
                             assOracle = oAssembly
                             Exit For
                         End If
@@ -589,7 +589,7 @@ Partial Public Class Database
                     Dim assSqLite As Assembly = Nothing
 
                     For Each oAssembly As Assembly In AppDomain.CurrentDomain.GetAssemblies()
-                        If oAssembly.Location.ToLower = sSQLite.ToLower Then
+                        If Not oAssembly.IsDynamic AndAlso oAssembly.Location.ToLower = sSQLite.ToLower Then
                             assSqLite = oAssembly
                             Exit For
                         End If

@@ -553,7 +553,7 @@ Partial Public Class Database
 
         Dim assemblySQLite As Reflection.Assembly = Nothing
         For Each anAssembly As System.Reflection.Assembly In AppDomain.CurrentDomain.GetAssemblies()
-            If anAssembly.Location.ToLower() = Me.sSQLite.ToLower() Then
+            If Not anAssembly.IsDynamic AndAlso anAssembly.Location.ToLower() = Me.sSQLite.ToLower() Then
                 assemblySQLite = anAssembly
                 Exit For
             End If

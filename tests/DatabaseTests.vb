@@ -219,6 +219,34 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub DataSetUpdateWorksWithADynamicAssemblyLoaded()
+        ' In a domain of its own, so the dynamic assembly stays out of the other tests.
+        Dim oDomain As AppDomain = AppDomain.CreateDomain("dynamic", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        Try
+            oDomain.SetData("file", tConnection.sDataSource)
+            oDomain.DoCallBack(AddressOf UpdateWithADynamicAssembly)
+            Assert.Equal("", oDomain.GetData("result"))
+        Finally
+            AppDomain.Unload(oDomain)
+        End Try
+        Using db As New Database(tConnection, "tblPatient")
+            Assert.Equal({"A"}, ReadNames(db))
+        End Using
+    End Sub
+
+    Private Shared Sub UpdateWithADynamicAssembly()
+        AppDomain.CurrentDomain.DefineDynamicAssembly(New Reflection.AssemblyName("dynamic"), Reflection.Emit.AssemblyBuilderAccess.Run)
+        Using db As New Database(NewConnection(CStr(AppDomain.CurrentDomain.GetData("file"))), "tblPatient")
+            Dim sResult As String = db.SqlDataSet("SELECT * FROM tblPatient")
+            If sResult = "" Then
+                db.GetDataSet.Tables("tblPatient").Rows.Add(1, "A", DBNull.Value)
+                sResult = db.SQLDataSetUpdate("SELECT * FROM tblPatient")
+            End If
+            AppDomain.CurrentDomain.SetData("result", sResult)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub BinaryDataBatchWritesEveryCommand()
         Using db As New Database(tConnection, "tblBlob")
             Assert.Equal("", db.ExecuteSql("CREATE TABLE tblBlob (id INTEGER PRIMARY KEY, data BLOB)"))
