@@ -218,7 +218,12 @@ Partial Public Class Database
                         oParamSql.DbType = DbType.Binary
                         oCommSql.Parameters.Clear()   'only the parameter of this command
                         oCommSql.Parameters.Add(oParamSql)
-                        oCommSql.ExecuteNonQuery()    'execute the command
+                        Try
+                            oCommSql.ExecuteNonQuery()    'execute the command
+                        Catch
+                            oTransSql.Rollback()    'no open transaction is left on the connection
+                            Throw
+                        End Try
                     Next
 
                     Try
@@ -312,8 +317,14 @@ Partial Public Class Database
                                                       Nothing, oParam, _
                                                       New Object() {oParamSql})
 
-                        oCommSqlite.GetType().InvokeMember("ExecuteNonQuery", Reflection.BindingFlags.InvokeMethod, _
-                                                           Nothing, oCommSqlite, Nothing)   'execute the command
+                        Try
+                            oCommSqlite.GetType().InvokeMember("ExecuteNonQuery", Reflection.BindingFlags.InvokeMethod, _
+                                                               Nothing, oCommSqlite, Nothing)   'execute the command
+                        Catch
+                            oTransSqlite.GetType().InvokeMember("Rollback", Reflection.BindingFlags.InvokeMethod, _
+                                                                Nothing, oTransSqlite, Nothing)   'no open transaction is left on the connection
+                            Throw
+                        End Try
                     Next
                     Try
                         oTransSqlite.GetType().InvokeMember("Commit", Reflection.BindingFlags.InvokeMethod, _

@@ -258,6 +258,23 @@ Public Class DatabaseTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub BinaryDataBatchThatFailsIsRolledBack()
+        Using db As New Database(tConnection, "tblBlob")
+            db.HoldConnection = True
+            Assert.Equal("", db.ExecuteSql("CREATE TABLE tblBlob (id INTEGER PRIMARY KEY, data BLOB)"))
+            Assert.NotEqual("", db.ExecuteSqlCommandBinaryData({"INSERT INTO tblBlob VALUES (1, @data)", "INSERT INTO tblMissing VALUES (2, @data)"},
+                                                               "@data", New List(Of Object) From {New Byte() {1}, New Byte() {2}}))
+            Assert.Equal("", db.ExecuteSqlCommandBinaryData({"INSERT INTO tblBlob VALUES (3, @data)"}, "@data", New List(Of Object) From {New Byte() {3}}))
+            db.HoldConnection = False
+        End Using
+        Using db As New Database(tConnection, "tblBlob")
+            Assert.Equal("", db.SqlDataSet("SELECT id FROM tblBlob"))
+            Assert.Equal("3", db.GetDataRowItem(0, 0))
+            Assert.Equal(1, db.DataRowCount)
+        End Using
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
             Directory.Delete(sFolder, True)
