@@ -190,7 +190,7 @@ Partial Public Class Database
                                     ' A plain width is parsed after trimming, so " 120" gives 120
                                     ' px. A value that does not parse is not caught and ends the
                                     ' method with FormatException.
-                                    oTextBoxColumn.Width = Convert.ToInt32(sWidth(i).Trim)
+                                    If sWidth(i) <> "0" Then oTextBoxColumn.Width = Convert.ToInt32(sWidth(i).Trim)
                                 End If
                             End If
 
@@ -229,7 +229,7 @@ Partial Public Class Database
                                         oTextBoxColumn.Visible = False
                                     End If
 
-                                    oTextBoxColumn.Width = Convert.ToInt32(sWidth(i).Trim)
+                                    If sWidth(i) <> "0" Then oTextBoxColumn.Width = Convert.ToInt32(sWidth(i).Trim)
                                 End If
                             End If
 
@@ -268,7 +268,7 @@ Partial Public Class Database
                                         oTextBoxColumn.Visible = False
                                     End If
 
-                                    oTextBoxColumn.Width = Convert.ToInt32(sWidth(i).Trim)
+                                    If sWidth(i) <> "0" Then oTextBoxColumn.Width = Convert.ToInt32(sWidth(i).Trim)
                                 End If
                             End If
 
@@ -307,7 +307,7 @@ Partial Public Class Database
                                         oTextBoxColumn.Visible = False
                                     End If
 
-                                    oTextBoxColumn.Width = Convert.ToInt32(sWidth(i).Trim)
+                                    If sWidth(i) <> "0" Then oTextBoxColumn.Width = Convert.ToInt32(sWidth(i).Trim)
                                 End If
                             End If
 
@@ -346,7 +346,7 @@ Partial Public Class Database
                                         oTextBoxColumn.Visible = False
                                     End If
 
-                                    oTextBoxColumn.Width = Convert.ToInt32(sWidth(i).Trim)
+                                    If sWidth(i) <> "0" Then oTextBoxColumn.Width = Convert.ToInt32(sWidth(i).Trim)
                                 End If
                             End If
 
@@ -385,7 +385,7 @@ Partial Public Class Database
                                         oTextBoxColumn.Visible = False
                                     End If
 
-                                    oTextBoxColumn.Width = Convert.ToInt32(sWidth(i).Trim)
+                                    If sWidth(i) <> "0" Then oTextBoxColumn.Width = Convert.ToInt32(sWidth(i).Trim)
                                 End If
                             End If
 
@@ -423,7 +423,7 @@ Partial Public Class Database
                                         oTextBoxColumn.Visible = False
                                     End If
 
-                                    oTextBoxColumn.Width = Convert.ToInt32(sWidth(i).Trim)
+                                    If sWidth(i) <> "0" Then oTextBoxColumn.Width = Convert.ToInt32(sWidth(i).Trim)
                                 End If
                             End If
 
@@ -461,7 +461,7 @@ Partial Public Class Database
                                         oTextBoxColumn.Visible = False
                                     End If
 
-                                    oTextBoxColumn.Width = Convert.ToInt32(sWidth(i).Trim)
+                                    If sWidth(i) <> "0" Then oTextBoxColumn.Width = Convert.ToInt32(sWidth(i).Trim)
                                 End If
                             End If
 

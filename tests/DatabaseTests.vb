@@ -247,6 +247,17 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub TableStyleHidesAColumnOfWidthZero()
+        Using db As New Database(tConnection, "tblPatient"), oGrid As New DataGridView
+            db.SetTableStyle(oGrid, "ipatid,name,birth", "Nr,Name,Geburt", "0,100,0", "", "text,text,bool", Color.White)
+            Assert.Equal(3, oGrid.Columns.Count)
+            Assert.False(oGrid.Columns(0).Visible)
+            Assert.Equal(100, oGrid.Columns(1).Width)
+            Assert.False(oGrid.Columns(2).Visible)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub BinaryDataBatchWritesEveryCommand()
         Using db As New Database(tConnection, "tblBlob")
             Assert.Equal("", db.ExecuteSql("CREATE TABLE tblBlob (id INTEGER PRIMARY KEY, data BLOB)"))
