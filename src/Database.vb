@@ -569,7 +569,7 @@ Partial Public Class Database
                         ExecuteSql("DELETE FROM " & sCheckTable)
                     End If
 
-                    SQLDataSetUpdate("SELECT * FROM " & sCheckTable)
+                    If SQLDataSetUpdate("SELECT * FROM " & sCheckTable) <> "" Then bReturn = False
 
                     GetDataSet.Clear()
 

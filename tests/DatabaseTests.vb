@@ -159,6 +159,21 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub RestoreOfARowThatIsStillThereReportsTheFailure()
+        Dim sDataHome As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(sFolder, "home"))
+        Try
+            Using db As New Database(tConnection, "tblPatient")
+                Assert.Equal("", InsertPatient(db, "1", "A"))
+                Assert.True(db.Backup(Path.Combine(sFolder, "full")))
+                Assert.False(db.Restore(Directory.GetFiles(Path.Combine(sFolder, "full"))(0)))
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("XDG_DATA_HOME", sDataHome)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UpdateScriptFast2RunsTheWholeScriptAtOnce()
         Using db As New Database(tConnection, "tblPatient")
             Assert.Equal("", db.UpdateDatabaseScriptFast2("-- rows" & Environment.NewLine &
