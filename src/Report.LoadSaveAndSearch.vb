@@ -407,12 +407,12 @@ Partial Public Class Report
             If tConnection.nDatabaseTypeIndex = DB_Connection.eDatabaseType.DB_SQL_SERVER Then
                 sSql = "SELECT REPORT.GROUP_ID, REPORT.[NAME] FROM REPORT LEFT JOIN REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID AND (REPORT_INDEX.FOREIGN_KEY IS NULL OR REPORT_INDEX.FOREIGN_KEY = '')) LEFT JOIN REPORT_BASE ON (REPORT_BASE.[NAME] = REPORT.[NAME]) WHERE REPORT.DELETED = 0 AND REPORT_VALUE <> '' AND DATALENGTH(REPORT_LONG_VALUE) <> 0 AND REPORT_BASE.CONTROL_TYPE <> 'Controls1.ImageBox' AND REPORT.REPORT = '" & Me.Report & "' "
                 If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-                    sSql = "Select REPORT.GROUP_ID, [NAME] FROM " & ReportDatabaseSchema & ".REPORT LEFT JOIN " & ReportDatabaseSchema & ".REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID AND (REPORT_INDEX.FOREIGN_KEY IS NULL OR REPORT_INDEX.FOREIGN_KEY = '')) LEFT JOIN " & ReportDatabaseSchema & ".REPORT_BASE ON (REPORT_BASE.[NAME] = REPORT.[NAME]) WHERE REPORT.DELETED = 0 AND DATALENGTH(REPORT_LONG_VALUE) <> 0 AND REPORT_BASE.CONTROL_TYPE <> 'Controls1.ImageBox' AND REPORT.REPORT = '" & Me.Report & "' "
+                    sSql = "Select REPORT.GROUP_ID, REPORT.[NAME] FROM " & ReportDatabaseSchema & ".REPORT LEFT JOIN " & ReportDatabaseSchema & ".REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID AND (REPORT_INDEX.FOREIGN_KEY IS NULL OR REPORT_INDEX.FOREIGN_KEY = '')) LEFT JOIN " & ReportDatabaseSchema & ".REPORT_BASE ON (REPORT_BASE.[NAME] = REPORT.[NAME]) WHERE REPORT.DELETED = 0 AND DATALENGTH(REPORT_LONG_VALUE) <> 0 AND REPORT_BASE.CONTROL_TYPE <> 'Controls1.ImageBox' AND REPORT.REPORT = '" & Me.Report & "' "
                 End If
             Else
                 sSql = "SELECT REPORT.GROUP_ID, REPORT.[NAME] FROM REPORT LEFT JOIN REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID AND (REPORT_INDEX.FOREIGN_KEY IS NULL OR REPORT_INDEX.FOREIGN_KEY = '')) LEFT JOIN REPORT_BASE ON (REPORT_BASE.[NAME] = REPORT.[NAME]) WHERE REPORT.DELETED = 0 AND REPORT_LONG_VALUE <> '' AND REPORT_BASE.CONTROL_TYPE <> 'Controls1.ImageBox' AND REPORT.REPORT = '" & Me.Report & "' "
                 If Not String.IsNullOrWhiteSpace(ReportDatabaseSchema) Then
-                    sSql = "Select REPORT.GROUP_ID, [NAME] FROM " & ReportDatabaseSchema & ".REPORT LEFT JOIN " & ReportDatabaseSchema & ".REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID AND (REPORT_INDEX.FOREIGN_KEY IS NULL OR REPORT_INDEX.FOREIGN_KEY = '')) LEFT JOIN " & ReportDatabaseSchema & ".REPORT_BASE ON (REPORT_BASE.[NAME] = REPORT.[NAME]) WHERE REPORT.DELETED = 0 AND REPORT_LONG_VALUE <> '' AND REPORT_BASE.CONTROL_TYPE <> 'Controls1.ImageBox' AND REPORT.REPORT = '" & Me.Report & "' "
+                    sSql = "Select REPORT.GROUP_ID, REPORT.[NAME] FROM " & ReportDatabaseSchema & ".REPORT LEFT JOIN " & ReportDatabaseSchema & ".REPORT_INDEX ON (REPORT.GROUP_ID = REPORT_INDEX.GROUP_ID AND (REPORT_INDEX.FOREIGN_KEY IS NULL OR REPORT_INDEX.FOREIGN_KEY = '')) LEFT JOIN " & ReportDatabaseSchema & ".REPORT_BASE ON (REPORT_BASE.[NAME] = REPORT.[NAME]) WHERE REPORT.DELETED = 0 AND REPORT_LONG_VALUE <> '' AND REPORT_BASE.CONTROL_TYPE <> 'Controls1.ImageBox' AND REPORT.REPORT = '" & Me.Report & "' "
                 End If
             End If
 
@@ -429,7 +429,7 @@ Partial Public Class Report
 
             'Feldname einzeln?
             If Not String.IsNullOrWhiteSpace(sFieldName) Then
-                sSql &= " AND [NAME] ='" & sFieldName.Replace("'", "''") & "' "
+                sSql &= " AND REPORT.[NAME] ='" & sFieldName.Replace("'", "''") & "' "
             End If
 
             sSql &= " ORDER BY REPORT_INDEX.DATE_ADDED ASC "

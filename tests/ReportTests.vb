@@ -83,6 +83,18 @@ Public Class ReportTests
         End Using
     End Sub
 
+    ''' <summary>The search in packed long values can be kept to one field.</summary>
+    <Fact>
+    Public Sub LongValueSearchInOneField()
+        Using oReport As Report = TestReport.Create(sFile, New Controls1.DataField With {.Name = "dfNote", .Location = New Point(10, 70)})
+            oReport.NewData()
+            oReport.Root.Controls("dfName").Text = "Meier"
+            oReport.Root.Controls("dfNote").Text = New String("x"c, 300) & " Zebra"
+            Assert.Equal("", oReport.SaveData())
+            Assert.Equal(1, oReport.Search("Zebra", False, False, True, "", "dfNote").Count)
+        End Using
+    End Sub
+
     ''' <summary>The export of the report feeds the column statistics: an empty entry is counted but not used.</summary>
     <Fact>
     Public Sub ColumnStatisticsOfTheExportedReport()
