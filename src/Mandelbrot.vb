@@ -250,12 +250,11 @@ Public Class Mandelbrot
                     im = ys * ys
                     x0 += 1
                 Loop Until x0 > max Or re + im > 8
-                ' x0 below Max means |z|^2 passed 8 early. CByte needs x0 + 1 <= 255, so Max must
-                ' stay at or below 255. For example, x0 = 30 gives 310 Mod 255 = 55 for blue and
-                ' red.
+                ' x0 below Max means |z|^2 passed 8 early. Green is x0 + 1 Mod 256, so it fits a
+                ' byte at any Max. For example, x0 = 30 gives 310 Mod 255 = 55 for blue and red.
                 If max > x0 Then
                     Marshal.WriteByte(ptr, y0, CByte((x0 + 1) * 10 Mod 255))
-                    Marshal.WriteByte(ptr, y0 + 1, CByte(x0 + 1))
+                    Marshal.WriteByte(ptr, y0 + 1, CByte((x0 + 1) Mod 256))
                     Marshal.WriteByte(ptr, y0 + 2, CByte((x0 + 1) * 10 Mod 255))
 
                 ElseIf re + im < 8 Then
@@ -314,9 +313,9 @@ Public Class Mandelbrot
                     im2 = im * im
                     x0 += 1
                 Loop Until x0 > max Or re2 + im2 > 8
-                ' Color.FromArgb throws for a component above 255, so the same Max <= 255 limit
-                ' holds. Both Ifs cannot hit, because escaping before Max means re2 + im2 > 8.
-                If max > x0 Then bild.SetPixel(x1, y1, Drawing.Color.FromArgb((x0 + 1) * 10 Mod 255, x0 + 1, (x0 + 1) * 10 Mod 255))
+                ' Color.FromArgb throws for a component above 255, so green wraps at 256 as
+                ' above. Both Ifs cannot hit, because escaping before Max means re2 + im2 > 8.
+                If max > x0 Then bild.SetPixel(x1, y1, Drawing.Color.FromArgb((x0 + 1) * 10 Mod 255, (x0 + 1) Mod 256, (x0 + 1) * 10 Mod 255))
                 If re2 + im2 < 8 Then bild.SetPixel(x1, y1, Drawing.Color.Black)
                 li += tWerte.dx  'Berechnung der naechsten X-Position 
             Next
@@ -372,7 +371,7 @@ Public Class Mandelbrot
                 Loop Until x0 > max Or re + im > 8
                 If max > x0 Then
                     Marshal.WriteByte(ptr, y0, CByte((x0 + 1) * 10 Mod 255))
-                    Marshal.WriteByte(ptr, y0 + 1, CByte(x0 + 1))
+                    Marshal.WriteByte(ptr, y0 + 1, CByte((x0 + 1) Mod 256))
                     Marshal.WriteByte(ptr, y0 + 2, CByte((x0 + 1) * 10 Mod 255))
                 ElseIf re + im < 8 Then
                     Marshal.WriteByte(ptr, y0 + 0, 0)
@@ -444,7 +443,7 @@ Public Class Mandelbrot
                 Loop Until x0 > max Or re + im > 8
                 If max > x0 Then
                     Marshal.WriteByte(ptr, y0, CByte((x0 + 1) * 10 Mod 255))
-                    Marshal.WriteByte(ptr, y0 + 1, CByte(x0 + 1))
+                    Marshal.WriteByte(ptr, y0 + 1, CByte((x0 + 1) Mod 256))
                     Marshal.WriteByte(ptr, y0 + 2, CByte((x0 + 1) * 10 Mod 255))
 
                 ElseIf re + im < 8 Then

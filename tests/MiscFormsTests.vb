@@ -83,4 +83,12 @@ Public Class MiscFormsTests
         End Using
     End Sub
 
+    ' More than 255 iterations: a point that escapes after step 255 gets a colour too.
+    <Fact>
+    Public Sub MandelbrotWithFiveHundredIterations()
+        Using oImage As Bitmap = New Mandelbrot With {.Max = 500}.Mandel(400, 300, Mandelbrot.Precision.DOUBLE)
+            Assert.Equal(400, oImage.Width)
+        End Using
+    End Sub
+
 End Class
