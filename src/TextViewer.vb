@@ -315,6 +315,9 @@ Public Class TextViewer
         Else
             nCheckPrint = 0
         End If
+        nStartPage = oPrintDialog.PrinterSettings.FromPage
+        nNumPages = oPrintDialog.PrinterSettings.ToPage
+        nPageNumber = 1
     End Sub
     ''' <summary>
     ''' nCheckPrint carries the position between PrintPage calls. The value returned by
@@ -342,14 +345,17 @@ Public Class TextViewer
                 End If
                 Return
             Case Printing.PrintRange.SomePages
-                ' Pages before nStartPage are rendered and counted so that nCheckPrint reaches the
-                ' first requested page.
+                ' Pages before nStartPage are laid out with an empty clip and counted, so that
+                ' nCheckPrint reaches the first requested page and nothing of them is drawn.
+                Dim oState As Drawing2D.GraphicsState = e.Graphics.Save()
+                e.Graphics.SetClip(Rectangle.Empty)
                 While nPageNumber < nStartPage AndAlso nCheckPrint < nStopChar
                     nCheckPrint = dfEditor.Print(nCheckPrint, nStopChar, e)
                     nPageNumber += 1
                 End While
+                e.Graphics.Restore(oState)
                 nCheckPrint = dfEditor.Print(nCheckPrint, nStopChar, e)
-                If nCheckPrint < nStopChar AndAlso nPageNumber <= nNumPages Then
+                If nCheckPrint < nStopChar AndAlso nPageNumber < nNumPages Then
                     e.HasMorePages = True
                 Else
                     e.HasMorePages = False

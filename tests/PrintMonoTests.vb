@@ -4,7 +4,7 @@ Imports System.Resources
 
 ' Tests of printing from the preview, the block export as text, the art the forms read from the
 ' resource sets and the statistics menu of the report data export, none of which needs a
-' printer.
+' printer, and of the text viewer's pages, laid out for the printer in the print preview.
 Public Class PrintMonoTests
 
     ' The block export's layout (WadTestblockMain2.pbBlockExport_Click): label and value rows, then
@@ -166,6 +166,32 @@ Public Class PrintMonoTests
             End Try
         End Try
     End Sub
+
+    ' A page range of the text viewer prints those pages, each on its own sheet as in the print of
+    ' all pages.
+    <Fact>
+    Public Sub TextViewerPrintsThePageRangeAskedFor()
+        Using frmText As New TextViewer(Language.ControlStyle.Standard, String.Join(vbLf, Enumerable.Range(1, 300).Select(Function(n) "Zeile " & n)), "Text", True, False)
+            Dim asAll() As String = TextViewerPages(frmText)
+            frmText.oPrintDialog.PrinterSettings.PrintRange = PrintRange.SomePages
+            frmText.oPrintDialog.PrinterSettings.FromPage = 2
+            frmText.oPrintDialog.PrinterSettings.ToPage = 3
+            Assert.Equal({asAll(1), asAll(2)}, TextViewerPages(frmText))
+        End Using
+    End Sub
+
+    ' The sheets of the text viewer's print, each as PNG in Base64.
+    Private Shared Function TextViewerPages(ByVal frmText As TextViewer) As String()
+        Dim oController As New PreviewPrintController
+        frmText.oPrintDocument.PrintController = oController
+        frmText.oPrintDocument.Print()
+        Return oController.GetPreviewPageInfo.Select(Function(oPage)
+                                                          Using oStream As New MemoryStream
+                                                              oPage.Image.Save(oStream, Imaging.ImageFormat.Png)
+                                                              Return Convert.ToBase64String(oStream.ToArray)
+                                                          End Using
+                                                      End Function).ToArray
+    End Function
 
     ' Lets the shown preview render its pages.
     Private Shared Sub Settle()
