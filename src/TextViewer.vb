@@ -363,9 +363,17 @@ Public Class TextViewer
                 nPageNumber += 1
 
             Case Printing.PrintRange.CurrentPage
-                Do Until dfEditor.SelectionStart <= nCheckPrint OrElse dfEditor.SelectionStart < nCheckPrint OrElse nCheckPrint >= nStopChar
+                ' The pages up to the one with the caret are laid out with an empty clip; then
+                ' that page alone is drawn from its start.
+                Dim nPageStart As Integer = nCheckPrint
+                Dim oState As Drawing2D.GraphicsState = e.Graphics.Save()
+                e.Graphics.SetClip(Rectangle.Empty)
+                Do Until dfEditor.SelectionStart < nCheckPrint OrElse nCheckPrint >= nStopChar
+                    nPageStart = nCheckPrint
                     nCheckPrint = dfEditor.Print(nCheckPrint, nStopChar, e)
                 Loop
+                e.Graphics.Restore(oState)
+                dfEditor.Print(nPageStart, nStopChar, e)
                 e.HasMorePages = False
 
         End Select
