@@ -487,7 +487,7 @@ Partial Public Class Report
 
                         Else
 
-                            Dim sSearchStrings() As String = sSearchString.Split(CChar(" "))
+                            Dim sSearchStrings() As String = sSearchString.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
 
                             If bAnd Then
 

@@ -95,6 +95,20 @@ Public Class ReportTests
         End Using
     End Sub
 
+    ''' <summary>A space after the word sought in packed long values finds only the entries holding the word.</summary>
+    <Fact>
+    Public Sub LongValueSearchWithATrailingSpace()
+        Using oReport As Report = TestReport.Create(sFile, New Controls1.DataField With {.Name = "dfNote", .Location = New Point(10, 70)})
+            For Each sNote As String In {"Zebra", "Pferd"}
+                oReport.NewData()
+                oReport.Root.Controls("dfName").Text = sNote
+                oReport.Root.Controls("dfNote").Text = New String("x"c, 300) & " " & sNote
+                Assert.Equal("", oReport.SaveData())
+            Next
+            Assert.Equal(1, oReport.Search("Zebra ", False, False, True, "").Count)
+        End Using
+    End Sub
+
     ''' <summary>The export of the report feeds the column statistics: an empty entry is counted but not used.</summary>
     <Fact>
     Public Sub ColumnStatisticsOfTheExportedReport()
