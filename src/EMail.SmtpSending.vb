@@ -443,10 +443,17 @@ Partial Public Class EMail
                         ' nMax.
                         Me.asSendData = System.Text.Encoding.ASCII.GetBytes(oMail.sRawData.ToCharArray)
                         Me.oSslStream.BeginWrite(Me.asSendData, 0, oCallback.nBuffer, AddressOf SendCallback, oCallback)
-                        ' True here only means the transfer has started. The server's answer
-                        ' arrives later in EndCallback, which deletes the file or sets
+                        ' Waits for the transfer to finish before the disconnect below. The server's
+                        ' answer arrives in EndCallback, which deletes the file or sets
                         ' sSMTPSendError.
-                        bSendMail = True
+                        Do While Me.bDataTransmit
+                            System.Threading.Thread.Sleep(100)
+                        Loop
+                        If String.IsNullOrEmpty(Me.sSMTPSendError) Then
+                            bSendMail = True
+                        Else
+                            oMail.sError = Me.sSMTPSendError
+                        End If
                     Else
                         ' Short bodies go out in one write together with the CRLF.CRLF terminator.
                         WriteToServer(oMail.sRawData & ControlChars.CrLf & "." & ControlChars.CrLf)
@@ -605,7 +612,14 @@ Partial Public Class EMail
                         Me.bDataTransmit = True
                         Me.asSendData = System.Text.Encoding.ASCII.GetBytes(oMail.sRawData.ToCharArray)
                         Me.oSslStream.BeginWrite(Me.asSendData, 0, oCallback.nBuffer, AddressOf SendCallback, oCallback)
-                        bSendMail = True
+                        Do While Me.bDataTransmit
+                            System.Threading.Thread.Sleep(100)
+                        Loop
+                        If String.IsNullOrEmpty(Me.sSMTPSendError) Then
+                            bSendMail = True
+                        Else
+                            oMail.sError = Me.sSMTPSendError
+                        End If
                     Else
                         WriteToServer(oMail.sRawData & ControlChars.CrLf & "." & ControlChars.CrLf)
                         oSslStream.Flush()
