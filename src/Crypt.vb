@@ -21,7 +21,7 @@ Public Class Crypt
 	''' supports: 7Z, ZIP
 	''' </summary>
 	''' <param name="anRawData">the archive as raw data</param>
-	''' <param name="bSubArchive">also search in arhives inside the archive</param>
+	''' <param name="bSubArchive">also search in arhives inside the archive; no such search is made yet, so it changes nothing</param>
 	Public Shared Function ZipNeedsPassword(ByVal anRawData As Byte(), ByVal bSubArchive As Boolean) As Boolean
 		Using myMemoryStream As New MemoryStream(anRawData)
 			Try
