@@ -446,14 +446,7 @@ Partial Public Class EMail
                         ' Waits for the transfer to finish before the disconnect below. The server's
                         ' answer arrives in EndCallback, which deletes the file or sets
                         ' sSMTPSendError.
-                        Do While Me.bDataTransmit
-                            System.Threading.Thread.Sleep(100)
-                        Loop
-                        If String.IsNullOrEmpty(Me.sSMTPSendError) Then
-                            bSendMail = True
-                        Else
-                            oMail.sError = Me.sSMTPSendError
-                        End If
+                        bSendMail = EndOfDataTransmit(oMail)
                     Else
                         ' Short bodies go out in one write together with the CRLF.CRLF terminator.
                         WriteToServer(oMail.sRawData & ControlChars.CrLf & "." & ControlChars.CrLf)
@@ -612,14 +605,7 @@ Partial Public Class EMail
                         Me.bDataTransmit = True
                         Me.asSendData = System.Text.Encoding.ASCII.GetBytes(oMail.sRawData.ToCharArray)
                         Me.oSslStream.BeginWrite(Me.asSendData, 0, oCallback.nBuffer, AddressOf SendCallback, oCallback)
-                        Do While Me.bDataTransmit
-                            System.Threading.Thread.Sleep(100)
-                        Loop
-                        If String.IsNullOrEmpty(Me.sSMTPSendError) Then
-                            bSendMail = True
-                        Else
-                            oMail.sError = Me.sSMTPSendError
-                        End If
+                        bSendMail = EndOfDataTransmit(oMail)
                     Else
                         WriteToServer(oMail.sRawData & ControlChars.CrLf & "." & ControlChars.CrLf)
                         oSslStream.Flush()
@@ -660,6 +646,19 @@ Partial Public Class EMail
         Return bSendMail
     End Function
 
+
+    ''' <summary>
+    ''' Waits until SendCallback or EndCallback has ended the transfer. True when the server took
+    ''' the mail; otherwise its reply or the write error goes into oMail.sError.
+    ''' </summary>
+    Private Function EndOfDataTransmit(ByRef oMail As EMail.Mail) As Boolean
+        Do While Me.bDataTransmit
+            System.Threading.Thread.Sleep(100)
+        Loop
+        If String.IsNullOrEmpty(Me.sSMTPSendError) Then Return True
+        oMail.sError = Me.sSMTPSendError
+        Return False
+    End Function
 
     Private Sub SendCallback(ByVal ar As IAsyncResult)
         Dim oCallbackState As Object = ar.AsyncState
