@@ -100,11 +100,15 @@ Public Class DatabaseTests
 
     <Fact>
     Public Sub BackupAndRestoreBringTheRowsBack()
-        ' Backup and Restore work in the user's temp folder below the data folder.
+        WithDataHome(AddressOf BackupAndRestore)
+    End Sub
+
+    ' Backup and Restore work in the user's temp folder below the data folder.
+    Private Sub WithDataHome(ByVal oAction As Action)
         Dim sDataHome As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(sFolder, "home"))
         Try
-            BackupAndRestore()
+            oAction()
         Finally
             Environment.SetEnvironmentVariable("XDG_DATA_HOME", sDataHome)
         End Try
@@ -137,40 +141,32 @@ Public Class DatabaseTests
 
     <Fact>
     Public Sub RestoreWithOverwriteKeepsATableThatTheBackupLacks()
-        Dim sDataHome As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
-        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(sFolder, "home"))
-        Try
-            Using db As New Database(tConnection, "tblPatient")
-                Assert.Equal("", InsertPatient(db, "1", "A"))
-                Assert.True(db.Backup(Path.Combine(sFolder, "full")))
-                Assert.Equal("", db.ExecuteSql("CREATE TABLE tblNew (id INTEGER PRIMARY KEY)"))
-                Assert.Equal("", db.ExecuteSql("INSERT INTO tblNew VALUES (7)"))
+        WithDataHome(Sub()
+                         Using db As New Database(tConnection, "tblPatient")
+                             Assert.Equal("", InsertPatient(db, "1", "A"))
+                             Assert.True(db.Backup(Path.Combine(sFolder, "full")))
+                             Assert.Equal("", db.ExecuteSql("CREATE TABLE tblNew (id INTEGER PRIMARY KEY)"))
+                             Assert.Equal("", db.ExecuteSql("INSERT INTO tblNew VALUES (7)"))
 
-                Assert.False(db.Restore(Directory.GetFiles(Path.Combine(sFolder, "full"))(0), bOverwrite:=True))
-                Assert.Equal("", db.SqlDataSet("SELECT id FROM tblNew"))
-                Assert.Equal(1, db.DataRowCount)
-            End Using
-            Using db As New Database(tConnection, "tblPatient")
-                Assert.Equal({"A"}, ReadNames(db))
-            End Using
-        Finally
-            Environment.SetEnvironmentVariable("XDG_DATA_HOME", sDataHome)
-        End Try
+                             Assert.False(db.Restore(Directory.GetFiles(Path.Combine(sFolder, "full"))(0), bOverwrite:=True))
+                             Assert.Equal("", db.SqlDataSet("SELECT id FROM tblNew"))
+                             Assert.Equal(1, db.DataRowCount)
+                         End Using
+                         Using db As New Database(tConnection, "tblPatient")
+                             Assert.Equal({"A"}, ReadNames(db))
+                         End Using
+                     End Sub)
     End Sub
 
     <Fact>
     Public Sub RestoreOfARowThatIsStillThereReportsTheFailure()
-        Dim sDataHome As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
-        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(sFolder, "home"))
-        Try
-            Using db As New Database(tConnection, "tblPatient")
-                Assert.Equal("", InsertPatient(db, "1", "A"))
-                Assert.True(db.Backup(Path.Combine(sFolder, "full")))
-                Assert.False(db.Restore(Directory.GetFiles(Path.Combine(sFolder, "full"))(0)))
-            End Using
-        Finally
-            Environment.SetEnvironmentVariable("XDG_DATA_HOME", sDataHome)
-        End Try
+        WithDataHome(Sub()
+                         Using db As New Database(tConnection, "tblPatient")
+                             Assert.Equal("", InsertPatient(db, "1", "A"))
+                             Assert.True(db.Backup(Path.Combine(sFolder, "full")))
+                             Assert.False(db.Restore(Directory.GetFiles(Path.Combine(sFolder, "full"))(0)))
+                         End Using
+                     End Sub)
     End Sub
 
     <Fact>

@@ -83,21 +83,12 @@ Public Class ReportTests
         End Using
     End Sub
 
-    ''' <summary>The search in packed long values can be kept to one field.</summary>
+    ''' <summary>
+    ''' The search in packed long values finds only the entries holding the word: with a space
+    ''' after it, and when kept to one field.
+    ''' </summary>
     <Fact>
-    Public Sub LongValueSearchInOneField()
-        Using oReport As Report = TestReport.Create(sFile, New Controls1.DataField With {.Name = "dfNote", .Location = New Point(10, 70)})
-            oReport.NewData()
-            oReport.Root.Controls("dfName").Text = "Meier"
-            oReport.Root.Controls("dfNote").Text = New String("x"c, 300) & " Zebra"
-            Assert.Equal("", oReport.SaveData())
-            Assert.Equal(1, oReport.Search("Zebra", False, False, True, "", "dfNote").Count)
-        End Using
-    End Sub
-
-    ''' <summary>A space after the word sought in packed long values finds only the entries holding the word.</summary>
-    <Fact>
-    Public Sub LongValueSearchWithATrailingSpace()
+    Public Sub LongValueSearchFindsTheEntriesHoldingTheWord()
         Using oReport As Report = TestReport.Create(sFile, New Controls1.DataField With {.Name = "dfNote", .Location = New Point(10, 70)})
             For Each sNote As String In {"Zebra", "Pferd"}
                 oReport.NewData()
@@ -106,6 +97,7 @@ Public Class ReportTests
                 Assert.Equal("", oReport.SaveData())
             Next
             Assert.Equal(1, oReport.Search("Zebra ", False, False, True, "").Count)
+            Assert.Equal(1, oReport.Search("Zebra", False, False, True, "", "dfNote").Count)
         End Using
     End Sub
 
