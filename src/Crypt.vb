@@ -320,11 +320,12 @@ Public Class Crypt
 
 					Do Until myEntry Is Nothing
 						If ((myEntry.Name = sZipEntryName)) OrElse myEntry.Name = sZipEntryName.Replace("\", "/") Then
-							anUncompressedData = New Byte(myEntry.Size) {}
+							anUncompressedData = New Byte(myEntry.Size - 1) {}
 							If ((nBytes = 0) Or (anUncompressedData.Length < nBytes)) Then
-								myEntryStream.Read(anUncompressedData, 0, anUncompressedData.Length)
+								ICSharpCode.SharpZipLib.Core.StreamUtils.ReadFully(myEntryStream, anUncompressedData)
 							Else
-								myEntryStream.Read(anUncompressedData, 0, nBytes)
+								ReDim anUncompressedData(nBytes - 1)
+								ICSharpCode.SharpZipLib.Core.StreamUtils.ReadFully(myEntryStream, anUncompressedData)
 							End If
 							Exit Do
 						End If

@@ -68,6 +68,26 @@ Public Class HelpersTests
     End Sub
 
     <Fact>
+    Public Sub ArchiveEntryComesBackWholeInMemory()
+        Dim sRoot As String = NewTempFolder()
+        Try
+            ' Several hundred KB that do not repeat: the entry comes back with exactly its bytes, and with nBytes only its first ones.
+            Dim anData(299999) As Byte
+            Dim oRandom As New Random(46)
+            oRandom.NextBytes(anData)
+            File.WriteAllBytes(Path.Combine(sRoot, "befund.bin"), anData)
+            Dim asFiles As String() = {Path.Combine(sRoot, "befund.bin")}
+            Assert.True(Crypt.CompressFiles(asFiles, Path.Combine(sRoot, "befund.zip"), False))
+
+            Dim anZip As Byte() = File.ReadAllBytes(Path.Combine(sRoot, "befund.zip"))
+            Assert.Equal(anData, Crypt.DecompressZipEntry(anZip, "befund.bin"))
+            Assert.Equal(anData.Take(100).ToArray, Crypt.DecompressZipEntry(anZip, "befund.bin", 100))
+        Finally
+            Directory.Delete(sRoot, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FolderZipReportsAFileItCannotRead()
         Dim sRoot As String = NewTempFolder()
         Try
