@@ -375,10 +375,11 @@ Public Class Crypt
 									Try
 										myExtractor.ExtractFile(myFileInfo.FileName, myDestinationStream)
 										myDestinationStream.Position = 0
-										anUncompressedData = New Byte(myDestinationStream.Length) {}
+										anUncompressedData = New Byte(myDestinationStream.Length - 1) {}
 										If ((nBytes = 0) Or (anUncompressedData.Length < nBytes)) Then
 											myDestinationStream.Read(anUncompressedData, 0, anUncompressedData.Length)
 										Else
+											ReDim anUncompressedData(nBytes - 1)
 											myDestinationStream.Read(anUncompressedData, 0, nBytes)
 										End If
 									Catch
@@ -398,10 +399,11 @@ Public Class Crypt
 									Try
 										myExtractor.ExtractFile(myFileInfo.FileName, myDestinationStream)
 										myDestinationStream.Position = 0
-										anUncompressedData = New Byte(myDestinationStream.Length) {}
+										anUncompressedData = New Byte(myDestinationStream.Length - 1) {}
 										If ((nBytes = 0) Or (anUncompressedData.Length < nBytes)) Then
 											myDestinationStream.Read(anUncompressedData, 0, anUncompressedData.Length)
 										Else
+											ReDim anUncompressedData(nBytes - 1)
 											myDestinationStream.Read(anUncompressedData, 0, nBytes)
 										End If
 									Catch

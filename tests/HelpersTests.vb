@@ -78,10 +78,16 @@ Public Class HelpersTests
             File.WriteAllBytes(Path.Combine(sRoot, "befund.bin"), anData)
             Dim asFiles As String() = {Path.Combine(sRoot, "befund.bin")}
             Assert.True(Crypt.CompressFiles(asFiles, Path.Combine(sRoot, "befund.zip"), False))
+            Assert.True(Crypt.CompressFiles(asFiles, Path.Combine(sRoot, "befund.7z"), False))
+            Assert.True(Crypt.CompressFiles(asFiles, Path.Combine(sRoot, "geheim.7z"), False, True, "geheim"))
 
             Dim anZip As Byte() = File.ReadAllBytes(Path.Combine(sRoot, "befund.zip"))
             Assert.Equal(anData, Crypt.DecompressZipEntry(anZip, "befund.bin"))
             Assert.Equal(anData.Take(100).ToArray, Crypt.DecompressZipEntry(anZip, "befund.bin", 100))
+            Assert.Equal(anData, Crypt.DecompressSevenZipEntry(File.ReadAllBytes(Path.Combine(sRoot, "befund.7z")), "befund.bin"))
+            Dim anSevenZip As Byte() = File.ReadAllBytes(Path.Combine(sRoot, "geheim.7z"))
+            Assert.Equal(anData, Crypt.DecompressSevenZipEntry(anSevenZip, "befund.bin", "geheim"))
+            Assert.Equal(anData.Take(100).ToArray, Crypt.DecompressSevenZipEntry(anSevenZip, "befund.bin", "geheim", 100))
         Finally
             Directory.Delete(sRoot, True)
         End Try
