@@ -1103,10 +1103,10 @@ Public Class Crypt
 		Dim sDirectory As String = GetFileDirectory(asFileNames(0))
 		Try
 			If Not Directory.Exists(GetFileDirectory(sTarFile)) Then Directory.CreateDirectory(GetFileDirectory(sTarFile))
-			sTarFile = SplitDirectoryPath(sDirectory)(SplitDirectoryPath(sDirectory).Length - 1)
+			sTarFile = Path.Combine(sDirectory, sTarFile)
 			If String.IsNullOrWhiteSpace(sTarFile) Then sTarFile = System.IO.Directory.GetDirectoryRoot(asFileNames(0).Substring(0, 1))
 			Try
-				Using fsZipFile As FileStream = File.Create(Path.Combine(sDirectory, sTarFile & ".tar"))
+				Using fsZipFile As FileStream = File.Create(sTarFile)
 					Using oTarFile As New TarOutputStream(fsZipFile)
 						Dim oTarHeader As New TarHeader()
 
@@ -1150,7 +1150,7 @@ Public Class Crypt
 					DeleteFile(sFileItem)
 				Next
 				' The folder stays when it holds the tar file itself.
-				If Not ExistFile(Path.Combine(sDirectory, sTarFile & ".tar")) Then Directory.Delete(sDirectory)
+				If Not IsInsideDirectory(sDirectory, sTarFile) Then Directory.Delete(sDirectory)
 
 			End If
 		Catch

@@ -121,6 +121,24 @@ Public Class HelpersTests
             Assert.Equal(New List(Of String) From {"a.txt"}, Crypt.ZipEntries(File.ReadAllBytes(Path.Combine(sRoot, "export.zip")), "export.zip"))
             Assert.True(Crypt.ArciveFiles(New String() {Path.Combine(sRoot, "b.txt")}, "export.tar"))
             Assert.False(File.Exists(Path.Combine(sRoot, "b.txt")))
+            Assert.True(File.Exists(Path.Combine(sRoot, "export.tar")))
+        Finally
+            Directory.Delete(sRoot, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TarLandsAtTheGivenPath()
+        Dim sRoot As String = NewTempFolder()
+        Try
+            Dim sSource As String = Path.Combine(sRoot, "data")
+            Directory.CreateDirectory(sSource)
+            File.WriteAllText(Path.Combine(sSource, "a.txt"), "Patient Müller")
+            Dim sTar As String = Path.Combine(sRoot, "out", "backup.tar")
+            Assert.True(Crypt.ArciveFiles(New String() {Path.Combine(sSource, "a.txt")}, sTar))
+            Assert.True(File.Exists(sTar))
+            ' The emptied source folder goes, as the tar lies outside it.
+            Assert.False(Directory.Exists(sSource))
         Finally
             Directory.Delete(sRoot, True)
         End Try
