@@ -2357,7 +2357,7 @@ Public Class Crypt
 									anTmp(nReadUntil) = oBinaryreader.ReadByte
 									nReadUntil = nReadUntil + 1
 								Loop
-							Catch
+							Catch ex As EndOfStreamException
 							End Try
 							DecryptString = DecompressString(anTmp, True)
 							oBinaryreader.Close()
@@ -2458,7 +2458,7 @@ Public Class Crypt
 									anTmp(nReadUntil) = oBinaryreader.ReadByte
 									nReadUntil = nReadUntil + 1
 								Loop
-							Catch
+							Catch ex As EndOfStreamException
 							End Try
 							asDecryptedData = anTmp
 							oBinaryreader.Close()
@@ -2473,8 +2473,9 @@ Public Class Crypt
 									anTmp(nReadUntil) = oBinaryreader.ReadByte
 									nReadUntil = nReadUntil + 1
 								Loop
-							Catch
+							Catch ex As EndOfStreamException
 							End Try
+							ReDim Preserve anTmp(nReadUntil - 1)
 							asDecryptedData = anTmp
 							oBinaryreader.Close()
 						End If

@@ -16,6 +16,15 @@ Public Class HelpersTests
         Assert.Equal(sText, Crypt.DecompressString(Crypt.CompressString(sText, True), True))
     End Sub
 
+    <Theory>
+    <InlineData(False)>
+    Public Sub DecryptedByteArrayIsThePlainTextAndAWrongPasswordFails(ByVal bZip As Boolean)
+        Dim anPlain As Byte() = Text.Encoding.UTF8.GetBytes("Patient Müller")
+        Dim anCrypted As Byte() = Crypt.EncryptString(anPlain, "geheim", "", bZip, "Salz", 10, False)
+        Assert.Equal(anPlain, Crypt.DecryptByteArray(anCrypted, "geheim", "", bZip, "Salz", 10, False))
+        Assert.ThrowsAny(Of Security.Cryptography.CryptographicException)(Function() Crypt.DecryptByteArray(anCrypted, "falsch", "", bZip, "Salz", 10, False))
+    End Sub
+
     <Fact>
     Public Sub LoginHashIsRepeatedSha512()
         Assert.Equal("ddaf35a193617abacc417349ae20413112e6fa4e89a97ea20a9eeee64b55d39a2192992a274fc1a836ba3c23a3feebbd454d4423643ce80e2a9ac94fa54ca49f", Crypt.GetSHA512HashHex("abc"))
