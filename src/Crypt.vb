@@ -2460,7 +2460,9 @@ Public Class Crypt
 								Loop
 							Catch ex As EndOfStreamException
 							End Try
-							asDecryptedData = anTmp
+							Dim oResult As New MemoryStream
+							BZip2.Decompress(New MemoryStream(anTmp), oResult, True)
+							asDecryptedData = oResult.ToArray
 							oBinaryreader.Close()
 
 						Else

@@ -18,6 +18,7 @@ Public Class HelpersTests
 
     <Theory>
     <InlineData(False)>
+    <InlineData(True)>
     Public Sub DecryptedByteArrayIsThePlainTextAndAWrongPasswordFails(ByVal bZip As Boolean)
         Dim anPlain As Byte() = Text.Encoding.UTF8.GetBytes("Patient Müller")
         Dim anCrypted As Byte() = Crypt.EncryptString(anPlain, "geheim", "", bZip, "Salz", 10, False)
