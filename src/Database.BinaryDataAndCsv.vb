@@ -632,7 +632,7 @@ Partial Public Class Database
     ''' <param name="sWhere">Additional WHERE clause for UPDATE</param>
     ''' <param name="sOptional">Optional parameter that will be appended to prepared command</param>
     ''' <param name="bNoExecuteReturnScript">If true do not execute, returns commands</param>
-    ''' <returns>If success and bNoExecuteReturnScript=True return the SQL commands as string, else return nothing</returns>
+    ''' <returns>With bNoExecuteReturnScript=True the SQL commands, one a line; else the rows with missing data and the error texts ("" if all rows were written)</returns>
     ''' <remarks></remarks>
     Public Function CsvUpdateInsert(ByRef sCsvString As String, _
                                     ByVal sColumnNames As String, _
@@ -706,8 +706,9 @@ Partial Public Class Database
             End If
         Next
         If Not String.IsNullOrEmpty(sReturnscript) Then
+            sResult = sReturnscript & sResult
         End If
-        Return sReturnscript
+        Return sResult
     End Function
     ''' <summary>
     ''' Execute multiply commands. Works for SELECT INSERT DELETE UPDATE. Executes INSERT then if affected rows=0 execute UPDATE.
@@ -721,7 +722,7 @@ Partial Public Class Database
     ''' <param name="sWhere">Additional WHERE clause for UPDATE</param>
     ''' <param name="sOptional">Optional parameter that will be appended to prepared command</param>
     ''' <param name="bNoExecuteReturnScript">If true do not execute, returns commands</param>
-    ''' <returns>If success and bNoExecuteReturnScript=True return the SQL commands as string, else return nothing</returns>
+    ''' <returns>With bNoExecuteReturnScript=True the SQL commands, one a line; else the rows with missing data and the error texts ("" if all rows were written)</returns>
     ''' <remarks></remarks>
     Public Function CsvInsertUpdate(ByRef sCsvString As String, _
                                     ByVal sColumnNames As String, _
@@ -796,8 +797,9 @@ Partial Public Class Database
             End If
         Next
         If Not String.IsNullOrEmpty(sReturnscript) Then
+            sResult = sReturnscript & sResult
         End If
-        Return sReturnscript
+        Return sResult
     End Function
     ''' <summary>
     ''' Execute multiply commands. Works for INSERT.
@@ -809,7 +811,7 @@ Partial Public Class Database
     ''' <param name="sDelimiter">Delimiter</param>
     ''' <param name="bNull">Replaces the empty values with 'Null'</param>
     ''' <param name="bNoExecuteReturnScript">If true do not execute, returns commands</param>
-    ''' <returns>If success and bNoExecuteReturnScript=True return the SQL commands as string, else return nothing</returns>
+    ''' <returns>With bNoExecuteReturnScript=True the SQL commands, one a line; else the rows with missing data and the error texts ("" if all rows were written)</returns>
     ''' <remarks></remarks>
     Public Function CsvInsert(ByRef sCsvString As String, _
                               ByVal sColumnNames As String, _
@@ -856,7 +858,7 @@ Partial Public Class Database
             If Not String.IsNullOrEmpty(sMissingData) Then
                 If bNoExecuteReturnScript Then
                     'Do not execute just return script
-                    sResult &= sCommand(0)
+                    sResult &= sCommand(0) & Environment.NewLine
                 Else
                     sReturnscript &= sMissingData & Environment.NewLine & sColumnNames & Environment.NewLine & _
                     sReplacedLine & Environment.NewLine & Environment.NewLine
@@ -864,7 +866,7 @@ Partial Public Class Database
             Else
                 If bNoExecuteReturnScript Then
                     'Do not execute just return script
-                    sResult &= sCommand(0)
+                    sResult &= sCommand(0) & Environment.NewLine
                 Else
                     sResult &= ExecuteSqlCommand(sCommand, False, False)
                 End If
@@ -873,8 +875,9 @@ Partial Public Class Database
 
         Next
         If Not String.IsNullOrEmpty(sReturnscript) Then
+            sResult = sReturnscript & sResult
         End If
-        Return sReturnscript
+        Return sResult
     End Function
     ''' <summary>
     ''' Execute multiply commands. Works for UPDATE.
@@ -888,7 +891,7 @@ Partial Public Class Database
     ''' <param name="sWhere">Additional WHERE clause for UPDATE</param>
     ''' <param name="sOptional">Optional parameter that will be appended to prepared command</param>
     ''' <param name="bNoExecuteReturnScript">If true do not execute, returns commands</param>
-    ''' <returns>If success and bNoExecuteReturnScript=True return the SQL commands as string, else return nothing</returns>
+    ''' <returns>With bNoExecuteReturnScript=True the SQL commands, one a line; else the rows with missing data and the error texts ("" if all rows were written)</returns>
     ''' <remarks></remarks>
     Public Function CsvUpdate(ByRef sCsvString As String, _
                               ByVal sColumnNames As String, _
@@ -938,7 +941,7 @@ Partial Public Class Database
 
                 If Not String.IsNullOrEmpty(sMissingData) Then
                     If bNoExecuteReturnScript Then
-                        sResult &= sCommand(0)
+                        sResult &= sCommand(0) & Environment.NewLine
                     Else
                         sReturnscript &= sMissingData & Environment.NewLine & sColumnNames & Environment.NewLine & _
                         sReplacedLine & Environment.NewLine & Environment.NewLine
@@ -947,7 +950,7 @@ Partial Public Class Database
                 Else
                     If bNoExecuteReturnScript Then
                         'Do not execute just return script
-                        sResult &= sCommand(0)
+                        sResult &= sCommand(0) & Environment.NewLine
                     Else
                         sResult &= ExecuteSqlCommand(sCommand, False, False)
                     End If
@@ -956,8 +959,9 @@ Partial Public Class Database
             End If
         Next
         If Not String.IsNullOrEmpty(sReturnscript) Then
+            sResult = sReturnscript & sResult
         End If
-        Return sReturnscript
+        Return sResult
     End Function
 
 #End Region

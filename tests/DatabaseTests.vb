@@ -86,6 +86,32 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub CsvImportInScriptModeReturnsTheCommandsOneALine()
+        Using db As New Database(tConnection, "tblPatient")
+            Dim asInsert() As String = {"INSERT INTO tblPatient (ipatid,name) VALUES (1,'A')", "INSERT INTO tblPatient (ipatid,name) VALUES (2,'B')"}
+            Dim asUpdate() As String = {"UPDATE tblPatient SET ipatid = 1, name = 'A' WHERE ipatid = 1", "UPDATE tblPatient SET ipatid = 2, name = 'B' WHERE ipatid = 2"}
+            Dim NL As String = Environment.NewLine
+            Assert.Equal(asInsert(0) & NL & asInsert(1) & NL, db.CsvInsert("1;A" & NL & "2;B", "ipatid,name", "r,t", "r,r", ";", True, True))
+            Assert.Equal(asUpdate(0) & NL & asUpdate(1) & NL, db.CsvUpdate("1;A" & NL & "2;B", "ipatid,name", "r,t", "r,r", ";", True, "1", "", True))
+            Assert.Equal(asUpdate(0) & NL & asInsert(0) & NL, db.CsvUpdateInsert("1;A", "ipatid,name", "r,t", "r,r", ";", True, "1", "", True))
+            Assert.Equal(asInsert(0) & NL & asUpdate(0) & NL, db.CsvInsertUpdate("1;A", "ipatid,name", "r,t", "r,r", ";", True, "1", "", True))
+            Assert.Empty(ReadNames(db))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CsvImportReturnsTheErrorOfARow()
+        Using db As New Database(tConnection, "tblPatient")
+            Assert.Equal("", db.CsvInsert("1;A", "ipatid,name", "r,t", "r,r", ";", True))
+            Assert.Contains("UNIQUE", db.CsvInsert("1;B", "ipatid,name", "r,t", "r,r", ";", True))
+            Assert.Contains("nosuch", db.CsvInsertUpdate("2;B", "ipatid,nosuch", "r,t", "r,r", ";", True, "1"))
+            Assert.Contains("nosuch", db.CsvUpdateInsert("2;B", "ipatid,nosuch", "r,t", "r,r", ";", True, "1"))
+            Assert.Contains("nosuch", db.CsvUpdate("2;B", "ipatid,nosuch", "r,t", "r,r", ";", True, "1"))
+            Assert.Equal({"A"}, ReadNames(db))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UpdateScriptSkipsCommentsReportsAFailingStatementAndRunsTheRest()
         Using db As New Database(tConnection, "tblPatient")
             Dim sScript As String = "-- Update 1" & Environment.NewLine &
