@@ -654,7 +654,7 @@ Partial Public Class Database
         sCsvString = sCsvString.Replace(ControlChars.Cr, ControlChars.Lf)
 
         'Get sql commands in array
-        Dim asSqlCommand() As String = sCsvString.Split(ControlChars.Lf)
+        Dim asSqlCommand() As String = sCsvString.Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
 
         Dim sResult As String = ""
         Dim sReturnscript As String = ""
@@ -744,7 +744,7 @@ Partial Public Class Database
         sCsvString = sCsvString.Replace(ControlChars.Cr, ControlChars.Lf)
 
         'Get sql commands in array
-        Dim asSqlCommand() As String = sCsvString.Split(ControlChars.Lf)
+        Dim asSqlCommand() As String = sCsvString.Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
 
         Dim sResult As String = ""
         Dim sReturnscript As String = ""
@@ -831,7 +831,7 @@ Partial Public Class Database
         sCsvString = sCsvString.Replace(ControlChars.Cr, ControlChars.Lf)
 
         'Get sql commands in array
-        Dim asSqlCommand() As String = sCsvString.Split(ControlChars.Lf)
+        Dim asSqlCommand() As String = sCsvString.Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
 
         Dim sResult As String = ""
         Dim sReturnscript As String = ""
@@ -913,7 +913,7 @@ Partial Public Class Database
         sCsvString = sCsvString.Replace(ControlChars.Cr, ControlChars.Lf)
 
         'Get sql commands in array
-        Dim asSqlCommand() As String = sCsvString.Split(ControlChars.Lf)
+        Dim asSqlCommand() As String = sCsvString.Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
 
         Dim sResult As String = ""
         Dim sReturnscript As String = ""

@@ -112,6 +112,16 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub CsvImportOfATextEndingInANewLineWritesOnlyItsRows()
+        Using db As New Database(tConnection, "tblPatient")
+            Dim NL As String = Environment.NewLine
+            Assert.Equal("INSERT INTO tblPatient (ipatid,name) VALUES (1,'A')" & NL, db.CsvInsert("1;A" & NL, "ipatid,name", "r,t", "r,r", ";", True, True))
+            Assert.Equal("", db.CsvUpdateInsert("1;A" & NL, "ipatid,name", "r,t", "r,r", ";", True, "1"))
+            Assert.Equal({"A"}, ReadNames(db))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UpdateScriptSkipsCommentsReportsAFailingStatementAndRunsTheRest()
         Using db As New Database(tConnection, "tblPatient")
             Dim sScript As String = "-- Update 1" & Environment.NewLine &
