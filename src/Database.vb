@@ -339,6 +339,9 @@ Partial Public Class Database
 
                 If bShowStat Then _ShowStat.Show()
 
+                'Auch die erste Tabelle in ein leeres DataSet lesen, sonst überliest ReadXml die Zeilen
+                ClearDataSet()
+
                 For Each sTable As String In asTables
                     Dim sCheckTable As String = sTable.Trim.Replace("[", "").Replace("$]", "").Replace("]", "").Replace("""", "").Replace("'", "").Replace("`", "")
 
@@ -398,10 +401,13 @@ Partial Public Class Database
                             End If
 
                             tTable = GetDataSet.Tables(GetDataSet.DataSetName)
+                            'Eine leer gesicherte Tabelle ergibt keine Tabelle: nichts einzufügen
+                            If tTable Is Nothing Then tTable = New DataTable
 
                             Dim sColumns As String = ""
                             Dim sColumnsPos As String = ""
                             Dim asWherePos() As String = asWhere(nTable).Split(","c)
+                            Dim bLog As Boolean = tConnection.bLog
 
                             Try
                                 Dim pos As Integer = 0
@@ -435,7 +441,6 @@ Partial Public Class Database
                                 Next
 
 
-                                Dim bLog As Boolean = tConnection.bLog
                                 tConnection.bLog = False
 
                                 Dim sError As String
@@ -455,7 +460,9 @@ Partial Public Class Database
                                 ClearDataSet()
 
                             Catch
+                                tConnection.bLog = bLog
                                 ClearDataSet()
+                                bReturn = False
                             End Try
 
                         End If

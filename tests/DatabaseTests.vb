@@ -205,6 +205,29 @@ Public Class DatabaseTests
                      End Sub)
     End Sub
 
+    ' A table read before must not keep the backup's rows from being read; an empty table is restored as nothing.
+    <Fact>
+    Public Sub SelectiveRestoreAfterReadingAnotherTableBringsTheRowsBack()
+        WithDataHome(Sub()
+                         Dim sArchive As String
+                         Using db As New Database(tConnection, "tblPatient")
+                             Assert.Equal("", db.ExecuteSql("CREATE TABLE tblEmpty (id INTEGER PRIMARY KEY)"))
+                             Assert.Equal("", InsertPatient(db, "5", "A"))
+                             Assert.True(db.Backup({"tblPatient", "tblEmpty"}, {"", ""}, sFolder))
+                             sArchive = Directory.GetFiles(sFolder, "Export_*")(0)
+                             Assert.Equal("", db.ExecuteSql("DELETE FROM tblPatient"))
+                         End Using
+                         Using db As New Database(tConnection, "tblEmpty")
+                             Assert.Equal("", db.SqlDataSet("SELECT * FROM tblEmpty"))
+                             Assert.True(db.Restore({"tblPatient"}, {"ipatid"}, {""}, sArchive))
+                             Assert.Equal({"A"}, ReadNames(db))
+                             Assert.True(db.Restore({"tblEmpty"}, {"id"}, {""}, sArchive))
+                             Assert.Equal("", db.SqlDataSet("SELECT ipatid FROM tblPatient"))
+                             Assert.Equal("5", db.GetDataRowItem(0, 0))
+                         End Using
+                     End Sub)
+    End Sub
+
     <Fact>
     Public Sub UpdateScriptFast2RunsTheWholeScriptAtOnce()
         Using db As New Database(tConnection, "tblPatient")
