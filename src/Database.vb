@@ -397,7 +397,7 @@ Partial Public Class Database
                                 GetDataSet().ReadXml(zs)
                                 zs.Close()
                             Else
-                                ReadXMLData(Path.Combine(sPath, sCheckTable & ".dat"))
+                                If Not ReadXMLData(Path.Combine(sPath, sCheckTable & ".dat")) Then bReturn = False
                             End If
 
                             tTable = GetDataSet.Tables(GetDataSet.DataSetName)

@@ -229,6 +229,18 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub SelectiveRestoreOfAFileItCannotReadReportsTheFailure()
+        WithDataHome(Sub()
+                         Using db As New Database(tConnection, "tblPatient")
+                             Assert.Equal("", InsertPatient(db, "1", "A"))
+                             Assert.True(db.Backup({"tblPatient"}, {""}, sFolder, bCompress:=True))
+                             Assert.Equal("", db.ExecuteSql("DELETE FROM tblPatient"))
+                             Assert.False(db.Restore({"tblPatient"}, {"ipatid"}, {""}, Directory.GetFiles(sFolder, "Export_*")(0)))
+                         End Using
+                     End Sub)
+    End Sub
+
+    <Fact>
     Public Sub UpdateScriptFast2RunsTheWholeScriptAtOnce()
         Using db As New Database(tConnection, "tblPatient")
             Assert.Equal("", db.UpdateDatabaseScriptFast2("-- rows" & Environment.NewLine &
