@@ -420,7 +420,7 @@ Partial Public Class Database
                                         End If
 
                                         For i = 0 To asWherePos.Length - 1
-                                            pos = i
+                                            pos = sColumns.Split(","c).Length - 1 'Stelle der Spalte in sColumns
                                             If column.ColumnName = asWherePos(i) Then
                                                 If String.IsNullOrWhiteSpace(sColumnsPos) Then
                                                     sColumnsPos = (pos + 1).ToString

@@ -241,6 +241,22 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub SelectiveRestoreWithOverwriteUpdatesTheRowByItsKey()
+        WithDataHome(Sub()
+                         Using db As New Database(tConnection, "tblCode")
+                             Assert.Equal("", db.ExecuteSql("CREATE TABLE tblCode (name TEXT, code TEXT PRIMARY KEY)"))
+                             Assert.Equal("", db.ExecuteSql("INSERT INTO tblCode VALUES ('A', 'c1')"))
+                             Assert.True(db.Backup({"tblCode"}, {""}, sFolder))
+                             Assert.Equal("", db.ExecuteSql("UPDATE tblCode SET name = 'B'"))
+
+                             Assert.True(db.Restore({"tblCode"}, {"code"}, {""}, Directory.GetFiles(sFolder, "Export_*")(0), bOverwrite:=True))
+                             Assert.Equal("", db.SqlDataSet("SELECT name FROM tblCode"))
+                             Assert.Equal("A", db.GetDataRowItem(0, 0))
+                         End Using
+                     End Sub)
+    End Sub
+
+    <Fact>
     Public Sub UpdateScriptFast2RunsTheWholeScriptAtOnce()
         Using db As New Database(tConnection, "tblPatient")
             Assert.Equal("", db.UpdateDatabaseScriptFast2("-- rows" & Environment.NewLine &
